@@ -1,0 +1,56 @@
+Partial Class ADRESSE_DTL
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents txtADtelf As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtADfaxf As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblADmobil1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtADmobil1 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtADmobil2 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblADemail As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtADemail As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblADloek As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtADloek As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblADnomail As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents ChkADnomail As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents txtSUBE As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblADzuskennz As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtADzuskennz As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents lblADfadnr As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtADfadnr As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtADbankblz As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblADbank As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtADbank As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblADbankbic As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblADbankkonto As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtADbankkonto As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblADfinummer As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtADfinummer As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtADuid As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblADbemerkung As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtADbemerkung As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Adresse_LST_ADfadnr2 As Adresse_LST_ADfadnr
+    Friend WithEvents Gruppe_mbr_LST_GRMadnr2 As Gruppe_mbr_LST_GRMadnr
+    Friend WithEvents txtADbankbic As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtADbankiban As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblADfunktion As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblADquelle As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblADxid As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtADxid As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtADxname As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents cmdADshow As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Kontaktinfos As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents ec_Kontaktart As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents ZusatzFelder As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents ec_numerisch As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents ec_text As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents ec_combo As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents ec_datum As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents ec_Feldname As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents cmdDokLink As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents context_cmdDokLink As System.Windows.Forms.ContextMenu
+    Friend WithEvents cmdFotoDir_neu As System.Windows.Forms.MenuItem
+    Friend WithEvents FolderBrowser As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents txtADzustaendig As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblADzustaendig As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel
+End Class

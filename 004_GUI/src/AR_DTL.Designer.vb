@@ -1,0 +1,57 @@
+Partial Class AR_DTL
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents TabPage1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents grpHeader As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents picHeader As System.Windows.Forms.PictureBox
+    Friend WithEvents lblHeader As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblARKausbuchkz As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents chkARKausbuchkz As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents cmdARdoc_vertrag As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdARdoc_ersetzen As System.Windows.Forms.MenuItem
+    Friend WithEvents grpBottom As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents cmdExit As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdOK As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents context_cmdARdoc As System.Windows.Forms.ContextMenu
+    Friend WithEvents cmdARdoc_delete As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
+    Friend WithEvents txtARKgfnrpos As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtARKgfnummer As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Dokument_Anhänge As Dokument_Anhänge
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdARdoc As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents txtARKstoreid2 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblARKarechnungsnr As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtARKarechnungsnr As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblARKvertragsnr As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtARKvertragsnr As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblARKadnr As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtARKadnr As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblARKadnr2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtARKadnr2 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblARKprojektnr As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtARKprojektnr As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblARKvertragsart As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtARKvertragsart As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents lblARKsteuertyp As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtARKsteuertyp As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents lblARKdatum As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtARKdatum As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents lblARKnetto As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtARKnetto As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtARKmwstproz As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblARKmwst As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtARKmwst As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblARKbrutto As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtARKbrutto As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblARKfaellig As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtARKfaellig As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents lblARKbezahlt As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtARKbezahlt As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblARKdatbezahlt As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtARKdatbezahlt As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents lblARKoffen As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtARKoffen As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblARKmahnsperre As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents chkARKmahnsperre As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+End Class

@@ -1,0 +1,4 @@
+Partial Class AR_NEW
+    Inherits System.Windows.Forms.UserControl
+
+End Class

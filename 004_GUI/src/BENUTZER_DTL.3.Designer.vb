@@ -1,0 +1,4 @@
+Partial Class BENUTZER_DTL
+    Inherits System.Windows.Forms.UserControl
+
+End Class

@@ -1,0 +1,3 @@
+Partial Public Class CTX_BriefP
+    Inherits CTX_BriefS
+End Class

@@ -1,0 +1,383 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Code_LST_CTKcodename
+    Inherits System.Windows.Forms.UserControl
+
+    'UserControl overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents UltraGrid1 As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents _Fill_panel As System.Windows.Forms.Panel
+    Friend WithEvents Toolbar As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+
+    Friend WithEvents _Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+
+    'Das Windows Form-Designer benötigt die folgende Prozedur
+    'Kann mit dem Windows Form-Designer geändert werden.  
+    'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+
+        Dim Appearance2 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim UltraGridBand1 As Infragistics.Win.UltraWinGrid.UltraGridBand = New Infragistics.Win.UltraWinGrid.UltraGridBand("Band 0", -1)
+        Dim UltraGridColumn1 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Bereich")
+        Dim UltraGridColumn2 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Sort")
+        Dim UltraGridColumn3 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Art")
+        Dim UltraGridColumn4 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Value Text 1")
+        Dim UltraGridColumn5 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Value Text 2")
+        Dim UltraGridColumn6 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Value Text 3")
+        Dim UltraGridColumn7 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Value Text 4")
+        Dim UltraGridColumn8 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Memo Text 1")
+        Dim UltraGridColumn9 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Value numerisch 1")
+        Dim UltraGridColumn10 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Value numerisch 2")
+        Dim UltraGridColumn11 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Value Datum 1")
+        Dim UltraGridColumn12 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Value Datum 2")
+        Dim UltraGridColumn13 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Bemerkungen")
+        Dim UltraGridColumn14 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("gelöscht")
+        Dim Appearance4 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim UltraGridColumn15 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("geändert am")
+        Dim UltraGridColumn16 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("geändert von")
+        Dim UltraGridColumn17 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("erstellt am")
+        Dim UltraGridColumn18 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("erstellt von")
+        Dim Appearance11 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance12 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance13 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance14 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance5 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance6 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance7 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance8 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance9 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance10 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance1 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance17 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance15 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance18 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance16 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim UltraToolbar1 As Infragistics.Win.UltraWinToolbars.UltraToolbar = New Infragistics.Win.UltraWinToolbars.UltraToolbar("Toolbar")
+        Dim ButtonTool9 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Neu")
+        Dim ButtonTool10 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Ändern")
+        Dim ButtonTool13 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Löschen")
+        Dim ButtonTool12 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Spalten")
+        Dim ButtonTool15 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Neu")
+        Dim Appearance3 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Code_LST_CTKcodename))
+        Dim Appearance19 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim ButtonTool2 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Ändern")
+        Dim Appearance20 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance21 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim ButtonTool3 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Löschen")
+        Dim Appearance22 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance23 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim ButtonTool5 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Spalten")
+        Dim Appearance24 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance25 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim PopupMenuTool1 As Infragistics.Win.UltraWinToolbars.PopupMenuTool = New Infragistics.Win.UltraWinToolbars.PopupMenuTool("PopupMenu")
+        Dim ButtonTool6 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Neu")
+        Dim ButtonTool11 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Ändern")
+        Dim ButtonTool7 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Löschen")
+        Dim ButtonTool8 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Filter löschen")
+        Dim ButtonTool14 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Toolbar anzeigen")
+        Dim ButtonTool4 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Toolbar anzeigen")
+        Dim Appearance26 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance27 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim ButtonTool16 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Eigene Felder")
+        Dim Appearance28 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance32 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim ButtonTool17 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Programmoptionen")
+        Dim Appearance33 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance34 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim ButtonTool1 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Filter löschen")
+        Dim Appearance31 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim ButtonTool18 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Dokumentordner")
+        Dim Appearance29 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Me.UltraGrid1 = New Infragistics.Win.UltraWinGrid.UltraGrid
+        Me._Fill_panel = New System.Windows.Forms.Panel
+        Me.Toolbar = New Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+        Me._Toolbars_Dock_Area_Top = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+        Me._Toolbars_Dock_Area_Bottom = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+        Me._Toolbars_Dock_Area_Left = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+        Me._Toolbars_Dock_Area_Right = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+        CType(Me.UltraGrid1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me._Fill_panel.SuspendLayout()
+        CType(Me.Toolbar, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'UltraGrid1
+        '
+        Me.UltraGrid1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.Toolbar.SetContextMenuUltra(Me.UltraGrid1, "PopupMenu")
+        Appearance2.BackColor = System.Drawing.SystemColors.Window
+        Appearance2.BorderColor = System.Drawing.SystemColors.InactiveCaption
+        Me.UltraGrid1.DisplayLayout.Appearance = Appearance2
+        UltraGridColumn1.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn1.Header.VisiblePosition = 0
+        UltraGridColumn2.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn2.Header.VisiblePosition = 1
+        UltraGridColumn3.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn3.Header.VisiblePosition = 2
+        UltraGridColumn4.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn4.Header.VisiblePosition = 3
+        UltraGridColumn5.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn5.Header.VisiblePosition = 4
+        UltraGridColumn6.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn6.Header.VisiblePosition = 5
+        UltraGridColumn7.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn7.Header.VisiblePosition = 6
+        UltraGridColumn8.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn8.Header.VisiblePosition = 7
+        UltraGridColumn9.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn9.Header.VisiblePosition = 8
+        UltraGridColumn10.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn10.Header.VisiblePosition = 9
+        UltraGridColumn11.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn11.Header.VisiblePosition = 10
+        UltraGridColumn12.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn12.Header.VisiblePosition = 11
+        UltraGridColumn13.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn13.Header.VisiblePosition = 12
+        UltraGridColumn14.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        Appearance4.TextHAlignAsString = "Center"
+        UltraGridColumn14.CellAppearance = Appearance4
+        UltraGridColumn14.Header.VisiblePosition = 13
+        UltraGridColumn15.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn15.Header.VisiblePosition = 14
+        UltraGridColumn16.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn16.Header.VisiblePosition = 15
+        UltraGridColumn17.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn17.Header.VisiblePosition = 16
+        UltraGridColumn18.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn18.Header.VisiblePosition = 17
+        UltraGridBand1.Columns.AddRange(New Object() {UltraGridColumn1, UltraGridColumn2, UltraGridColumn3, UltraGridColumn4, UltraGridColumn5, UltraGridColumn6, UltraGridColumn7, UltraGridColumn8, UltraGridColumn9, UltraGridColumn10, UltraGridColumn11, UltraGridColumn12, UltraGridColumn13, UltraGridColumn14, UltraGridColumn15, UltraGridColumn16, UltraGridColumn17, UltraGridColumn18})
+        Me.UltraGrid1.DisplayLayout.BandsSerializer.Add(UltraGridBand1)
+        Me.UltraGrid1.DisplayLayout.BorderStyle = Infragistics.Win.UIElementBorderStyle.Solid
+        Me.UltraGrid1.DisplayLayout.CaptionVisible = Infragistics.Win.DefaultableBoolean.[False]
+        Appearance11.BackColor = System.Drawing.SystemColors.ActiveBorder
+        Appearance11.BackColor2 = System.Drawing.SystemColors.ControlDark
+        Appearance11.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance11.BorderColor = System.Drawing.SystemColors.Window
+        Me.UltraGrid1.DisplayLayout.GroupByBox.Appearance = Appearance11
+        Appearance12.ForeColor = System.Drawing.SystemColors.GrayText
+        Me.UltraGrid1.DisplayLayout.GroupByBox.BandLabelAppearance = Appearance12
+        Me.UltraGrid1.DisplayLayout.GroupByBox.BorderStyle = Infragistics.Win.UIElementBorderStyle.Solid
+        Me.UltraGrid1.DisplayLayout.GroupByBox.Hidden = True
+        Appearance13.BackColor = System.Drawing.SystemColors.ControlLightLight
+        Appearance13.BackColor2 = System.Drawing.SystemColors.Control
+        Appearance13.BackGradientStyle = Infragistics.Win.GradientStyle.Horizontal
+        Appearance13.ForeColor = System.Drawing.SystemColors.GrayText
+        Me.UltraGrid1.DisplayLayout.GroupByBox.PromptAppearance = Appearance13
+        Me.UltraGrid1.DisplayLayout.MaxColScrollRegions = 1
+        Me.UltraGrid1.DisplayLayout.MaxRowScrollRegions = 1
+        Appearance14.BackColor = System.Drawing.SystemColors.Highlight
+        Me.UltraGrid1.DisplayLayout.Override.ActiveCellAppearance = Appearance14
+        Appearance5.BackColor = System.Drawing.SystemColors.Highlight
+        Appearance5.ForeColor = System.Drawing.SystemColors.HighlightText
+        Me.UltraGrid1.DisplayLayout.Override.ActiveRowAppearance = Appearance5
+        Me.UltraGrid1.DisplayLayout.Override.AllowAddNew = Infragistics.Win.UltraWinGrid.AllowAddNew.No
+        Me.UltraGrid1.DisplayLayout.Override.AllowDelete = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraGrid1.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.[True]
+        Me.UltraGrid1.DisplayLayout.Override.AllowUpdate = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraGrid1.DisplayLayout.Override.BorderStyleCell = Infragistics.Win.UIElementBorderStyle.Dotted
+        Me.UltraGrid1.DisplayLayout.Override.BorderStyleRow = Infragistics.Win.UIElementBorderStyle.Dotted
+        Appearance6.BackColor = System.Drawing.SystemColors.Window
+        Me.UltraGrid1.DisplayLayout.Override.CardAreaAppearance = Appearance6
+        Appearance7.BorderColor = System.Drawing.Color.Silver
+        Appearance7.TextTrimming = Infragistics.Win.TextTrimming.EllipsisCharacter
+        Me.UltraGrid1.DisplayLayout.Override.CellAppearance = Appearance7
+        Me.UltraGrid1.DisplayLayout.Override.CellClickAction = Infragistics.Win.UltraWinGrid.CellClickAction.EditAndSelectText
+        Me.UltraGrid1.DisplayLayout.Override.CellPadding = 0
+        Appearance8.BackColor = System.Drawing.SystemColors.Control
+        Appearance8.BackColor2 = System.Drawing.SystemColors.ControlDark
+        Appearance8.BackGradientAlignment = Infragistics.Win.GradientAlignment.Element
+        Appearance8.BackGradientStyle = Infragistics.Win.GradientStyle.Horizontal
+        Appearance8.BorderColor = System.Drawing.SystemColors.Window
+        Me.UltraGrid1.DisplayLayout.Override.GroupByRowAppearance = Appearance8
+        Appearance9.BackColor = System.Drawing.SystemColors.Highlight
+        Appearance9.BackColor2 = System.Drawing.SystemColors.Window
+        Appearance9.FontData.Name = "Verdana"
+        Appearance9.TextHAlignAsString = "Left"
+        Me.UltraGrid1.DisplayLayout.Override.HeaderAppearance = Appearance9
+        Me.UltraGrid1.DisplayLayout.Override.HeaderClickAction = Infragistics.Win.UltraWinGrid.HeaderClickAction.SortSingle
+        Me.UltraGrid1.DisplayLayout.Override.HeaderStyle = Infragistics.Win.HeaderStyle.XPThemed
+        Appearance10.BackColor = System.Drawing.SystemColors.ControlLight
+        Me.UltraGrid1.DisplayLayout.Override.HotTrackRowAppearance = Appearance10
+        Appearance1.BackColor = System.Drawing.SystemColors.Window
+        Appearance1.BorderColor = System.Drawing.Color.Silver
+        Appearance1.FontData.Name = "Verdana"
+        Me.UltraGrid1.DisplayLayout.Override.RowAppearance = Appearance1
+        Me.UltraGrid1.DisplayLayout.Override.RowSelectors = Infragistics.Win.DefaultableBoolean.[False]
+        Appearance17.BackColor = System.Drawing.SystemColors.Highlight
+        Me.UltraGrid1.DisplayLayout.Override.SelectedCellAppearance = Appearance17
+        Me.UltraGrid1.DisplayLayout.Override.SelectTypeCell = Infragistics.Win.UltraWinGrid.SelectType.None
+        Me.UltraGrid1.DisplayLayout.Override.SelectTypeCol = Infragistics.Win.UltraWinGrid.SelectType.None
+        Me.UltraGrid1.DisplayLayout.Override.SelectTypeRow = Infragistics.Win.UltraWinGrid.SelectType.Single
+        Appearance15.BackColor = System.Drawing.SystemColors.ControlLight
+        Me.UltraGrid1.DisplayLayout.Override.TemplateAddRowAppearance = Appearance15
+        Me.UltraGrid1.DisplayLayout.ScrollBounds = Infragistics.Win.UltraWinGrid.ScrollBounds.ScrollToLastItem
+        Me.UltraGrid1.DisplayLayout.ScrollStyle = Infragistics.Win.UltraWinGrid.ScrollStyle.Immediate
+        Me.UltraGrid1.Location = New System.Drawing.Point(0, 0)
+        Me.UltraGrid1.Name = "UltraGrid1"
+        Me.UltraGrid1.Size = New System.Drawing.Size(760, 404)
+        Me.UltraGrid1.TabIndex = 1
+        '
+        '_Fill_panel
+        '
+        Me._Fill_panel.AutoScroll = True
+        Me._Fill_panel.Controls.Add(Me.UltraGrid1)
+        Me._Fill_panel.Cursor = System.Windows.Forms.Cursors.Default
+        Me._Fill_panel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me._Fill_panel.Location = New System.Drawing.Point(0, 28)
+        Me._Fill_panel.Name = "_Fill_panel"
+        Me._Fill_panel.Size = New System.Drawing.Size(760, 404)
+        Me._Fill_panel.TabIndex = 0
+        '
+        'Toolbar
+        '
+        Appearance18.FontData.Name = "Verdana"
+        Me.Toolbar.Appearance = Appearance18
+        Me.Toolbar.DesignerFlags = 0
+        Appearance16.BackColor = System.Drawing.SystemColors.InactiveCaption
+        Appearance16.BackColor2 = System.Drawing.SystemColors.InactiveCaptionText
+        Appearance16.BackGradientAlignment = Infragistics.Win.GradientAlignment.Form
+        Appearance16.BackGradientStyle = Infragistics.Win.GradientStyle.BackwardDiagonal
+        Me.Toolbar.DockAreaAppearance = Appearance16
+        Me.Toolbar.DockWithinContainer = Me
+        Me.Toolbar.RuntimeCustomizationOptions = Infragistics.Win.UltraWinToolbars.RuntimeCustomizationOptions.None
+        Me.Toolbar.ShowFullMenusDelay = 500
+        Me.Toolbar.ShowQuickCustomizeButton = False
+        Me.Toolbar.Style = Infragistics.Win.UltraWinToolbars.ToolbarStyle.Office2003
+        UltraToolbar1.DockedColumn = 0
+        UltraToolbar1.DockedRow = 0
+        ButtonTool12.InstanceProps.IsFirstInGroup = True
+        UltraToolbar1.NonInheritedTools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {ButtonTool9, ButtonTool10, ButtonTool13, ButtonTool12})
+        UltraToolbar1.Settings.AllowCustomize = Infragistics.Win.DefaultableBoolean.[False]
+        UltraToolbar1.Settings.AllowFloating = Infragistics.Win.DefaultableBoolean.[False]
+        UltraToolbar1.Text = "Toolbar"
+        Me.Toolbar.Toolbars.AddRange(New Infragistics.Win.UltraWinToolbars.UltraToolbar() {UltraToolbar1})
+        Appearance3.Image = CType(resources.GetObject("Appearance3.Image"), Object)
+        ButtonTool15.SharedPropsInternal.AppearancesLarge.Appearance = Appearance3
+        Appearance19.Image = CType(resources.GetObject("Appearance4.Image"), Object)
+        ButtonTool15.SharedPropsInternal.AppearancesSmall.Appearance = Appearance19
+        ButtonTool15.SharedPropsInternal.Caption = "Neu"
+        Appearance20.Image = CType(resources.GetObject("Appearance5.Image"), Object)
+        ButtonTool2.SharedPropsInternal.AppearancesLarge.Appearance = Appearance20
+        Appearance21.Image = CType(resources.GetObject("Appearance6.Image"), Object)
+        ButtonTool2.SharedPropsInternal.AppearancesSmall.Appearance = Appearance21
+        ButtonTool2.SharedPropsInternal.Caption = "Ändern"
+        Appearance22.Image = CType(resources.GetObject("Appearance7.Image"), Object)
+        ButtonTool3.SharedPropsInternal.AppearancesLarge.Appearance = Appearance22
+        Appearance23.Image = CType(resources.GetObject("Appearance8.Image"), Object)
+        ButtonTool3.SharedPropsInternal.AppearancesSmall.Appearance = Appearance23
+        ButtonTool3.SharedPropsInternal.Caption = "Löschen"
+        Appearance24.Image = CType(resources.GetObject("Appearance9.Image"), Object)
+        ButtonTool5.SharedPropsInternal.AppearancesLarge.Appearance = Appearance24
+        Appearance25.Image = CType(resources.GetObject("Appearance10.Image"), Object)
+        ButtonTool5.SharedPropsInternal.AppearancesSmall.Appearance = Appearance25
+        ButtonTool5.SharedPropsInternal.Caption = "Spalten auswählen"
+        PopupMenuTool1.SharedPropsInternal.Caption = "PopupMenu"
+        ButtonTool8.InstanceProps.IsFirstInGroup = True
+        PopupMenuTool1.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {ButtonTool6, ButtonTool11, ButtonTool7, ButtonTool8, ButtonTool14})
+        Appearance26.Image = CType(resources.GetObject("Appearance11.Image"), Object)
+        ButtonTool4.SharedPropsInternal.AppearancesLarge.Appearance = Appearance26
+        Appearance27.Image = CType(resources.GetObject("Appearance12.Image"), Object)
+        ButtonTool4.SharedPropsInternal.AppearancesSmall.Appearance = Appearance27
+        ButtonTool4.SharedPropsInternal.Caption = "Toolbar anzeigen"
+        Appearance28.Image = CType(resources.GetObject("Appearance13.Image"), Object)
+        ButtonTool16.SharedPropsInternal.AppearancesLarge.Appearance = Appearance28
+        Appearance32.Image = CType(resources.GetObject("Appearance14.Image"), Object)
+        ButtonTool16.SharedPropsInternal.AppearancesSmall.Appearance = Appearance32
+        ButtonTool16.SharedPropsInternal.Caption = "Eigene Datenfelder"
+        ButtonTool16.SharedPropsInternal.DisplayStyle = Infragistics.Win.UltraWinToolbars.ToolDisplayStyle.ImageAndText
+        Appearance33.Image = CType(resources.GetObject("Appearance15.Image"), Object)
+        ButtonTool17.SharedPropsInternal.AppearancesLarge.Appearance = Appearance33
+        Appearance34.Image = CType(resources.GetObject("Appearance16.Image"), Object)
+        ButtonTool17.SharedPropsInternal.AppearancesSmall.Appearance = Appearance34
+        ButtonTool17.SharedPropsInternal.Caption = "Programmoptionen"
+        ButtonTool17.SharedPropsInternal.DisplayStyle = Infragistics.Win.UltraWinToolbars.ToolDisplayStyle.ImageAndText
+        Appearance31.Image = CType(resources.GetObject("Appearance17.Image"), Object)
+        ButtonTool1.SharedPropsInternal.AppearancesSmall.Appearance = Appearance31
+        ButtonTool1.SharedPropsInternal.Caption = "Filter löschen"
+        Appearance29.Image = CType(resources.GetObject("Appearance18.Image"), Object)
+        ButtonTool18.SharedPropsInternal.AppearancesSmall.Appearance = Appearance29
+        ButtonTool18.SharedPropsInternal.Caption = "Dokumentordner"
+        ButtonTool18.SharedPropsInternal.DisplayStyle = Infragistics.Win.UltraWinToolbars.ToolDisplayStyle.ImageAndText
+        Me.Toolbar.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {ButtonTool15, ButtonTool2, ButtonTool3, ButtonTool5, PopupMenuTool1, ButtonTool4, ButtonTool16, ButtonTool17, ButtonTool1, ButtonTool18})
+        '
+        '_Toolbars_Dock_Area_Top
+        '
+        Me._Toolbars_Dock_Area_Top.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._Toolbars_Dock_Area_Top.BackColor = System.Drawing.SystemColors.InactiveCaption
+        Me._Toolbars_Dock_Area_Top.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Top
+        Me._Toolbars_Dock_Area_Top.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Toolbars_Dock_Area_Top.Location = New System.Drawing.Point(0, 0)
+        Me._Toolbars_Dock_Area_Top.Name = "_Toolbars_Dock_Area_Top"
+        Me._Toolbars_Dock_Area_Top.Size = New System.Drawing.Size(760, 28)
+        Me._Toolbars_Dock_Area_Top.ToolbarsManager = Me.Toolbar
+        '
+        '_Toolbars_Dock_Area_Bottom
+        '
+        Me._Toolbars_Dock_Area_Bottom.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._Toolbars_Dock_Area_Bottom.BackColor = System.Drawing.SystemColors.InactiveCaption
+        Me._Toolbars_Dock_Area_Bottom.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Bottom
+        Me._Toolbars_Dock_Area_Bottom.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Toolbars_Dock_Area_Bottom.Location = New System.Drawing.Point(0, 432)
+        Me._Toolbars_Dock_Area_Bottom.Name = "_Toolbars_Dock_Area_Bottom"
+        Me._Toolbars_Dock_Area_Bottom.Size = New System.Drawing.Size(760, 0)
+        Me._Toolbars_Dock_Area_Bottom.ToolbarsManager = Me.Toolbar
+        '
+        '_Toolbars_Dock_Area_Left
+        '
+        Me._Toolbars_Dock_Area_Left.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._Toolbars_Dock_Area_Left.BackColor = System.Drawing.SystemColors.InactiveCaption
+        Me._Toolbars_Dock_Area_Left.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Left
+        Me._Toolbars_Dock_Area_Left.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Toolbars_Dock_Area_Left.Location = New System.Drawing.Point(0, 28)
+        Me._Toolbars_Dock_Area_Left.Name = "_Toolbars_Dock_Area_Left"
+        Me._Toolbars_Dock_Area_Left.Size = New System.Drawing.Size(0, 404)
+        Me._Toolbars_Dock_Area_Left.ToolbarsManager = Me.Toolbar
+        '
+        '_Toolbars_Dock_Area_Right
+        '
+        Me._Toolbars_Dock_Area_Right.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._Toolbars_Dock_Area_Right.BackColor = System.Drawing.SystemColors.InactiveCaption
+        Me._Toolbars_Dock_Area_Right.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Right
+        Me._Toolbars_Dock_Area_Right.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Toolbars_Dock_Area_Right.Location = New System.Drawing.Point(760, 28)
+        Me._Toolbars_Dock_Area_Right.Name = "_Toolbars_Dock_Area_Right"
+        Me._Toolbars_Dock_Area_Right.Size = New System.Drawing.Size(0, 404)
+        Me._Toolbars_Dock_Area_Right.ToolbarsManager = Me.Toolbar
+        '
+        'Code_LST_CTKcodename
+        '
+        Me.AutoScroll = True
+        Me.BackColor = System.Drawing.Color.White
+        Me.Controls.Add(Me._Fill_panel)
+        Me.Controls.Add(Me._Toolbars_Dock_Area_Right)
+        Me.Controls.Add(Me._Toolbars_Dock_Area_Left)
+        Me.Controls.Add(Me._Toolbars_Dock_Area_Bottom)
+        Me.Controls.Add(Me._Toolbars_Dock_Area_Top)
+        Me.Font = New System.Drawing.Font("Verdana", 8.0!)
+        Me.Name = "Code_LST_CTKcodename"
+        Me.Size = New System.Drawing.Size(760, 432)
+        CType(Me.UltraGrid1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me._Fill_panel.ResumeLayout(False)
+        CType(Me.Toolbar, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

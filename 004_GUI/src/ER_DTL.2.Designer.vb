@@ -1,0 +1,56 @@
+Partial Class Er_DTL
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents txtERust As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblERzahlbetrag As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERzahlbetrag As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtERdatbezahlt As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents lblERdatbezahlt As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents xxxERzahlbetrag As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents xxxERdatbezahlt As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents txtSUBE1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraGrid1 As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents txtERust3 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtERnetto3 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtERbrutto3 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraTabPageControl3 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents lblERprojektnr As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERprojektnr As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblERbaulos As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblERgewgruppe As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblERgewerknr As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblEReavorlagennr As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblERskontotage1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERskontotage1 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblERskonto1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERskonto1 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents LblWVskonto1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents xxxSUBE1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel5 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents xxxERadnr As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents xxxPJNAME As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents xxxERustproz As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents LblWVzahlziel As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents xxxERzahlziel As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents xxxEReavorlagennr As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents txtEReavorlagennr As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel6 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents xxxERgewerknr As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents xxxERgewgruppe As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents xxxERbaulos As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents txtERgfnummer As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtERgfnrpos As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtERstoreid As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtERnetto4 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtERbrutto4 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtERust4 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel7 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel8 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel9 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERgewerknr As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents txtERgewgruppe As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents txtERbaulos As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents txtBankgarantie As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtRechnungsermittlung As Infragistics.Win.Misc.UltraLabel
+End Class

@@ -1,0 +1,54 @@
+Partial Class Er_DTL
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents lblBankgarantie As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdGEWshow As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdWVshow As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Er_einbehalte_LST_EREwvnr2 As Er_einbehalte_LST_EREwvnr
+    Friend WithEvents UltraLabel10 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblERnetto5 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERnetto5 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblERust5 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERust5 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblERbrutto5 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERbrutto5 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtERstoreid2 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtERgfnrpos2 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtERgfnummer2 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents context_cmdER As System.Windows.Forms.ContextMenu
+    Friend WithEvents cmdERdoc_ersetzen As System.Windows.Forms.MenuItem
+    Friend WithEvents UltraLabel11 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtEReindat As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents UltraLabel12 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERbuchmon As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents txtERbrutto6 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtERnetto6 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtERust6 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents cmdADshow As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdERdoc_delete As System.Windows.Forms.MenuItem
+    Friend WithEvents Trennlinie As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdZFdoc_ersetzen As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdZFdoc_löschen As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
+    Friend WithEvents xxxSkontobasis As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents context_cmdZF As System.Windows.Forms.ContextMenu
+    Friend WithEvents cmdZFdoc_print As System.Windows.Forms.MenuItem
+    Friend WithEvents lblERfreivon As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERfreivon As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents chkERdgnrchk As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents txtERfreidat As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents cmdDGNRchk As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents xxxWcode1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel14 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents xxxWcode2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERverrechnBem As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents xxxERwcode As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel58 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents xxxWcode3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdZFdoc As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdERdoc As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraLabel15 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents xxxERprfrist As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+End Class

@@ -1,0 +1,52 @@
+Partial Class Er_DTL
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents txtERposnr As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblERrechnungsart As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERrechnungsart As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents lblERerechnungsnr As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERerechnungsnr As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtERdatum As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents lblERnetto As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERnetto As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblERustproz As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERustproz As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblERbrutto As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERbrutto As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblERfaellig As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERfaellig As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents lblERnetto2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERnetto2 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblERbrutto2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERbrutto2 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblERfbuser2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERbemerkung As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblERaeuser As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblERerda As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERerda As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblEReruser As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtEReruser As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblERaeda As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERaeda As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERaeuser As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents lblERskontotage2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERskontotage2 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblERskonto2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERskonto2 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblERfbDatum2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblERrueckbehalt As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERrueckbehalt As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblERverrechnbetr As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERverrechnbetr As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblERverrechnwv As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERverrechnwv As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblERloek As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERloek As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblERadnr As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERadnr As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblERdatum As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblERust2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtERust2 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblERust As Infragistics.Win.Misc.UltraLabel
+End Class

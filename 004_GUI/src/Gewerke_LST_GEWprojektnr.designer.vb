@@ -1,0 +1,54 @@
+Partial Class Gewerke_LST_GEWprojektnr
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents _Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents UltraGridExcelExporter1 As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+    Friend WithEvents grpHeader As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents CHKdetail As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraToolTipManager1 As Infragistics.Win.UltraWinToolTip.UltraToolTipManager
+    Friend WithEvents UltraLabel6 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel5 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblListanfang As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents CHKka As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents CHKbrutto As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents CHKust As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents CHKnetto As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents txtPJNAME As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel11 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraGridPrintDocument1 As Infragistics.Win.UltraWinGrid.UltraGridPrintDocument
+    Friend WithEvents UltraPrintPreviewDialog1 As Infragistics.Win.Printing.UltraPrintPreviewDialog
+    Friend WithEvents PageSetupDialog1 As System.Windows.Forms.PageSetupDialog
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents CHKps As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraLabel14 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel16 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel17 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPROJEKTNR As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents context_cmdKALK As System.Windows.Forms.ContextMenu
+    Friend WithEvents cmdKALK_ersetzen As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdKALK_delete As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdKALK_einlesen_vorläufig As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
+    Friend WithEvents lblPS As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblKA As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblSeparator1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents CHKkennzahlen As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents lblCHKkennzahlen As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdKALK As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents CHKproz As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents lblCHKproz As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblPR As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents CHKdif As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents lblCHKdif As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblSeparator2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents CHKza As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents CHKre As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+End Class

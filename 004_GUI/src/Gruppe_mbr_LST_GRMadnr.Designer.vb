@@ -1,0 +1,336 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Gruppe_mbr_LST_GRMadnr
+    Inherits System.Windows.Forms.UserControl
+
+    'UserControl overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents UltraGrid1 As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents _Fill_panel As System.Windows.Forms.Panel
+    Friend WithEvents Toolbar As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents _Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim Appearance1 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim UltraGridBand1 As Infragistics.Win.UltraWinGrid.UltraGridBand = New Infragistics.Win.UltraWinGrid.UltraGridBand("Band 0", -1)
+        Dim UltraGridColumn1 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Projekt")
+        Dim UltraGridColumn8 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Projektcode")
+        Dim UltraGridColumn2 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Gruppe")
+        Dim UltraGridColumn3 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Nr.")
+        Dim UltraGridColumn4 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("Zusende-Kz")
+        Dim UltraGridColumn9 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("noMail-Kennzeichen")
+        Dim UltraGridColumn5 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("geändert am")
+        Dim UltraGridColumn6 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("geändert von")
+        Dim UltraGridColumn7 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("erstellt am")
+        Dim UltraGridColumn10 As Infragistics.Win.UltraWinGrid.UltraGridColumn = New Infragistics.Win.UltraWinGrid.UltraGridColumn("erstellt von")
+        Dim Appearance12 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance2 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance11 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance20 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance15 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance13 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance23 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance14 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance24 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance16 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance17 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance18 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance19 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance21 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance22 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim UltraToolbar2 As Infragistics.Win.UltraWinToolbars.UltraToolbar = New Infragistics.Win.UltraWinToolbars.UltraToolbar("Toolbar")
+        Dim ButtonTool12 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Neu")
+        Dim ButtonTool18 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Ändern")
+        Dim ButtonTool17 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Löschen")
+        Dim ButtonTool1 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Spalten")
+        Dim ButtonTool14 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Kopieren")
+        Dim ButtonTool19 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Neu")
+        Dim Appearance28 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Gruppe_mbr_LST_GRMadnr))
+        Dim Appearance10 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim ButtonTool22 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Ändern")
+        Dim Appearance3 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance4 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim ButtonTool16 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Löschen")
+        Dim Appearance6 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance5 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim ButtonTool13 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Spalten")
+        Dim Appearance8 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance81 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim PopupMenuTool1 As Infragistics.Win.UltraWinToolbars.PopupMenuTool = New Infragistics.Win.UltraWinToolbars.PopupMenuTool("PopupMenu")
+        Dim ButtonTool20 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Neu")
+        Dim ButtonTool21 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Ändern")
+        Dim ButtonTool15 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Löschen")
+        Dim ButtonTool10 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Toolbar anzeigen")
+        Dim ButtonTool11 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Toolbar anzeigen")
+        Dim Appearance26 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance27 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim ButtonTool2 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Kopieren")
+        Dim Appearance7 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Me.UltraGrid1 = New Infragistics.Win.UltraWinGrid.UltraGrid
+        Me._Fill_panel = New System.Windows.Forms.Panel
+        Me.Toolbar = New Infragistics.Win.UltraWinToolbars.UltraToolbarsManager(Me.components)
+        Me._Toolbars_Dock_Area_Top = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+        Me._Toolbars_Dock_Area_Bottom = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+        Me._Toolbars_Dock_Area_Left = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+        Me._Toolbars_Dock_Area_Right = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+        CType(Me.UltraGrid1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me._Fill_panel.SuspendLayout()
+        CType(Me.Toolbar, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'UltraGrid1
+        '
+        Me.UltraGrid1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.Toolbar.SetContextMenuUltra(Me.UltraGrid1, "PopupMenu")
+        Appearance1.BackColor = System.Drawing.SystemColors.Window
+        Appearance1.BorderColor = System.Drawing.SystemColors.InactiveCaption
+        Me.UltraGrid1.DisplayLayout.Appearance = Appearance1
+        UltraGridColumn1.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn1.Header.VisiblePosition = 0
+        UltraGridColumn8.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn8.Header.VisiblePosition = 1
+        UltraGridColumn2.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn2.Header.VisiblePosition = 2
+        UltraGridColumn3.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn3.Header.VisiblePosition = 3
+        UltraGridColumn4.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn4.Header.VisiblePosition = 4
+        UltraGridColumn9.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn9.ColumnChooserCaption = "NoMail"
+        UltraGridColumn9.Header.Caption = "NoMail"
+        UltraGridColumn9.Header.VisiblePosition = 5
+        UltraGridColumn5.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn5.Header.VisiblePosition = 6
+        UltraGridColumn6.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn6.Header.VisiblePosition = 7
+        UltraGridColumn7.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn7.Header.VisiblePosition = 8
+        UltraGridColumn10.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
+        UltraGridColumn10.Header.VisiblePosition = 9
+        UltraGridBand1.Columns.AddRange(New Object() {UltraGridColumn1, UltraGridColumn8, UltraGridColumn2, UltraGridColumn3, UltraGridColumn4, UltraGridColumn9, UltraGridColumn5, UltraGridColumn6, UltraGridColumn7, UltraGridColumn10})
+        Me.UltraGrid1.DisplayLayout.BandsSerializer.Add(UltraGridBand1)
+        Me.UltraGrid1.DisplayLayout.BorderStyle = Infragistics.Win.UIElementBorderStyle.Solid
+        Me.UltraGrid1.DisplayLayout.CaptionVisible = Infragistics.Win.DefaultableBoolean.[False]
+        Appearance12.BackColor = System.Drawing.SystemColors.ActiveBorder
+        Appearance12.BackColor2 = System.Drawing.SystemColors.ControlDark
+        Appearance12.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance12.BorderColor = System.Drawing.SystemColors.Window
+        Me.UltraGrid1.DisplayLayout.GroupByBox.Appearance = Appearance12
+        Appearance2.ForeColor = System.Drawing.SystemColors.GrayText
+        Me.UltraGrid1.DisplayLayout.GroupByBox.BandLabelAppearance = Appearance2
+        Me.UltraGrid1.DisplayLayout.GroupByBox.BorderStyle = Infragistics.Win.UIElementBorderStyle.Solid
+        Me.UltraGrid1.DisplayLayout.GroupByBox.Hidden = True
+        Appearance11.BackColor = System.Drawing.SystemColors.ControlLightLight
+        Appearance11.BackColor2 = System.Drawing.SystemColors.Control
+        Appearance11.BackGradientStyle = Infragistics.Win.GradientStyle.Horizontal
+        Appearance11.ForeColor = System.Drawing.SystemColors.GrayText
+        Me.UltraGrid1.DisplayLayout.GroupByBox.PromptAppearance = Appearance11
+        Me.UltraGrid1.DisplayLayout.MaxColScrollRegions = 1
+        Me.UltraGrid1.DisplayLayout.MaxRowScrollRegions = 1
+        Appearance20.BackColor = System.Drawing.SystemColors.Highlight
+        Me.UltraGrid1.DisplayLayout.Override.ActiveCellAppearance = Appearance20
+        Appearance15.BackColor = System.Drawing.SystemColors.Highlight
+        Appearance15.ForeColor = System.Drawing.SystemColors.HighlightText
+        Me.UltraGrid1.DisplayLayout.Override.ActiveRowAppearance = Appearance15
+        Me.UltraGrid1.DisplayLayout.Override.AllowAddNew = Infragistics.Win.UltraWinGrid.AllowAddNew.No
+        Me.UltraGrid1.DisplayLayout.Override.AllowDelete = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraGrid1.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.[True]
+        Me.UltraGrid1.DisplayLayout.Override.AllowUpdate = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraGrid1.DisplayLayout.Override.BorderStyleCell = Infragistics.Win.UIElementBorderStyle.Dotted
+        Me.UltraGrid1.DisplayLayout.Override.BorderStyleRow = Infragistics.Win.UIElementBorderStyle.Dotted
+        Appearance13.BackColor = System.Drawing.SystemColors.Window
+        Me.UltraGrid1.DisplayLayout.Override.CardAreaAppearance = Appearance13
+        Appearance23.BorderColor = System.Drawing.Color.Silver
+        Appearance23.TextTrimming = Infragistics.Win.TextTrimming.EllipsisCharacter
+        Me.UltraGrid1.DisplayLayout.Override.CellAppearance = Appearance23
+        Me.UltraGrid1.DisplayLayout.Override.CellClickAction = Infragistics.Win.UltraWinGrid.CellClickAction.EditAndSelectText
+        Me.UltraGrid1.DisplayLayout.Override.CellPadding = 0
+        Appearance14.BackColor = System.Drawing.SystemColors.Control
+        Appearance14.BackColor2 = System.Drawing.SystemColors.ControlDark
+        Appearance14.BackGradientAlignment = Infragistics.Win.GradientAlignment.Element
+        Appearance14.BackGradientStyle = Infragistics.Win.GradientStyle.Horizontal
+        Appearance14.BorderColor = System.Drawing.SystemColors.Window
+        Me.UltraGrid1.DisplayLayout.Override.GroupByRowAppearance = Appearance14
+        Appearance24.BackColor = System.Drawing.SystemColors.Highlight
+        Appearance24.BackColor2 = System.Drawing.SystemColors.Window
+        Appearance24.FontData.Name = "Verdana"
+        Appearance24.TextHAlignAsString = "Left"
+        Me.UltraGrid1.DisplayLayout.Override.HeaderAppearance = Appearance24
+        Me.UltraGrid1.DisplayLayout.Override.HeaderClickAction = Infragistics.Win.UltraWinGrid.HeaderClickAction.SortMulti
+        Me.UltraGrid1.DisplayLayout.Override.HeaderStyle = Infragistics.Win.HeaderStyle.WindowsXPCommand
+        Appearance16.BackColor = System.Drawing.SystemColors.ControlLight
+        Me.UltraGrid1.DisplayLayout.Override.HotTrackRowAppearance = Appearance16
+        Appearance17.BackColor = System.Drawing.SystemColors.Window
+        Appearance17.BorderColor = System.Drawing.Color.Silver
+        Appearance17.FontData.Name = "Verdana"
+        Me.UltraGrid1.DisplayLayout.Override.RowAppearance = Appearance17
+        Me.UltraGrid1.DisplayLayout.Override.RowSelectors = Infragistics.Win.DefaultableBoolean.[False]
+        Appearance18.BackColor = System.Drawing.SystemColors.Highlight
+        Me.UltraGrid1.DisplayLayout.Override.SelectedCellAppearance = Appearance18
+        Me.UltraGrid1.DisplayLayout.Override.SelectTypeCell = Infragistics.Win.UltraWinGrid.SelectType.None
+        Me.UltraGrid1.DisplayLayout.Override.SelectTypeCol = Infragistics.Win.UltraWinGrid.SelectType.None
+        Me.UltraGrid1.DisplayLayout.Override.SelectTypeRow = Infragistics.Win.UltraWinGrid.SelectType.Single
+        Appearance19.BackColor = System.Drawing.SystemColors.ControlLight
+        Me.UltraGrid1.DisplayLayout.Override.TemplateAddRowAppearance = Appearance19
+        Me.UltraGrid1.DisplayLayout.ScrollBounds = Infragistics.Win.UltraWinGrid.ScrollBounds.ScrollToFill
+        Me.UltraGrid1.DisplayLayout.ScrollStyle = Infragistics.Win.UltraWinGrid.ScrollStyle.Immediate
+        Me.UltraGrid1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.UltraGrid1.Location = New System.Drawing.Point(0, 0)
+        Me.UltraGrid1.Name = "UltraGrid1"
+        Me.UltraGrid1.Size = New System.Drawing.Size(760, 404)
+        Me.UltraGrid1.TabIndex = 1
+        Me.UltraGrid1.TabStop = False
+        '
+        '_Fill_panel
+        '
+        Me._Fill_panel.AutoScroll = True
+        Me._Fill_panel.Controls.Add(Me.UltraGrid1)
+        Me._Fill_panel.Cursor = System.Windows.Forms.Cursors.Default
+        Me._Fill_panel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me._Fill_panel.Location = New System.Drawing.Point(0, 28)
+        Me._Fill_panel.Name = "_Fill_panel"
+        Me._Fill_panel.Size = New System.Drawing.Size(760, 404)
+        Me._Fill_panel.TabIndex = 0
+        '
+        'Toolbar
+        '
+        Appearance21.FontData.Name = "Verdana"
+        Me.Toolbar.Appearance = Appearance21
+        Me.Toolbar.DesignerFlags = 1
+        Appearance22.BackColor = System.Drawing.SystemColors.InactiveCaption
+        Appearance22.BackColor2 = System.Drawing.SystemColors.InactiveCaptionText
+        Appearance22.BackGradientAlignment = Infragistics.Win.GradientAlignment.Container
+        Appearance22.BackGradientStyle = Infragistics.Win.GradientStyle.BackwardDiagonal
+        Me.Toolbar.DockAreaAppearance = Appearance22
+        Me.Toolbar.DockWithinContainer = Me
+        Me.Toolbar.RuntimeCustomizationOptions = Infragistics.Win.UltraWinToolbars.RuntimeCustomizationOptions.AllowHiding
+        Me.Toolbar.ShowFullMenusDelay = 500
+        Me.Toolbar.ShowQuickCustomizeButton = False
+        Me.Toolbar.Style = Infragistics.Win.UltraWinToolbars.ToolbarStyle.Office2003
+        UltraToolbar2.DockedColumn = 0
+        UltraToolbar2.DockedRow = 0
+        ButtonTool1.InstanceProps.IsFirstInGroup = True
+        ButtonTool14.InstanceProps.IsFirstInGroup = True
+        UltraToolbar2.NonInheritedTools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {ButtonTool12, ButtonTool18, ButtonTool17, ButtonTool1, ButtonTool14})
+        UltraToolbar2.Settings.AllowCustomize = Infragistics.Win.DefaultableBoolean.[False]
+        UltraToolbar2.Settings.AllowFloating = Infragistics.Win.DefaultableBoolean.[False]
+        UltraToolbar2.Text = "Toolbar"
+        Me.Toolbar.Toolbars.AddRange(New Infragistics.Win.UltraWinToolbars.UltraToolbar() {UltraToolbar2})
+        Appearance28.Image = CType(resources.GetObject("Appearance3.Image"), Object)
+        ButtonTool19.SharedPropsInternal.AppearancesLarge.Appearance = Appearance28
+        Appearance10.Image = CType(resources.GetObject("Appearance4.Image"), Object)
+        ButtonTool19.SharedPropsInternal.AppearancesSmall.Appearance = Appearance10
+        ButtonTool19.SharedPropsInternal.Caption = "Neu"
+        Appearance3.Image = CType(resources.GetObject("Appearance5.Image"), Object)
+        ButtonTool22.SharedPropsInternal.AppearancesLarge.Appearance = Appearance3
+        Appearance4.Image = CType(resources.GetObject("Appearance6.Image"), Object)
+        ButtonTool22.SharedPropsInternal.AppearancesSmall.Appearance = Appearance4
+        ButtonTool22.SharedPropsInternal.Caption = "Ändern"
+        Appearance6.Image = CType(resources.GetObject("Appearance7.Image"), Object)
+        ButtonTool16.SharedPropsInternal.AppearancesLarge.Appearance = Appearance6
+        Appearance5.Image = CType(resources.GetObject("Appearance8.Image"), Object)
+        ButtonTool16.SharedPropsInternal.AppearancesSmall.Appearance = Appearance5
+        ButtonTool16.SharedPropsInternal.Caption = "Löschen"
+        Appearance8.Image = CType(resources.GetObject("Appearance9.Image"), Object)
+        ButtonTool13.SharedPropsInternal.AppearancesLarge.Appearance = Appearance8
+        Appearance81.Image = CType(resources.GetObject("Appearance10.Image"), Object)
+        ButtonTool13.SharedPropsInternal.AppearancesSmall.Appearance = Appearance81
+        ButtonTool13.SharedPropsInternal.Caption = "Spalten auswählen"
+        PopupMenuTool1.SharedPropsInternal.Caption = "PopupMenu"
+        ButtonTool11.InstanceProps.IsFirstInGroup = True
+        PopupMenuTool1.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {ButtonTool20, ButtonTool21, ButtonTool15, ButtonTool11})
+        Appearance26.Image = CType(resources.GetObject("Appearance11.Image"), Object)
+        ButtonTool10.SharedPropsInternal.AppearancesLarge.Appearance = Appearance26
+        Appearance27.Image = CType(resources.GetObject("Appearance12.Image"), Object)
+        ButtonTool10.SharedPropsInternal.AppearancesSmall.Appearance = Appearance27
+        ButtonTool10.SharedPropsInternal.Caption = "Toolbar anzeigen"
+        Appearance7.Image = CType(resources.GetObject("Appearance13.Image"), Object)
+        ButtonTool2.SharedPropsInternal.AppearancesSmall.Appearance = Appearance7
+        ButtonTool2.SharedPropsInternal.Caption = "Gruppen kopieren"
+        ButtonTool2.SharedPropsInternal.DisplayStyle = Infragistics.Win.UltraWinToolbars.ToolDisplayStyle.ImageAndText
+        Me.Toolbar.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {ButtonTool19, ButtonTool22, ButtonTool16, ButtonTool13, PopupMenuTool1, ButtonTool10, ButtonTool2})
+        '
+        '_Toolbars_Dock_Area_Top
+        '
+        Me._Toolbars_Dock_Area_Top.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._Toolbars_Dock_Area_Top.BackColor = System.Drawing.SystemColors.InactiveCaption
+        Me._Toolbars_Dock_Area_Top.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Top
+        Me._Toolbars_Dock_Area_Top.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Toolbars_Dock_Area_Top.Location = New System.Drawing.Point(0, 0)
+        Me._Toolbars_Dock_Area_Top.Name = "_Toolbars_Dock_Area_Top"
+        Me._Toolbars_Dock_Area_Top.Size = New System.Drawing.Size(760, 28)
+        Me._Toolbars_Dock_Area_Top.ToolbarsManager = Me.Toolbar
+        '
+        '_Toolbars_Dock_Area_Bottom
+        '
+        Me._Toolbars_Dock_Area_Bottom.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._Toolbars_Dock_Area_Bottom.BackColor = System.Drawing.SystemColors.InactiveCaption
+        Me._Toolbars_Dock_Area_Bottom.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Bottom
+        Me._Toolbars_Dock_Area_Bottom.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Toolbars_Dock_Area_Bottom.Location = New System.Drawing.Point(0, 432)
+        Me._Toolbars_Dock_Area_Bottom.Name = "_Toolbars_Dock_Area_Bottom"
+        Me._Toolbars_Dock_Area_Bottom.Size = New System.Drawing.Size(760, 0)
+        Me._Toolbars_Dock_Area_Bottom.ToolbarsManager = Me.Toolbar
+        '
+        '_Toolbars_Dock_Area_Left
+        '
+        Me._Toolbars_Dock_Area_Left.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._Toolbars_Dock_Area_Left.BackColor = System.Drawing.SystemColors.InactiveCaption
+        Me._Toolbars_Dock_Area_Left.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Left
+        Me._Toolbars_Dock_Area_Left.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Toolbars_Dock_Area_Left.Location = New System.Drawing.Point(0, 28)
+        Me._Toolbars_Dock_Area_Left.Name = "_Toolbars_Dock_Area_Left"
+        Me._Toolbars_Dock_Area_Left.Size = New System.Drawing.Size(0, 404)
+        Me._Toolbars_Dock_Area_Left.ToolbarsManager = Me.Toolbar
+        '
+        '_Toolbars_Dock_Area_Right
+        '
+        Me._Toolbars_Dock_Area_Right.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._Toolbars_Dock_Area_Right.BackColor = System.Drawing.SystemColors.InactiveCaption
+        Me._Toolbars_Dock_Area_Right.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Right
+        Me._Toolbars_Dock_Area_Right.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._Toolbars_Dock_Area_Right.Location = New System.Drawing.Point(760, 28)
+        Me._Toolbars_Dock_Area_Right.Name = "_Toolbars_Dock_Area_Right"
+        Me._Toolbars_Dock_Area_Right.Size = New System.Drawing.Size(0, 404)
+        Me._Toolbars_Dock_Area_Right.ToolbarsManager = Me.Toolbar
+        '
+        'Gruppe_mbr_LST_GRMadnr
+        '
+        Me.AutoScroll = True
+        Me.BackColor = System.Drawing.Color.White
+        Me.Controls.Add(Me._Fill_panel)
+        Me.Controls.Add(Me._Toolbars_Dock_Area_Right)
+        Me.Controls.Add(Me._Toolbars_Dock_Area_Left)
+        Me.Controls.Add(Me._Toolbars_Dock_Area_Bottom)
+        Me.Controls.Add(Me._Toolbars_Dock_Area_Top)
+        Me.Font = New System.Drawing.Font("Verdana", 8.0!)
+        Me.Name = "Gruppe_mbr_LST_GRMadnr"
+        Me.Size = New System.Drawing.Size(760, 432)
+        CType(Me.UltraGrid1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me._Fill_panel.ResumeLayout(False)
+        CType(Me.Toolbar, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+End Class

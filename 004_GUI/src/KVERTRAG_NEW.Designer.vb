@@ -1,0 +1,56 @@
+Partial Class KVERTRAG_NEW
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents txtSUBE1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtSUBE2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents lblprojektnr As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtprojektnr As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtPJNAME As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraGrid1 As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents lblKVKthbank As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtKVKthbank As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtKVKthbic As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblKVKthkonto As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtKVKthkonto As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblKVKbesonderes As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtKVKbesonderes As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblKVKmwstproz As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtKVKmwstproz As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Toolbar As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents _Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents cmdADshow As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdADshow2 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtKVKvorlagenr As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents txtKVKthiban As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtKVKthkontobez As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtKVKwbf As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents txtKVKgarantie As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents lblKVKgarantie As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblKVKwbf As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl3 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraLabel11 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtKVBnummer As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblKVBeinmalerlag As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtKVBeinmalerlag As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtSUBEbankP As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdADshowbankP As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lblKVBadnrbankP As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtKVBadnrbankP As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents cmdADshowBank As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents txtSUBEbank As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblKVBadnrbank As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtKVBadnrbank As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblKVBbetrag As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtKVBbetrag As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblKVBdatausgestellt As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtKVBdatausgestellt As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents lblKVBdatablauf As Infragistics.Win.Misc.UltraLabel
+End Class

@@ -1,0 +1,49 @@
+Partial Class KVERTRAG_POS_DTL
+	Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents TxtKVPmwstproz As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblKVPmwstproz As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdMMXLS_delete As MenuItem
+    Friend WithEvents LblKVPvertragsnr As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtKVPvertragsnr As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents TxtKVPposnr As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents LblKVPpositionsart As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtKVPpositionsart As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents LblKVPtext As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtKVPtext As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents LblKVPzahlung As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtKVPzahlung As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents LblKVPanteilproz As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtKVPanteilproz As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents LblKVPnetto As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtKVPnetto As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents LblKVPmwst As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtKVPmwst As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents LblKVPbrutto As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtKVPbrutto As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents LblKVPangefordert As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtKVPangefordert As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents LblKVParechnungsnr As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtKVParechnungsnr As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents TxtKVParechnungspos As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents LblKVPfaellig As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtKVPfaellig As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents LblKVPzahlungerwartet As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtKVPzahlungerwartet As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents LblKVPdatbezahlt As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtKVPdatbezahlt As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents LblKVPloek As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtKVPloek As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents LblKVPaeda As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtKVPaeda As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LblKVPaeuser As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LblKVPerda As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtKVPerda As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LblKVPeruser As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtKVPeruser As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtKVPaeuser As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblKVPmwstkz As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents ChkKVPmwstkz As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents lblKVPaufZA As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents chkKVPaufZA As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class MAENGEL_DTL
+    Inherits System.Windows.Forms.UserControl
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class MAENGEL_DTL
+    Inherits System.Windows.Forms.UserControl
+
+End Class

@@ -1,0 +1,55 @@
+Partial Class MIVILOR_DTL
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents LblSThnr As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtSThnr As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents LblSTfilesize As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtSTfilesize As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents LblSTrevision As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtSTrevision As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents LblSTcheckout As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents ChkSTcheckout As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents LblSTstoremode As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtSTstoremode As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents LblSTloek As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtSTloek As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblChkSTcloud As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents ChkSTcloud As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents cmdDocFreigabe As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents LblSTstoreid As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtSTstoreid As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents LblSTtitel As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtSTtitel As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents LblSTdescription As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtSTdescription As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents LblSTdatum As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtSTdatum As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents LblSTfileorig As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtSTfileorig As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents LblSTfilename As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtSTfilename As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents TxtSThash As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents LblSTaeda As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LblSTaeuser As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtSTaeuser As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LblSTerda As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtSTerda As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LblSTeruser As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtSTeruser As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtSTaeda As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdDocEdit As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents OpenFileDialog As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents txtSTklasse As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents lblSTklasse As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdNext As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdPrev As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lblChkSTinaktiv As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents ChkSTinaktiv As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents lblXXXVersion As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdPLTprint As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lblChkSTweb As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents ChkSTweb As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents context_Code As System.Windows.Forms.ContextMenu
+    Friend WithEvents txtSTflr As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents lblSTflr As Infragistics.Win.Misc.UltraLabel
+End Class

@@ -1,0 +1,60 @@
+Partial Class PROJEKT_DTL
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents txtPJuegabeP2 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtPJuegabe2 As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents txtPJuegabeP As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel88 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraTabPageControl7 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraLabel57 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel89 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJerloesRE As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblPJerloesRE As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJkostenRE As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblPJkostenRE As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJgrundkosten As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblPJgrundkosten As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJfinanzierung As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents lblPJfinanzierung As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJdb1vj As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblPJdb1vj As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJrohliste As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel85 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJvksperre As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents lblPJvksperre As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel84 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJuegabe As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents lblPJgewerbe As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJgewerbe As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblPJeinheiten As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJeinheiten As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblPJeinheiten2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblPJtiefgarage As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJtiefgarage As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblPJabstellplaetze As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJabstellplaetze As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblPJparkplaetze As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJparkplaetze As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtPJvbkSF As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPJvbkEN As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPJvbkAN As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel63 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel62 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel61 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJrekreis As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel60 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJletztrenr As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblPJletztrenr As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblPJmandant As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJmandant As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPJmailref As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel75 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel74 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJsachb As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPJuserfibu2 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPJuserZF2 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel64 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel40 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel37 As Infragistics.Win.Misc.UltraLabel
+
+End Class

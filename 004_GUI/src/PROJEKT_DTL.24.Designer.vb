@@ -1,0 +1,52 @@
+Partial Class PROJEKT_DTL
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents lblPJlqman As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel128 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel122 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel120 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel129 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJwbffix As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents xxxEinheitenOffen As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents xxxEinheitenVerkauft As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents xxxEinheiten As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents cmdLiqBerechnen As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents txtPJfertigdatVS As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents txtPJbezugVS As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents txtPJfliesenVS As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents txtPJfensterVS As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents txtPJinstallVS As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents txtPJdachVS As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents txtPJrohbauVS As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents txtPJbaubeginnVS As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents Fotobox As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents UltraToolTipManager1 As Infragistics.Win.UltraWinToolTip.UltraToolTipManager
+    Friend WithEvents UltraLabel18 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJteambl As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPJteamvk As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPJteamlp As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPJteamlk As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblPJteambl As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblPJteamvk As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblPJteamlp As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblPJteamlk As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel133 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJprsperre As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel87 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJaedatBAS As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJaeuserBAS As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJfoto As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel130 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJdatverk As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents UltraLabel119 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJdateinr As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents przPQfertigdat As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents przPQtermine As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents przPQfliesen As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents przPQfenster As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents przPQinstall As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents przPQdach As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents przPQrohbau As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents przPQbaubeginn As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents przPQbezug As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+End Class

@@ -1,0 +1,65 @@
+Partial Class PROJEKT_DTL
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents txtPJuserZF As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel59 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJuserfibu As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel39 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel36 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel81 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel82 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtKVKuegabe As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents grpKonto As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraLabel67 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel66 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblPJgrundbuchsanteile2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel65 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel68 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtXXXbauflächenzahl As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel69 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtXXXwandflächen As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel71 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel72 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtXXXurzunnf As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel70 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJland2 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel73 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel77 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJkvkreg As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel76 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJplz As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel79 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblPJmwstProz As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJmwstproz As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel78 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJuserMNG As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel48 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel15 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblPJhabenlzins As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJhabenzins As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtPJlogo As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPJgarantie As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents TabPage1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents TabPage2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents TabPage3 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents TabPage4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents TabPage5 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents grpHeader As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents picHeader As System.Windows.Forms.PictureBox
+    Friend WithEvents lblHeader As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents grpBottom As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents cmdExit As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdOK As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lblPJprojektnr As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJprojektnr As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblPJname As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJname As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblPJprojektstatus As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJprojektstatus As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents lblPJprojektart As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJprojektart As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents lblPJort As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJort As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblPJstrasse As Infragistics.Win.Misc.UltraLabel
+
+End Class

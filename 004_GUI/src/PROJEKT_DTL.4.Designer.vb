@@ -1,0 +1,52 @@
+Partial Class PROJEKT_DTL
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents txtPJstrasse As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblPJkggemeinde As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJkggemeinde As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPJgstnummer As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPJeinlagezahl As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblPJbemerkung As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJbemerkung As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblPJloek As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJloek As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblPJaeuser As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJaeuser As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblPJerda As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJerda As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblPJeruser As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblPJaeda As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJaeda As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJeruser As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblPJadtreuhaender As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJadtreuhaender As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblPJadversicherung As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJadversicherung As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblPJadbauleiter As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJadbauleiter As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblPJadhausverwaltung As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJadhausverwaltung As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblPJbebauteflaeche As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJbebauteflaeche As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtPJwandfaktor As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblPJgrundflaeche As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJgrundflaeche As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblPJbrugeschfl As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJbrugeschfl As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblPJkubatur As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJkubatur As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblPJnutzwerte As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJnutzwerte As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblPJbaunutzungsziffer As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJbaunutzungsziffer As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblPJbaumassezahl As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJbaumassezahl As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblPJwbf As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJwbf As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblPJustproz As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJustproz As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblPJbeginndat As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJbeginndat As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents lblPJbaubeginn As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJbaubeginn As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+End Class

@@ -1,0 +1,61 @@
+Partial Class PROJEKT_DTL
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents cmdADshowBL As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdADshowHV As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdADshowTH As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lblProjektnrDok As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblPJprojektnrMng As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJprojektnrDok As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtPJnameDok As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdADshowBH As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents txtSUBEbauherr As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblPJadbauherr As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJadbauherr As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtUstProzIST As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblChkPJweb As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents ChkPJweb As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraTabPageControl4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents lblWWtext1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtWWtext1 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtWWtext2 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblWWtext2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtWWtext3 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblWWtext3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtWWtext4 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblWWtext4 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtWWtext5 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblWWtext5 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents ec_bereich As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents ec_file As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents DOKVL As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents Toolbar As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents _Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents lblWWsort As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtWWsort As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtPJdokRE8 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPJdokRE6 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPJdokRE5 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPJdokRE2 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPJdokRE4 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPJdokRE3 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPJdokRE7 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPJdokRE1 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPJzfdokument As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPJwvdokument2 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPJwvdokument As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPJvvdokument2 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPJvvdokument1 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPJdokRE0 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents cmdAllUser As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lblPJlage As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJlage As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel47 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtPJbereich As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraTabPageControl5 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraLabel49 As Infragistics.Win.Misc.UltraLabel
+
+End Class

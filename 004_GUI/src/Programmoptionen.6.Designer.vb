@@ -1,0 +1,51 @@
+Partial Class Programmoptionen
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents FB2x4 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel118 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents FB2x3 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel124 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents FB2x1 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents TAPx3 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents VK0x5 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel127 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents FB2x5 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraTabPageControl16 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraLabel129 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents KM8x3 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraGroupBox25 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents KM2x4 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel125 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents KM6x4 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel109 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel131 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents SY2x5 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents SY2x6 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel132 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents SY2z1 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel133 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents SY3x5 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents FB1x5 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel134 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents KM6x5 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel135 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents VK6x5 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel136 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents VK6x6 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel137 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraGroupBox27 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Ultralabel15 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents SY1x4 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel18 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents SY1x2 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents SY3x6 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel138 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents KM6x6 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel139 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents SY4x5 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel140 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents SY5x5 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel141 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents SY5x6 As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel142 As Infragistics.Win.Misc.UltraLabel
+End Class

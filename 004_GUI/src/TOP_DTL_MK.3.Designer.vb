@@ -1,0 +1,56 @@
+Partial Class TOP_DTL_MK
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents txtTOPnutzflaeche As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblTOPterasse As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPterasse As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblTOPbalkon As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPbalkon As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblTOPloggia As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPloggia As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblTOPgarten As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPgarten As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblTOPkellerabteil As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPkellerabteil As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblTOPsonstflaeche As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPsonstflaeche As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents lblTOPsonstige As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPsonstige As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblTOPehstatus As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents OpenFileDialog As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Dok_top_LST_DTOprojektnr1 As GUI.Dok_top_LST_DTOprojektnr
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblTOPwbf As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPvkpreisnetto As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblTOPeinheitenart As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPeinheitenart As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel7 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPobjekt As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtTOPvkbemnetto As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPvkadnr As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtSUBE As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdADshow As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lblTOPvkadnr As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblTOPobjektart As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPobjektart As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents txtTOPplz As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtTOPort As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents LblADland As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPland As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents lblChkTOPweb As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents ChkTOPweb As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents lbl1Preis1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPvkISTnetto As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lbl1Preis2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPvkISTbrutto As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lbl2Preis1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl2Preis2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraTabPageControl4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents txtWWtext5 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblWWtext5 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtWWtext4 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblWWtext4 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtWWtext3 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblWWtext3 As Infragistics.Win.Misc.UltraLabel
+End Class

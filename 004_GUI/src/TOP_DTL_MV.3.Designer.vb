@@ -1,0 +1,55 @@
+Partial Public Class TOP_DTL_MV
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents lblTOPnutzflaeche As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPnutzflaeche As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblTOPterasse As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPterasse As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblTOPbalkon As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPbalkon As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblTOPloggia As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPloggia As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblTOPgarten As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPgarten As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblTOPkellerabteil As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPkellerabteil As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblTOPsonstflaeche As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPsonstflaeche As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents lblTOPsonstige As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPsonstige As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lbltopEHstatus2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents OpenFileDialog As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents txtADSUBE As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Dok_top_LST_DTOprojektnr1 As GUI.Dok_top_LST_DTOprojektnr
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblTOPparifizierung As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPparifizierung As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblTOPwbf As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents chkTOPwbf As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraLabel7 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPobjekt As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtTOPvkbemnetto As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents context_Code As System.Windows.Forms.ContextMenu
+    Friend WithEvents cmd_CODE As System.Windows.Forms.MenuItem
+    Friend WithEvents lblTOPloek As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPloek As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lbl2Preis2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl2Preis1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl1Preis2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl1Preis1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblTOPeinheitenart As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPeinheitenart As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents lblTOPgeschoss As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPgeschoss As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents lblTOPzimmer As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPzimmer As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPbkB As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtTOPbkN As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtTOPmieteN As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtTOPmieteB As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtTOPausstattung As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblTOPschluessel As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTOPschluessel As Infragistics.Win.UltraWinEditors.UltraTextEditor
+End Class

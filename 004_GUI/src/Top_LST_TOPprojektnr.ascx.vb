@@ -1,0 +1,4 @@
+Partial Public Class Top_LST_TOPprojektnr
+    Inherits UserControl
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class MAENGEL_DTL
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents TxtMNGmangelart As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents cmdWVcreate As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents context_Code As System.Windows.Forms.ContextMenu
+    Friend WithEvents cmd_CODE As System.Windows.Forms.MenuItem
+    Friend WithEvents txtMNGgfnummer As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtMNGgfnrpos As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtMNGgemeldet_von As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtMNGabnahme_von As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblMNGabnahme_von As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel5 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel6 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtMNGzustaendig As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblmsgzustaendig As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents CHKmsgzustaendig As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents txtMNGkurztext As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LblMNGerledigt As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents ChkMNGerledigt As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents txtMNGmailto As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtMNGadnrERL As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtERL As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents RTFbeschreibung As System.Windows.Forms.RichTextBox
+    Friend WithEvents lblMNGfaellig As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtMNGfaellig As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents txtMNGzustbereich As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents txtMNGversnr As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents chkMNGgutachten As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents TxtMNGschaden As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblMNGschaden As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblCHKgutachten As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents CHKweitere As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents lblCHKweitere As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblMNGweitere As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtMNGweitere As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents cmdADshow As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents TxtMNGadnrWV As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtLIEF As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Unternehmer As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents context_Unternehmer As System.Windows.Forms.ContextMenu
+    Friend WithEvents Unternehmer_delete As System.Windows.Forms.MenuItem
+    Friend WithEvents lblMNGschaden2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LblMNGwvnr As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtMNGwvnr As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtADNR As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel9 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtMNGadnr As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents chkMNGkdbrief As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraLabel10 As Infragistics.Win.Misc.UltraLabel
+End Class

@@ -1,0 +1,23 @@
+namespace TelsaLio.Common
+{
+    /// <remarks/>
+    [System.CodeDom.Compiler.GeneratedCodeAttribute("XmlSchemaClassGenerator", "2.0.214.0")]
+    public interface IExtendedTradeSite
+    {
+
+        /// <remarks/>
+        CommercializationType CommercializationType { get; set; }
+
+        /// <remarks/>
+        System.Collections.ObjectModel.Collection<SiteRecommendedUseForTradeType> RecommendedUseTypes
+        {
+            get;
+        }
+
+        /// <remarks/>
+        UtilizationTradeSite UtilizationTradeSite { get; set; }
+
+        /// <remarks/>
+        System.Nullable<int> Tenancy { get; set; }
+    }
+}
