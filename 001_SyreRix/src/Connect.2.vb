@@ -12,7 +12,7 @@ Imports System.Math
 Imports System.Environment
 Imports System.Data.SqlClient
 Imports VELLENIA
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports GBO
 
 

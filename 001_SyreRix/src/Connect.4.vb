@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Runtime.InteropServices
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 
 Partial Public Class Connect
     Implements Extensibility.IDTExtensibility2

@@ -1,7 +1,7 @@
 Imports Extensibility
 Imports Microsoft.Office.Interop
 Imports VELLENIA
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports ValneRex
 
 Partial Public Class Connect

@@ -1,4 +1,4 @@
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports GBO
 Imports Microsoft.Office.Interop
 Imports Microsoft.VisualStudio.Tools.Applications.Runtime

@@ -6,7 +6,7 @@ Imports System.Collections.Generic
 Imports System.Threading
 Imports System.Threading.Thread
 Imports System.IO
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 
 Imports ValneRex
 Imports System.Runtime.InteropServices

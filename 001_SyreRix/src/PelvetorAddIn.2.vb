@@ -1,10 +1,10 @@
 Option Strict Off
-Imports System.Data.OleDb
+Imports OleDb
 Imports Microsoft.Win32
 Imports System.IO
 Imports Microsoft.VisualBasic.CallType
-Imports GCON.syFunktionen
-Imports GCON.syKonstanten
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.syKonstanten
 Imports Microsoft.Office.Interop
 Imports Office = Microsoft.Office.Core
 Imports System.Xml

@@ -3,7 +3,7 @@ Imports System.Xml
 Imports Outlook = Microsoft.Office.Interop.Outlook
 Imports Office = Microsoft.Office.Core
 Imports System.Windows.Forms
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports System.Runtime.InteropServices
 Imports GCON.syFBFunc
 

@@ -1,8 +1,8 @@
 Imports System.IO
 Imports Outlook = Microsoft.Office.Interop.Outlook
 
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports GBO
 Imports ValneRex
 

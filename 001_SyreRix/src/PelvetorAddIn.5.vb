@@ -1,8 +1,8 @@
 Imports Outlook = Microsoft.Office.Interop.Outlook
 Imports Office = Microsoft.Office.Core
 Imports Microsoft.Office.Tools.Outlook
-Imports GCON.syFunktionen
-Imports GCON.syKonstanten
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.syKonstanten
 Imports GBO
 Imports GBO.A_BO
 Imports System.Data.SqlClient

@@ -9,7 +9,7 @@ Imports System.Runtime.InteropServices
 Imports Microsoft.Office.Tools.Outlook
 
 Imports GBO
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports GCON.syEnum
 
 <Global.Microsoft.VisualStudio.Tools.Applications.Runtime.StartupObjectAttribute(0),

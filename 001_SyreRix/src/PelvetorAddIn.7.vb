@@ -2,8 +2,8 @@ Imports System.IO
 Imports Outlook = Microsoft.Office.Interop.Outlook
 Imports Office = Microsoft.Office.Core
 Imports System.Runtime.InteropServices
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 
 Imports GBO
 Imports GBO.FIRMA

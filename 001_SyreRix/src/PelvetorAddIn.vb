@@ -1,9 +1,9 @@
 Option Strict Off
-Imports System.Data.OleDb
+Imports OleDb
 Imports Microsoft.Win32
 Imports Microsoft.VisualBasic.CallType
-Imports GCON.syFunktionen
-Imports GCON.syKonstanten
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.syKonstanten
 Imports Microsoft.Office.Interop
 Imports Office = Microsoft.Office.Core
 

@@ -1,6 +1,6 @@
 #Region "Imports"
 Imports GUI
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports Infragistics.Win.UltraWinDock
 #End Region
 

@@ -1,6 +1,6 @@
 Option Strict Off
 Option Explicit On
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Public Class CTL_Einbehalte
     Inherits System.Windows.Forms.UserControl
     Public WithEvents EinbehalteLSTev As New GUI.Einbehalte_LST_EAKeavorlagenr

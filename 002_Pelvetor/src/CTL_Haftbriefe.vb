@@ -1,4 +1,4 @@
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports GCON.syTextbausteine
 Imports System.Windows.Forms.DockStyle
 Imports GUI.clsControlData

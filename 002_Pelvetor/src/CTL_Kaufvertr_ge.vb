@@ -1,5 +1,5 @@
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 
 Public Class CTL_Kaufverträge
 	Inherits System.Windows.Forms.UserControl

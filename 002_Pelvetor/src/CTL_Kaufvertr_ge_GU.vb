@@ -1,5 +1,5 @@
 Imports GUI
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 
 Public Class CTL_Kaufverträge_GU
 

@@ -1,4 +1,4 @@
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 
 Public Class CTL_Projekte_VM
     Public WithEvents TopsLSTev As New GUI.Top_LST_TOPprojektnr

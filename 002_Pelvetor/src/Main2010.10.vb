@@ -8,7 +8,7 @@ Imports Pelvetor.GBO.DokVideo
 Imports GBO
 Imports GBO.Programmoptionen
 Imports GUI
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports GCON.Extensions
 Imports System.Xml
 

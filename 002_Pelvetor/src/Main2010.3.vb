@@ -1,9 +1,9 @@
 Imports System.Configuration
-Imports System.Data.OleDb
+Imports OleDb
 Imports System.IO
 Imports System.Threading
 Imports Pelvetor.GBO
-Imports Pelvetor.GCON
+Imports VELLENIA
 Imports Infragistics.Win.UltraWinToolbars
 
 Partial Public Class Main2010

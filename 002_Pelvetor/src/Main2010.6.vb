@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 Imports System.ComponentModel
-Imports Pelvetor.GCON
+Imports VELLENIA
 Imports Pelvetor.GBO
 Imports Pelvetor.GUI
 Imports System.Threading

@@ -6,8 +6,8 @@ Imports System.Xml
 Imports System.IO
 Imports Microsoft.Win32
 Imports VELLENIA
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports GBO
 
 Partial Public Class Main2010

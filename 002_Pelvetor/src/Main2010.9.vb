@@ -39,7 +39,7 @@ Partial Public Class Main2010
         Dim objNameSpace As Object = Nothing
 
         Try
-            System.Diagnostics.Trace.WriteLine("OLSYNCH:" & vbTab & "START " & Now.ToShortTimeString & vbTab & gcon.syKonstanten.gDBsql & "|" & gcon.syKonstanten.gDB)
+            System.Diagnostics.Trace.WriteLine("OLSYNCH:" & vbTab & "START " & Now.ToShortTimeString & vbTab & VELLENIA.syKonstanten.gDBsql & "|" & VELLENIA.syKonstanten.gDB)
 
             Dim olCnnThread As New VELLENIA.dbConnectionThread()
 
@@ -47,12 +47,12 @@ Partial Public Class Main2010
             ' Datenbank anmelden
             '++++++++++++++++++++++++++++++++++++++++
 
-            olCnnThread.Connect(gcon.syKonstanten.gDB, gcon.syKonstanten.gDBsql)
+            olCnnThread.Connect(VELLENIA.syKonstanten.gDB, VELLENIA.syKonstanten.gDBsql)
 
             ' The state checked here is that of the shared gCnnThread, which every query below
             ' uses.
-            If gcon.syKonstanten.gCnnThread.State <> ConnectionState.Open Then
-                MessageBox.Show("Datenbank »Pelvetor.mdb« konnte nicht geöffnet werden" & vbNewLine & vbNewLine & "ConnectionString:" & gcon.syKonstanten.gCnnThread.ConnectionString.Replace("Password=<password>", ""), "Datenbankfehler", MessageBoxButtons.RetryCancel, MessageBoxIcon.Warning)
+            If VELLENIA.syKonstanten.gCnnThread.State <> ConnectionState.Open Then
+                MessageBox.Show("Datenbank »Pelvetor.mdb« konnte nicht geöffnet werden" & vbNewLine & vbNewLine & "ConnectionString:" & VELLENIA.syKonstanten.gCnnThread.ConnectionString.Replace("Password=<password>", ""), "Datenbankfehler", MessageBoxButtons.RetryCancel, MessageBoxIcon.Warning)
                 Exit Sub
             End If
 
@@ -63,7 +63,7 @@ Partial Public Class Main2010
             '++++++++++++++++++++++++++++++++++++++++++++++++
 
             Dim olUser As New GBO.BENUTZER
-            olUser = olUser.Read_BENUTZER(gcon.syKonstanten.gWinUser, gcon.syKonstanten.gCnnThread)
+            olUser = olUser.Read_BENUTZER(VELLENIA.syKonstanten.gWinUser, VELLENIA.syKonstanten.gCnnThread)
             SynchOutlookFolder = olUser.USRcontactFolder
             ' This method only ever sets OLsynchALLE to True. With "J" every recently changed
             ' address is synced and the cleanup of unassigned entries is skipped.
@@ -78,11 +78,11 @@ Partial Public Class Main2010
             '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
             '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
 
-            olGruppen.Load_BENUTZER_GRP_Liste("", "WHERE USGbenutzer ='" & Replace(gcon.syKonstanten.gWinUser, "'", "''") & "'", gcon.syKonstanten.gCnnThread)
-            olKontaktListe.Load_BENUTZER_AD_Liste("", "WHERE USAbenutzer = '" & Replace(gcon.syKonstanten.gWinUser, "'", "''") & "'", gcon.syKonstanten.gCnnThread)
+            olGruppen.Load_BENUTZER_GRP_Liste("", "WHERE USGbenutzer ='" & Replace(VELLENIA.syKonstanten.gWinUser, "'", "''") & "'", VELLENIA.syKonstanten.gCnnThread)
+            olKontaktListe.Load_BENUTZER_AD_Liste("", "WHERE USAbenutzer = '" & Replace(VELLENIA.syKonstanten.gWinUser, "'", "''") & "'", VELLENIA.syKonstanten.gCnnThread)
             ' Only automatic rows (USAmanuell='A') are wiped before they are rebuilt from the
             ' groups below. Manual assignments are kept and take part in the sync.
-            GBO.A_BO.Delete_ALL("BENUTZER_AD", "USAbenutzer = '" & Replace(gcon.syKonstanten.gWinUser, "'", "''") & "' AND USAmanuell='A'", gcon.syKonstanten.gCnnThread)
+            GBO.A_BO.Delete_ALL("BENUTZER_AD", "USAbenutzer = '" & Replace(VELLENIA.syKonstanten.gWinUser, "'", "''") & "' AND USAmanuell='A'", VELLENIA.syKonstanten.gCnnThread)
 
             System.Diagnostics.Trace.WriteLine("OLSYNCH:" & vbTab & "Kontakte aktualisieren")
 
@@ -96,17 +96,17 @@ Partial Public Class Main2010
                     ' addresses of that project status, "**" takes the project participants, and
                     ' any other name takes the group members.
                     If olGruppe.USGgruppe.StartsWith("##") Then
-                        olStatus.Load_TOP_STATUS_Liste("", "WHERE TSTprojektnr = " & olGruppe.USGprojektnr & " AND TSTvkstatus = '" & Replace(olGruppe.USGgruppe.Substring(2), "'", "''") & "'", gcon.syKonstanten.gCnnThread)
+                        olStatus.Load_TOP_STATUS_Liste("", "WHERE TSTprojektnr = " & olGruppe.USGprojektnr & " AND TSTvkstatus = '" & Replace(olGruppe.USGgruppe.Substring(2), "'", "''") & "'", VELLENIA.syKonstanten.gCnnThread)
                         If olStatus.Count_TOP_STATUS > 0 Then
                             For j = 1 To olStatus.Count_TOP_STATUS
                                 olKontakt.USAbenutzer = olGruppe.USGbenutzer
                                 olKontakt.USAadnr = olStatus.Get_TOP_STATUS(j).TSTadnr
                                 olKontakt.USAmanuell = "A"
-                                olKontakt.Insert_BENUTZER_AD(olKontakt, gcon.syKonstanten.gCnnThread)
+                                olKontakt.Insert_BENUTZER_AD(olKontakt, VELLENIA.syKonstanten.gCnnThread)
                             Next
                         End If
                     ElseIf olGruppe.USGgruppe.StartsWith("**") Then
-                        olProjekte.Load_PROJEKT_AD_Liste("", "WHERE PJAprojektnr = " & olGruppe.USGprojektnr, gcon.syKonstanten.gCnnThread, "A")
+                        olProjekte.Load_PROJEKT_AD_Liste("", "WHERE PJAprojektnr = " & olGruppe.USGprojektnr, VELLENIA.syKonstanten.gCnnThread, "A")
                         If olProjekte.Count_PROJEKT_AD > 0 Then
                             For j = 1 To olProjekte.Count_PROJEKT_AD
                                 olKontakt.USAbenutzer = olGruppe.USGbenutzer
@@ -117,11 +117,11 @@ Partial Public Class Main2010
                                     olKontakt.USAadnr = olProjekte.Get_PROJEKT_AD(j).PJAadnr
                                 End If
                                 olKontakt.USAmanuell = "A"
-                                olKontakt.Insert_BENUTZER_AD(olKontakt, gcon.syKonstanten.gCnnThread)
+                                olKontakt.Insert_BENUTZER_AD(olKontakt, VELLENIA.syKonstanten.gCnnThread)
                             Next
                         End If
                     Else
-                        olMitglied.Load_GRUPPE_MBR_Liste("", "WHERE GRMprojektnr = " & olGruppe.USGprojektnr & " AND GRMgruppe = '" & Replace(olGruppe.USGgruppe, "'", "''") & "' AND GRMhgruppe = '" & Replace(olGruppe.USGhgruppe, "'", "''") & "'", gcon.syKonstanten.gCnnThread)
+                        olMitglied.Load_GRUPPE_MBR_Liste("", "WHERE GRMprojektnr = " & olGruppe.USGprojektnr & " AND GRMgruppe = '" & Replace(olGruppe.USGgruppe, "'", "''") & "' AND GRMhgruppe = '" & Replace(olGruppe.USGhgruppe, "'", "''") & "'", VELLENIA.syKonstanten.gCnnThread)
                         If olMitglied.Count_GRUPPE_MBR > 0 Then
                             For j = 1 To olMitglied.Count_GRUPPE_MBR
                                 olMBR = olMitglied.Get_GRUPPE_MBR(j)
@@ -129,7 +129,7 @@ Partial Public Class Main2010
                                 olKontakt.USAbenutzer = olGruppe.USGbenutzer
                                 olKontakt.USAadnr = olMBR.GRMadnr
                                 olKontakt.USAmanuell = "A"
-                                olKontakt.Insert_BENUTZER_AD(olKontakt, gcon.syKonstanten.gCnnThread)
+                                olKontakt.Insert_BENUTZER_AD(olKontakt, VELLENIA.syKonstanten.gCnnThread)
                             Next
                         End If
                     End If
@@ -146,26 +146,26 @@ Partial Public Class Main2010
                     ' SQL Server gets a quoted day-first literal, any other database a
                     ' #month-first# literal. The invariant format keeps the separators from
                     ' following the PC's locale.
-                    If gcon.syKonstanten.gDBsql = "S" Then
-                        olAdressen.Load_ADRESSE_Liste("", "WHERE ADRESSE.ADaeda >= '" & SynchOutlookRegularRun.ToString("dd.MM.yyyy HH:mm:ss", System.Globalization.DateTimeFormatInfo.InvariantInfo) & "'", gcon.syKonstanten.gCnnThread)
+                    If VELLENIA.syKonstanten.gDBsql = "S" Then
+                        olAdressen.Load_ADRESSE_Liste("", "WHERE ADRESSE.ADaeda >= '" & SynchOutlookRegularRun.ToString("dd.MM.yyyy HH:mm:ss", System.Globalization.DateTimeFormatInfo.InvariantInfo) & "'", VELLENIA.syKonstanten.gCnnThread)
                     Else
-                        olAdressen.Load_ADRESSE_Liste("", "WHERE ADRESSE.ADaeda >= " & SynchOutlookRegularRun.ToString("#MM/dd/yyyy HH:mm:ss#", System.Globalization.DateTimeFormatInfo.InvariantInfo), gcon.syKonstanten.gCnnThread)
+                        olAdressen.Load_ADRESSE_Liste("", "WHERE ADRESSE.ADaeda >= " & SynchOutlookRegularRun.ToString("#MM/dd/yyyy HH:mm:ss#", System.Globalization.DateTimeFormatInfo.InvariantInfo), VELLENIA.syKonstanten.gCnnThread)
                     End If
                     SynchOutlookRegularRun = Now
                 Else
                     System.Diagnostics.Trace.WriteLine("OLSYNCH:" & vbTab & "ab " & DateAdd(DateInterval.Day, -30, Now).ToShortDateString & " " & DateAdd(DateInterval.Day, -30, Now).ToShortTimeString)
                     SynchOutlookRegularRun = Now
-                    If gcon.syKonstanten.gDBsql = "S" Then
-                        olAdressen.Load_ADRESSE_Liste("", "WHERE ADRESSE.ADaeda >= '" & DateAdd(DateInterval.Day, -30, Now).ToString("dd.MM.yyyy HH:mm:ss", System.Globalization.DateTimeFormatInfo.InvariantInfo) & "'", gcon.syKonstanten.gCnnThread)
+                    If VELLENIA.syKonstanten.gDBsql = "S" Then
+                        olAdressen.Load_ADRESSE_Liste("", "WHERE ADRESSE.ADaeda >= '" & DateAdd(DateInterval.Day, -30, Now).ToString("dd.MM.yyyy HH:mm:ss", System.Globalization.DateTimeFormatInfo.InvariantInfo) & "'", VELLENIA.syKonstanten.gCnnThread)
                     Else
-                        olAdressen.Load_ADRESSE_Liste("", "WHERE ADRESSE.ADaeda >= " & DateAdd(DateInterval.Day, -30, Now).ToString("#MM/dd/yyyy HH:mm:ss#", System.Globalization.DateTimeFormatInfo.InvariantInfo), gcon.syKonstanten.gCnnThread)
+                        olAdressen.Load_ADRESSE_Liste("", "WHERE ADRESSE.ADaeda >= " & DateAdd(DateInterval.Day, -30, Now).ToString("#MM/dd/yyyy HH:mm:ss#", System.Globalization.DateTimeFormatInfo.InvariantInfo), VELLENIA.syKonstanten.gCnnThread)
                     End If
                 End If
                 lngAdressen = olAdressen.Count_ADRESSE
             Else
                 ' The list is read again because the copy loaded before the delete and the inserts
                 ' above does not hold the fresh automatic rows.
-                olKontaktListe.Load_BENUTZER_AD_Liste("", "WHERE USAbenutzer = '" & Replace(gcon.syKonstanten.gWinUser, "'", "''") & "'", gcon.syKonstanten.gCnnThread)
+                olKontaktListe.Load_BENUTZER_AD_Liste("", "WHERE USAbenutzer = '" & Replace(VELLENIA.syKonstanten.gWinUser, "'", "''") & "'", VELLENIA.syKonstanten.gCnnThread)
                 lngAdressen = olKontaktListe.Count_BENUTZER_AD
             End If
 
@@ -249,10 +249,10 @@ Partial Public Class Main2010
                     ' In all-addresses mode the list entry is read again by its number before use.
                     ' In group mode an assignment whose address no longer exists is skipped.
                     olAdresse = olAdressen.Get_ADRESSE(j)
-                    olAdresse = olAdresse.Read_ADRESSE(olAdresse.ADadnr, gcon.syKonstanten.gCnnThread)
+                    olAdresse = olAdresse.Read_ADRESSE(olAdresse.ADadnr, VELLENIA.syKonstanten.gCnnThread)
                 Else
                     olKontakt = olKontaktListe.Get_BENUTZER_AD(j)
-                    olAdresse = olAdresse.Read_ADRESSE(olKontakt.USAadnr, gcon.syKonstanten.gCnnThread)
+                    olAdresse = olAdresse.Read_ADRESSE(olKontakt.USAadnr, VELLENIA.syKonstanten.gCnnThread)
                     If olAdresse Is Nothing Then
                         Continue For
                     End If
@@ -360,7 +360,7 @@ Partial Public Class Main2010
                             ' _ADmobil2. Only the local copy of the address changes.
                             If olAdresse.ADmobil2 <> "" Then
                                 Dim olBA As New GBO.BENUTZER_AD
-                                olBA = olBA.Read_BENUTZER_AD(gcon.syKonstanten.gWinUser, olAdresse.ADfadnr, gcon.syKonstanten.gCnnThread)
+                                olBA = olBA.Read_BENUTZER_AD(VELLENIA.syKonstanten.gWinUser, olAdresse.ADfadnr, VELLENIA.syKonstanten.gCnnThread)
                                 If Not olBA Is Nothing And olAdresse.ADmobil2 = olAdresse._ADmobil2 Then
                                     olAdresse.ADmobil2 = ""
                                 End If
@@ -379,7 +379,7 @@ Partial Public Class Main2010
                             ' ACIart is compared as text, so > '000' takes every code from "001"
                             ' up. Only 001, 002, 003, 004 and 006 are used, and a later entry with
                             ' the same code overwrites an earlier one.
-                            olKontakte.Load_AD_CI_Liste("", "WHERE ACIadnr = " & olAdresse.ADadnr & " AND ACIart > '000'", gcon.syKonstanten.gCnnThread)
+                            olKontakte.Load_AD_CI_Liste("", "WHERE ACIadnr = " & olAdresse.ADadnr & " AND ACIart > '000'", VELLENIA.syKonstanten.gCnnThread)
 
                             If olKontakte.Count_AD_CI > 0 Then
 
@@ -465,7 +465,7 @@ Partial Public Class Main2010
                         If objOutlookItem.User1.Length > 0 Then
                             Dim olAdresse As New GBO.BENUTZER_AD
                             System.Diagnostics.Trace.WriteLine("OLSYNCH:" & vbTab & objOutlookItem.LastName & " " & objOutlookItem.FirstName & " " & objOutlookItem.User1)
-                            olAdresse = olAdresse.Read_BENUTZER_AD(gcon.syKonstanten.gWinUser, CLng(objOutlookItem.User1), gcon.syKonstanten.gCnnThread)
+                            olAdresse = olAdresse.Read_BENUTZER_AD(VELLENIA.syKonstanten.gWinUser, CLng(objOutlookItem.User1), VELLENIA.syKonstanten.gCnnThread)
                             If olAdresse Is Nothing Then
                                 objOutlookItem.Delete()
                             End If
@@ -485,7 +485,7 @@ Partial Public Class Main2010
             ' The automatic assignments are removed again only after the cleanup below has used
             ' them. Deleting them earlier would make every automatically assigned entry look
             ' unassigned and delete it from Outlook.
-            GBO.A_BO.Delete_ALL("BENUTZER_AD", "USAbenutzer = '" & Replace(gcon.syKonstanten.gWinUser, "'", "''") & "' AND USAmanuell='A'", gcon.syKonstanten.gCnnThread)
+            GBO.A_BO.Delete_ALL("BENUTZER_AD", "USAbenutzer = '" & Replace(VELLENIA.syKonstanten.gWinUser, "'", "''") & "' AND USAmanuell='A'", VELLENIA.syKonstanten.gCnnThread)
             olCnnThread.DisConnect()
         Catch objERR As System.Exception
             ' Any error outside the item loop also ends the run without the final delete of

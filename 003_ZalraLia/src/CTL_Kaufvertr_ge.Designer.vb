@@ -1,7 +1,7 @@
 Imports Infragistics.Win.UltraWinDock
 Imports Infragistics.Win.UltraWinTabControl
 Imports Infragistics.Win
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 
 Partial Class CTL_Kaufverträge
     Inherits System.Windows.Forms.UserControl

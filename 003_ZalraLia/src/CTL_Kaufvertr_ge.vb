@@ -1,7 +1,7 @@
 Imports Infragistics.Win.UltraWinDock
 Imports Infragistics.Win.UltraWinTabControl
 Imports Infragistics.Win
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 
 
 Public Class CTL_Kaufverträge

@@ -439,7 +439,7 @@ Public Class MainTH
             VELLENIA.syKonstanten.gOffice2019 = GetOffice2019()
 
             '----------------------------------------------------------
-            gCON.syKonstanten.gGebDatfmt = "dd.MM.yyyy"
+            VELLENIA.syKonstanten.gGebDatfmt = "dd.MM.yyyy"
             '----------------------------------------------------------
 
             A_BO.InitAppUser("")
@@ -669,16 +669,16 @@ Public Class MainTH
                    "HINWEIS")
 
                     Dim files() As String
-                    files = Directory.GetFiles(gCON.syKonstanten.gUserApplPath, "*.layout")
+                    files = Directory.GetFiles(VELLENIA.syKonstanten.gUserApplPath, "*.layout")
                     For Each filepath In files
                         File.Delete(filepath)
                     Next
 
-                    files = Directory.GetFiles(gCON.syKonstanten.gUserApplPath, "*.toolbar")
+                    files = Directory.GetFiles(VELLENIA.syKonstanten.gUserApplPath, "*.toolbar")
                     For Each filepath In files
                         File.Delete(filepath)
                     Next
-                    files = Directory.GetFiles(gCON.syKonstanten.gUserApplPath, "*.dockmgr")
+                    files = Directory.GetFiles(VELLENIA.syKonstanten.gUserApplPath, "*.dockmgr")
                     For Each filepath In files
                         File.Delete(filepath)
                     Next
@@ -688,7 +688,7 @@ Public Class MainTH
                     Try
                         Dim xUsr As New GBO.BENUTZER
 
-                        xUsr.USRbenutzer = gCON.syKonstanten.gWinUser
+                        xUsr.USRbenutzer = VELLENIA.syKonstanten.gWinUser
                         xUsr.USRreset = ""
 
                         xUsr.Update_BENUTZER_reset(xUsr)
@@ -704,9 +704,9 @@ Public Class MainTH
                     ' bei neuer Version: gleiches Verzeichnis != Update aufgespielt
 
                     Dim mDb As New dbConnectionTemplate
-                    mDb.Connect(gCON.syKonstanten.gDBtemplate)
+                    mDb.Connect(VELLENIA.syKonstanten.gDBtemplate)
                     If gCnnTemplate.State <> ConnectionState.Open Then
-                        MessageBox.Show("Datenbank " & gCON.syKonstanten.gDBtemplate & " kann nicht geöffnet werden" & Chr(13) & Chr(10) &
+                        MessageBox.Show("Datenbank " & VELLENIA.syKonstanten.gDBtemplate & " kann nicht geöffnet werden" & Chr(13) & Chr(10) &
                                     Chr(13) & Chr(10) & "ConnectionString:" & gCnnTemplate.ConnectionString,
                                     "FIRMA SignOn",
                                     MessageBoxButtons.OK,
@@ -719,7 +719,7 @@ Public Class MainTH
                     Try
                         Dim xUsr As New GBO.BENUTZER
 
-                        xUsr.USRbenutzer = gCON.syKonstanten.gWinUser
+                        xUsr.USRbenutzer = VELLENIA.syKonstanten.gWinUser
                         xUsr.USRreset = ""
                         xUsr.Update_BENUTZER_reset(xUsr)
                     Catch ex As Exception
@@ -905,7 +905,7 @@ Public Class MainTH
         '   Temporäre Dateien aus dem Mischverzeichnis löschen
         Try
             Dim fi As String
-            Dim u As String() = Directory.GetFiles(gCON.syKonstanten.gUserApplPath & "\temp", "*.*")
+            Dim u As String() = Directory.GetFiles(VELLENIA.syKonstanten.gUserApplPath & "\temp", "*.*")
             For Each fi In u
                 ' DateDiff counts calendar-day boundaries, so only files created two or more days
                 ' before today go. Example: a file made on Monday survives Tuesday and is deleted

@@ -1,7 +1,7 @@
 Option Strict Off
 
 Imports GBO
-Imports System.Data.OleDb
+Imports OleDb
 Imports VELLENIA
 
 Partial Public Class ADRESSE_DTL

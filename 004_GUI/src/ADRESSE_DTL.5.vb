@@ -4,9 +4,9 @@ Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinTabControl
 Imports Infragistics.Win.UltraWinEditors
 
-Imports GCON.syKonstanten 'Gemeinsame Konstanten
-Imports GCON.syFunktionen 'Gemeinsame Funktionen
-Imports System.Data.OleDb
+Imports VELLENIA.syKonstanten 'Gemeinsame Konstanten
+Imports VELLENIA.syFunktionen 'Gemeinsame Funktionen
+Imports OleDb
 
 Partial Public Class ADRESSE_DTL
     Inherits System.Windows.Forms.UserControl

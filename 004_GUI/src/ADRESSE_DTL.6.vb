@@ -1,9 +1,9 @@
 Imports System.Windows.Forms.Cursor
 Imports System.Windows.Forms.Control
 Imports System.Runtime.InteropServices
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
-Imports GCON.Systemfunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.Systemfunktionen
 Imports GBO.Programmoptionen
 
 Partial Public Class ADRESSE_DTL

@@ -1,8 +1,8 @@
 Imports VELLENIA
 Imports GBO
 Imports GBO.A_BO
-Imports GCON.syFunktionen
-Imports GCON.syKonstanten
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.syKonstanten
 
 Partial Public Class ADRESSE_DTL
     Inherits System.Windows.Forms.UserControl

@@ -1,6 +1,6 @@
 Imports GBO
-Imports GCON.syFunktionen
-Imports GCON.syKonstanten
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.syKonstanten
 Imports Infragistics.Win
 
 Partial Public Class ADRESSE_DTL

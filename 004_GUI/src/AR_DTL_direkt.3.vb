@@ -1,5 +1,5 @@
-Imports GCON.syKonstanten
-Imports System.Data.OleDb
+Imports VELLENIA.syKonstanten
+Imports OleDb
 Imports GUI.Utilities
 Imports System.ComponentModel
 Imports Infragistics.Win.UltraWinEditors

@@ -1,6 +1,6 @@
 #Region "Imports"
 Imports VELLENIA
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports GBO
 Imports GBO.Programmoptionen
 imports GBO.AR_POS

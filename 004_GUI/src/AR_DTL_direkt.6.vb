@@ -7,8 +7,8 @@ Imports Infragistics.Win.UltraWinTabControl
 Imports System.Math
 Imports GBO
 Imports VELLENIA
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports GUI.clsSetLog
 Imports Infragistics.Win.UltraWinEditors
 Imports Infragistics.Win.Misc

@@ -1,4 +1,4 @@
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports GCON.modInterface
 Imports GCON.modCounter
 Imports Infragistics.Win.UltraWinTree

@@ -1,6 +1,6 @@
 Imports System.IO
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports GBO
 
 Partial Public Class AR_DTL_direkt

@@ -1,6 +1,6 @@
-Imports GCON.syKonstanten
-Imports GCON.Systemfunktionen
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.Systemfunktionen
+Imports VELLENIA.syFunktionen
 Imports GBO.PROJEKT
 Imports GBO.ARListe
 Imports GBO.AR

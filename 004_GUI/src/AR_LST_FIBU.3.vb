@@ -1,9 +1,9 @@
-Imports System.Data.OleDb
+Imports OleDb
 Imports Infragistics.Win.UltraWinToolbars
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win.UltraWinEditors
 Imports Infragistics.Win.UltraWinGrid.ExcelExport
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports System.Threading
 Imports GBO
 Imports VELLENIA

@@ -1,6 +1,6 @@
 Option Explicit On
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports GCON.syToolbar
 Imports System.Windows.Forms
 Imports GBO

@@ -1,8 +1,8 @@
 Imports Infragistics.Win
 Imports Infragistics.Win.SupportDialogs.FilterUIProvider
 Imports Infragistics.Win.UltraWinGrid
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 
 Partial Public Class AR_NEW
     Inherits UserControl

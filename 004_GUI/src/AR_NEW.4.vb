@@ -1,5 +1,5 @@
-Imports GCON.syFunktionen
-Imports GCON.syKonstanten
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.syKonstanten
 Imports GBO.BibAllg
 Imports GBO.Programmoptionen
 

@@ -4,8 +4,8 @@ Option Infer On
 Imports GBO
 Imports GBO.AR
 Imports GBO.PROJEKT
-Imports GCON.syFunktionen
-Imports GCON.syKonstanten
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.syKonstanten
 Imports GUI.AR_Args
 Imports GBO.Programmoptionen
 

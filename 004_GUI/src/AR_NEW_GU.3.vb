@@ -1,5 +1,5 @@
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports System.Data.SqlClient
 Imports System.Threading
 Imports Infragistics.Win

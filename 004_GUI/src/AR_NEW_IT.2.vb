@@ -2,8 +2,8 @@ Imports CrystalDecisions.CrystalReports.Engine
 Imports Infragistics.Win.UltraWinGrid
 Imports GBO
 Imports VELLENIA
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 
 Partial Public Class AR_NEW_IT
     Inherits System.Windows.Forms.UserControl

@@ -1,8 +1,8 @@
 Imports System.Threading
 Imports GBO
 Imports GBO.A_BO
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 
 Partial Public Class AR_NEW_IT
     Inherits System.Windows.Forms.UserControl

@@ -1,5 +1,5 @@
-Imports GCON.syFunktionen
-Imports GCON.syKonstanten
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.syKonstanten
 
 Public Class AR_SEL_ARKprojektnr_show
 

@@ -1,6 +1,6 @@
 Imports System.Globalization
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinGrid
 Public Class Abfrage_MELLATRA_Journal

@@ -1,6 +1,6 @@
 Imports VELLENIA
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 
 Public Class Adresse_Lieferantenbewertung
     Public lALB As New GBO.AD_LBListe

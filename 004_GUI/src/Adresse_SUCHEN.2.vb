@@ -1,8 +1,8 @@
 Imports GBO
 Imports GBO.Enumerations
-Imports GCON.Systemfunktionen
-Imports GCON.syFunktionen
-Imports GCON.syKonstanten
+Imports VELLENIA.Systemfunktionen
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.syKonstanten
 
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinGrid

@@ -1,5 +1,5 @@
-Imports GCON.syFunktionen
-Imports GCON.syKonstanten
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.syKonstanten
 
 Partial Public Class Adresse_SUCHEN
     Inherits System.Windows.Forms.UserControl

@@ -1,7 +1,7 @@
 Option Explicit On
 Imports System
 Imports System.Globalization
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 
 Partial Public Class Adresse_SUCHEN
     Inherits System.Windows.Forms.UserControl
@@ -24,7 +24,7 @@ Partial Public Class Adresse_SUCHEN
 
             ' This user's old search rows are deleted before any checks. A search stopped at the
             ' three-term limit therefore leaves an empty list.
-            oSUC.Delete_AD_SUC(gcon.syKonstanten.gWinUser)                  'Suchdatei löschen
+            oSUC.Delete_AD_SUC(VELLENIA.syKonstanten.gWinUser)                  'Suchdatei löschen
 
             ' Order matters. A typed "%" is removed, then "*" becomes the SQL wildcard, then
             ' quotes are doubled. For example, Mü*er O'Neil becomes Mü%er O''Neil, and the split
@@ -125,7 +125,7 @@ Partial Public Class Adresse_SUCHEN
                 n = oAD.Count_ADRESSE
                 For i = 1 To n
                     oSUC.ADSadnr = oAD.Get_ADRESSE(i).ADadnr
-                    oSUC.ADSbenutzer = gcon.syKonstanten.gWinUser
+                    oSUC.ADSbenutzer = VELLENIA.syKonstanten.gWinUser
                     oSUC.Insert_AD_SUC(oSUC)
                 Next i
             End If
@@ -151,7 +151,7 @@ Partial Public Class Adresse_SUCHEN
         Dim oAD As New GBO.ADRESSEListe
         Try
             dT.Clear()
-            oSUC.Delete_AD_SUC(gcon.syKonstanten.gWinUser)                  'Suchdatei löschen
+            oSUC.Delete_AD_SUC(VELLENIA.syKonstanten.gWinUser)                  'Suchdatei löschen
 
             gSQLwhere = ""
             If Len(Trim(xPlzV.Text)) > 0 Or Len(Trim(xPlzB.Text)) > 0 Then
@@ -271,7 +271,7 @@ Partial Public Class Adresse_SUCHEN
                 ' range must lie within the current calendar year, with the start before the end.
                 If xGebdV.Value = Nothing And xGebdB.Value = Nothing Or (Datum >= xGebdV.DateTime And Datum <= xGebdB.DateTime) Then    '21.02.11
                     oSUC.ADSadnr = oAD.Get_ADRESSE(i).ADadnr
-                    oSUC.ADSbenutzer = gcon.syKonstanten.gWinUser
+                    oSUC.ADSbenutzer = VELLENIA.syKonstanten.gWinUser
                     oSUC.Insert_AD_SUC(oSUC)
                 End If
             Next i
@@ -294,7 +294,7 @@ Partial Public Class Adresse_SUCHEN
         Dim strSQL As String
 
         If nDelete Then
-            oSUC.Delete_AD_SUC(gcon.syKonstanten.gWinUser)                  'Suchdatei löschen
+            oSUC.Delete_AD_SUC(VELLENIA.syKonstanten.gWinUser)                  'Suchdatei löschen
         End If
 
         'Suchstring bereitstellen
@@ -308,10 +308,10 @@ Partial Public Class Adresse_SUCHEN
             ' xSQLeig = 0 inserts under gWinUser. xSQLeig > 0 inserts under gWinUser & "+".
             ' xSQLeig < 0 updates under gWinUser instead of inserting.
             If xSQLeig <= 0 Then                                    '09.10.23
-                oSUC.ADSbenutzer = gcon.syKonstanten.gWinUser
+                oSUC.ADSbenutzer = VELLENIA.syKonstanten.gWinUser
             End If
             If xSQLeig > 0 Then                                     '09.10.23
-                oSUC.ADSbenutzer = gcon.syKonstanten.gWinUser & "+"
+                oSUC.ADSbenutzer = VELLENIA.syKonstanten.gWinUser & "+"
             End If
             If xSQLeig < 0 Then
                 oSUC.Update_AD_SUC(oSUC)
@@ -342,7 +342,7 @@ Partial Public Class Adresse_SUCHEN
         Dim oAD As New GBO.ADRESSEListe
         Try
             dT.Clear()
-            oSUC.Delete_AD_SUC(gcon.syKonstanten.gWinUser)                  'Suchdatei löschen
+            oSUC.Delete_AD_SUC(VELLENIA.syKonstanten.gWinUser)                  'Suchdatei löschen
 
             'Adressdaten laden
             oAD.Load_ADRESSE_Liste_DSGVO(txtProjektnr2.Value, xDatum2.DateTime)
@@ -350,7 +350,7 @@ Partial Public Class Adresse_SUCHEN
             n = oAD.Count_ADRESSE
             For i = 1 To n
                 oSUC.ADSadnr = oAD.Get_ADRESSE(i).ADadnr
-                oSUC.ADSbenutzer = gcon.syKonstanten.gWinUser
+                oSUC.ADSbenutzer = VELLENIA.syKonstanten.gWinUser
                 oSUC.Insert_AD_SUC(oSUC)
             Next i
 

@@ -1,6 +1,6 @@
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinToolbars
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports Infragistics.Win.UltraWinGrid
 
 Partial Public Class Adresse_SUCHEN

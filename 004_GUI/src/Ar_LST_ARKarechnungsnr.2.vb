@@ -1,4 +1,4 @@
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 
 Partial Public Class Ar_LST_ARKarechnungsnr
     Inherits System.Windows.Forms.UserControl

@@ -1,7 +1,7 @@
 Imports GBO
-Imports GCON.Systemfunktionen
-Imports GCON.syFunktionen
-Imports GCON.syKonstanten
+Imports VELLENIA.Systemfunktionen
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.syKonstanten
 Imports System.Data.SqlClient
 Imports Infragistics.Win.UltraWinGrid
 

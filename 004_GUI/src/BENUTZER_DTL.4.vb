@@ -1,5 +1,5 @@
 Imports GBO
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 
 Partial Public Class BENUTZER_DTL
     Inherits System.Windows.Forms.UserControl

@@ -1,9 +1,9 @@
 Option Explicit On
 
 Imports VELLENIA
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports GBO
-Imports GCON.syFunktionen
+Imports VELLENIA.syFunktionen
 
 Partial Public Class BENUTZER_DTL
     Inherits System.Windows.Forms.UserControl

@@ -1,7 +1,7 @@
-Imports GCON.syFunktionen
+Imports VELLENIA.syFunktionen
 Imports GCON.syDefinitionen
 Imports GCON.syDBFunktionen
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 
 
 Public Class Bank_SEL_BLZname1_show

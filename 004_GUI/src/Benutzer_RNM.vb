@@ -214,7 +214,7 @@ Fertig:
     ''' again when nReverse is True. Returns False when OleCommand reports failure.
     ''' </summary>
     Private Function Benutzer_umschreiben(ByVal nTable As String, ByVal nField As String, Optional ByVal nReverse As Boolean = False) As Boolean
-        Dim cmdn As System.Data.OleDb.OleDbCommand
+        Dim cmdn As OleDb.OleDbCommand
         Dim sTxt As String
         ' Appending "" turns a Nothing value into an empty string before CStr.
         Dim nAlt As String = CStr(txtUSRbenutzer.Value & "")
@@ -223,7 +223,7 @@ Fertig:
         ' literals in cmdOK_Click.
         sTxt = "UPDATE " & nTable & " SET " & nField & " = ? WHERE " & nField & " = ?"
         GBO.A_BO.PelvetorLog(sTxt, "RENAME")
-        cmdn = New System.Data.OleDb.OleDbCommand(sTxt, VELLENIA.syKonstanten.gCnn)
+        cmdn = New OleDb.OleDbCommand(sTxt, VELLENIA.syKonstanten.gCnn)
         If nReverse = False Then
             ' OLE DB binds "?" placeholders by position, not by name, so the SET value must be
             ' added before the WHERE value.

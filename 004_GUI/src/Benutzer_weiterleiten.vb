@@ -1,7 +1,7 @@
 Option Explicit On
 
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 
 Public Class Benutzer_weiterleiten
     Dim gSec As String

@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
-Imports GCON.Systemfunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.Systemfunktionen
 Imports GBO.A_BO
 Imports System.IO
 

@@ -2,8 +2,8 @@ Option Strict Off
 Option Explicit On
 
 Imports GBO
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports GBO.A_BO
 Imports System.IO
 Imports Infragistics.Win.UltraWinToolbars

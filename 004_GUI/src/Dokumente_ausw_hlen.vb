@@ -1,6 +1,6 @@
 Imports VELLENIA
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports System.Data.SqlClient
 Imports System.Windows.Forms
 

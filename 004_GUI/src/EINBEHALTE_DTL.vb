@@ -1,4 +1,4 @@
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports GBO.A_BO
 Imports System.Windows.Forms
 Public Partial Class EINBEHALTE_DTL

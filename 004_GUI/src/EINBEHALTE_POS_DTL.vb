@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Imports Infragistics.Shared
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports GBO.A_BO
 #End Region
 

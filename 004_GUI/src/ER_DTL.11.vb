@@ -1,6 +1,6 @@
 Imports GBO
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 
 Partial Public Class Er_DTL
     Inherits System.Windows.Forms.UserControl

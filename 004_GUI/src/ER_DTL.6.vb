@@ -1,4 +1,4 @@
-Imports GCON.syFunktionen
+Imports VELLENIA.syFunktionen
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win.UltraWinToolbars
 Imports Infragistics.Win.UltraWinTree

@@ -7,8 +7,8 @@ Imports Infragistics.Win.UltraWinTree
 Imports Infragistics.Win.UltraWinToolbars
 Imports Infragistics.Win.Misc
 Imports GBO.A_BO
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports VELLENIA
 
 Partial Public Class Er_LST_FIBU

@@ -1,8 +1,8 @@
 Imports GBO.A_BO
 Imports GBO.Programmoptionen
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
-Imports GCON.Systemfunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.Systemfunktionen
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win.UltraWinToolbars
 Imports Infragistics.Documents.Excel
@@ -217,8 +217,8 @@ Public Class ER_VERR_LST
         End If
 
         ' grid header colors
-        UltraGrid1.DisplayLayout.Override.HeaderAppearance = gcon.syKonstanten.gappGridHdr
-        UltraGrid1.DisplayLayout.Override.HotTrackRowAppearance = gcon.syKonstanten.gappGridRow
+        UltraGrid1.DisplayLayout.Override.HeaderAppearance = VELLENIA.syKonstanten.gappGridHdr
+        UltraGrid1.DisplayLayout.Override.HotTrackRowAppearance = VELLENIA.syKonstanten.gappGridRow
         ' This runs after the saved layout is loaded, so the mode-specific hiding below always
         ' overrides it.
         With e.Layout.Bands(0)

@@ -17,7 +17,7 @@ Imports GBO.ER_LIEF
 Imports GBO.LSPListe
 Imports GBO.LSP
 Imports VELLENIA
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 
 Partial Public Class Er_DTL
     Inherits System.Windows.Forms.UserControl

@@ -1,13 +1,13 @@
 Imports System.Windows.Forms
 Imports CD = GCON.cDatenbank
 Imports UI = GCON.cUserInterface
-Imports SY = GCON.syKonstanten
-Imports FU = GCON.syFunktionen
+Imports SY = VELLENIA.syKonstanten
+Imports FU = VELLENIA.syFunktionen
 Imports PR = GCON.cProjekt
 Imports MA = GCON.cMA
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
-Imports GCON.Systemfunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.Systemfunktionen
 
 Partial Public Class Er_LST_ERdatum
     Inherits System.Windows.Forms.UserControl

@@ -1,8 +1,8 @@
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinToolbars
 Imports Infragistics.Win.UltraWinGrid
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports GBO
 Imports GBO.A_BO
 Imports System.Windows.Forms

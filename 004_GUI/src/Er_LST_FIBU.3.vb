@@ -1,6 +1,6 @@
 Imports VELLENIA
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports Infragistics.Documents.Excel
 Imports Infragistics.Win.Misc
 Imports Infragistics.Win.UltraWinGrid

@@ -4,8 +4,8 @@ Imports System.Data
 Imports System.Math
 Imports Infragistics.Win.UltraWinGrid
 Imports GCON.Funktionen
-Imports GCON.Systemfunktionen
-Imports GCON.syKonstanten
+Imports VELLENIA.Systemfunktionen
+Imports VELLENIA.syKonstanten
 Imports GBO.A_BO
 #End Region
 

@@ -1,5 +1,5 @@
 Imports Microsoft.Win32
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports GBO
 Imports GBO.A_BO
 

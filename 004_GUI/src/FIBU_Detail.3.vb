@@ -1,5 +1,5 @@
-Imports GCON.Systemfunktionen
-Imports GCON.syFunktionen
+Imports VELLENIA.Systemfunktionen
+Imports VELLENIA.syFunktionen
 Imports GBO.FIBU_BO
 Imports GBO.FIBU_Stapel
 Imports GBO.EMAIL_BO
@@ -7,7 +7,7 @@ Imports GBO.ER_BO
 Imports GBO.Ereignisbehandlung
 Imports GBO.A_BO
 Imports GBO.FAM_BO
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports Infragistics.Documents.Excel
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinGrid

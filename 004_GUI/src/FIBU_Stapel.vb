@@ -1,12 +1,12 @@
 Imports System
 Imports System.ComponentModel
 Imports System.IO
-Imports System.Data.OleDb
+Imports OleDb
 Imports System.Globalization
 Imports GBO
 Imports GBO.A_BO
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports GBO.Programmoptionen
 Imports System.Text
 Imports System.Threading

@@ -191,7 +191,7 @@ L0:
                 ' Only users whose USRreset is still empty get the version the database had before
                 ' this step. The value is handed back later as ErgLayoutReset.
                 sql = "UPDATE BENUTZER SET USRreset = ? WHERE USRreset = ''"
-                Dim cmd As New System.Data.OleDb.OleDbCommand(sql, VELLENIA.syKonstanten.gCnn)
+                Dim cmd As New OleDb.OleDbCommand(sql, VELLENIA.syKonstanten.gCnn)
                 cmd.Parameters.AddWithValue("USRreset", If(DB_Version.UPDversion, ""))
                 cmd.ExecuteNonQuery()
 

@@ -1,7 +1,7 @@
 Imports GBO
 Imports VELLENIA
 Imports GBO.GEWERK_VORLAGE
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports GBO.A_BO
 Imports GBO.Enumerations
 Public Class GEWERK_VORLAGE_DTL

@@ -1,4 +1,4 @@
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 
 Public Class GEWHST_DTL
 

@@ -1,6 +1,6 @@
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinGrid
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports GBO
 Imports VELLENIA
 Imports Infragistics.Win.UltraWinEditors

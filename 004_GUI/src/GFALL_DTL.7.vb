@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Drawing.Printing
-Imports GCON.syFunktionen
-Imports GCON.syKonstanten
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.syKonstanten
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinToolbars
 Imports System.Threading

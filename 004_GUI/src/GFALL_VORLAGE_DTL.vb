@@ -1,6 +1,6 @@
 Imports System.IO
-Imports GCON.syKonstanten
-Imports GCON.Systemfunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.Systemfunktionen
 Imports GBO.Programmoptionen
 Imports GBO.A_BO
 ''' <summary>

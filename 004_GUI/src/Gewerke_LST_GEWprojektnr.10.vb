@@ -1,5 +1,5 @@
-Imports System.Data.OleDb
-Imports GCON.syKonstanten
+Imports OleDb
+Imports VELLENIA.syKonstanten
 Imports GCON.A_CON
 Imports GBO.A_BO
 

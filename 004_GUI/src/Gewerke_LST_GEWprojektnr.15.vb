@@ -1,8 +1,8 @@
 Imports System.IO
 
 Imports GBO
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 
 Partial Public Class Gewerke_LST_GEWprojektnr
     Inherits System.Windows.Forms.UserControl

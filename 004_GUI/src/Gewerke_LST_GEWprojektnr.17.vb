@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports GBO
 
 Partial Public Class Gewerke_LST_GEWprojektnr

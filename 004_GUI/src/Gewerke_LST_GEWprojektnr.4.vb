@@ -1,7 +1,7 @@
 Imports Infragistics.Documents.Excel
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win.UltraWinToolbars
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 
 Partial Public Class Gewerke_LST_GEWprojektnr
     Inherits System.Windows.Forms.UserControl

@@ -4,8 +4,8 @@ Imports Infragistics.Win.UltraWinGrid.ExcelExport
 Imports Infragistics.Documents.Excel
 Imports GBO
 Imports GBO.Programmoptionen
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Public Class Gewerke_Vergleich
     Inherits System.Windows.Forms.UserControl
     Public Event Gewerke_Vergleich_Click As Gewerke_Vergleich_EventHandler

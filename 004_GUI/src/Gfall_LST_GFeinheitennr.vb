@@ -5,9 +5,9 @@ Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win.UltraWinToolbars
 Imports System.ComponentModel
 Imports GBO.A_BO
-Imports GCON.syFunktionen
-Imports GCON.syKonstanten
-Imports GCON.Systemfunktionen
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.Systemfunktionen
 
 ''' <summary>
 ''' Shows the business cases of one project unit. Row n of the grid's table always belongs to item n

@@ -1,8 +1,8 @@
 Imports GBO
 Imports GBO.A_BO
-Imports GCON.syKonstanten
-Imports GCON.Systemfunktionen
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.Systemfunktionen
+Imports VELLENIA.syFunktionen
 
 Public Class Gruppe_mbr_LST_GRMadnr
     Inherits System.Windows.Forms.UserControl

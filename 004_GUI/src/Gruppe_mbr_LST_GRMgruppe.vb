@@ -1,7 +1,7 @@
 Imports GBO.A_BO
-Imports GCON.syFunktionen
-Imports GCON.syKonstanten
-Imports GCON.Systemfunktionen
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.Systemfunktionen
 Imports Infragistics.Win.UltraWinGrid.ExcelExport
 ''' <summary>
 ''' Member list of one address group. Keeps the group keys from the last show call so every command

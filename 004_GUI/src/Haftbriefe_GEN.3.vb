@@ -1,6 +1,6 @@
 Imports System.Math
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports GBO.Programmoptionen
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win.UltraWinGrid.ExcelExport

@@ -2,7 +2,7 @@ Imports System.Xml
 Imports System.IO
 Imports System.Text
 Imports VELLENIA
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 
 Partial Public Class Immo_Portale_Export
     Inherits System.Windows.Forms.Form

@@ -2,8 +2,8 @@ Imports System.Xml
 Imports System.IO
 Imports System.Xml.XPath
 Imports System.ComponentModel
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports GCON.syData
 Imports GCON.syProfile
 Imports GCON.syMapping

@@ -3,8 +3,8 @@ Imports System.IO
 Imports System.Xml
 Imports System.Text
 Imports VELLENIA
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports GBO
 Imports GBO.A_BO
 #End Region

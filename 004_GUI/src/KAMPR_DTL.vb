@@ -1,5 +1,5 @@
 Imports System.ComponentModel
-Imports System.Data.OleDb
+Imports OleDb
 Imports System.Net
 Imports Microsoft.VisualBasic
 Imports Infragistics.Win

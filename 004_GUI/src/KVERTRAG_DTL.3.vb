@@ -2,7 +2,7 @@ Partial Public Class KVERTRAG_DTL
     Inherits System.Windows.Forms.UserControl
 
     ''' <summary>
-    ''' Applies the shared colours from GCON.syKonstanten so this section matches other screens;
+    ''' Applies the shared colours from VELLENIA.syKonstanten so this section matches other screens;
     ''' change the scheme there rather than here.
     ''' </summary>
     Private Sub KVERTRAG_DTL_colors()

@@ -3,8 +3,8 @@ Imports Microsoft.VisualBasic
 Imports GBO.Mietvertrag
 
 
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports GBO.MAIN
 Imports GBO.DB_Utilities
 

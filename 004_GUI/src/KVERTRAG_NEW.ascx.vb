@@ -1,5 +1,5 @@
 Imports GBO
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports GCON.Strings
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinGrid

@@ -1,6 +1,6 @@
 Imports VELLENIA
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 
 Partial Public Class KVERTRAG_POS_DTL
     Inherits System.Windows.Forms.UserControl

@@ -1,7 +1,7 @@
 Imports GBO
 Imports GBO.VOTRAG
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports GBO.PROJEKT
 Imports GBO.CODE_POS
 Imports GBO.KVERTRAG_POS

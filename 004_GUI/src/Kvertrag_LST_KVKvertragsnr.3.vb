@@ -1,9 +1,9 @@
 Imports Infragistics.Documents.Excel
 Imports GBO.A_BO
 Imports VELLENIA
-Imports GCON.syFunktionen
-Imports GCON.syKonstanten
-Imports GCON.Systemfunktionen
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.Systemfunktionen
 
 Partial Public Class Kvertrag_LST_KVKvertragsnr
     Inherits System.Windows.Forms.UserControl

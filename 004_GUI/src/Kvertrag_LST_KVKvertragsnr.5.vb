@@ -1,7 +1,7 @@
 Imports Infragistics.Win.UltraWinGrid
-Imports GCON.syFunktionen
+Imports VELLENIA.syFunktionen
 Imports GCON.syFormat
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinToolbars
 Imports GBO.A_BO
@@ -15,7 +15,7 @@ Imports Infragistics.Win.UltraWinGrid.ExcelExport
 Imports System.ComponentModel.Design
 Imports System.Data.SqlClient
 Imports Infragistics.Win.SupportDialogs
-Imports System.Data.OleDb
+Imports OleDb
 Imports System.Drawing
 Imports QRCoder
 Imports VELLENIA

@@ -14,7 +14,7 @@ Public Class Kvertrag_swk_LST_KSKvertragsnr
         ' The handler is set after Read_KVERTRAG, so errors from that read reach the caller
         ' instead of this message box.
         On Error GoTo L0
-        gSec = GBO.A_BO.GetSecurity(gCON.syKonstanten.gWinUser, "USRberkvertrag")
+        gSec = GBO.A_BO.GetSecurity(VELLENIA.syKonstanten.gWinUser, "USRberkvertrag")
         ' Rights "0" leave the grid unchanged and raise no event.
         If gSec = "0" Then Exit Sub
 
@@ -32,11 +32,11 @@ Public Class Kvertrag_swk_LST_KSKvertragsnr
             dT.Columns.Add("Bruttobetrag", GetType(String))
         End If
 
-        gCON.syKonstanten.gSQLlimit = ""
+        VELLENIA.syKonstanten.gSQLlimit = ""
         ' The shared SQL fields are overwritten here before they are passed to the loader.
-        gCON.syKonstanten.gSQLwhere = "WHERE KSKvertragsnr = " & nAnfang & " ORDER by KSKswnr"
-        mKvertrag_swkListe.Load_KVERTRAG_SWK_Liste(gCON.syKonstanten.gSQLlimit, _
-                        gCON.syKonstanten.gSQLwhere)
+        VELLENIA.syKonstanten.gSQLwhere = "WHERE KSKvertragsnr = " & nAnfang & " ORDER by KSKswnr"
+        mKvertrag_swkListe.Load_KVERTRAG_SWK_Liste(VELLENIA.syKonstanten.gSQLlimit, _
+                        VELLENIA.syKonstanten.gSQLwhere)
 
         Dim nKvertrag_swk As GBO.KVERTRAG_SWK
         For i As Integer = 1 To CInt(mKvertrag_swkListe.Count_KVERTRAG_SWK)
@@ -113,7 +113,7 @@ L0:
                 Delete_Record()
 
             Case "Spalten"
-                gCON.Systemfunktionen.ShowSpaltenAuswahlDialog(Me.ParentForm, UltraGrid1)
+                VELLENIA.Systemfunktionen.ShowSpaltenAuswahlDialog(Me.ParentForm, UltraGrid1)
             Case "Toolbar anzeigen"
                 Toolbar.Visible = True
                 Toolbar.Toolbars("Toolbar").Visible = True
@@ -141,47 +141,47 @@ L5:
 
     Private Sub UltraGrid1_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles UltraGrid1.InitializeLayout
 
-        Dim tPath As String = gCON.syKonstanten.gPath & "\config\" & Me.Name & ".layout"
-        Dim uPath As String = gCON.syKonstanten.gUserApplPath & "\" & Me.Name & ".layout"
+        Dim tPath As String = VELLENIA.syKonstanten.gPath & "\config\" & Me.Name & ".layout"
+        Dim uPath As String = VELLENIA.syKonstanten.gUserApplPath & "\" & Me.Name & ".layout"
 
         ' A per-user layout takes precedence over the template in the config folder.
-        If gCON.syFunktionen.FileExists(uPath) Then
+        If VELLENIA.syFunktionen.FileExists(uPath) Then
             UltraGrid1.DisplayLayout.LoadFromXml(uPath)
         Else
-            If gCON.syFunktionen.FileExists(tPath) Then
+            If VELLENIA.syFunktionen.FileExists(tPath) Then
                 UltraGrid1.DisplayLayout.LoadFromXml(tPath)
             End If
         End If
 
-        tPath = gCON.syKonstanten.gPath & "\config\" & Me.Name & ".toolbar"
-        uPath = gCON.syKonstanten.gUserApplPath & "\" & Me.Name & ".toolbar"
+        tPath = VELLENIA.syKonstanten.gPath & "\config\" & Me.Name & ".toolbar"
+        uPath = VELLENIA.syKonstanten.gUserApplPath & "\" & Me.Name & ".toolbar"
 
-        If gCON.syFunktionen.FileExists(uPath) Then
+        If VELLENIA.syFunktionen.FileExists(uPath) Then
             Toolbar.LoadFromXml(uPath)
         Else
-            If gCON.syFunktionen.FileExists(tPath) Then
+            If VELLENIA.syFunktionen.FileExists(tPath) Then
                 Toolbar.LoadFromXml(tPath)
             End If
         End If
 
         ' These are applied after loading, so a saved layout cannot override the colours or the
         ' tax caption.
-        Toolbar.DockAreaAppearance = gCON.syKonstanten.gAppHeader
-        UltraGrid1.DisplayLayout.Override.HeaderAppearance = gCON.syKonstanten.gappGridHdr
-        UltraGrid1.DisplayLayout.Override.HotTrackRowAppearance = gCON.syKonstanten.gappGridRow
+        Toolbar.DockAreaAppearance = VELLENIA.syKonstanten.gAppHeader
+        UltraGrid1.DisplayLayout.Override.HeaderAppearance = VELLENIA.syKonstanten.gappGridHdr
+        UltraGrid1.DisplayLayout.Override.HotTrackRowAppearance = VELLENIA.syKonstanten.gappGridRow
 
-        UltraGrid1.DisplayLayout.Bands(0).Columns("MwSt").Header.Caption = gCON.syKonstanten.gMwStTextKurz
-        UltraGrid1.DisplayLayout.Bands(0).Columns("MwSt").ColumnChooserCaption = gCON.syKonstanten.gMwStTextKurz
+        UltraGrid1.DisplayLayout.Bands(0).Columns("MwSt").Header.Caption = VELLENIA.syKonstanten.gMwStTextKurz
+        UltraGrid1.DisplayLayout.Bands(0).Columns("MwSt").ColumnChooserCaption = VELLENIA.syKonstanten.gMwStTextKurz
     End Sub
 
     Private Sub UltraGrid1_AfterColPosChanged(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.AfterColPosChangedEventArgs) Handles UltraGrid1.AfterColPosChanged
-        Dim uPath As String = gCON.syKonstanten.gUserApplPath & "\" & Me.Name & ".layout"
+        Dim uPath As String = VELLENIA.syKonstanten.gUserApplPath & "\" & Me.Name & ".layout"
         ' Column moves are saved only to the per-user file. The config template is never written.
         UltraGrid1.DisplayLayout.SaveAsXml(uPath, CType(276, Infragistics.Win.UltraWinGrid.PropertyCategories))
     End Sub
 
     Private Sub Toolbar_ToolbarModified(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolbarModifiedEventArgs) Handles Toolbar.ToolbarModified
-        Dim uPath As String = gCON.syKonstanten.gUserApplPath & "\" & Me.Name & ".toolbar"
+        Dim uPath As String = VELLENIA.syKonstanten.gUserApplPath & "\" & Me.Name & ".toolbar"
         Toolbar.SaveAsXml(uPath, True)
     End Sub
     Private Sub Update_Record(ByVal nModus As String)
@@ -221,13 +221,13 @@ L5:
 
         ' This assignment persists in the field, so Neu and Löschen stay refused until the next
         ' show call reads the rights again.
-        If gCON.syKonstanten.gTHpgm Then gSec = "1"
+        If VELLENIA.syKonstanten.gTHpgm Then gSec = "1"
         If gSec = "1" Then newForm.Text = "   " & "Anzeige"
         newForm.ShowDialog()
         newForm.Dispose()
 
         ' The list is reloaded only when the dialog reports "ok".
-        If gCON.syKonstanten.gCmdRC = "ok" Then
+        If VELLENIA.syKonstanten.gCmdRC = "ok" Then
             Kvertrag_swk_LST_KSKvertragsnr_show(lKSKvertragsnr)
         End If
 
@@ -255,10 +255,10 @@ L5:
             Exit Sub
         End If
 
-        gCON.syKonstanten.rC = CStr(CInt(MsgBox("Sonderwunsch » " & rKVK_swk.KSKswnr & " « löschen?", MsgBoxStyle.YesNo, "Löschen bestätigen")))
+        VELLENIA.syKonstanten.rC = CStr(CInt(MsgBox("Sonderwunsch » " & rKVK_swk.KSKswnr & " « löschen?", MsgBoxStyle.YesNo, "Löschen bestätigen")))
         ' MsgBox returns an integer result, which is kept as text in the shared rC and converted
         ' back for the comparison.
-        If CDbl(gCON.syKonstanten.rC) = vbYes Then
+        If CDbl(VELLENIA.syKonstanten.rC) = vbYes Then
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
             rKVK_swk.Delete_KVERTRAG_SWK(rKVK_swk)
             Kvertrag_swk_LST_KSKvertragsnr_show(lKSKvertragsnr)

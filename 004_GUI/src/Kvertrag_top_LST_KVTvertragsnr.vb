@@ -1,8 +1,8 @@
 Imports GBO
 Imports GBO.A_BO
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
-Imports GCON.Systemfunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.Systemfunktionen
 Public Class Kvertrag_top_LST_KVTvertragsnr
     Inherits System.Windows.Forms.UserControl
 

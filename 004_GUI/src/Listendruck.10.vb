@@ -1,6 +1,6 @@
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports GCON.Status
-Imports GCON.syFunktionen
+Imports VELLENIA.syFunktionen
 Imports Infragistics.Win.UltraWinListView
 Imports Infragistics.Win.UltraWinTree
 Imports VELLENIA

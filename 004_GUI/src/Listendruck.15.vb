@@ -8,7 +8,7 @@ Imports Infragistics.Win.UltraWinToolbars
 Imports Infragistics.Shared
 
 Imports Infragistics.Documents.Excel
-Imports GCON.syFunktionen
+Imports VELLENIA.syFunktionen
 Imports GBO
 Imports GBO.A_BO
 Imports GBO.Sonderfunktionen

@@ -1,11 +1,11 @@
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinToolbars
 Imports System.Security.Cryptography
-Imports System.Data.OleDb
+Imports OleDb
 Imports GBO
 Imports GBO.Programmoptionen
 Imports GBO.OP_Sus
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports Vintasoft.Imaging.Annotation
 Imports Vintasoft.Imaging.Annotation.PdfFreeText
 Imports Vintasoft.Imaging.Annotation.UI

@@ -3,7 +3,7 @@ Imports Infragistics.Win.UltraWinDataSource
 Imports Infragistics.Win.UltraWinListView
 Imports System.ComponentModel
 Imports Infragistics.Win
-Imports GCOn.syFunktionen
+Imports VELLENIA.syFunktionen
 Imports GCON.EH
 
 Partial Public Class Listendruck

@@ -1,11 +1,11 @@
 Imports System.Drawing
 Imports System.Windows.Forms
 Imports System.Collections
-Imports System.Data.OleDb
+Imports OleDb
 
 Imports Microsoft.VisualBasic
 Imports GCON.syMKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syFunktionen
 
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinGrid

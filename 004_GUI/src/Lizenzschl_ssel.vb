@@ -1,6 +1,6 @@
 Imports QlmLicenseLib.QlmLicense
 Imports GBO
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports System.Xml
 
 Public Class Lizenzschlüssel

@@ -1,4 +1,4 @@
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 
 Partial Public Class MAENGEL_DTL
   Inherits UserControl

@@ -1,4 +1,4 @@
-Imports GBO, GCON, GUI.Strings
+Imports GBO, VELLENIA, GUI.Strings
 Imports System.Net.Mail, System.Xml
 Imports Infragistics.Win.UltraWinTabControl
 Imports Vintasoft.Imaging.Printing
@@ -104,9 +104,9 @@ Partial Public Class MAENGEL_DTL
 
             xMIVILOR = xMIVILOR.Read_MIVILOR(txtMNGformblatt.Value)
             If xMIVILOR IsNot Nothing Then
-                If GCON.syFunktionen.FileExists(GCON.syKonstanten.gFilePath & xMIVILOR.STfilename) Then
+                If VELLENIA.syFunktionen.FileExists(VELLENIA.syKonstanten.gFilePath & xMIVILOR.STfilename) Then
                     OutDrag = True
-                    files.Add(GCON.syFunktionen.xFilePath(GCON.syKonstanten.gFilePath & xMIVILOR.STfilename))
+                    files.Add(VELLENIA.syFunktionen.xFilePath(VELLENIA.syKonstanten.gFilePath & xMIVILOR.STfilename))
                 End If
 
                 If OutDrag Then

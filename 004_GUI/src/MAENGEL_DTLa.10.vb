@@ -1,6 +1,6 @@
-Imports GCON.syFunktionen
+Imports VELLENIA.syFunktionen
 Imports GCON.sySqLobj
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports GCON.syMIMTypes
 Imports Infragistics.Win.UltraWinEditors
 Imports Infragistics.Win

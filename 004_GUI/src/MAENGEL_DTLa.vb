@@ -5,7 +5,7 @@ Imports Infragistics.Win
 Imports SendKeys
 Imports System.Drawing
 Imports Microsoft.Office.Interop
-Imports System.Data.OleDb
+Imports OleDb
 Imports System.Management
 Imports GBA.SendKeys
 Imports GBO

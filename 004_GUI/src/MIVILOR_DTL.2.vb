@@ -3,7 +3,7 @@ Imports System.IO
 Imports GBO.Enumerations
 Imports Infragistics.Win.Misc
 Imports Vintasoft.Imaging
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports GBO
 
 Partial Public Class MIVILOR_DTL

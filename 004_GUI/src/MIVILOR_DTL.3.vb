@@ -3,7 +3,7 @@ Imports System.IO
 Imports System.Xml.Serialization
 Imports GBO
 Imports VELLENIA
-Imports GCON.Systemfunktionen
+Imports VELLENIA.Systemfunktionen
 
 Partial Public Class MIVILOR_DTL
     Inherits System.Windows.Forms.UserControl

@@ -18,8 +18,8 @@ Imports Vintasoft.Imaging.PdfReportUtils
 Imports PdfSharp
 Imports PdfSharp.Drawing
 Imports PdfSharp.Pdf
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports GCON.My.Resources
 
 Partial Public Class Maengel_LST_MNGprojektnr

@@ -1,6 +1,6 @@
 Imports GBO
 Imports GBO.Enumerations
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports Infragistics.Win.UltraWinDataSource
 Imports Infragistics.Win.UltraWinTree
 Imports Infragistics.Win

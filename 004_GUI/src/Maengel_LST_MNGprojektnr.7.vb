@@ -1,7 +1,7 @@
 Imports GBO.A_BO
 Imports System.Security.Permissions
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports System.Threading
 Imports System.Reflection
 Imports Infragistics.Win.UltraWinGrid

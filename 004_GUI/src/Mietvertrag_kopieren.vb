@@ -1,4 +1,4 @@
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 
 ''' <summary>
 ''' Screen that copies a rental contract to one or two new tenants with a new start date, including

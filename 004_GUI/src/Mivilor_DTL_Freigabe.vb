@@ -1,5 +1,5 @@
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 
 Public Class Mivilor_DTL_Freigabe_show
     Public xKommentar As String

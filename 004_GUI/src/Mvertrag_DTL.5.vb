@@ -1,5 +1,5 @@
 Imports VELLENIA
-Imports GCON.syFunktionen
+Imports VELLENIA.syFunktionen
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win.UltraWinTree
 Imports GBO.GFALL.Gebäudeverwaltung

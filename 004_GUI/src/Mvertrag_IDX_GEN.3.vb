@@ -1,7 +1,7 @@
 Imports System
 Imports CrystalDecisions.Shared
 Imports CrystalDecisions.CrystalReports.Engine
-Imports System.Data.OleDb
+Imports OleDb
 Imports System.Math
 Imports Infragistics.Win.UltraWinMaskedEdit
 Imports Infragistics.Win.UltraWinGrid

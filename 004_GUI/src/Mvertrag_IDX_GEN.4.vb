@@ -1,8 +1,8 @@
 Imports GBO
 Imports GBO.A_BO
 Imports VELLENIA
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 
 Partial Public Class Mvertrag_IDX_GEN
     Inherits UserControl

@@ -4,7 +4,7 @@ Option Strict Off
 Imports GBO
 Imports GBO.A_BO
 Imports VELLENIA
-Imports GCON.syFunktionen
+Imports VELLENIA.syFunktionen
 
 Partial Public Class Mvertrag_IDX_GEN
     Inherits System.Windows.Forms.UserControl

@@ -1,5 +1,5 @@
 Imports System.Math
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports GBO.A_BO
 Imports System.Windows.Forms
 

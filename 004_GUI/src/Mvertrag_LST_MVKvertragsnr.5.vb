@@ -1,6 +1,6 @@
 Imports GBO
-Imports GCON.syFunktionen
-Imports GCON.syKonstanten
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.syKonstanten
 
 Partial Public Class Mvertrag_LST_MVKvertragsnr
   Inherits UserControl

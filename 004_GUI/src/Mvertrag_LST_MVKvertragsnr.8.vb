@@ -178,7 +178,7 @@ Partial Public Class Mvertrag_LST_MVKvertragsnr
 
             ' Unterzeichner
             Dim rGBN As New GBO.BENUTZER
-            rGBN = rGBN.Read_BENUTZER(VELLENIA.syKonstanten.gWinUser, False)                   ' GCON.syKonstanten.gWinUser soll den Unterzeichner vorgeben
+            rGBN = rGBN.Read_BENUTZER(VELLENIA.syKonstanten.gWinUser, False)                   ' VELLENIA.syKonstanten.gWinUser soll den Unterzeichner vorgeben
             ' === ENDE Kopf und Fusszeile
 
             ' Füllen Vorlage 

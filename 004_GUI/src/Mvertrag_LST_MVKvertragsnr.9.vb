@@ -1,6 +1,6 @@
 Imports System.Linq
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 
 
 Partial Public Class Mvertrag_LST_MVKvertragsnr

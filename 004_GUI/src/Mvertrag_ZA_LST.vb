@@ -1,5 +1,5 @@
 Imports VELLENIA
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 
 Public Class Mvertrag_ZA_LST
 

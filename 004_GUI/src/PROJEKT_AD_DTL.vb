@@ -1,7 +1,7 @@
 Imports GBO.Enumerations
 Imports GBO.Formulare
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports GBO
 Imports GBO.A_BO
 

@@ -1,5 +1,5 @@
 Imports System.Data
-Imports GCON.syFunktionen
+Imports VELLENIA.syFunktionen
 
 Partial Public Class PROJEKT_DTL
     Inherits System.Windows.Forms.UserControl

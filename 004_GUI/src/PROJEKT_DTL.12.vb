@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Imports Infragistics.Win.UltraWinGrid
 Imports GBO.Kernel
 Imports GCON.crDatenquelle
-Imports GCON.syFunktionen
+Imports VELLENIA.syFunktionen
 
 Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared

@@ -635,7 +635,7 @@ Partial Public Class PROJEKT_DTL
                         Else
                             gSQLwhere = "UPDATE KVERTRAG INNER JOIN PROJEKT ON KVERTRAG.KVKprojektnr=PROJEKT.PJprojektnr SET KVKthbankbez = PJbankTH, KVKthbic = PJbankbicTH, KVKthiban = PJbankibanTH, KVKthkontobez = PJbankWortlautTH WHERE PJprojektnr = " & oProjekt.PJprojektnr
                         End If
-                        Dim cmdupd As New Data.OleDb.OleDbCommand(gSQLwhere, gCnn)
+                        Dim cmdupd As New OleDb.OleDbCommand(gSQLwhere, gCnn)
                         OleCommand(cmdupd, "KVERTRAG")
                     End If
                 End If

@@ -6,8 +6,8 @@ Imports System.IO.Directory
 
 Imports vb = Microsoft.VisualBasic
 
-Imports GCON.syFunktionen
-Imports GCON.syKonstanten
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.syKonstanten
 Imports GBO
 Imports GBO.Rechtssystem
 

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports GBO
-Imports GCON.syFunktionen
-Imports GCON.syKonstanten
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.syKonstanten
 Partial Public Class PROJEKT_DTL
     Inherits System.Windows.Forms.UserControl
 

@@ -1,4 +1,4 @@
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 
 Public Class PROJEKT_EN_DTL
 

@@ -1,4 +1,4 @@
-Imports GCON.syKonstanten, VELLENIA.syFunktionen
+Imports VELLENIA.syKonstanten, VELLENIA.syFunktionen
 
 Public Class PrinterSelect_show
 

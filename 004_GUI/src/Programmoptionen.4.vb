@@ -4,7 +4,7 @@ Imports Infragistics.Win.UltraWinEditors
 Imports Infragistics.Win.UltraWinMaskedEdit
 Imports Infragistics.Win.Misc
 Imports Infragistics.Win.UltraWinToolbars
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports GCON.syEnumeration
 Partial Public Class Programmoptionen
     Inherits System.Windows.Forms.UserControl

@@ -7,7 +7,7 @@ Imports QRCoder
 Imports GBO.objFunc
 Imports GBO.gboWebService
 Imports Infragistics.Win.UltraWinEditors
-Imports System.Data.OleDb
+Imports OleDb
 Imports GBO.gboKBSYS
 Imports GCON.BDEFUNC
 Imports GCON.UserProfile

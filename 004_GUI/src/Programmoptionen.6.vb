@@ -1,8 +1,8 @@
-Imports System.Data.OleDb
+Imports OleDb
 Imports Infragistics.Win.UltraWinEditors
 Imports GBO
-Imports GCON.syFunktionen
-Imports GCON.syKonstanten
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.syKonstanten
 
 Partial Public Class Programmoptionen
     Inherits System.Windows.Forms.UserControl

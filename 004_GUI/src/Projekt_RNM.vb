@@ -1,6 +1,6 @@
 Imports System.IO
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Public Class Projekt_RNM
 	Private gSec As String
 	Private mRec As GBO.PROJEKT

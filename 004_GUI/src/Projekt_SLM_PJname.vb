@@ -1,6 +1,6 @@
 Imports VELLENIA
-Imports GCON.syFunktionen
-Imports GCON.syKonstanten
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.syKonstanten
 
 Imports GBO
 Imports GBO.A_BO
@@ -17,7 +17,7 @@ Imports Infragistics.Win.UltraWinToolbars
 
 Imports Infragistics.Win.Misc
 Imports Infragistics.Win.SupportDialogs.FilterUIProvider
-Imports System.Data.OleDb
+Imports OleDb
 
 
 Public Class Projekt_SLM_PJname

@@ -1,7 +1,7 @@
 Imports GBO.A_BO
-Imports GCON.syFunktionen
-Imports GCON.syKonstanten
-Imports GCON.Systemfunktionen
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.Systemfunktionen
 Imports GBO
 Imports Infragistics.Win.UltraWinGrid
 

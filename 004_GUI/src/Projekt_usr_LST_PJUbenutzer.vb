@@ -1,6 +1,6 @@
 Imports Infragistics.Win.UltraWinToolbars
 Imports Infragistics.Win.UltraWinGrid
-Imports System.Data.OleDb.OleDbDataAdapter
+Imports OleDb.OleDbDataAdapter
 
 Public Class Projekt_usr_LST_PJUbenutzer
     Inherits System.Windows.Forms.UserControl

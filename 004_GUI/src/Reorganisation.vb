@@ -1,7 +1,7 @@
 Imports GBO
 Imports GBO.A_BO
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 
 ''' <summary>
 ''' Maintenance dialog that purges rows flagged as deleted and rows left without a parent. Each step

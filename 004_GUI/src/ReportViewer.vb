@@ -25,7 +25,7 @@ Public Class ReportViewer
         Dim cookieDS As New System.Data.DataSet
         Dim i As Integer
         Dim xreportTable As String
-        Dim da As System.Data.OleDb.OleDbDataAdapter
+        Dim da As OleDb.OleDbDataAdapter
 
         Me.WindowState = FormWindowState.Maximized
 
@@ -36,7 +36,7 @@ Public Class ReportViewer
             End Try
 
             xreportTable = rpt.Database.Tables.Item(0).Location
-            Dim cookieCommand As System.Data.OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter("SELECT * from " & xreportTable & " " & xWhere, syKonstanten.gCnn)
+            Dim cookieCommand As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter("SELECT * from " & xreportTable & " " & xWhere, syKonstanten.gCnn)
             cookieCommand.Fill(cookieDS, xreportTable)
             rpt.Database.Tables.Item(0).SetDataSource(cookieDS.Tables(0))
 

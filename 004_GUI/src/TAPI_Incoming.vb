@@ -1,6 +1,6 @@
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
-Imports GCON.Systemfunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.Systemfunktionen
 Imports Infragistics.Win.UltraWinToolbars
 Imports Infragistics.Win.UltraWinGrid
 

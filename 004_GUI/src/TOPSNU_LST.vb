@@ -1,5 +1,5 @@
 Imports VELLENIA
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 
 Public Class TOPSNU_LST
     Dim dTe As New DataTable

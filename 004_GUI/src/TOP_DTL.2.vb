@@ -75,97 +75,97 @@ Partial Public Class TOP_DTL
 
         ' Right "0" leaves the form without filling anything and without setting LoadData. Right
         ' "1" makes the form read-only and hides OK. Any other value leaves all fields editable.
-        gSec = gBO.A_BO.GetSecurity(gCON.syKonstanten.gWinUser, "TOP")
+        gSec = gBO.A_BO.GetSecurity(VELLENIA.syKonstanten.gWinUser, "TOP")
         Select Case True
             Case gSec = "0"
                 Exit Sub
             Case gSec = "1"
                 '------------------
                 txtTOPprojektnr.Enabled = False
-                txtTOPprojektnr.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPprojektnr.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPeinheitennr.Enabled = False
-                txtTOPeinheitennr.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPeinheitennr.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPparifizierung.Enabled = False
-                txtTOPparifizierung.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPparifizierung.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPbaueinheit.Enabled = False
-                txtTOPbaueinheit.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPbaueinheit.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPeinheitenart.Enabled = False
-                txtTOPeinheitenart.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPeinheitenart.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPgeschoss.Enabled = False
-                txtTOPgeschoss.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPgeschoss.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPzimmer.Enabled = False
-                txtTOPzimmer.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPzimmer.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPnutzwert.Enabled = False
-                txtTOPnutzwert.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPnutzwert.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPgrundbuchsanteil.Enabled = False
-                txtTOPgrundbuchsanteil.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPgrundbuchsanteil.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPnutzflaeche.Enabled = False
-                txtTOPnutzflaeche.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPnutzflaeche.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPwohnflaeche.Enabled = False
-                txtTOPwohnflaeche.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPwohnflaeche.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPterasse.Enabled = False
-                txtTOPterasse.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPterasse.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPterrbox.Enabled = False
-                txtTOPterrbox.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPterrbox.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPbalkon.Enabled = False
-                txtTOPbalkon.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPbalkon.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPloggia.Enabled = False
-                txtTOPloggia.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPloggia.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPgarten.Enabled = False
-                txtTOPgarten.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPgarten.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPkellerabteil.Enabled = False
-                txtTOPkellerabteil.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPkellerabteil.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPsonstflaeche.Enabled = False
-                txtTOPsonstflaeche.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPsonstflaeche.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPausführung.Enabled = False
-                txtTOPausführung.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPausführung.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPsonstige.Enabled = False
-                txtTOPsonstige.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPsonstige.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPvkpreisbrutto.Enabled = False
-                txtTOPvkpreisbrutto.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPvkpreisbrutto.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPvkpreisnetto.Enabled = False
-                txtTOPvkpreisnetto.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPvkpreisnetto.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 chkTOPwbf.Enabled = False
                 txtTOPwbfB.Enabled = False
-                txtTOPwbfB.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPwbfB.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPrzrate.Enabled = False
-                txtTOPrzrate.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPrzrate.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPausrichtung.Enabled = False
-                txtTOPausrichtung.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPausrichtung.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPehstatus.Enabled = False
-                txtTOPehstatus.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPehstatus.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPehstatus2.Enabled = False
-                txtTOPehstatus2.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPehstatus2.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPvkISTbrutto.Enabled = False
-                txtTOPvkISTbrutto.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPvkISTbrutto.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPvkISTnetto.Enabled = False
-                txtTOPvkISTnetto.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPvkISTnetto.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPvkMODbrutto.Enabled = False
-                txtTOPvkMODbrutto.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPvkMODbrutto.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPvkSOLbrutto.Enabled = False
-                txtTOPvkSOLbrutto.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPvkSOLbrutto.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPvkZUBbrutto.Enabled = False
-                txtTOPvkZUBbrutto.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPvkZUBbrutto.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPvkMODnetto.Enabled = False
-                txtTOPvkMODnetto.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPvkMODnetto.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPvkSOLnetto.Enabled = False
-                txtTOPvkSOLnetto.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPvkSOLnetto.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPvkZUBnetto.Enabled = False
-                txtTOPvkZUBnetto.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPvkZUBnetto.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPvkbemnetto.Enabled = False
-                txtTOPvkbemnetto.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPvkbemnetto.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPeinheitennrTG.Enabled = False
-                txtTOPeinheitennrTG.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPeinheitennrTG.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPeinheitennrKE.Enabled = False
-                txtTOPeinheitennrKE.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPeinheitennrKE.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 chkTOPweb.Enabled = False
                 chkTOPmiete.Enabled = False
                 txtTOPloek.Enabled = False
-                txtTOPloek.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPloek.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPbaulos.Enabled = False
-                txtTOPbaulos.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPbaulos.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPuegabe.Enabled = False
-                txtTOPuegabe.Appearance = gCON.syKonstanten.gAppDisabled
+                txtTOPuegabe.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 cmdOK.Visible = False
                 '------------------
         End Select
@@ -183,7 +183,7 @@ Partial Public Class TOP_DTL
 
             ' The project number is fixed for a new unit whatever the user's rights.
             txtTOPprojektnr.Enabled = False
-            txtTOPprojektnr.Appearance = gCON.syKonstanten.gAppDisabled
+            txtTOPprojektnr.Appearance = VELLENIA.syKonstanten.gAppDisabled
             txtTOPprojektnr.Text = lTOPprojektnr
             txtTOPeinheitennr.Text = Nothing
             txtTOPparifizierung.Text = Nothing
@@ -242,9 +242,9 @@ Partial Public Class TOP_DTL
             txtTOPaeda.Text = Nothing
             ' For a new unit, both the creating user and the changing user start as the current
             ' Windows user.
-            txtTOPaeuser.Text = gCON.syKonstanten.gWinUser
+            txtTOPaeuser.Text = VELLENIA.syKonstanten.gWinUser
             txtTOPerda.Text = Nothing
-            txtTOPeruser.Text = gCON.syKonstanten.gWinUser
+            txtTOPeruser.Text = VELLENIA.syKonstanten.gWinUser
 
         Else
 
@@ -252,7 +252,7 @@ Partial Public Class TOP_DTL
             lblHeader.Text = "Einheit » " & mRec.TOPeinheitennr & " «"
 
             txtTOPprojektnr.Enabled = False
-            txtTOPprojektnr.Appearance = gCON.syKonstanten.gAppDisabled
+            txtTOPprojektnr.Appearance = VELLENIA.syKonstanten.gAppDisabled
             txtTOPprojektnr.Text = mRec.TOPprojektnr
             ' In update mode the project is read again from the record's own project number,
             ' replacing the one read from the parameter. All later project checks (country, price
@@ -260,7 +260,7 @@ Partial Public Class TOP_DTL
             rPJ = rPJ.Read_PROJEKT(mRec.TOPprojektnr)
 
             txtTOPeinheitennr.Enabled = False
-            txtTOPeinheitennr.Appearance = gCON.syKonstanten.gAppDisabled
+            txtTOPeinheitennr.Appearance = VELLENIA.syKonstanten.gAppDisabled
             txtTOPeinheitennr.Text = mRec.TOPeinheitennr
 
             ' The Baulos list still comes from the parameter's project number, not the record's.
@@ -367,7 +367,7 @@ Partial Public Class TOP_DTL
         ' The first status is always read-only in both modes. It changes only through sales
         ' actions, while the second status follows the rights above.
         txtTOPehstatus.Enabled = False
-        txtTOPehstatus.Appearance = gCON.syKonstanten.gAppDisabled
+        txtTOPehstatus.Appearance = VELLENIA.syKonstanten.gAppDisabled
 
         txtPJNAME.Text = rPJ.PJname
         lblPJwcd.Text = rPJ.PJwcd
@@ -388,8 +388,8 @@ Partial Public Class TOP_DTL
             lblTOPvkbemnetto.Location = New Point(9, 354) : txtTOPvkbemnetto.Location = New Point(176, 354)
             txtTOPvkbemnetto.Size = New Drawing.Size(520, 56)
             '---
-            txtTOPvkISTbrutto.Enabled = False : txtTOPvkISTbrutto.Appearance = gCON.syKonstanten.gAppDisabled
-            txtTOPvkISTnetto.Enabled = False : txtTOPvkISTnetto.Appearance = gCON.syKonstanten.gAppDisabled
+            txtTOPvkISTbrutto.Enabled = False : txtTOPvkISTbrutto.Appearance = VELLENIA.syKonstanten.gAppDisabled
+            txtTOPvkISTnetto.Enabled = False : txtTOPvkISTnetto.Appearance = VELLENIA.syKonstanten.gAppDisabled
             If gCustOpt11 = "2" Then                            '-- gCustOpt11 "Separat ISTMOD, MODSOL & SOLVKP + ZUB"
                 lblTOPvkZUBbrutto.Visible = True : txtTOPvkZUBbrutto.Visible = True
                 lblTOPvkZUBnetto.Visible = True : txtTOPvkZUBnetto.Visible = True
@@ -412,17 +412,17 @@ Partial Public Class TOP_DTL
         If txtTOPehstatus.Text = "4" Then
             txtADSUBE.Text = gBO.A_BO.TOPS_ReadKäufer(txtTOPprojektnr.Value, txtTOPeinheitennr.Value)
             '---
-            txtTOPvkpreisbrutto.Enabled = False : txtTOPvkpreisbrutto.Appearance = gCON.syKonstanten.gAppDisabled
-            txtTOPvkMODbrutto.Enabled = False : txtTOPvkMODbrutto.Appearance = gCON.syKonstanten.gAppDisabled
-            txtTOPvkSOLbrutto.Enabled = False : txtTOPvkSOLbrutto.Appearance = gCON.syKonstanten.gAppDisabled
-            txtTOPvkISTbrutto.Enabled = False : txtTOPvkISTbrutto.Appearance = gCON.syKonstanten.gAppDisabled
-            txtTOPvkZUBbrutto.Enabled = False : txtTOPvkZUBbrutto.Appearance = gCON.syKonstanten.gAppDisabled
+            txtTOPvkpreisbrutto.Enabled = False : txtTOPvkpreisbrutto.Appearance = VELLENIA.syKonstanten.gAppDisabled
+            txtTOPvkMODbrutto.Enabled = False : txtTOPvkMODbrutto.Appearance = VELLENIA.syKonstanten.gAppDisabled
+            txtTOPvkSOLbrutto.Enabled = False : txtTOPvkSOLbrutto.Appearance = VELLENIA.syKonstanten.gAppDisabled
+            txtTOPvkISTbrutto.Enabled = False : txtTOPvkISTbrutto.Appearance = VELLENIA.syKonstanten.gAppDisabled
+            txtTOPvkZUBbrutto.Enabled = False : txtTOPvkZUBbrutto.Appearance = VELLENIA.syKonstanten.gAppDisabled
             '---
-            txtTOPvkpreisnetto.Enabled = False : txtTOPvkpreisnetto.Appearance = gCON.syKonstanten.gAppDisabled
-            txtTOPvkMODnetto.Enabled = False : txtTOPvkMODnetto.Appearance = gCON.syKonstanten.gAppDisabled
-            txtTOPvkSOLnetto.Enabled = False : txtTOPvkSOLnetto.Appearance = gCON.syKonstanten.gAppDisabled
-            txtTOPvkISTnetto.Enabled = False : txtTOPvkISTnetto.Appearance = gCON.syKonstanten.gAppDisabled
-            txtTOPvkZUBnetto.Enabled = False : txtTOPvkZUBnetto.Appearance = gCON.syKonstanten.gAppDisabled
+            txtTOPvkpreisnetto.Enabled = False : txtTOPvkpreisnetto.Appearance = VELLENIA.syKonstanten.gAppDisabled
+            txtTOPvkMODnetto.Enabled = False : txtTOPvkMODnetto.Appearance = VELLENIA.syKonstanten.gAppDisabled
+            txtTOPvkSOLnetto.Enabled = False : txtTOPvkSOLnetto.Appearance = VELLENIA.syKonstanten.gAppDisabled
+            txtTOPvkISTnetto.Enabled = False : txtTOPvkISTnetto.Appearance = VELLENIA.syKonstanten.gAppDisabled
+            txtTOPvkZUBnetto.Enabled = False : txtTOPvkZUBnetto.Appearance = VELLENIA.syKonstanten.gAppDisabled
             '---
             If mRec._KVKsteuertyp <> "2" Then
                 lblTOPvkMODnetto.Visible = False : txtTOPvkMODnetto.Visible = False
@@ -440,8 +440,8 @@ Partial Public Class TOP_DTL
         ' A project price lock covers only the main gross and net price. The MOD, SOL, IST and ZUB
         ' fields are not affected by it.
         If rPJ.PJprsperre = "J" Then
-            txtTOPvkpreisbrutto.Enabled = False : txtTOPvkpreisbrutto.Appearance = gCON.syKonstanten.gAppDisabled
-            txtTOPvkpreisnetto.Enabled = False : txtTOPvkpreisnetto.Appearance = gCON.syKonstanten.gAppDisabled
+            txtTOPvkpreisbrutto.Enabled = False : txtTOPvkpreisbrutto.Appearance = VELLENIA.syKonstanten.gAppDisabled
+            txtTOPvkpreisnetto.Enabled = False : txtTOPvkpreisnetto.Appearance = VELLENIA.syKonstanten.gAppDisabled
         End If
 
         ' This compares strings, not numbers. A code such as "25" also passes the range test.
@@ -452,7 +452,7 @@ Partial Public Class TOP_DTL
 
         ' A project without web publishing locks the checkbox in its stored state.
         If rPJ.PJweb = 0 Then
-            chkTOPweb.Enabled = False : chkTOPweb.Appearance = gCON.syKonstanten.gAppDisabled
+            chkTOPweb.Enabled = False : chkTOPweb.Appearance = VELLENIA.syKonstanten.gAppDisabled
         End If
 
         ' The Internet tab follows the web checkbox. When gPgmIP is above 0, the Portal tab
@@ -471,8 +471,8 @@ Partial Public Class TOP_DTL
 
         ' Without the portal right, the web checkbox and the Portal tab stay disabled even if the
         ' checkbox is set.
-        If gBO.A_BO.GetSecurity(gCON.syKonstanten.gWinUser, "USRberportal") = "0" Then
-            chkTOPweb.Enabled = False : chkTOPweb.Appearance = gCON.syKonstanten.gAppDisabled
+        If gBO.A_BO.GetSecurity(VELLENIA.syKonstanten.gWinUser, "USRberportal") = "0" Then
+            chkTOPweb.Enabled = False : chkTOPweb.Appearance = VELLENIA.syKonstanten.gAppDisabled
             TabControl.Tabs("Portal").Enabled = False
         Else
             ' This shows cmdOK again even when gSec "1" hid it above, so a read-only user with the
@@ -535,7 +535,7 @@ Partial Public Class TOP_DTL
 
         '----------------------------------------------------------------------------------
 
-        txtTOPwbfauto.Enabled = False : txtTOPwbfauto.Appearance = gCON.syKonstanten.gAppDisabled
+        txtTOPwbfauto.Enabled = False : txtTOPwbfauto.Appearance = VELLENIA.syKonstanten.gAppDisabled
         ' The automatic WBF value is editable only while WBF is checked.
         If chkTOPwbf.Checked Then
             txtTOPwbfauto.Enabled = True : txtTOPwbfauto.Appearance = Nothing

@@ -1,5 +1,5 @@
 Imports VELLENIA
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 
 Partial Public Class TOP_DTL
     Inherits System.Windows.Forms.UserControl

@@ -1,7 +1,7 @@
 Imports Infragistics.Win.UltraWinEditors
 Imports System.Windows.Forms
 Imports GBO
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 
 Partial Public Class TOP_DTL
     Inherits System.Windows.Forms.UserControl

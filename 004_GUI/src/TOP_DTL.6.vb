@@ -1,8 +1,8 @@
 Option Strict Off
 Imports Infragistics.Win.UltraWinDataSource
 Imports GBO
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Partial Public Class TOP_DTL
     Inherits System.Windows.Forms.UserControl
 

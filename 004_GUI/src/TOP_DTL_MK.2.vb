@@ -10,7 +10,7 @@ Imports Infragistics.Win.UltraWinListView
 Imports Infragistics.Win.UltraWinTree
 Imports Infragistics.Documents.Excel
 Imports GBO.ADRESSE
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports Vintasoft.Imaging.Annotation
 Imports Vintasoft.Imaging
 

@@ -1,5 +1,5 @@
 Imports System.Data.SqlClient
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports GCON.GlobalModule
 Imports Infragistics.Win.UltraWinGrid
 Imports System.ComponentModel

@@ -11,7 +11,7 @@ Imports CrystalDecisions.Shared
 Imports CrystalDecisions.CrystalReports.Engine
 Imports GBO
 Imports VELLENIA
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 
 ''' <summary>
 ''' Fenster zur Anzeige der TOP_STATUS Records

@@ -1,8 +1,8 @@
 Imports System.Drawing
 Imports Infragistics.Win
-Imports GCON.Systemfunktionen
+Imports VELLENIA.Systemfunktionen
 Imports GCON.Standardfunktionen
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports GBO.Mandantenkonfiguration
 Imports GBO.Programmoptionen
 Imports GBO

@@ -1,6 +1,6 @@
 Imports GBO
 Imports VELLENIA
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports Infragistics.Win.UltraWinEditors
 Imports Infragistics.Win.UltraWinGrid
 

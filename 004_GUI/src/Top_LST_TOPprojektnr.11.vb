@@ -1,7 +1,7 @@
 Imports GBO
 Imports GBO.A_BO
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 
 Partial Public Class Top_LST_TOPprojektnr
     Inherits System.Windows.Forms.UserControl

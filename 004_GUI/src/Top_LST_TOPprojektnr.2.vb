@@ -1,6 +1,6 @@
 Imports GBO
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports Infragistics.Win.UltraWinGrid
 
 Partial Public Class Top_LST_TOPprojektnr

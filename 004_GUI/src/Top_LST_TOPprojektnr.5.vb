@@ -1,5 +1,5 @@
 Imports GBO.A_BO
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports System.ComponentModel
 
 Partial Public Class Top_LST_TOPprojektnr

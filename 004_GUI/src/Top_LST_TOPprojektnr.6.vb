@@ -1,8 +1,8 @@
 Imports CrystalDecisions.CrystalReports.Engine
 Imports GBO.clsExcelformatierung
 Imports VELLENIA
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports Infragistics.Win.UltraWinGrid
 
 Partial Public Class Top_LST_TOPprojektnr

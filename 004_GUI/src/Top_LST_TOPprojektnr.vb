@@ -5,7 +5,7 @@ Imports GBO.MessageManager
 Imports System.ComponentModel
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinGrid
-Imports System.Data.OleDb
+Imports OleDb
 Imports Infragistics.Win.UltraWinEditors
 
 Partial Public Class Top_LST_TOPprojektnr

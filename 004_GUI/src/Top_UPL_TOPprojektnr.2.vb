@@ -1,8 +1,8 @@
-Imports GCON.Systemfunktionen
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.Systemfunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports GBO.A_BO
-Imports System.Data.OleDb
+Imports OleDb
 
 Partial Public Class Top_UPL_TOPprojektnr
     Inherits System.Windows.Forms.UserControl

@@ -1,5 +1,5 @@
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 
 Partial Public Class Top_UPL_TOPprojektnr
     Inherits System.Windows.Forms.UserControl

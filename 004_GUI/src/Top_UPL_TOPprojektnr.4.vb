@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports OleDb
 Imports Microsoft.VisualBasic.CompilerServices
 
 Partial Public Class Top_UPL_TOPprojektnr

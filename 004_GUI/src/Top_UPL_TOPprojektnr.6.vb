@@ -1,11 +1,11 @@
 Imports Infragistics.Win.UltraWinGrid
 Imports VELLENIA
-Imports GCON.syFunktionen
+Imports VELLENIA.syFunktionen
 Imports GBO.A_BO
 Imports GBO
 Imports System.Linq
 Imports Infragistics.Win.UltraWinToolbars
-Imports System.Data.OleDb
+Imports OleDb
 Imports System.Runtime.InteropServices
 
 Partial Public Class Top_UPL_TOPprojektnr

@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports OleDb
 Imports System.Net.Mail
 Imports GBO.Erzeugung.Methoden
 Imports GBO.Basis

@@ -7,8 +7,8 @@ Imports Infragistics.Win.UltraWinGrid
 Imports GBO
 Imports GBO.clsDataContext
 Imports VELLENIA
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 
 Partial Public Class WVERTRAG_BG_DTL
     Inherits System.Windows.Forms.UserControl
@@ -24,45 +24,45 @@ Partial Public Class WVERTRAG_BG_DTL
 
         ' Access level "1" makes every input read-only and hides OK. "0" and any other value leave
         ' the form editable.
-        gSec = A_BO.GetSecurity(gCON.syKonstanten.gWinUser, "Haftbriefe")
+        gSec = A_BO.GetSecurity(VELLENIA.syKonstanten.gWinUser, "Haftbriefe")
         Select Case gSec
             Case "0"
             Case "1"
 
                 TxtWVBwvnr.Enabled = False
-                TxtWVBwvnr.Appearance = gCON.syKonstanten.gAppDisabled
+                TxtWVBwvnr.Appearance = VELLENIA.syKonstanten.gAppDisabled
 
                 TxtWVBposnr.Enabled = False
-                TxtWVBposnr.Appearance = gCON.syKonstanten.gAppDisabled
+                TxtWVBposnr.Appearance = VELLENIA.syKonstanten.gAppDisabled
 
                 TxtWVBgarantieart.Enabled = False
-                TxtWVBgarantieart.Appearance = gCON.syKonstanten.gAppDisabled
+                TxtWVBgarantieart.Appearance = VELLENIA.syKonstanten.gAppDisabled
 
                 TxtWVBadnrbank.Enabled = False
-                TxtWVBadnrbank.Appearance = gCON.syKonstanten.gAppDisabled
-                TxtWVBadnrbankP.Appearance = gCON.syKonstanten.gAppDisabled
+                TxtWVBadnrbank.Appearance = VELLENIA.syKonstanten.gAppDisabled
+                TxtWVBadnrbankP.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 TxtWVBadnrbankP.Enabled = False
 
                 TxtWVBbetrag.Enabled = False
-                TxtWVBbetrag.Appearance = gCON.syKonstanten.gAppDisabled
+                TxtWVBbetrag.Appearance = VELLENIA.syKonstanten.gAppDisabled
 
                 TxtWVBdatausgestellt.Enabled = False
-                TxtWVBdatausgestellt.Appearance = gCON.syKonstanten.gAppDisabled
+                TxtWVBdatausgestellt.Appearance = VELLENIA.syKonstanten.gAppDisabled
 
                 TxtWVBdatablauf.Enabled = False
-                TxtWVBdatablauf.Appearance = gCON.syKonstanten.gAppDisabled
+                TxtWVBdatablauf.Appearance = VELLENIA.syKonstanten.gAppDisabled
 
                 TxtWVBdatrueckgabe.Enabled = False
-                TxtWVBdatrueckgabe.Appearance = gCON.syKonstanten.gAppDisabled
+                TxtWVBdatrueckgabe.Appearance = VELLENIA.syKonstanten.gAppDisabled
 
                 TxtWVBloek.Enabled = False
-                TxtWVBloek.Appearance = gCON.syKonstanten.gAppDisabled
+                TxtWVBloek.Appearance = VELLENIA.syKonstanten.gAppDisabled
 
                 txtWVBnummer.Enabled = False
-                txtWVBnummer.Appearance = gCON.syKonstanten.gAppDisabled
+                txtWVBnummer.Appearance = VELLENIA.syKonstanten.gAppDisabled
 
                 txtWVBbemerkung.Enabled = False
-                txtWVBbemerkung.Appearance = gCON.syKonstanten.gAppDisabled
+                txtWVBbemerkung.Appearance = VELLENIA.syKonstanten.gAppDisabled
 
                 cmdOK.Visible = False
 
@@ -107,9 +107,9 @@ Partial Public Class WVERTRAG_BG_DTL
             TxtWVBloek.Text = Nothing
 
             TxtWVBaeda.Text = Nothing
-            TxtWVBaeuser.Text = gCON.syKonstanten.gWinUser
+            TxtWVBaeuser.Text = VELLENIA.syKonstanten.gWinUser
             txtWVBerda.Text = Nothing
-            TxtWVBeruser.Text = gCON.syKonstanten.gWinUser
+            TxtWVBeruser.Text = VELLENIA.syKonstanten.gWinUser
 
             txtWVhaftrl.Value = 0
             txtWVhaftrlbez.Text = ""
@@ -119,7 +119,7 @@ Partial Public Class WVERTRAG_BG_DTL
             lblHeader.Text = "Werkvertrag » " & CStr(mRec.WVBwvnr) & " « - Bankgarantie ändern"
 
             TxtWVBwvnr.Enabled = False
-            TxtWVBwvnr.Appearance = gCON.syKonstanten.gAppDisabled
+            TxtWVBwvnr.Appearance = VELLENIA.syKonstanten.gAppDisabled
             TxtWVBwvnr.Text = CStr(mRec.WVBwvnr)
 
             rWV = New WVERTRAG
@@ -154,13 +154,13 @@ Partial Public Class WVERTRAG_BG_DTL
 
             txtLIEF.Text = mRec._ADsube
             TxtWVBposnr.Enabled = False
-            TxtWVBposnr.Appearance = gCON.syKonstanten.gAppDisabled
+            TxtWVBposnr.Appearance = VELLENIA.syKonstanten.gAppDisabled
             TxtWVBposnr.Text = CStr(mRec.WVBposnr)
 
             TxtWVBgarantieart.DataSource = A_BO.LadeCodetabelle("GARANTIEART-L", "A")
             TxtWVBgarantieart.Value = mRec.WVBgarantieart
             TxtWVBgarantieart.Enabled = False
-            TxtWVBgarantieart.Appearance = gCON.syKonstanten.gAppDisabled
+            TxtWVBgarantieart.Appearance = VELLENIA.syKonstanten.gAppDisabled
 
             TxtWVBadnrbank.Text = CStr(mRec.WVBadnrbank)
             TxtWVBadnrbankP.Text = CStr(mRec.WVBadnrbankP)
@@ -197,7 +197,7 @@ Partial Public Class WVERTRAG_BG_DTL
 
         End If
         txtWVhaftrl.Enabled = False
-        txtWVhaftrl.Appearance = gCON.syKonstanten.gAppDisabled
+        txtWVhaftrl.Appearance = VELLENIA.syKonstanten.gAppDisabled
 
         ' This runs for both new and existing records. An address number of 0 hides the matching
         ' show button.
@@ -222,12 +222,12 @@ L2:     MsgBox(CStr(Err.Number) & " " & Err.Description, MsgBoxStyle.Critical, "
 
     Private Sub WVERTRAG_BG_DTL_colors()
 
-        grpHeader.Appearance = gCON.syKonstanten.gAppHeader
-        TabControl.Appearance = gCON.syKonstanten.gAppTab
-        TabControl.ActiveTabAppearance = gCON.syKonstanten.gAppTabActiv
-        TabControl.ClientAreaAppearance = gCON.syKonstanten.gAppTabClient
+        grpHeader.Appearance = VELLENIA.syKonstanten.gAppHeader
+        TabControl.Appearance = VELLENIA.syKonstanten.gAppTab
+        TabControl.ActiveTabAppearance = VELLENIA.syKonstanten.gAppTabActiv
+        TabControl.ClientAreaAppearance = VELLENIA.syKonstanten.gAppTabClient
 
-        grpBottom.Appearance = gCON.syKonstanten.gAppBottom
+        grpBottom.Appearance = VELLENIA.syKonstanten.gAppBottom
 
 
     End Sub

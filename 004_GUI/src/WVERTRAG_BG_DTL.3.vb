@@ -1,8 +1,8 @@
 Imports GBO.projekt
 Imports GBO.Projekt.Parameter.ProjektParameter
 Imports Vintasoft.Imaging
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 
 Partial Public Class WVERTRAG_BG_DTL
     Inherits System.Windows.Forms.UserControl

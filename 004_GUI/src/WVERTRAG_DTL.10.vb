@@ -1,4 +1,4 @@
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports System.Math
 Imports VELLENIA
 Imports GBO

@@ -1,7 +1,7 @@
 Imports GBO
 Imports System.Windows.Forms
 Imports System.Net.Mail
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports TelsaLio.Models
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win

@@ -1,9 +1,9 @@
 Imports vb = Microsoft.VisualBasic
 
 Imports GBO
-Imports GCON.syFunktionen
+Imports VELLENIA.syFunktionen
 Imports GCON.syError
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports GBO.A_BO
 Imports GBO.Programmoptionen
 Imports GBO.LogbuchNeu

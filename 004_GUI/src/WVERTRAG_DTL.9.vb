@@ -2,8 +2,8 @@ Option Strict Off
 Option Explicit On
 Imports GBO
 Imports GBO.A_BO
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Imports GBO.Programmoptionen
 
 Partial Public Class WVERTRAG_DTL

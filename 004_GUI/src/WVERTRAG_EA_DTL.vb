@@ -16,7 +16,7 @@ Public Class WVERTRAG_EA_DTL
 
         '-------------
         'Security Prüfen
-        gSec = GBO.A_BO.GetSecurity(gCON.syKonstanten.gWinUser, "WVERTRAG_EA")
+        gSec = GBO.A_BO.GetSecurity(VELLENIA.syKonstanten.gWinUser, "WVERTRAG_EA")
         ' "0" leaves the panel before any record is loaded, so every field keeps its designer
         ' text. "1" makes it read-only by disabling each editor and hiding Save. Any other value
         ' leaves it editable.
@@ -25,17 +25,17 @@ Public Class WVERTRAG_EA_DTL
                 Exit Sub
             Case "1"
                 'Set control status
-                TxtWVEwvnr.Enabled = False : TxtWVEwvnr.Appearance = gCON.syKonstanten.gAppDisabled
-                TxtWVEeanr.Enabled = False : TxtWVEeanr.Appearance = gCON.syKonstanten.gAppDisabled
-                TxtWVEbezeichnung.Enabled = False : TxtWVEbezeichnung.Appearance = gCON.syKonstanten.gAppDisabled
-                TxtWVEabzugsart.Enabled = False : TxtWVEabzugsart.Appearance = gCON.syKonstanten.gAppDisabled
-                TxtWVEbetrag.Enabled = False : TxtWVEbetrag.Appearance = gCON.syKonstanten.gAppDisabled
-                TxtWVEprozent.Enabled = False : TxtWVEprozent.Appearance = gCON.syKonstanten.gAppDisabled
-                TxtWVEbezugsgroesse.Enabled = False : TxtWVEbezugsgroesse.Appearance = gCON.syKonstanten.gAppDisabled
-                TxtWVEberbastr.Enabled = False : TxtWVEberbastr.Appearance = gCON.syKonstanten.gAppDisabled
-                TxtWVEberbassr.Enabled = False : TxtWVEberbassr.Appearance = gCON.syKonstanten.gAppDisabled
-                txtWVEtage.Enabled = False : txtWVEtage.Appearance = gCON.syKonstanten.gAppDisabled
-                txtWVEtageTR.Enabled = False : txtWVEtageTR.Appearance = gCON.syKonstanten.gAppDisabled
+                TxtWVEwvnr.Enabled = False : TxtWVEwvnr.Appearance = VELLENIA.syKonstanten.gAppDisabled
+                TxtWVEeanr.Enabled = False : TxtWVEeanr.Appearance = VELLENIA.syKonstanten.gAppDisabled
+                TxtWVEbezeichnung.Enabled = False : TxtWVEbezeichnung.Appearance = VELLENIA.syKonstanten.gAppDisabled
+                TxtWVEabzugsart.Enabled = False : TxtWVEabzugsart.Appearance = VELLENIA.syKonstanten.gAppDisabled
+                TxtWVEbetrag.Enabled = False : TxtWVEbetrag.Appearance = VELLENIA.syKonstanten.gAppDisabled
+                TxtWVEprozent.Enabled = False : TxtWVEprozent.Appearance = VELLENIA.syKonstanten.gAppDisabled
+                TxtWVEbezugsgroesse.Enabled = False : TxtWVEbezugsgroesse.Appearance = VELLENIA.syKonstanten.gAppDisabled
+                TxtWVEberbastr.Enabled = False : TxtWVEberbastr.Appearance = VELLENIA.syKonstanten.gAppDisabled
+                TxtWVEberbassr.Enabled = False : TxtWVEberbassr.Appearance = VELLENIA.syKonstanten.gAppDisabled
+                txtWVEtage.Enabled = False : txtWVEtage.Appearance = VELLENIA.syKonstanten.gAppDisabled
+                txtWVEtageTR.Enabled = False : txtWVEtageTR.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 cmdOK.Visible = False
         End Select
         '-------------
@@ -54,7 +54,7 @@ Public Class WVERTRAG_EA_DTL
             lblHeader.Text = "Werkvertrag » " & lWVEwvnr & " « - Neue Pos."
 
             'Set control status
-            TxtWVEwvnr.Enabled = False : TxtWVEwvnr.Appearance = gCON.syKonstanten.gAppDisabled 'Primary Key
+            TxtWVEwvnr.Enabled = False : TxtWVEwvnr.Appearance = VELLENIA.syKonstanten.gAppDisabled 'Primary Key
 
             'Set control contents
             TxtWVEwvnr.Text = lWVEwvnr
@@ -83,8 +83,8 @@ Public Class WVERTRAG_EA_DTL
 
             '-----------------------------------------------------------------------------
             'Security/Audit
-            TxtWVEaeda.Text = Nothing : txtWVEaeuser.Text = gCON.syKonstanten.gWinUser
-            TxtWVEerda.Text = Nothing : txtWVEeruser.Text = gCON.syKonstanten.gWinUser
+            TxtWVEaeda.Text = Nothing : txtWVEaeuser.Text = VELLENIA.syKonstanten.gWinUser
+            TxtWVEerda.Text = Nothing : txtWVEeruser.Text = VELLENIA.syKonstanten.gWinUser
             '-----------------------------------------------------------------------------
 
         Else
@@ -93,8 +93,8 @@ Public Class WVERTRAG_EA_DTL
             lblHeader.Text = "Werkvertrag » " & lWVEwvnr & " « - Pos. " & mRec.WVEeanr
 
             'Set control status
-            TxtWVEwvnr.Enabled = False : TxtWVEwvnr.Appearance = gCON.syKonstanten.gAppDisabled   'Primary Key
-            TxtWVEeanr.Enabled = False : TxtWVEeanr.Appearance = gCON.syKonstanten.gAppDisabled 'Primary Key
+            TxtWVEwvnr.Enabled = False : TxtWVEwvnr.Appearance = VELLENIA.syKonstanten.gAppDisabled   'Primary Key
+            TxtWVEeanr.Enabled = False : TxtWVEeanr.Appearance = VELLENIA.syKonstanten.gAppDisabled 'Primary Key
 
             'Set control contents
             TxtWVEwvnr.Text = mRec.WVEwvnr
@@ -141,11 +141,11 @@ Err_:
     ''' </summary>
     Private Sub WVERTRAG_EA_DTL_colors()
         'All colors from Sytem_Constants
-        grpHeader.Appearance = gCON.syKonstanten.gAppHeader
-        TabControl.Appearance = gCON.syKonstanten.gAppTab
-        TabControl.ActiveTabAppearance = gCON.syKonstanten.gAppTabActiv
-        TabControl.ClientAreaAppearance = gCON.syKonstanten.gAppTabClient
-        grpBottom.Appearance = gCON.syKonstanten.gAppBottom
+        grpHeader.Appearance = VELLENIA.syKonstanten.gAppHeader
+        TabControl.Appearance = VELLENIA.syKonstanten.gAppTab
+        TabControl.ActiveTabAppearance = VELLENIA.syKonstanten.gAppTabActiv
+        TabControl.ClientAreaAppearance = VELLENIA.syKonstanten.gAppTabClient
+        grpBottom.Appearance = VELLENIA.syKonstanten.gAppBottom
     End Sub
 
     Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOK.Click
@@ -266,7 +266,7 @@ Err_:
         '-----------------------------------------------------------------------------
 
         'Return
-        gCON.syKonstanten.gCmdRC = "ok"
+        VELLENIA.syKonstanten.gCmdRC = "ok"
         ' gCmdRC is set before the host is disposed so the caller can read "ok" afterwards.
         Me.Parent.Dispose()
 
@@ -277,7 +277,7 @@ Err_:
 
     Private Sub cmdExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdExit.Click
         ' "exit" tells the caller that nothing was saved.
-        gCON.syKonstanten.gCmdRC = "exit"
+        VELLENIA.syKonstanten.gCmdRC = "exit"
         Me.Parent.Dispose() 'Return to queryview
     End Sub
 
@@ -377,7 +377,7 @@ Err_:
                 TxtWVEberbassr.Text = "1"
                 ' Only for Rabatt, and only when this option is "J", does the percentage take four
                 ' decimals. The reset above returns it to two for every other type.
-                If gCON.syKonstanten.gCustOpt30 = "J" Then
+                If VELLENIA.syKonstanten.gCustOpt30 = "J" Then
                     TxtWVEprozent.Size = New System.Drawing.Size(95, 20)
                     TxtWVEprozent.MaskInput = "-nn.nnnn"
                 End If

@@ -1,8 +1,8 @@
 Imports GBO
 Imports GBO.A_BO
 Imports GBO.WVERTRAG_NACHTRAG
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 Partial Public Class WVERTRAG_NACHTRAG_DTL
 	Inherits System.Windows.Forms.UserControl
 

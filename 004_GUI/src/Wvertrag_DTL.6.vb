@@ -1,6 +1,6 @@
 Imports System.ComponentModel
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 
 Partial Public Class WVERTRAG_DTL
     Inherits System.Windows.Forms.UserControl

@@ -2,8 +2,8 @@ Imports Infragistics.Win.UltraWinGrid
 Imports GBO.A_BO
 Imports GBO.Programmoptionen
 Imports GBO.PROJEKT
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 
 Partial Public Class Wvertrag_LST_WVprojektnr
     Inherits System.Windows.Forms.UserControl

@@ -6,7 +6,7 @@ Imports Infragistics.Shared
 Imports Infragistics.Win.UltraWinTree
 Imports Infragistics.Win.UltraWinEditors
 Imports GBO.vis2GBL
-Imports System.Data.OleDb
+Imports OleDb
 Partial Public Class Wvertrag_LST_WVprojektnr
     Inherits System.Windows.Forms.UserControl
 

@@ -1,6 +1,6 @@
 Option Explicit On
 
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports GBO
 Imports GBO.A_BO
 Imports GBO.PROJEKT

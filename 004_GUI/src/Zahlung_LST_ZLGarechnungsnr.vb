@@ -2,9 +2,9 @@ Imports Infragistics.Win.UltraWinToolbars
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win
 Imports GBO
-Imports GCON.syFunktionen
-Imports GCON.syKonstanten
-Imports GCON.Systemfunktionen
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.Systemfunktionen
 
 Public Class Zahlung_LST_ZLGarechnungsnr
     Public mZAHLUNGListe As New ZAHLUNGListe

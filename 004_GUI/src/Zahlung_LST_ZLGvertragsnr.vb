@@ -1,7 +1,7 @@
 Imports System.Globalization
 Imports VELLENIA
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 
 Partial Public Class Zahlung_LST_ZLGvertragsnr
     Inherits System.Windows.Forms.UserControl

@@ -7,8 +7,8 @@ Imports System.Xml.XPath
 Imports System.Drawing.Pen
 Imports Vintasoft.Shared
 Imports Infragistics.Win
-Imports GCON.syFunktionen.syRound
-Imports GCON.syFunktionen.syMODULUS
+Imports VELLENIA.syFunktionen.syRound
+Imports VELLENIA.syFunktionen.syMODULUS
 Imports Infragistics.Win.UltraWinGrid
 
 Partial Public Class ADRESSE_DTL

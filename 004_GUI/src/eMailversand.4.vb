@@ -1,7 +1,7 @@
 Imports System.IO
 Imports GBO.A_BO
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 
 Imports Infragistics.Win.UIElement
 Imports Infragistics.Win.UltraWinGrid

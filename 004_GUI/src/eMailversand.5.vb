@@ -5,7 +5,7 @@ Imports Vintasoft.Imaging
 Imports Infragistics
 Imports GBO
 Imports VELLENIA
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 
 Partial Public Class eMailversand
     Inherits System.Windows.Forms.UserControl

@@ -1,4 +1,4 @@
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports Outlook = Microsoft.Office.Interop.Outlook
 
 ''' <summary>

@@ -1,6 +1,6 @@
 Imports GBO
 Imports GBO.Programmoptionen
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win.UltraWinEditors
 Imports Infragistics.Win.UltraWinTabControl

@@ -1,7 +1,7 @@
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinGrid
-Imports GCON.syKonstanten
-Imports GCON.syFunktionen
+Imports VELLENIA.syKonstanten
+Imports VELLENIA.syFunktionen
 
 Partial Public Class MAENGEL_DTL
     Inherits System.Windows.Forms.UserControl

@@ -1,5 +1,5 @@
 Imports GBO
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 
 Public Class OrdnerTree
     Public Event Ordner_Selected As OrdnerTree_EventHandler

@@ -1,8 +1,8 @@
 Imports System.IO
 Imports System.Runtime.InteropServices
 Imports System.Runtime.InteropServices.Marshal
-Imports GCON.syFunktionen
-Imports GCON.syKonstanten
+Imports VELLENIA.syFunktionen
+Imports VELLENIA.syKonstanten
 Imports GBO.ADRESSE
 Imports GBO.PROJEKT
 Imports GBO.Programmoptionen

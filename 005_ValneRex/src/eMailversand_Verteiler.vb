@@ -3,7 +3,7 @@ Option Explicit On
 Imports GBO
 Imports GBO.Programmoptionen
 Imports VELLENIA
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinMaskedEdit

@@ -1,7 +1,7 @@
 Imports System.Xml
 Imports GBO
 Imports GBO.A_BO
-Imports GCON.syKonstanten
+Imports VELLENIA.syKonstanten
 
 
 Public Class Form

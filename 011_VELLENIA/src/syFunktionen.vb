@@ -1,6 +1,6 @@
 Imports System.Runtime.InteropServices
 Imports System.Text.RegularExpressions
-Imports System.Data.OleDb
+Imports OleDb
 Imports System.Text
 Imports Microsoft.Win32
 Imports System.Drawing.Printing
