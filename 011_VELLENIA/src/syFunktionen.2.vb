@@ -1,0 +1,103 @@
+Imports OleDb
+Imports System.IO
+Imports System.Net.Mail
+Imports System.Reflection
+
+Partial Public Class syFunktionen
+
+    ''' <summary>
+    ''' Führt einen SQL-Befehl ohne Ergebnismenge aus. Ein Datenbankfehler wird mit ShowDbError
+    ''' angezeigt; wählt der Benutzer dort "Wiederholen", läuft der Befehl noch einmal. Ergebnis
+    ''' False, wenn der Befehl nicht ausgeführt wurde.
+    ''' </summary>
+    Public Shared Function OleCommand(ByVal nCmd As OleDbCommand, ByVal nTable As String) As Boolean
+        Do
+            Try
+                nCmd.ExecuteNonQuery()
+                Return True
+            Catch ex As OleDbException
+                rC = ShowDbError(ex, nCmd.CommandText, nTable)
+                If rC <> CStr(MsgBoxResult.Retry) Then Return False
+            Catch ex As Exception
+                MessageBox.Show(ex.Message & vbCrLf & vbCrLf & "SQL-String:" & vbCrLf & nCmd.CommandText,
+                                "Datenbankfehler in Tabelle " & nTable, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Return False
+            End Try
+        Loop
+    End Function
+
+    ''' <summary>
+    ''' Sendet eine E-Mail über SMTP mit den Einstellungen aus den Programmoptionen (PARPC4.x1 =
+    ''' Host|Port|SSL "J", PARPC4.x3 = Absender|Benutzer|Kennwort). Empfänger werden durch ";"
+    ''' getrennt; aus nAttachment werden die vorhandenen Dateien angehängt. Ergebnis True, wenn die
+    ''' Mail abgeschickt wurde.
+    ''' </summary>
+    Public Shared Function SendEmail(ByVal nProjektnr As Long, ByVal nKategorie As String, ByVal nGFnummer As Long, ByVal nADnr As Object,
+                                     ByVal nTO As String, ByVal nCC As String, ByVal nBCC As String, ByVal nSubject As String, ByVal nBody As String,
+                                     ByVal nAttachment As ArrayList, ByVal nMangelId As String, ByVal nUnreadmail As String, ByVal nVertraulich As String,
+                                     ByVal nCreateGF As Boolean, ByVal nKopieList As String, ByVal nGFklasse As String, ByVal nMSGvorlage As String,
+                                     ByVal nAnrede As String, ByVal nSignatur As String, ByVal nEinheitennr As String, ByVal nMSGparms As Object) As Boolean
+        Try
+            If Len(Trim(nTO & nCC & nBCC)) = 0 Then
+                MessageBox.Show("Für die E-Mail »" & nSubject & "« ist kein Empfänger angegeben.", "E-Mail senden", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Return False
+            End If
+            Dim sServer() As String = (SmtpParameter("x1") & "||").Split("|"c)
+            Dim sKonto() As String = (SmtpParameter("x3") & "||").Split("|"c)
+            If Len(sServer(0)) = 0 Or Len(sKonto(0)) = 0 Then
+                MessageBox.Show("Für den E-Mail-Versand sind in den Programmoptionen kein SMTP-Server oder kein Absender eingetragen.", "E-Mail senden", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Return False
+            End If
+
+            Using myMail As New MailMessage
+                myMail.From = New MailAddress(sKonto(0))
+                For Each sAdr As String In Split(nTO & "", ";")
+                    If Len(Trim(sAdr)) > 0 Then myMail.To.Add(Trim(sAdr))
+                Next
+                For Each sAdr As String In Split(nCC & "", ";")
+                    If Len(Trim(sAdr)) > 0 Then myMail.CC.Add(Trim(sAdr))
+                Next
+                For Each sAdr As String In Split(nBCC & "", ";")
+                    If Len(Trim(sAdr)) > 0 Then myMail.Bcc.Add(Trim(sAdr))
+                Next
+                myMail.Subject = nSubject & ""
+                myMail.Body = nBody & ""
+                myMail.IsBodyHtml = myMail.Body.TrimStart.StartsWith("<")
+                If nAttachment IsNot Nothing Then
+                    For Each oDatei As Object In nAttachment
+                        If TypeOf oDatei Is String AndAlso File.Exists(oDatei) Then myMail.Attachments.Add(New Attachment(CStr(oDatei)))
+                    Next
+                End If
+
+                Using smtp As New SmtpClient(sServer(0))
+                    If Len(sServer(1)) > 0 Then smtp.Port = CInt(sServer(1))
+                    smtp.EnableSsl = (sServer(2) = "J")
+                    smtp.Timeout = 50000
+                    If Len(sKonto(1)) > 0 Then smtp.Credentials = New System.Net.NetworkCredential(sKonto(1), sKonto(2))
+                    smtp.Send(myMail)
+                End Using
+            End Using
+            Return True
+        Catch ex As Exception
+            MessageBox.Show("Fehler beim Senden der E-Mail »" & nSubject & "«" & vbCrLf & vbCrLf & ex.Message, "E-Mail senden", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Liest ein Feld von GBO.Programmoptionen.PARPC4 (GBO baut auf VELLENIA auf und ist deshalb
+    ''' nur zur Laufzeit erreichbar). "" wenn GBO oder die Option fehlt.
+    ''' </summary>
+    Private Shared Function SmtpParameter(ByVal nFeld As String) As String
+        Dim tOptionen As Type = Type.GetType("GBO.Programmoptionen, GBO")
+        If tOptionen Is Nothing Then Return ""
+        Dim oPar As Object = Nothing
+        Dim mFeld As MemberInfo() = tOptionen.GetMember("PARPC4", BindingFlags.Public Or BindingFlags.Static)
+        If mFeld.Length = 0 Then Return ""
+        If TypeOf mFeld(0) Is FieldInfo Then oPar = CType(mFeld(0), FieldInfo).GetValue(Nothing)
+        If TypeOf mFeld(0) Is PropertyInfo Then oPar = CType(mFeld(0), PropertyInfo).GetValue(Nothing, Nothing)
+        If oPar Is Nothing Then Return ""
+        Return CStr(CallByName(oPar, nFeld, CallType.Get)) & ""
+    End Function
+
+End Class
