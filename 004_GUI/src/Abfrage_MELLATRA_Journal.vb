@@ -26,7 +26,7 @@ Public Class Abfrage_MELLATRA_Journal
                 txtFunktion.Text = nFunktion
                 txtFunktion.Enabled = False
                 txtFunktion.Appearance = gAppDisabled
-                txtFunktion.DropDownButtonDisplayStyle = ButtonDisplayStyle.Always
+                txtFunktion.DropDownButtonDisplayStyle = Infragistics.Win.ButtonDisplayStyle.Always
             End If
         End If
 

@@ -296,7 +296,7 @@ Partial Public Class WVERTRAG_DTL
                 If Programmoptionen.PARKM5.x1 <> "J" Then
                     txtWVwcode.Enabled = False
                     txtWVwcode.Appearance = gAppDisabled
-                    txtWVwcode.DropDownButtonDisplayStyle = ButtonDisplayStyle.Never
+                    txtWVwcode.DropDownButtonDisplayStyle = Infragistics.Win.ButtonDisplayStyle.Never
                     txtWVwcode.Size = New System.Drawing.Size(36, 20)
                     txtWVwcode.Location = New System.Drawing.Point(133, 250)
                 End If
@@ -391,7 +391,7 @@ Partial Public Class WVERTRAG_DTL
                 If RechnungenVorhanden > 0 Or Programmoptionen.PARKM5.x1 <> "J" Then
                     txtWVwcode.Enabled = False
                     txtWVwcode.Appearance = gAppDisabled
-                    txtWVwcode.DropDownButtonDisplayStyle = ButtonDisplayStyle.Never
+                    txtWVwcode.DropDownButtonDisplayStyle = Infragistics.Win.ButtonDisplayStyle.Never
                     txtWVwcode.Size = New System.Drawing.Size(36, 20)
                     txtWVwcode.Location = New System.Drawing.Point(133, 250)
                 End If

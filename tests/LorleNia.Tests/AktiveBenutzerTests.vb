@@ -60,6 +60,7 @@ Public Class AktiveBenutzerTests
                            End Sub
         t.Start()
         Dim frm As New LorleNia.Form
+        AddHandler frm.Disposed, Sub() t.Dispose()
         frm.Show()
         Application.DoEvents()
         Return frm
