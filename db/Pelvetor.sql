@@ -2168,3 +2168,10 @@ CREATE TABLE PROJEKT_LQaw (
   PQq8 DECIMAL(18,4) DEFAULT 0,
   PRIMARY KEY (PQprojektnr)
 );
+
+-- Mails that the Outlook add-in filed: Outlook EntryID, its folder, the business case and project.
+CREATE TABLE EMLLOG (
+  EMLid VARCHAR(255) NOT NULL PRIMARY KEY,
+  EMLfolder VARCHAR(255) DEFAULT '', EMLprojektnr BIGINT DEFAULT 0, EMLgfnummer BIGINT DEFAULT 0,
+  EMLeruser VARCHAR(50) DEFAULT '', EMLerda DATETIME
+);

@@ -21,7 +21,7 @@ Partial Public Class Connect
 
 #Region "Button"
 
-    Private Sub Pelvetor_Click(ByVal Ctrl As Office.CommandBarButton, ByRef CancelDefault As Boolean)
+    Private Sub Pelvetor_Click(ByVal Ctrl As Office.CommandBarButton, ByRef CancelDefault As Boolean) Handles Pelvetor.Click
 #Disable Warning IDE0059 ' Unnötige Zuweisung eines Werts.
         Dim file As System.IO.StreamWriter
 #Enable Warning IDE0059 ' Unnötige Zuweisung eines Werts.

@@ -420,7 +420,7 @@ KontaktEnde:
     ''' Queues a sent mail for timed processing. Automatic events ignore mails sent more than 180
     ''' seconds ago. Manual calls (xManuell = True) skip the age check.
     ''' </summary>
-    Private Sub SentItemsAdd_ItemAdd(ByVal Item As Object, Optional ByVal xManuell As Boolean = False)
+    Private Sub SentItemsAdd_ItemAdd(ByVal Item As Object, Optional ByVal xManuell As Boolean = False) Handles SentItemsAdd.ItemAdd
         Trace.WriteLine("SentItemsAdd_ItemAdd")
 
         If ERRflag Then Exit Sub
@@ -449,16 +449,16 @@ KontaktEnde:
 
     End Sub
 
-    Private Sub SentItemsAdd1_ItemAdd(ByVal Item As Object)
+    Private Sub SentItemsAdd1_ItemAdd(ByVal Item As Object) Handles SentItemsAdd1.ItemAdd
         Trace.WriteLine("Outbox1-Itemadd")
         ' The outbox handlers always pass True, so they bypass the 180-second age filter.
         SentItemsAdd_ItemAdd(Item, True)
     End Sub
-    Private Sub SentItemsAdd2_ItemAdd(ByVal Item As Object)
+    Private Sub SentItemsAdd2_ItemAdd(ByVal Item As Object) Handles SentItemsAdd2.ItemAdd
         Trace.WriteLine("Outbox2-Itemadd")
         SentItemsAdd_ItemAdd(Item, True)
     End Sub
-    Private Sub SentItemsAdd3_ItemAdd(ByVal Item As Object)
+    Private Sub SentItemsAdd3_ItemAdd(ByVal Item As Object) Handles SentItemsAdd3.ItemAdd
         Trace.WriteLine("Outbox3-Itemadd")
         SentItemsAdd_ItemAdd(Item, True)
     End Sub

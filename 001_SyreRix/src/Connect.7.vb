@@ -14,7 +14,7 @@ Partial Public Class Connect
     ''' business case, links the address and opens the case for editing. Every path past the log
     ''' header ends at CLEANUP, so the database is closed even when the switch fails.
     ''' </summary>
-    Private Sub CalItems_ItemAdd(ByVal Item As Object)
+    Private Sub CalItems_ItemAdd(ByVal Item As Object) Handles CalItems.ItemAdd
         Dim sep() As String
         Dim FirstAdKey As String
         System.Diagnostics.Trace.WriteLine("CalItems_ItemAdd")
@@ -179,7 +179,7 @@ CLEANUP:
     ''' Handles a changed calendar entry in the two-part form "tgid|case". It copies the subject,
     ''' body and start into the case, so dialog edits to those fields are replaced on every change.
     ''' </summary>
-    Private Sub CalItems_ItemChg(ByVal Item As Object)
+    Private Sub CalItems_ItemChg(ByVal Item As Object) Handles CalItems.ItemChange
         Dim sep() As String
         System.Diagnostics.Trace.WriteLine("CalItems_ItemChg")
         Dim tgid, GFgfnr As Long
@@ -254,7 +254,7 @@ Exit_Sub:
     ''' Handles a changed task in the form "tgid|follow-up id" and copies its due date, state,
     ''' subject and body into the follow-up record.
     ''' </summary>
-    Private Sub TaskItems_ItemChange(ByVal Item As Object)
+    Private Sub TaskItems_ItemChange(ByVal Item As Object) Handles TaskItems.ItemChange
         Dim sep() As String
         System.Diagnostics.Trace.WriteLine("TaskItems_ItemChg")
 

@@ -13,7 +13,7 @@ Partial Public Class Connect
     Implements IDTExtensibility2
 
 #Region "Deleteditems_ItemAdd"
-    Private Sub Deleteditems_ItemAdd(ByVal Item As Object)
+    Private Sub Deleteditems_ItemAdd(ByVal Item As Object) Handles DeletedItems.ItemAdd
 
         Dim billinginf() As String
         Dim billinginfL As Int64

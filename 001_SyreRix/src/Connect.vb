@@ -475,7 +475,7 @@ Partial Public Class Connect : Implements Extensibility.IDTExtensibility2
     ''' or "abgelehnt". xCancel is never set, so the send always goes ahead, even when an error
     ''' is swallowed below.
     ''' </summary>
-    Private Sub PelvetorAddIn_Send(ByVal xItem As Object, ByRef xCancel As Boolean)
+    Private Sub PelvetorAddIn_Send(ByVal xItem As Object, ByRef xCancel As Boolean) Handles applicationObject.ItemSend
 
         Trace.WriteLine("AddIn-Send")
 

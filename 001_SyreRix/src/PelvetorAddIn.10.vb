@@ -13,7 +13,7 @@ Imports ValneRex
 Partial Public NotInheritable Class PelvetorAddIn
     Inherits Global.Microsoft.Office.Tools.Outlook.OutlookAddInBase
 
-    Private Sub CalItems_ItemAdd(Item As Object) 'Termin
+    Private Sub CalItems_ItemAdd(Item As Object) Handles CalItems.ItemAdd 'Termin
         Trace.WriteLine("CalItems_ItemAdd")
 
         If ERRflag = True Then Exit Sub 'ERROR in DB
@@ -167,7 +167,7 @@ EndOfAdd:
         ClosePelvetorDB("Termin")
         PrintLog("Termin", "Ende")
     End Sub 'Termin - neu
-    Private Sub CalItems_ItemChg(Item As Object) 'Termin
+    Private Sub CalItems_ItemChg(Item As Object) Handles CalItems.ItemChange 'Termin
         Trace.WriteLine("CalItems_ItemChg")
 
 
@@ -234,7 +234,7 @@ EndOfChange:
         ClosePelvetorDB("Termin")
         PrintLog("Termin", "Ende")
     End Sub 'Termin - ändern
-    Private Sub TaskItems_ItemChange(Item As Object) 'Aufgabe gefixt
+    Private Sub TaskItems_ItemChange(Item As Object) Handles TaskItems.ItemChange 'Aufgabe gefixt
         Trace.WriteLine("TaskItems_ItemChg")
 
         If ERRflag = True Then Exit Sub 'ERROR in DB

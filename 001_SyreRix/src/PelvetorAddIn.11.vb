@@ -11,7 +11,7 @@ Imports ValneRex
 Imports CAO = GBO.A_BO
 
 Partial Public NotInheritable Class PelvetorAddIn
-    Private Sub Deleteditems_ItemAdd(ByVal Item As Object)
+    Private Sub Deleteditems_ItemAdd(ByVal Item As Object) Handles DeletedItems.ItemAdd
         Trace.WriteLine("DeletedItems_ItemAdd")
         ' ERRflag is set by SwitchPelvetorDB when no program directory is known, so once set,
         ' every later deleted item is ignored.

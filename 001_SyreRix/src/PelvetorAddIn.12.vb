@@ -316,12 +316,10 @@ Partial Public NotInheritable Class PelvetorAddIn
 
     End Function
 
-    <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     <System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Tools.Office.ProgrammingModel.dll", "16.0.0.0")> _
     <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Never)> _
     Friend WithEvents CustomTaskPanes As Microsoft.Office.Tools.CustomTaskPaneCollection
 
-    <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     <System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Tools.Office.ProgrammingModel.dll", "16.0.0.0")> _
     <System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Never)> _
     Friend WithEvents Application As Microsoft.Office.Interop.Outlook.Application

@@ -15,19 +15,7 @@ Partial Public NotInheritable Class PelvetorAddIn
         MyBase.OnShutdown()
     End Sub
 
-    Private Sub SentItemsAdd_ItemAdd(Item As Object, Optional Cancel As Boolean = False) Handles SentItemsAdd.ItemAdd
-        ' Only mail items are passed on; any other item type added to the folder is ignored.
-        If TypeOf Item Is Outlook.MailItem Then
-            ' Each sent mail creates a new event component bound to the running Outlook
-            ' application.
-            Dim Taak As OutlookAddInEvents.clsOutlookEvents = New OutlookAddInEvents.clsOutlookEvents(Me.Application)
-        End If
-    End Sub
-
     Private Sub PelvetorAddIn_Startup() Handles Me.Startup
-    End Sub
-
-    Private Sub PelvetorAddIn_Shutdown() Handles Me.Shutdown
     End Sub
 
 End Class

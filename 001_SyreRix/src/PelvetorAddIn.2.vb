@@ -278,7 +278,7 @@ Partial Public NotInheritable Class PelvetorAddIn
         End Try
     End Function
 
-    Private Sub PelvetorAddIn_Shutdown()
+    Private Sub PelvetorAddIn_Shutdown() Handles Me.Shutdown
         Trace.WriteLine("ThisAddIn-Shutdown")
         OnBeginShutdown()
     End Sub
@@ -372,7 +372,7 @@ Partial Public NotInheritable Class PelvetorAddIn
     End Sub
 
 
-    Private Sub PelvetorAddIn_Send(ByVal xItem As Object, ByRef xCancel As Boolean)
+    Private Sub PelvetorAddIn_Send(ByVal xItem As Object, ByRef xCancel As Boolean) Handles applicationObject.ItemSend
         Trace.WriteLine("ThisAddIn-Send")
         ' Late-bound access through Option Strict Off. Non-mail items pass through untouched.
         If xItem.class = Outlook.OlObjectClass.olMail Then

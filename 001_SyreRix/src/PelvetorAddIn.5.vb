@@ -393,7 +393,7 @@ label100:
 
 #Region "E-Mails"
 
-    Private Sub SentItemsAdd_ItemAdd(ByVal Item As Object, Optional ByVal xManuell As Boolean = False)
+    Private Sub SentItemsAdd_ItemAdd(ByVal Item As Object, Optional ByVal xManuell As Boolean = False) Handles SentItemsAdd.ItemAdd
         Trace.WriteLine("SentItemsAdd_ItemAdd")
 
         If ERRflag = True Then Exit Sub
@@ -424,13 +424,13 @@ label100:
     ''' <summary>
     ''' Outbox events pass True, so the 180-second age check does not apply to them.
     ''' </summary>
-    Private Sub SentItemsAdd1_ItemAdd(ByVal Item As Object)
+    Private Sub SentItemsAdd1_ItemAdd(ByVal Item As Object) Handles SentItemsAdd1.ItemAdd
         Trace.WriteLine("Outbox1-Itemadd")
         SentItemsAdd_ItemAdd(Item, True)
 
     End Sub
 
-    Private Sub SentItemsAdd2_ItemAdd(ByVal Item As Object)
+    Private Sub SentItemsAdd2_ItemAdd(ByVal Item As Object) Handles SentItemsAdd2.ItemAdd
         Trace.WriteLine("Outbox2-Itemadd")
         SentItemsAdd_ItemAdd(Item, True)
 

@@ -24,7 +24,7 @@ Partial Public NotInheritable Class PelvetorAddIn
     ' <remarks>
     ' stellt sicher, dass auch immer das nicht asynchrone MailItem bearbeitet wird.
     ' </remarks>
-    Private Sub SentItemsAdd3_ItemAdd(ByVal Item As Object)
+    Private Sub SentItemsAdd3_ItemAdd(ByVal Item As Object) Handles SentItemsAdd3.ItemAdd
         Trace.WriteLine("Outbox3-Itemadd")
         SentItemsAdd_ItemAdd(Item, True)
     End Sub
@@ -37,7 +37,7 @@ Partial Public NotInheritable Class PelvetorAddIn
     ' <summary>
     ' MailOuts gefunden. Prüfe ob MailIn läuft; sonst versende MailOuts aus Warteschlange:
     ' </summary>
-    Private Sub Mailtimer_Tick(sender As Object, e As EventArgs)
+    Private Sub Mailtimer_Tick(sender As Object, e As EventArgs) Handles MailTimer.Tick
 
 
         ' While the machine's MailIn marker exists, this tick sends nothing and the timer

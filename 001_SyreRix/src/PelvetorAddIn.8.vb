@@ -21,7 +21,7 @@ Partial Public NotInheritable Class PelvetorAddIn
         Trace.WriteLine("ProjektFolder_ItemAdd: " & Item.Parent.FullFolderPath)
     End Sub
 
-    Private Sub USFtimer_Tick(sender As Object, e As EventArgs)
+    Private Sub USFtimer_Tick(sender As Object, e As EventArgs) Handles USFtimer.Tick
 
         If USFqueue.Count > 0 Then
             ' Stopped while the queue drains, so no further tick starts a second pass;

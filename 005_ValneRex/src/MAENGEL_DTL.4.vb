@@ -164,9 +164,9 @@ Partial Public Class MAENGEL_DTL
                     Case Is <> "S"
                         ' The description is cut so the title stays short. "Mangel: " plus 90
                         ' characters is at most 98, and "Sonderwunsch: " plus 85 is at most 99.
-                        gfall.GFbezeichnung = "Mangel: " & Left(RTFbeschreibung.Lines(0), 90)
+                        gfall.GFbezeichnung = "Mangel: " & Strings.Left(RTFbeschreibung.Lines(0), 90)
                     Case "S"
-                        gfall.GFbezeichnung = "Sonderwunsch: " & Left(RTFbeschreibung.Lines(0), 85)
+                        gfall.GFbezeichnung = "Sonderwunsch: " & Strings.Left(RTFbeschreibung.Lines(0), 85)
                 End Select
                 gfall.GFbemerkung = x.MNGbeschreibung
                 gfall.Update_GFALL(gfall)

@@ -1,0 +1,169 @@
+Imports System.IO
+Imports System.Reflection
+Imports Microsoft.Win32
+Imports OleDb
+Imports Ol = Microsoft.Office.Interop.Outlook
+
+' Die Tests ändern die globalen Werte von syKonstanten und laufen deshalb nacheinander.
+<Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Lädt das COM-Add-in, wie Outlook es tut, in den Outlook-Ersatz (OnConnection nach dem Start,
+''' das ruft OnStartupComplete), gegen die Datenbanken von db/start. Benutzerordner und Ablage
+''' liegen in einem eigenen Temp-Ordner; was die Tests anlegen, beginnt mit "SyreRixTest" und
+''' wird danach gelöscht. Meldungsfenster werden mit ihrem Titel notiert und geschlossen,
+''' Dialoge beantwortet Antworten.
+''' </summary>
+Public Class AddInUmgebung
+    Implements IDisposable
+
+    Public Const Kunde As Long = 990001
+    ' Pfade wie gUserApplPath & "\temp" werden unter Mono zu Namen mit "\" neben dem Ordner;
+    ' sie liegen in Basis, die danach ganz gelöscht wird.
+    Private ReadOnly Basis As String = Path.Combine(Path.GetTempPath(), "SyreRix.Tests." & Guid.NewGuid.ToString("N"))
+    Public ReadOnly Ordner As String = Path.Combine(Basis, "Pelvetor")
+    Public ReadOnly Outlook As New OfficeHosts.OutlookApplication
+    Public ReadOnly AddIn As New Connect
+    Public ReadOnly Meldungen As New List(Of String)
+    ' Antwort auf einen Dialog: bekommt das Fenster und klickt, was der Test will
+    Public Antworten As New Dictionary(Of String, Action(Of Form))
+    Private ReadOnly mFirma As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=Test\Pelvetor.mdb")
+    Private ReadOnly mAlt As String = Environment.CurrentDirectory
+    Private ReadOnly mUhr As New Timer With {.Interval = 200}
+    Private ReadOnly mRegistry As New List(Of Tuple(Of String, String, Object))
+
+    Public Sub New()
+        Directory.CreateDirectory(Ordner)
+        ' Die Ablage der Firma (FIRdir_dokabl "Daten\Ablage") liegt relativ zum aktuellen Ordner; mit
+        ' MONO_IOMAP kopiert Mono in den Jahresordner, legt ihn aber nicht an, darum steht er schon da.
+        Environment.CurrentDirectory = Ordner
+        Directory.CreateDirectory(Path.Combine(Ordner, "Daten", "Ablage", "GF", Now.Year.ToString))
+        VELLENIA.syKonstanten.gUserApplPath = Ordner
+        VELLENIA.syKonstanten.gProgramDataPath = Ordner
+        VELLENIA.syKonstanten.gTempPath = Ordner & "\temp"
+        ' Jeder Test ist ein neuer Outlook-Start; das Entladen davor (OnBeginShutdown) hat die
+        ' Verbindungen auf Nothing gesetzt.
+        VELLENIA.syKonstanten.gCnn = New OleDbConnection
+        VELLENIA.syKonstanten.gCnnM = New OleDbConnection
+        Registrieren("Software\Pelvetor", "LastFirma", "1")
+        Registrieren("Software\Pelvetor", "LastUser", "pelvetor")
+        Registrieren("Software\Pelvetor\OutlookAddIn", "PathDB", Ordner)
+        Registrieren("Software\Pelvetor\OutlookAddIn", "Active", "1")
+
+        mFirma.Open()
+        Aufräumen()
+        Sql("INSERT INTO ADRESSE (ADadnr, ADsube, ADznf1, ADvnf2, ADemail, ADadtype, ADort, ADloek) VALUES (?, ?, ?, ?, ?, ?, ?, ?)",
+            Kunde, "SYRERIXTEST KUNDE", "Kunde", "Karl", "kunde@syrerix.test", "P", "Wien", "")
+
+        AddHandler mUhr.Tick, AddressOf Dialoge_beantworten
+        mUhr.Start()
+        Dim custom As Array = New Object() {}
+        AddIn.OnConnection(Outlook, Extensibility.ext_ConnectMode.ext_cm_AfterStartup, Nothing, custom)
+    End Sub
+
+    Private Sub Dialoge_beantworten(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            If Not f.Visible Then Continue For
+            For Each a In Antworten
+                If f.Controls.Find(a.Key, True).Length > 0 Then
+                    a.Value.Invoke(f)
+                    Exit Sub
+                End If
+            Next
+            If f.Modal Then
+                ' Monos Meldungsfenster hält seinen Text in msgbox_text
+                Dim text As Reflection.FieldInfo = f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Meldungen.Add(f.Text & If(text Is Nothing, "", ": " & CStr(text.GetValue(f))))
+                f.Close()
+                Exit Sub
+            End If
+        Next
+    End Sub
+
+    ' Setzt einen Registry-Wert und merkt den alten, den Dispose zurückschreibt.
+    Private Sub Registrieren(ByVal schlüssel As String, ByVal name As String, ByVal wert As String)
+        Dim k As RegistryKey = Registry.CurrentUser.CreateSubKey(schlüssel)
+        mRegistry.Add(Tuple.Create(schlüssel, name, k.GetValue(name)))
+        k.SetValue(name, wert)
+    End Sub
+
+    Public Shared Sub Klicken(ByVal f As Form, ByVal name As String)
+        CType(f.Controls.Find(name, True)(0), Button).PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Eine Mail, die von außen kommt, im Posteingang und markiert.
+    ''' </summary>
+    Public Function Eingang(ByVal von As String, ByVal betreff As String) As Ol.MailItem
+        Dim msg As String = Path.Combine(Ordner, Guid.NewGuid.ToString("N") & ".msg")
+        Using m As New MsgKit.Email(New MsgKit.Sender(von, "Karl Kunde"), betreff)
+            m.Recipients.AddTo("buero@syrerix.test", "Büro")
+            m.BodyText = "Ist die Wohnung noch frei?"
+            m.Save(msg)
+        End Using
+        Dim mail As Ol.MailItem = CType(Outlook.CreateItemFromTemplate(msg), Ol.MailItem)
+        mail.Move(Outlook.GetNamespace("MAPI").GetDefaultFolder(Ol.OlDefaultFolders.olFolderInbox))
+        CType(Outlook.ActiveExplorer(), OfficeHosts.OutlookExplorer).AddToSelection(mail)
+        Return mail
+    End Function
+
+    ''' <summary>
+    ''' Der Knopf "Pelvetor" in Outlook (der Ersatz hat keine Befehlsleiste, darum der Aufruf selbst).
+    ''' </summary>
+    Public Sub Ablegen()
+        GetType(Connect).GetMethod("Pelvetor_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(AddIn, New Object() {Nothing, False})
+    End Sub
+
+    ''' <summary>
+    ''' Lässt den Timer des Add-ins laufen, bis die Bedingung gilt (höchstens 15 Sekunden).
+    ''' </summary>
+    Public Function Warten(ByVal bis As Func(Of Boolean)) As Boolean
+        Dim ende As Date = Now.AddSeconds(15)
+        Do Until bis() OrElse Now > ende
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        Loop
+        Return bis()
+    End Function
+
+    Public Function Wert(ByVal text As String, ByVal ParamArray werte() As Object) As Object
+        Dim cmd As New OleDbCommand(text, mFirma)
+        For Each w In werte
+            cmd.Parameters.AddWithValue("?", w)
+        Next
+        Return cmd.ExecuteScalar()
+    End Function
+
+    Private Sub Sql(ByVal text As String, ByVal ParamArray werte() As Object)
+        Dim cmd As New OleDbCommand(text, mFirma)
+        For Each w In werte
+            cmd.Parameters.AddWithValue("?", w)
+        Next
+        cmd.ExecuteNonQuery()
+    End Sub
+
+    Private Sub Aufräumen()
+        Sql("DELETE FROM GFALL_VTL WHERE GFVgfnummer IN (SELECT GFgfnummer FROM GFALL WHERE GFbezeichnung LIKE 'SyreRixTest%')")
+        Sql("DELETE FROM DOK_GF WHERE DGFstoreid IN (SELECT STstoreid FROM MIVILOR WHERE STtitel LIKE 'SyreRixTest%')")
+        Sql("DELETE FROM MIVILOR WHERE STtitel LIKE 'SyreRixTest%'")
+        Sql("DELETE FROM GFALL WHERE GFbezeichnung LIKE 'SyreRixTest%'")
+        Sql("DELETE FROM ADRESSE WHERE ADadnr = ?", Kunde)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mUhr.Dispose()
+        Dim custom As Array = New Object() {}
+        AddIn.OnDisconnection(Extensibility.ext_DisconnectMode.ext_dm_UserClosed, custom)
+        Aufräumen()
+        mFirma.Close()
+        Environment.CurrentDirectory = mAlt
+        For Each r In mRegistry
+            Dim k As RegistryKey = Registry.CurrentUser.CreateSubKey(r.Item1)
+            If r.Item3 Is Nothing Then k.DeleteValue(r.Item2, False) Else k.SetValue(r.Item2, r.Item3)
+        Next
+        Try
+            Directory.Delete(Basis, True)
+        Catch
+        End Try
+    End Sub
+End Class

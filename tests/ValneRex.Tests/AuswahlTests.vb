@@ -1,0 +1,101 @@
+Imports OleDb
+Imports Xunit
+Imports Infragistics.Win.UltraWinGrid
+
+' Die Tests ändern die globalen Werte von syKonstanten und laufen deshalb nacheinander.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Die Auswahldialoge der Add-in-Masken, wie GFALL_DTL und die Gruppenliste sie öffnen, gegen die
+''' Datenbank der Firma von db/start: der Dialog wird beantwortet, indem die Zeile markiert und
+''' "Auswählen" geklickt wird.
+''' </summary>
+<Collection("Datenbank")>
+Public Class AuswahlTests
+    Implements IDisposable
+
+    Private Const Projekt As Long = 990001
+    Private Const Kunde As Long = 990002
+    Private ReadOnly mFirma As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=Test\Pelvetor.mdb")
+    Private ReadOnly mUhr As New Timer With {.Interval = 200}
+    Private mAntwort As Action(Of UltraGrid)
+
+    Public Sub New()
+        Dim dbc As New VELLENIA.dbConnection
+        dbc.Connect("Test\Pelvetor.mdb", "A")
+        VELLENIA.syKonstanten.gWinUser = "pelvetor"
+        mFirma.Open()
+        Aufräumen()
+        Sql("INSERT INTO PROJEKT (PJprojektnr, PJname, PJkurzzeichen, PJloek) VALUES (?, ?, ?, ?)", Projekt, "ValneRexTest Wohnpark", "VRT", "")
+        Sql("INSERT INTO GRUPPE (GRPhgruppe, GRPprojektnr, GRPgruppe, GRPbezeichnung, GRPloek) VALUES (?, ?, ?, ?, ?)", "VRT", Projekt, "BEIRAT", "ValneRexTest Beirat", "")
+        Sql("INSERT INTO GRUPPE (GRPhgruppe, GRPprojektnr, GRPgruppe, GRPbezeichnung, GRPloek) VALUES (?, ?, ?, ?, ?)", "VRT", Projekt, "PRESSE", "ValneRexTest Presse", "")
+        AddHandler mUhr.Tick, AddressOf Beantworten
+        mUhr.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mUhr.Dispose()
+        Aufräumen()
+        mFirma.Close()
+    End Sub
+
+    Private Sub Sql(ByVal text As String, ByVal ParamArray werte() As Object)
+        Dim cmd As New OleDbCommand(text, mFirma)
+        For Each w In werte
+            cmd.Parameters.AddWithValue("?", w)
+        Next
+        cmd.ExecuteNonQuery()
+    End Sub
+
+    Private Sub Aufräumen()
+        Sql("DELETE FROM GRUPPE_MBR WHERE GRMprojektnr = ?", Projekt)
+        Sql("DELETE FROM GRUPPE WHERE GRPprojektnr = ?", Projekt)
+        Sql("DELETE FROM PROJEKT WHERE PJprojektnr = ?", Projekt)
+    End Sub
+
+    ' Markiert im offenen Auswahlfenster, was der Test will, und klickt "Auswählen".
+    Private Sub Beantworten(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms
+            Dim grid = f.Controls.Find("Ultragrid1", True)
+            If f.Visible AndAlso grid.Length > 0 AndAlso mAntwort IsNot Nothing Then
+                mAntwort(CType(grid(0), UltraGrid))
+                mAntwort = Nothing
+                CType(f.Controls.Find("cmdSelect", True)(0), Button).PerformClick()
+                Exit Sub
+            End If
+        Next
+    End Sub
+
+    Private Shared Function Zeilen(ByVal grid As UltraGrid, ByVal spalte As String, ByVal ParamArray werte() As String) As IEnumerable(Of UltraGridRow)
+        Return grid.Rows.Cast(Of UltraGridRow).Where(Function(r) werte.Contains(CStr(r.Cells(spalte).Value)))
+    End Function
+
+    <Fact>
+    Public Sub Projektauswahl_GibtNummerKurzzeichenUndNameDesGewähltenProjekts()
+        mAntwort = Sub(g) g.ActiveRow = Zeilen(g, "Projekt", CStr(Projekt)).Single
+
+        Dim sel As New ValneRex.Projekt_SEL_PJname_show()
+
+        Assert.Equal(Projekt, sel.ErgPJprojektnr)
+        Assert.Equal("VRT", sel.ErgPJprojektcode)
+        Assert.Equal("ValneRexTest Wohnpark", sel.ErgPJname)
+    End Sub
+
+    <Fact>
+    Public Sub Gruppenauswahl_NimmtDieAdresseInJedeGewählteGruppeAuf()
+        mAntwort = Sub(g)
+                       For Each r In Zeilen(g, "Bezeichnung", "ValneRexTest Beirat", "ValneRexTest Presse")
+                           r.Selected = True
+                       Next
+                   End Sub
+
+        Dim sel As New ValneRex.Gruppe_SLM_GRPbezeichnung_show(Kunde, "P")
+
+        Dim cmd As New OleDbCommand("SELECT GRMgruppe, GRMzusendekez FROM GRUPPE_MBR WHERE GRMprojektnr = ? AND GRMadnr = ? ORDER BY GRMgruppe", mFirma)
+        cmd.Parameters.AddWithValue("?", Projekt)
+        cmd.Parameters.AddWithValue("?", Kunde)
+        Dim t As New DataTable
+        t.Load(cmd.ExecuteReader())
+        Assert.Equal({"BEIRAT|P", "PRESSE|P"}, t.Rows.Cast(Of DataRow).Select(Function(r) r(0) & "|" & r(1)).ToArray)
+    End Sub
+End Class
