@@ -16,7 +16,7 @@ Partial Class CTL_FIBU_Detail
         MyBase.Dispose(disposing)
     End Sub
 
-    Friend WithEvents FIBU_Detail1 As PELVETOR.GUI.FIBU_Detail
+    Friend WithEvents FIBU_Detail1 As GUI.FIBU_Detail
     Friend WithEvents DockMgr As Infragistics.Win.UltraWinDock.UltraDockManager
     Friend WithEvents _CTL_FIBU_DetailUnpinnedTabAreaLeft As Infragistics.Win.UltraWinDock.UnpinnedTabArea
     Friend WithEvents _CTL_FIBU_DetailUnpinnedTabAreaRight As Infragistics.Win.UltraWinDock.UnpinnedTabArea
@@ -39,7 +39,7 @@ Partial Class CTL_FIBU_Detail
         Dim DockableControlPane1 As Infragistics.Win.UltraWinDock.DockableControlPane = New Infragistics.Win.UltraWinDock.DockableControlPane(New System.Guid("e1f3ae04-05ea-459a-8794-d23839b55dba"), New System.Guid("00000000-0000-0000-0000-000000000000"), -1, New System.Guid("2f341224-3f22-489a-866d-9d74a05a8530"), -1)
         Dim Appearance1 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(CTL_FIBU_Detail))
-        Me.FIBU_Detail1 = New PELVETOR.GUI.FIBU_Detail()
+        Me.FIBU_Detail1 = New GUI.FIBU_Detail()
         Me.DockMgr = New Infragistics.Win.UltraWinDock.UltraDockManager(Me.components)
         Me._CTL_FIBU_DetailUnpinnedTabAreaLeft = New Infragistics.Win.UltraWinDock.UnpinnedTabArea()
         Me._CTL_FIBU_DetailUnpinnedTabAreaRight = New Infragistics.Win.UltraWinDock.UnpinnedTabArea()

@@ -24,7 +24,7 @@ Partial Class CTL_Währungen
     Friend WithEvents _CTL_WährungenAutoHideControl As Infragistics.Win.UltraWinDock.AutoHideControl
     Friend WithEvents WindowDockingArea1 As Infragistics.Win.UltraWinDock.WindowDockingArea
     Friend WithEvents DockableWindow1 As Infragistics.Win.UltraWinDock.DockableWindow
-    Friend WithEvents Wcode_LST_WCDwcode1 As Pelvetor.GUI.Wcode_LST_WCDwcode
+    Friend WithEvents Wcode_LST_WCDwcode1 As GUI.Wcode_LST_WCDwcode
     'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
     'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
     'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
@@ -35,7 +35,7 @@ Partial Class CTL_Währungen
         Dim DockableControlPane1 As Infragistics.Win.UltraWinDock.DockableControlPane = New Infragistics.Win.UltraWinDock.DockableControlPane(New System.Guid("060d8a7d-3e4e-4cb6-91d9-dfd75769d4a7"), New System.Guid("00000000-0000-0000-0000-000000000000"), -1, New System.Guid("67a4d680-074a-45df-b088-4749f7127f6d"), -1)
         Dim Appearance42 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(CTL_Währungen))
-        Me.Wcode_LST_WCDwcode1 = New Pelvetor.GUI.Wcode_LST_WCDwcode
+        Me.Wcode_LST_WCDwcode1 = New GUI.Wcode_LST_WCDwcode
         Me.DockMgr = New Infragistics.Win.UltraWinDock.UltraDockManager(Me.components)
         Me._CTL_WährungenUnpinnedTabAreaLeft = New Infragistics.Win.UltraWinDock.UnpinnedTabArea
         Me._CTL_WährungenUnpinnedTabAreaRight = New Infragistics.Win.UltraWinDock.UnpinnedTabArea

@@ -3,24 +3,6 @@ Imports System.Threading
 Partial Public Class Main2010
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents CTL_Eingangsrechnungen As Pelvetor.CTL_Eingangsrechnungen
-    Friend WithEvents CTL_Projekte_KM As Pelvetor.CTL_Projekte_KM
-    Friend WithEvents CTL_Werkverträge As Pelvetor.CTL_Werkverträge
-    Friend WithEvents CTL_Gewerk_Vorlage As Pelvetor.CTL_Gewerk_Vorlage
-    Friend WithEvents CTL_Währungen As Pelvetor.CTL_Währungen
-    Friend WithEvents CTL_Einbehalte As Pelvetor.CTL_Einbehalte
-    Friend WithEvents CTL_Geschäftsfall_V As Pelvetor.CTL_Geschäftsfall_V
-    Friend WithEvents CTL_Zahlplan As Pelvetor.CTL_Zahlplan
-    Friend WithEvents CTL_FIBUdetail As Pelvetor.CTL_FIBU_Detail
-    Friend WithEvents CTL_eBanking As Pelvetor.CTL_eBanking
-    Friend WithEvents CTL_Projekte_MV As Pelvetor.CTL_Projekte_MV
-    Friend WithEvents CTL_ER_BUCH As Pelvetor.CTL_ER_BUCH
-    Friend WithEvents CTL_Logdatei As Pelvetor.CTL_Logdatei
-    Friend WithEvents CTL_Zahlungen As Pelvetor.CTL_Zahlungen
-
-    Friend WithEvents UltraRibbonCustomizationProvider1 As Infragistics.Win.SupportDialogs.RibbonCustomizationProvider.UltraRibbonCustomizationProvider
-    Friend WithEvents AppStylistRuntime1 As Infragistics.Win.AppStyling.Runtime.AppStylistRuntime
-
 #Region "Private Variables"
     Private ProjektPST As Long = -1
     Private ProjektPJD As Long = -1
@@ -72,14 +54,5 @@ Partial Public Class Main2010
 
 #End Region
 
-    ''' <summary>
-    ''' These are Windows Forms timers, so their Tick handlers run on the UI thread and may touch
-    ''' controls directly.
-    ''' </summary>
-    Friend WithEvents SynchWiedervorlagen As System.Windows.Forms.Timer
-    Friend WithEvents LogoutTimer As System.Windows.Forms.Timer
-    Friend WithEvents SynchOutlook As System.Windows.Forms.Timer
-    Private components As System.ComponentModel.IContainer
-    Private tSplash As Thread
 
 End Class

@@ -2,7 +2,7 @@ Imports System.Configuration
 Imports OleDb
 Imports System.IO
 Imports System.Threading
-Imports Pelvetor.GBO
+Imports GBO
 Imports VELLENIA
 Imports Infragistics.Win.UltraWinToolbars
 
@@ -248,8 +248,8 @@ Partial Public Class Main2010
             gTAPIextern = GetTAPIextern()
             gELO = GetELOflag()
             'License
-            Dim myLicObj As Pelvetor.GUI.Lizenzschlüssel
-            myLicObj = New Pelvetor.GUI.Lizenzschlüssel("*Server")
+            Dim myLicObj As GUI.Lizenzschlüssel
+            myLicObj = New GUI.Lizenzschlüssel("*Server")
             myLicObj.LizenzServer_Read()
             ' Any LicRC not listed here falls through, and startup continues.
             Select Case myLicObj.LicRC

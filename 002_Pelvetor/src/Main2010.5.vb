@@ -408,7 +408,7 @@ Partial Public Class Main2010
                     ' The FIBU pane closes unless option x2 or x3 of PARFB1 is "J". It also closes
                     ' when the USRberar right is "0". Here a "0" right hides the pane, while in
                     ' the incoming-invoice case below a "0" right keeps it.
-                    If (Programmoptionen.PARFB1.x2 <> "J" And Programmoptionen.PARFB1.x3 <> "J") Or A_BO.GetSecurity(syKonstanten.gWinUser, "USRberar") = "0" Then
+                    If (GBO.Programmoptionen.PARFB1.x2 <> "J" And GBO.Programmoptionen.PARFB1.x3 <> "J") Or A_BO.GetSecurity(syKonstanten.gWinUser, "USRberar") = "0" Then
                         CTL_Ausgangsrechnungen.DockMgr.ControlPanes("FIBU").Close()
                     End If
                     CTL_Ausgangsrechnungen.Ar_LST_ARKarechnungsnr1.Focus()
@@ -518,7 +518,7 @@ Partial Public Class Main2010
                     ' USRberERfrei is "0". "2" keeps each pane only when its own right
                     ' (USRberERctl, USRberERfrei) is "0". Any other value leaves both panes as the
                     ' loaded layout has them.
-                    Select Case Programmoptionen.PARKM6.x4
+                    Select Case GBO.Programmoptionen.PARKM6.x4
                         Case "N"
                             CTL_Eingangsrechnungen.DockMgr.ControlPanes("PRUF").Close()
                             CTL_Eingangsrechnungen.DockMgr.ControlPanes("FIBU").Close()
@@ -540,7 +540,7 @@ Partial Public Class Main2010
                     End Select
                     ' ZAVIS stays open only when option PARKM6.x5 is "J" and the user's USRberer
                     ' right is "0". Every other option value closes it.
-                    Select Case Programmoptionen.PARKM6.x5
+                    Select Case GBO.Programmoptionen.PARKM6.x5
                         Case "J"
                             If A_BO.GetSecurity(syKonstanten.gWinUser, "USRberer") = "0" Then
                             Else

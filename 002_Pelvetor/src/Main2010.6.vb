@@ -1,8 +1,8 @@
 Imports System.Data.SqlClient
 Imports System.ComponentModel
 Imports VELLENIA
-Imports Pelvetor.GBO
-Imports Pelvetor.GUI
+Imports GBO
+Imports GUI
 Imports System.Threading
 Imports Infragistics.Win.UltraWinToolbars
 Imports Infragistics.Win.UltraWinGrid
@@ -172,7 +172,7 @@ Partial Public Class Main2010
         Dim sMsg As String
         ' The third part of ProductVersion is read as a day count from the base date in the
         ' literal, and the resulting date is shown after the number.
-        sMsg = "Version (x64):" & vbTab & Application.ProductVersion.Split(".")(2) & " (" & DateAdd(DateInterval.Day, Application.ProductVersion.Split(".")(2), #1/1/2000#).ToShortDateString & ")" & vbCrLf
+        sMsg = "Version (x64):" & vbTab & Application.ProductVersion.Split(".")(2) & " (" & DateAdd(DateInterval.Day, CDbl(Application.ProductVersion.Split(".")(2)), #1/1/2000#).ToShortDateString & ")" & vbCrLf
         sMsg = sMsg & vbCrLf
         ' Both the OLE zero date and Date's default value mean no expiry date is stored. In that
         ' case the remaining days are shown instead, if any.

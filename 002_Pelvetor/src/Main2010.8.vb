@@ -135,7 +135,7 @@ Partial Public Class Main2010
     End Sub
 
 #Region "Wiedervorlagen"
-    Private WithEvents tbn As TaskBarNotifier
+    Private WithEvents tbn As GUI.TaskBarNotifier
 
     Private Sub SynchWiedervorlagen_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SynchWiedervorlagen.Tick
 
@@ -178,7 +178,7 @@ Partial Public Class Main2010
                 ' The notice appears only when at least one new reminder reached Outlook.
                 If k > 0 Then
 
-                    If tbn Is Nothing Then tbn = New TaskBarNotifier
+                    If tbn Is Nothing Then tbn = New GUI.TaskBarNotifier
 
                     With tbn
 

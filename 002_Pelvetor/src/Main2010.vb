@@ -1,7 +1,7 @@
 #Region " Imports "
 
-Imports Pelvetor.GUI
-Imports Pelvetor.GBO
+Imports GUI
+Imports GBO
 Imports Pelvetor.GCON.Funktionen
 Imports Pelvetor.GCON.MySQL
 Imports System.Threading
@@ -55,10 +55,6 @@ Partial Public Class Main2010
 	Private TabdataMVZ As Boolean
 	Private TabdataELO As Boolean
 
-	''' <summary>
-	''' In VB.NET all four names take the trailing As Long. Each starts at 0 until assigned.
-	''' </summary>
-	Private ProjektPST, ProjektPJD, ProjektBG, ProjektMVZ As Long
 
 	Friend WithEvents BackGroundPicture As BackGroundPicture
 	Friend WithEvents UltraStatusBar As Infragistics.Win.UltraWinStatusBar.UltraStatusBar

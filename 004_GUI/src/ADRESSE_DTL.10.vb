@@ -156,7 +156,7 @@ Partial Public Class ADRESSE_DTL
         Dim img As Bitmap = Clipboard.GetImage()
         ' Takes 685x440 pixels from (30,130), covering x 30..714 and y 130..569. The window must
         ' be at least 715x570 pixels and the clipboard must hold an image.
-        Dim croppedimg As Bitmap = img.Clone(New Rectangle(New Point(30, 130), New Size(685, 440)), Imaging.PixelFormat.Undefined)
+        Dim croppedimg As Bitmap = img.Clone(New System.Drawing.Rectangle(New Point(30, 130), New Size(685, 440)), Imaging.PixelFormat.Undefined)
         Clipboard.SetImage(croppedimg)
 
         'Word Dokument öffnen 

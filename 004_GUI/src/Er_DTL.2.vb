@@ -6,7 +6,6 @@ Partial Public Class Er_DTL
     ''' Field initializers run before the constructor body, so these objects already exist when
     ''' InitializeComponent runs. None of them is Shared, so each control instance gets its own.
     ''' </summary>
-    Dim ER_EinbehalteLSTev As New Er_einbehalte_LST_EREwvnr
 
     Dim recWV As New GBO.WVERTRAG
     Dim rPJ As New GBO.PROJEKT
@@ -17,7 +16,7 @@ Partial Public Class Er_DTL
     Dim nELO As New GBO.ER_ELO
     Dim sT As New DataTable
 
-    Dim retELOfreigabe As Boolean = False
+    Public retELOfreigabe As Boolean = False
 
     Dim mER_EINBEHALTEListe As New GBO.ER_EINBEHALTEListe
     ''' <summary>

@@ -183,11 +183,11 @@ Partial Public Class FIBU_Detail
                         Case "CSV"
 
                         Case "PDF"
-                            If aFIBU.FIBkzEA = "A" Then statusResult = Buchen_AR_bmd(aFIBU)
-                            If aFIBU.FIBkzEA = "E" Then statusResult = Buchen_ER_bmd(aFIBU)
+                            If aFIBU.FIBkzEA = "A" Then statusResult = FIBU_Stapel.Buchen_AR_bmd(aFIBU)
+                            If aFIBU.FIBkzEA = "E" Then statusResult = FIBU_Stapel.Buchen_ER_bmd(aFIBU)
                             ' Type "B" entries are sent through the same routine as incoming
                             ' invoices.
-                            If aFIBU.FIBkzEA = "B" Then statusResult = Buchen_ER_bmd(aFIBU)
+                            If aFIBU.FIBkzEA = "B" Then statusResult = FIBU_Stapel.Buchen_ER_bmd(aFIBU)
 
                             PelvetorLog(statusResult, "FIBU")
 

@@ -529,7 +529,7 @@ NextRecord:
     Private Sub AppendPdf(ByVal target As PdfSharp.Pdf.PdfDocument, ByVal srcPath As String)
         ' Import mode is what PDFsharp requires for adding pages of src to another document. The
         ' Using block closes the source file after its pages are added.
-        Using src = PdfSharp.Pdf.IO.PdfReader.Open(srcPath, PdfSharp.Pdf.IO.PdfDocumentOpenMode.Import, Nothing)
+        Using src = PdfSharp.Pdf.IO.PdfReader.Open(srcPath, PdfSharp.Pdf.IO.PdfDocumentOpenMode.Import)
             For i As Integer = 0 To src.PageCount - 1
                 Dim p As PdfSharp.Pdf.PdfPage = src.Pages(i)
                 target.AddPage(p)

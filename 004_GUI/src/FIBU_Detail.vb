@@ -44,7 +44,7 @@ Partial Public Class FIBU_Detail
     ''' <summary>
     ''' Created together with the control, so the list exists before any handler runs.
     ''' </summary>
-    Public mFIBUListe As New CALTEZO.FIBUListe()
+    Public mFIBUListe As New GBO.FIBUListe()
 
     Dim lFIBprojektnr As Long
     Dim lStatus As String

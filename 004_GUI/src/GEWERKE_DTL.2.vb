@@ -20,10 +20,8 @@ Partial Public Class GEWERKE_DTL
     End Sub
     ''' <summary>
     ''' These field initializers run before the constructor body, so the fields exist before
-    ''' InitializeComponent. The constructor wires GEWHST_Update only to Gewhst_LST_GWHprojektnr1,
-    ''' never to this separate instance.
+    ''' InitializeComponent. The constructor wires GEWHST_Update to Gewhst_LST_GWHprojektnr1.
     ''' </summary>
-    Dim GewhstLSTev As New GEWHST_LST_GWHprojektnr
     Dim dt As New DataTable
     Dim lGFS As New GBO.GEWFSTListe
     Dim rPJ As New GBO.PROJEKT

@@ -90,7 +90,7 @@ Public Class Gfall_LST_GFmngid
             gf = mGFALLListe.Get_GFALL(lRow)
 
             Dim row As DataRow = dT.NewRow()
-            If gf.GFfiletype <> "" Then row("Symbol") = VELLENIA.GetFileIcon(gf.GFfiletype)
+            If gf.GFfiletype <> "" Then row("Symbol") = VELLENIA.syFunktionen.GetFileIcon(gf.GFfiletype)
             If gf._TMNid <> 0 Then row("Wiedervorlage") = VELLENIA.gIconPin
             If gf.GFdocs > 0 Then row("Docs") = VELLENIA.gIconAtt
             row("WiedervorlageId") = gf._TMNid
@@ -143,7 +143,7 @@ err_Gfall_LST_GFmngid_show:
                 Delete_Record()
 
             Case "Spalten"
-                VELLENIA.ShowSpaltenAuswahlDialog(Me.ParentForm, UltraGrid1)
+                VELLENIA.Systemfunktionen.ShowSpaltenAuswahlDialog(Me.ParentForm, UltraGrid1)
 
 
             Case "Toolbar anzeigen"
@@ -169,7 +169,7 @@ err_Gfall_LST_GFmngid_show:
                 Send_Document("ORIG")
 
             Case "Neues eMail"
-                If Not VELLENIA.CHeckOutlook() Then Exit Sub
+                If Not VELLENIA.syFunktionen.CHeckOutlook() Then Exit Sub
                 Dim Window As New FormWindow
                 Dim ctrl As New eMailversand
                 Dim xEB As New ArrayList
@@ -191,7 +191,7 @@ err_Gfall_LST_GFmngid_show:
                     ' An extension is added when the chosen name lacks ".xlsx".
                     If Not SaveFileDialog1.FileName.EndsWith(".xlsx") Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
                     UltraGridExcelExporter1.Export(UltraGrid1, SaveFileDialog1.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)
-                    If VELLENIA.FileExists(SaveFileDialog1.FileName) Then VELLENIA.P_OpenFile(SaveFileDialog1.FileName, "VIEW")
+                    If VELLENIA.syFunktionen.FileExists(SaveFileDialog1.FileName) Then VELLENIA.syFunktionen.P_OpenFile(SaveFileDialog1.FileName, "VIEW")
                 End If
 
             Case "Kopieren"
@@ -244,7 +244,7 @@ err_Toolbar_ToolClick:
             DocumentClick = True
             Dim gf As New GBO.GFALL
             gf = mGFALLListe.Get_GFALL(UltraGrid1.ActiveRow.ListIndex + 1)
-            GBO.A_BO.ShowGfallDocument(gf.GFgfnummer)
+            GBO.A_BO.ShowGfallDocument(gf.GFgfnummer, 1)
             Me.Cursor = Cursors.Default
         End If
 
@@ -280,19 +280,19 @@ err_Toolbar_ToolClick:
         Dim xFile As String = VELLENIA.gPath & "\config\" & Me.Name & ".layout"
         ' A per-user layout file takes precedence over the shared one in the config folder.
         Dim xUserFile As String = VELLENIA.gUserApplPath & "\" & Me.Name & ".layout"
-        If VELLENIA.FileExists(xUserFile) Then
+        If VELLENIA.syFunktionen.FileExists(xUserFile) Then
             UltraGrid1.DisplayLayout.LoadFromXml(xUserFile)
         Else
-            If VELLENIA.FileExists(xFile) Then UltraGrid1.DisplayLayout.LoadFromXml(xFile)
+            If VELLENIA.syFunktionen.FileExists(xFile) Then UltraGrid1.DisplayLayout.LoadFromXml(xFile)
         End If
 
         ' vorhandenes Layout verwenden, falls es eines gibt
         xFile = VELLENIA.gPath & "\config\" & Me.Name & ".toolbar"
         xUserFile = VELLENIA.gUserApplPath & "\" & Me.Name & ".toolbar"
-        If VELLENIA.FileExists(xUserFile) Then
+        If VELLENIA.syFunktionen.FileExists(xUserFile) Then
             Toolbar.LoadFromXml(xUserFile)
         Else
-            If VELLENIA.FileExists(xFile) Then Toolbar.LoadFromXml(xFile)
+            If VELLENIA.syFunktionen.FileExists(xFile) Then Toolbar.LoadFromXml(xFile)
         End If
 
         ' Appearance
@@ -440,7 +440,7 @@ err_Toolbar_ToolClick:
             '*** Dokument öffnen
             If ctrl.GFdokument <> "" Then
                 Me.Cursor = Cursors.WaitCursor
-                VELLENIA.P_OpenFile(ctrl.GFdokument, "VIEW")
+                VELLENIA.syFunktionen.P_OpenFile(ctrl.GFdokument, "VIEW")
                 Me.Cursor = Cursors.Default
             End If
 
@@ -567,7 +567,7 @@ err_Toolbar_ToolClick:
         End If
         If ctrl.GFdokument <> "" Then
             Me.Cursor = Cursors.WaitCursor
-            VELLENIA.P_OpenFile(ctrl.GFdokument, "VIEW")
+            VELLENIA.syFunktionen.P_OpenFile(ctrl.GFdokument, "VIEW")
             Me.Cursor = Cursors.Default
         End If
         If VELLENIA.gCmdRC = "ok" Then Call Gfall_LST_GFmngid_show(Me.lGFmangelId, Me.lProjektnr)
@@ -575,7 +575,7 @@ err_Toolbar_ToolClick:
     End Sub
 
     Private Sub Send_Document(ByVal nFormat As String)
-        If Not VELLENIA.CHeckOutlook() Then Exit Sub
+        If Not VELLENIA.syFunktionen.CHeckOutlook() Then Exit Sub
 
         UltraGrid1.Selected.Rows.Add(UltraGrid1.ActiveRow)
 
@@ -667,7 +667,7 @@ err_Toolbar_ToolClick:
             Exit Sub
         End If
 
-        Dim args As New GFALL_DragDrop(e, 0, lProjektnr, lGFmangelId)
+        Dim args As New GFALL_DragDrop(e, 0, lProjektnr, lGFmangelId, 0)
         ' The list reloads only when GCON.gCmdRC is "ok" after the drop handling.
         If VELLENIA.gCmdRC = "ok" Then Call Gfall_LST_GFmngid_show(Me.lGFmangelId, Me.lProjektnr)
     End Sub
@@ -688,7 +688,7 @@ err_Toolbar_ToolClick:
                     rST = rST.Read_MIVILOR(rGFA.GFAstoreid)
                     ' Both the case's own stored document and the files attached through
                     ' MIVILOR are offered as file paths.
-                    xObj.Add(VELLENIA.xFilePath(VELLENIA.gFilePath & rST.STfilename))
+                    xObj.Add(VELLENIA.syFunktionen.xFilePath(VELLENIA.gFilePath & rST.STfilename))
                     OutDrag = True
                 End If
                 Dim xST As New GBO.MIVILORListe
@@ -696,7 +696,7 @@ err_Toolbar_ToolClick:
                 If xST.Count_MIVILOR > 0 Then
                     ' Get_MIVILOR is 1-based.
                     For i As Long = 1 To xST.Count_MIVILOR
-                        xObj.Add(VELLENIA.xFilePath(VELLENIA.gFilePath & xST.Get_MIVILOR(i).STfilename))
+                        xObj.Add(VELLENIA.syFunktionen.xFilePath(VELLENIA.gFilePath & xST.Get_MIVILOR(i).STfilename))
                         OutDrag = True
                     Next
                 End If

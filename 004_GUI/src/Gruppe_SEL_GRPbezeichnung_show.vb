@@ -12,7 +12,7 @@ Public Class Gruppe_SEL_GRPbezeichnung_show
     Public Sub New()
         MyBase.New
 
-        Dim LstForm As New VELLENIA.FormWindow
+        Dim LstForm As New FormWindow
         Dim LstGridUsbaustein As GUI.Gruppe_SEL_GRPbezeichnung = New GUI.Gruppe_SEL_GRPbezeichnung()
 
         LstGridUsbaustein.Gruppe_SEL_GRPbezeichnung_show(xAnfang)

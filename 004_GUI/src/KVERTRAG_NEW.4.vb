@@ -1029,7 +1029,7 @@ Partial Public Class KVERTRAG_NEW
                     ' With a signature file the table is merged into it; otherwise a bare HTML
                     ' page is sent.
                     If FileExists(A_BO.gUSR.USRmailsig) Then
-                        bodyMERGE = BodyMerge(SigFileRead(A_BO.gUSR.USRmailsig, ""), bodyReserv)
+                        bodyMERGE = Me.BodyMerge(SigFileRead(A_BO.gUSR.USRmailsig, ""), bodyReserv)
                     Else
                         bodyMERGE = "<HTML><BODY>" & bodyReserv & "</BODY></HTML>"
                     End If

@@ -68,9 +68,9 @@ Public Class Kvertrag_pos_LST_KVPvertragsnr
             Row1("Pos") = mKVERTRAG_POS.KVPposnr
             Row1("Art") = A_BO.LadeCodebezeichnung("POSITIONSART", mKVERTRAG_POS.KVPpositionsart, "A")
             Row1("Bezeichnung") = mKVERTRAG_POS.KVPtext
-            Row1("Nettobetrag") = Format(mKVERTRAG_POS.KVPnetto, "###,##0.00")
-            Row1("MwSt") = Format(mKVERTRAG_POS.KVPmwst, "###,##0.00")
-            Row1("Bruttobetrag") = Format(mKVERTRAG_POS.KVPbrutto, "###,##0.00")
+            Row1("Nettobetrag") = Strings.Format(mKVERTRAG_POS.KVPnetto, "###,##0.00")
+            Row1("MwSt") = Strings.Format(mKVERTRAG_POS.KVPmwst, "###,##0.00")
+            Row1("Bruttobetrag") = Strings.Format(mKVERTRAG_POS.KVPbrutto, "###,##0.00")
             Row1("Rechnungsnr.") = mKVERTRAG_POS.KVParechnungsnr
             Row1("Zahlungstermin") = A_BO.LadeCodebezeichnung("ZAHLUNGSTERMIN", mKVERTRAG_POS.KVPzahlung, oVertrag._PJland)
             Row1("%-Anteil") = mKVERTRAG_POS.KVPanteilproz

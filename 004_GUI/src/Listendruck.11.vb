@@ -106,7 +106,7 @@ Partial Public Class Listendruck
                 xGKSnetto = 0
                 xLst = New GBO.GEWERKEListe
                 ' Single quotes in the group code are doubled for the SQL string literal.
-                xLst.Load_GEWERKE_Liste("", "WHERE GEWERKE.GEWprojektnr = " & txtSelProjektnr.Value & " AND GEWERKE.GEWgewgruppe = '" & Replace(Trim(CStr(r.Item("Code"))), "'", "''") & "'")
+                xLst.Load_GEWERKE_Liste("", "WHERE GEWERKE.GEWprojektnr = " & txtSelProjektnr.Value & " AND GEWERKE.GEWgewgruppe = '" & Strings.Replace(Trim(CStr(r.Item("Code"))), "'", "''") & "'")
                 xLstCount = xLst.Count_GEWERKE
                 For r0 = 1 To xLstCount
                     r1 = New GEWERKE

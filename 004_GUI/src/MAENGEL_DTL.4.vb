@@ -246,8 +246,8 @@ Partial Public Class MAENGEL_DTL
                 rGF = rGF.Read_GFALL(rMNG.MNGgfnummer)
                 ' Title length stays under 100 characters: "Mangel: " is 8 + 90, and
                 ' "Sonderwunsch: " is 14 + 85.
-                If ncia <> "S" Then rGF.GFbezeichnung = "Mangel: " & Left(RTFbeschreibung.Lines(0), 90)
-                If ncia = "S" Then rGF.GFbezeichnung = "Sonderwunsch: " & Left(RTFbeschreibung.Lines(0), 85)
+                If ncia <> "S" Then rGF.GFbezeichnung = "Mangel: " & Strings.Left(RTFbeschreibung.Lines(0), 90)
+                If ncia = "S" Then rGF.GFbezeichnung = "Sonderwunsch: " & Strings.Left(RTFbeschreibung.Lines(0), 85)
                 rGF.GFbemerkung = rMNG.MNGbeschreibung
                 rGF.Update_GFALL(rGF)
 

@@ -18,7 +18,6 @@ Partial Public Class Mvertrag_LST_MVKvertragsnr
     ''' Cancellation must stay enabled, because CancelAsync throws InvalidOperationException on a
     ''' worker created without it.
     ''' </summary>
-    Private Property bw As New System.ComponentModel.BackgroundWorker With {.WorkerSupportsCancellation = True}
 
     ''' <summary>
     ''' The controls declared above are Nothing until InitializeComponent runs, so no code may use

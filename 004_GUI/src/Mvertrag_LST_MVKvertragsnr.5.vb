@@ -9,7 +9,7 @@ Partial Public Class Mvertrag_LST_MVKvertragsnr
 
 #Region "PROPERTIES Variablen,Arrays Deklarierung"
 
-  Private WithEvents bw As System.ComponentModel.BackgroundWorker
+  Private WithEvents bw As New System.ComponentModel.BackgroundWorker With {.WorkerSupportsCancellation = True}
 
 #End Region
 

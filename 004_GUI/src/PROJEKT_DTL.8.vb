@@ -258,16 +258,16 @@ Partial Public Class PROJEKT_DTL
         ' This is volume per m² of usable area. Example: 3,600 m³ over 1,200 m² gives 3.
         If NFLges.Value > 0 Then txtXXXurzunnf.Value = txtPJkubatur.Value / NFLges.Value Else txtXXXurzunnf.Value = 0
         If xx.xxUstProz <> 0 Then
-            txtUstProzIST.Text = "lt. Prognose: " & Format(xx.xxUstProz, "##0.00") & "%"
+            txtUstProzIST.Text = "lt. Prognose: " & Strings.Format(xx.xxUstProz, "##0.00") & "%"
         Else
             txtUstProzIST.Text = ""
         End If
 
         ' Verkaufskennzahl
         If txtPJnabzvst.Value = 0 Then
-            txtVKstandanl.Text = Format(xx.yyAnteilAnleger, "##0.00")
+            txtVKstandanl.Text = Strings.Format(xx.yyAnteilAnleger, "##0.00")
         Else
-            txtVKstandanl.Text = Format(txtPJnabzvst.Value, "##0.00")
+            txtVKstandanl.Text = Strings.Format(txtPJnabzvst.Value, "##0.00")
         End If
     End Sub
 

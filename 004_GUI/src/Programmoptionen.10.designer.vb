@@ -1,5 +1,5 @@
 Partial Public Class Programmoptionen
-  Inherits System.Windows.Forms.UserControl
+  Inherits Programmoptionen_Basis
 
   <System.Diagnostics.DebuggerStepThrough()>
   Private Sub InitializeComponentPart4()

@@ -1,6 +1,6 @@
 Partial Class Programmoptionen
 
-    Inherits System.Windows.Forms.UserControl
+    Inherits Programmoptionen_Basis
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponentPart5()

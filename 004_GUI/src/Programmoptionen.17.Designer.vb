@@ -1,5 +1,5 @@
 Partial Class Programmoptionen
-    Inherits System.Windows.Forms.UserControl
+    Inherits Programmoptionen_Basis
 
     'HINWEIS: Die folgende Prozedur ist für den Windows Form-Designer erforderlich
     'Hinweis:  Die folgende Prozedur ist für den Windows Form-Designer erforderlich.

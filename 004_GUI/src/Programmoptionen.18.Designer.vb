@@ -1,5 +1,5 @@
 Partial Class Programmoptionen
-    Inherits System.Windows.Forms.UserControl
+    Inherits Programmoptionen_Basis
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponentPart12()

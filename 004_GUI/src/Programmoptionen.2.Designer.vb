@@ -1,5 +1,5 @@
 Partial Class Programmoptionen
-    Inherits System.Windows.Forms.UserControl
+    Inherits Programmoptionen_Basis
 
     Friend WithEvents UltraLabel31 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents KM9x4 As Infragistics.Win.UltraWinEditors.UltraTextEditor

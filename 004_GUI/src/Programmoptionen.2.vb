@@ -1,7 +1,7 @@
 Imports GBO
 
 Partial Public Class Programmoptionen
-    Inherits System.Windows.Forms.UserControl
+    Inherits Programmoptionen_Basis
 
 
     ''' <summary>

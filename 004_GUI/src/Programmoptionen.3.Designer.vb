@@ -1,5 +1,5 @@
 Partial Class Programmoptionen
-    Inherits System.Windows.Forms.UserControl
+    Inherits Programmoptionen_Basis
 
     Friend WithEvents OL1x2 As Infragistics.Win.UltraWinEditors.UltraComboEditor
     Friend WithEvents UltraLabel5 As Infragistics.Win.Misc.UltraLabel

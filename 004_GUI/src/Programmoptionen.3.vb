@@ -14,7 +14,7 @@ Imports GBO.GCON
 Imports Infragistics.Shared
 
 Partial Public Class Programmoptionen
-    Inherits UserControl
+    Inherits Programmoptionen_Basis
     ''' <summary>
     ''' Loads every parameter record, corrects invalid option values and fills the editor fields.
     ''' Any runtime error jumps to fehler, so the remaining steps are skipped and the fields below

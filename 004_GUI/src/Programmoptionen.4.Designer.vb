@@ -1,5 +1,5 @@
 Partial Class Programmoptionen
-    Inherits System.Windows.Forms.UserControl
+    Inherits Programmoptionen_Basis
 
     Friend WithEvents UltraLabel51 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents SY4x2 As Infragistics.Win.UltraWinEditors.UltraComboEditor

@@ -7,7 +7,7 @@ Imports Infragistics.Win.UltraWinToolbars
 Imports VELLENIA.syKonstanten
 Imports GCON.syEnumeration
 Partial Public Class Programmoptionen
-    Inherits System.Windows.Forms.UserControl
+    Inherits Programmoptionen_Basis
 
     ''' <summary>
     ''' Call only after grpHeader, TabControl and grpBottom have been created; until then these

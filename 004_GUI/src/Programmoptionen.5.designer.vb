@@ -1,5 +1,5 @@
 Partial Class Programmoptionen
-    Inherits System.Windows.Forms.UserControl
+    Inherits Programmoptionen_Basis
 
     Friend WithEvents SY7x1 As Infragistics.Win.UltraWinEditors.UltraComboEditor
     Friend WithEvents UltraLabel76 As Infragistics.Win.Misc.UltraLabel

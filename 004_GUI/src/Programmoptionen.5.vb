@@ -20,7 +20,7 @@ Imports GBO
 
 
 Partial Public Class Programmoptionen
-    Inherits System.Windows.Forms.UserControl
+    Inherits Programmoptionen_Basis
 
     ''' <summary>
     ''' Copies every control into its parameter group and writes each group with Code_schreiben

@@ -1,5 +1,5 @@
 Partial Class Programmoptionen
-    Inherits System.Windows.Forms.UserControl
+    Inherits Programmoptionen_Basis
 
     Friend WithEvents FB2x4 As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraLabel118 As Infragistics.Win.Misc.UltraLabel

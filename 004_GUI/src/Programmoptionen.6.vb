@@ -5,7 +5,7 @@ Imports VELLENIA.syFunktionen
 Imports VELLENIA.syKonstanten
 
 Partial Public Class Programmoptionen
-    Inherits System.Windows.Forms.UserControl
+    Inherits Programmoptionen_Basis
 
     Private Sub cmdExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExit.Click
         gCmdRC = "exit" : Me.Parent.Dispose()

@@ -1,5 +1,5 @@
 Partial Class Programmoptionen
-    Inherits System.Windows.Forms.UserControl
+    Inherits Programmoptionen_Basis
 
     Friend WithEvents cmdExit As Infragistics.Win.Misc.UltraButton
     Friend WithEvents cmdOK As Infragistics.Win.Misc.UltraButton

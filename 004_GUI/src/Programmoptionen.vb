@@ -3,7 +3,7 @@ Imports VELLENIA
 Imports GBL
 
 Partial Public Class Programmoptionen
-    Inherits System.Windows.Forms.UserControl
+    Inherits Programmoptionen_Basis
 
     ''' <summary>
     ''' This container is for components that are not controls. It stays Nothing unless something

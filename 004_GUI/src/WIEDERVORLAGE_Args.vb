@@ -2,7 +2,7 @@ Public Class WIEDERVORLAGE_Args
     Inherits System.EventArgs
     Protected mWIEDERVORLAGE As New GBO.WIEDERVORLAGE
 
-    Public Sub New(ByVal WIEDERVORLAGE As GBO.WIEDERVORLAGE)
+    Public Sub New(Optional ByVal WIEDERVORLAGE As GBO.WIEDERVORLAGE = Nothing)
         ' Replaces the default instance, so passing Nothing stores Nothing.
         mWIEDERVORLAGE = WIEDERVORLAGE
     End Sub

@@ -17,9 +17,6 @@ Imports System.Data.SqlClient
 Partial Public Class eMailversand
     Inherits System.Windows.Forms.UserControl
 
-    Private AdresseSELev As New Adresse_SEL_ADsube
-    Private GruppeSELev As New Gruppe_SEL_GRPbezeichnung
-    Private MivilorSELev As New eMailversand_Anhänge_FLR
     ''' <summary>
     ''' Each list gets its own DataTable instance, so rows added to one never show up in another.
     ''' Field initializers run before the constructor body, so the tables already exist when

@@ -242,7 +242,7 @@ Public Class TelefonMonitor
         If cName = "*EXIT*" Then
             TAPI_close()
         Else
-            A_BO.PelvetorLog(">  " & Trim(Programmoptionen.PARTAP.x2) & " " & cNummer, "TAPI")
+            A_BO.PelvetorLog(">  " & Trim(GBO.Programmoptionen.PARTAP.x2) & " " & cNummer, "TAPI")
 
             ' The file is deleted before dialing, and a failed delete is only traced, so the
             ' number is still dialed.
@@ -252,7 +252,7 @@ Public Class TelefonMonitor
                 Trace.WriteLine(ex.ToString)
             End Try
 
-            Systemfunktionen.TAPI3_wählen(Programmoptionen.PARTAP.x2, cNummer)
+            Systemfunktionen.TAPI3_wählen(GBO.Programmoptionen.PARTAP.x2, cNummer)
         End If
 
     End Sub

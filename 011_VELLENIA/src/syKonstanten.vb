@@ -26,6 +26,7 @@ Public Module syKonstanten
         eString = 0
         objString = 0
         otString = 0
+        [String] = 0
 
         DecType = 1
         DecimalType = 1
@@ -183,6 +184,9 @@ Public Module syKonstanten
 
 #Region "Programmoptionen"
     Public gDatfmt As String = "dd.MM.yyyy"
+    ' das leere Datum: nur spätere Daten gelten als gesetzt
+    Public Const NULL_DATE As Date = #1/1/1900#
+    Public gGebDatfmt As String = ""
     Public gMwStText As String = "Mehrwertsteuer"
     Public gMwStTextKurz As String = "MwSt"
     Public gMwStPosAnleger As Boolean = False
@@ -210,6 +214,7 @@ Public Module syKonstanten
     Public gCustOpt09 As String = ""
     Public gCustOpt10 As Decimal = 0
     Public gCustOpt11 As String = ""
+    Public gCustOpt13 As String = ""
     Public gCustOpt14 As String = ""
     Public gCustOpt15 As String = ""
     Public gCustOpt17 As String = ""

@@ -474,12 +474,6 @@ Namespace AGH2
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9221.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code")>  _
-    Public Delegate Sub dienstgeberAbfragenCompletedEventHandler(ByVal sender As Object, ByVal e As dienstgeberAbfragenCompletedEventArgs)
-    
-    '''<remarks/>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9221.0"),  _
-     System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.DesignerCategoryAttribute("code")>  _
     Public Class dienstgeberAbfragenCompletedEventArgs
         Inherits System.ComponentModel.AsyncCompletedEventArgs
         

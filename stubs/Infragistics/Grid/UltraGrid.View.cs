@@ -281,6 +281,7 @@ namespace Infragistics.Win.UltraWinGrid
 
         private void View_CellValuePushed(object sender, DataGridViewCellValueEventArgs e)
         {
+            if (quiet > 0 || rebuilding) return;   // a view rebuilt by the grid itself pushes no user input
             var cell = CellAt(e.RowIndex, e.ColumnIndex);
             if (cell == null) return;
             object value = e.Value;

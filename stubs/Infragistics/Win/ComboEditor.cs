@@ -249,6 +249,8 @@ namespace Infragistics.Win.UltraWinEditors
                     return;
                 }
                 var item = Items.Find(value);
+                if (item == null)   // a text that is no display text selects the item with that data value (TOP_DTL sets codes)
+                    foreach (ValueListItem i in Items) if (Convert.ToString(i.DataValue) == value) { item = i; break; }
                 if (item != null) SelectValue(item.DataValue);
                 else if (value == "") SelectValue(null);
                 else

@@ -79,6 +79,7 @@ namespace Infragistics.Win.Misc
             }
         }
         public Size ImageSize { get; set; }
+        public new Size Padding { get; set; }
         public DefaultableBoolean UseOsThemes { get; set; }
         public bool UseAppStyling { get; set; } = true;
         public void BeginInit() { }
