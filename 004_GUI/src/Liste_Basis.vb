@@ -121,7 +121,6 @@ Public Class Liste_Basis
             UltraGrid1.DisplayLayout.Override.HeaderAppearance = gappGridHdr
             UltraGrid1.DisplayLayout.Override.HotTrackRowAppearance = gappGridRow
             grpHeader.Appearance = gAppBottom
-            lLaden = False
             Dim ziel As Infragistics.Win.UltraWinGrid.UltraGridRow = Nothing
             If nSpalte <> "" Then
                 For Each r As Infragistics.Win.UltraWinGrid.UltraGridRow In UltraGrid1.Rows

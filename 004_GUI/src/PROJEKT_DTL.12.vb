@@ -29,7 +29,7 @@ Partial Public Class PROJEKT_DTL
     ''' False, without any message, when there are no quarter rows, txtPJlq is 0, or the user
     ''' cancels the unit-count prompt.
     ''' </summary>
-    Private Function Liquidität_Berechnen(ByVal nPruef As Boolean) As Boolean
+    Friend Function Liquidität_Berechnen(ByVal nPruef As Boolean) As Boolean
 
         'Liquidität berechnen und Übernehmen in den Projekt-Liquiditäten
 

@@ -96,4 +96,15 @@ Partial Public Class Top_LST_TOPprojektnr
         MyBase.Dispose(disposing)
     End Sub
 
+    ''' <summary>Schreibt den Verkaufsstatus der Einheit, deren Status-Eintrag sich geändert hat (TOP_STATUS_Args), in ihre Zeile.</summary>
+    Public Sub UpdateStatusInView(ByVal e As System.EventArgs)
+        Dim st As GBO.TOP_STATUS = CType(e, TOP_STATUS_Args).TOP_STATUS_Get
+        If st Is Nothing Then Exit Sub
+        Dim t As GBO.TOPS = New GBO.TOPS().Read_TOPS(st.TSTprojektnr, st.TSTeinheitennr)
+        If t Is Nothing Then Exit Sub
+        For Each r As DataRow In dT.Rows
+            If r("Projekt") = st.TSTprojektnr AndAlso r("Einheit") = st.TSTeinheitennr Then r("Status") = A_BO.LadeCodebezeichnung("EHSTATUS", t.TOPehstatus, "A")
+        Next
+    End Sub
+
 End Class

@@ -124,7 +124,7 @@ Public Module syKonstanten
 #End Region
 
 #Region "Benutzer, Firma, Lizenz"
-    Public gWinUser As String = Environment.UserName
+    Public gWinUser As String = ""
     Public gPassword As Boolean = False
     Public gFirma As Long = 0
     Public gFirma1 As String = ""

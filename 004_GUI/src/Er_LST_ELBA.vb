@@ -1,0 +1,54 @@
+Imports GBO
+Imports VELLENIA.syKonstanten
+
+''' <summary>
+''' Die freigegebenen Eingangsrechnungen zur Zahlung über Electronic Banking: eines Projekts
+''' (0: aller Projekte), fällig von nVon bis nBis, mit Status "O" nur die noch nicht überwiesenen.
+''' Suche in Unternehmer und Rechnungsnummer; Ändern (auch Doppelklick) öffnet die Rechnung.
+''' </summary>
+Public Class Er_LST_ELBA
+    Inherits Liste_Basis
+
+    Private lProjektnr As Long
+    Private lOffen As Boolean
+    Private lVon As Date
+    Private lBis As Date
+
+    Public Sub New()
+        MyBase.New(New String() {"Ändern", "Export", "Spalten", "Filter löschen", "Aktualisieren"})
+    End Sub
+
+    Public Sub Er_LST_ELBA_show(ByVal nProjektnr As Long, ByVal nStatus As String, ByVal nVon As Date, ByVal nBis As Date)
+        gSec = A_BO.GetSecurity(gWinUser, "USRberelba")
+        If gSec = "0" Then Exit Sub
+        lProjektnr = nProjektnr
+        lOffen = (nStatus = "O")
+        lVon = nVon
+        lBis = nBis
+        Liste_laden()
+    End Sub
+
+    Protected Overrides Function Laden(ByVal nSuche As String) As DataTable
+        Return Abfrage("SELECT CONCAT(E.ERwvnr, '/', E.ERposnr) AS _Schlüssel, E.ERwvnr AS Werkvertrag, E.ERposnr AS Rechnung, E.ERprojektnr AS Projekt," &
+                       " A.ADsube AS Unternehmer, E.ERerechnungsnr AS Rechnungsnr, E.ERdatum AS Datum, E.ERfaellig2 AS FälligSkonto, E.ERfaellig AS Fällig," &
+                       " E.ERwcode AS WCD, E.ERbrutto2 + E.ERnavs AS Brutto, E.ERzahlbetrag AS Zahlbetrag, A.ADbankiban AS IBAN, A.ADbankbic AS BIC," &
+                       " E.ERebDatum AS Überwiesen, E.ERfbUser AS Freigabe FROM ER E LEFT JOIN ADRESSE A ON A.ADadnr = E.ERadnr" &
+                       " WHERE (E.ERloek IS NULL OR E.ERloek <> '*') AND E.ERfbStatus = '2' AND (? = 0 OR E.ERprojektnr = ?)" &
+                       " AND (? = 0 OR COALESCE(E.ERebStatus, '') <> '1') AND E.ERfaellig >= ? AND E.ERfaellig <= ?" &
+                       " AND (COALESCE(A.ADsube, '') LIKE ? OR E.ERerechnungsnr LIKE ?) ORDER BY E.ERfaellig, A.ADsube",
+                       lProjektnr, lProjektnr, If(lOffen, 1, 0), lVon, lBis, Muster(nSuche), Muster(nSuche))
+    End Function
+
+    Protected Overrides Sub Ändern(ByVal nRow As DataRow)
+        Dim oER As ER = New ER().Read_ER(CLng(nRow("Werkvertrag")), CLng(nRow("Rechnung")))
+        If oER Is Nothing Then Exit Sub
+        Dim frm As New FormWindow
+        Dim dtl As New Er_DTL
+        dtl.ER_DTL_show("", New ER_Args(oER), oER.ERprojektnr, oER.ERwvnr)
+        frm.Controls.Add(dtl)
+        frm.Text = If(A_BO.GetSecurity(gWinUser, "ER") = "1", "   Anzeige", "   Ändern")
+        frm.ShowDialog()
+        frm.Dispose()
+        If gCmdRC = "ok" Then Liste_laden("_Schlüssel", nRow("_Schlüssel"))
+    End Sub
+End Class
