@@ -303,11 +303,11 @@ ErrorHandler:
         txtARKfaellig.SelectAll()
     End Sub
     '========================================================================
-    Private Sub txtARKdatbezahlt_GotFocus(sender As Object, e As System.EventArgs)
+    Private Sub txtARKdatbezahlt_GotFocus(sender As Object, e As System.EventArgs) Handles txtARKdatbezahlt.GotFocus
         txtARKdatbezahlt.SelectAll()
     End Sub
     '========================================================================
-    Private Sub txtARKmahndatum_GotFocus(sender As Object, e As System.EventArgs)
+    Private Sub txtARKmahndatum_GotFocus(sender As Object, e As System.EventArgs) Handles txtARKmahndatum.GotFocus
         txtARKmahndatum.SelectAll()
     End Sub
     '========================================================================
@@ -315,7 +315,7 @@ ErrorHandler:
         txtARKarechnungsnr.SelectAll()
     End Sub
     '========================================================================
-    Private Sub txtARKvertragsnr_GotFocus(sender As Object, e As System.EventArgs)
+    Private Sub txtARKvertragsnr_GotFocus(sender As Object, e As System.EventArgs) Handles txtARKvertragsnr.GotFocus
         txtARKvertragsnr.SelectAll()
     End Sub
     '========================================================================
@@ -323,7 +323,7 @@ ErrorHandler:
         txtARKadnr.SelectAll()
     End Sub
     '========================================================================
-    Private Sub txtARKadnr2_GotFocus(sender As Object, e As System.EventArgs)
+    Private Sub txtARKadnr2_GotFocus(sender As Object, e As System.EventArgs) Handles txtARKadnr2.GotFocus
         txtARKadnr2.SelectAll()
     End Sub
     '========================================================================
@@ -347,11 +347,11 @@ ErrorHandler:
         txtARKbrutto.SelectAll()
     End Sub
     '========================================================================
-    Private Sub txtARKbezahlt_GotFocus(sender As Object, e As System.EventArgs)
+    Private Sub txtARKbezahlt_GotFocus(sender As Object, e As System.EventArgs) Handles txtARKbezahlt.GotFocus
         txtARKbezahlt.SelectAll()
     End Sub
     '========================================================================
-    Private Sub txtARKoffen_GotFocus(sender As Object, e As System.EventArgs)
+    Private Sub txtARKoffen_GotFocus(sender As Object, e As System.EventArgs) Handles txtARKoffen.GotFocus
         txtARKoffen.SelectAll()
     End Sub
     '========================================================================

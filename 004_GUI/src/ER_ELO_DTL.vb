@@ -602,7 +602,7 @@ Public Class ER_ELO_DTL
 
     End Sub
 
-    Private Sub txtELOadnr_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtELOadnr_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtELOadnr.KeyDown
         If e.KeyValue <> "48" And e.KeyValue <> "96" And Programmoptionen.PARSY9.z1 = 0 Then
             e.SuppressKeyPress = True
         End If

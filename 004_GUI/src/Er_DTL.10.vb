@@ -120,7 +120,7 @@ Partial Public Class Er_DTL
         If LoadData = True Then Call Faelligkeit_berechnen(sender, e)
     End Sub
 
-    Private Sub txtERgeprueftam_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub txtERgeprueftam_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtERgeprueftam.ValueChanged
         If LoadData = False Then Exit Sub
         ' While set, txtERgeprueft_ValueChanged does nothing, so the checker filled in here is not
         ' copied on to txtERfbUser2.
@@ -139,11 +139,11 @@ Partial Public Class Er_DTL
         ERgeprueftamChanged = False
     End Sub
 
-    Private Sub txtERgeprueftam_Leave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub txtERgeprueftam_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles txtERgeprueftam.Leave
         If LoadData = True Then Call Faelligkeit_berechnen(sender, e)
     End Sub
 
-    Private Sub txtERgeprueft_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub txtERgeprueft_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtERgeprueft.ValueChanged
         If LoadData = False Or ERgeprueftamChanged = True Then Exit Sub
         ' Copies the checker only into an empty field, and not when option PARKM3.x5 is "N".
         If txtERfbUser2.Text = "" And Programmoptionen.PARKM3.x5 <> "N" Then

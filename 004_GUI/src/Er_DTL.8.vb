@@ -207,10 +207,10 @@ Partial Public Class Er_DTL
     Private Sub txtERfaellig_GotFocus(sender As Object, e As System.EventArgs) Handles txtERfaellig.GotFocus
         txtERfaellig.SelectAll()
     End Sub
-    Private Sub txtERfbDatum2_GotFocus(sender As Object, e As System.EventArgs)
+    Private Sub txtERfbDatum2_GotFocus(sender As Object, e As System.EventArgs) Handles txtERfbDatum2.GotFocus
         txtERfbDatum2.SelectAll()
     End Sub
-    Private Sub txtERgeprueftam_GotFocus(sender As Object, e As System.EventArgs)
+    Private Sub txtERgeprueftam_GotFocus(sender As Object, e As System.EventArgs) Handles txtERgeprueftam.GotFocus
         txtERgeprueftam.SelectAll()
     End Sub
     Private Sub txtERfreidat_GotFocus(sender As Object, e As System.EventArgs) Handles txtERfreidat.GotFocus

@@ -286,97 +286,97 @@ Fehler:
     End Sub
     Private Sub txtGEWvs_netto_GotFocus( _
         ByVal sender As System.Object, _
-        ByVal e As System.EventArgs)
+        ByVal e As System.EventArgs) Handles txtGEWvs_netto.GotFocus
         ' Alles markieren
         txtGEWvs_netto.SelectAll()
     End Sub
     Private Sub txtGEWpr_netto_GotFocus( _
          ByVal sender As System.Object, _
-         ByVal e As System.EventArgs)
+         ByVal e As System.EventArgs) Handles txtGEWpr_netto.GotFocus
         ' Alles markieren
         txtGEWpr_netto.SelectAll()
     End Sub
     Private Sub txtGEWre_netto_GotFocus( _
          ByVal sender As System.Object, _
-         ByVal e As System.EventArgs)
+         ByVal e As System.EventArgs) Handles txtGEWre_netto.GotFocus
         ' Alles markieren
         txtGEWre_netto.SelectAll()
     End Sub
     Private Sub txtGEWza_netto_GotFocus( _
          ByVal sender As System.Object, _
-         ByVal e As System.EventArgs)
+         ByVal e As System.EventArgs) Handles txtGEWza_netto.GotFocus
         ' Alles markieren
         txtGEWza_netto.SelectAll()
     End Sub
     Private Sub txtGEWka_ust_GotFocus( _
        ByVal sender As System.Object, _
-       ByVal e As System.EventArgs)
+       ByVal e As System.EventArgs) Handles txtGEWka_ust.GotFocus
         ' Alles markieren
         txtGEWka_ust.SelectAll()
     End Sub
     Private Sub txtGEWks_ust_GotFocus( _
         ByVal sender As System.Object, _
-        ByVal e As System.EventArgs)
+        ByVal e As System.EventArgs) Handles txtGEWks_ust.GotFocus
         ' Alles markieren
         txtGEWks_ust.SelectAll()
     End Sub
     Private Sub txtGEWvs_ust_GotFocus( _
        ByVal sender As System.Object, _
-       ByVal e As System.EventArgs)
+       ByVal e As System.EventArgs) Handles txtGEWvs_ust.GotFocus
         ' Alles markieren
         txtGEWvs_ust.SelectAll()
     End Sub
     Private Sub txtGEWpr_ust_GotFocus( _
          ByVal sender As System.Object, _
-         ByVal e As System.EventArgs)
+         ByVal e As System.EventArgs) Handles txtGEWpr_ust.GotFocus
         ' Alles markieren
         txtGEWpr_ust.SelectAll()
     End Sub
     Private Sub txtGEWre_ust_GotFocus( _
          ByVal sender As System.Object, _
-         ByVal e As System.EventArgs)
+         ByVal e As System.EventArgs) Handles txtGEWre_ust.GotFocus
         ' Alles markieren
         txtGEWre_ust.SelectAll()
     End Sub
     Private Sub txtGEWza_ust_GotFocus( _
         ByVal sender As System.Object, _
-        ByVal e As System.EventArgs)
+        ByVal e As System.EventArgs) Handles txtGEWza_ust.GotFocus
         ' Alles markieren
         txtGEWza_ust.SelectAll()
     End Sub
     Private Sub txtGEWka_brutto_GotFocus( _
         ByVal sender As System.Object, _
-        ByVal e As System.EventArgs)
+        ByVal e As System.EventArgs) Handles txtGEWka_brutto.GotFocus
         ' Alles markieren
         txtGEWka_brutto.SelectAll()
     End Sub
     Private Sub txtGEWks_brutto_GotFocus( _
        ByVal sender As System.Object, _
-       ByVal e As System.EventArgs)
+       ByVal e As System.EventArgs) Handles txtGEWks_brutto.GotFocus
         ' Alles markieren
         txtGEWks_brutto.SelectAll()
     End Sub
     Private Sub txtGEWvs_brutto_GotFocus( _
         ByVal sender As System.Object, _
-        ByVal e As System.EventArgs)
+        ByVal e As System.EventArgs) Handles txtGEWvs_brutto.GotFocus
         ' Alles markieren
         txtGEWvs_brutto.SelectAll()
     End Sub
     Private Sub txtGEWpr_brutto_GotFocus( _
          ByVal sender As System.Object, _
-         ByVal e As System.EventArgs)
+         ByVal e As System.EventArgs) Handles txtGEWpr_brutto.GotFocus
         ' Alles markieren
         txtGEWpr_brutto.SelectAll()
     End Sub
     Private Sub txtGEWre_brutto_GotFocus( _
          ByVal sender As System.Object, _
-         ByVal e As System.EventArgs)
+         ByVal e As System.EventArgs) Handles txtGEWre_brutto.GotFocus
         ' Alles markieren
         txtGEWre_brutto.SelectAll()
     End Sub
     Private Sub txtGEWza_brutto_GotFocus( _
         ByVal sender As System.Object, _
-        ByVal e As System.EventArgs)
+        ByVal e As System.EventArgs) Handles txtGEWza_brutto.GotFocus
         ' Alles markieren
         txtGEWza_brutto.SelectAll()
     End Sub
@@ -394,7 +394,7 @@ Fehler:
     End Sub
     Private Sub txtGEWps_netto_GotFocus( _
     ByVal sender As System.Object, _
-    ByVal e As System.EventArgs)
+    ByVal e As System.EventArgs) Handles txtGEWps_netto.GotFocus
         ' Alles markieren
         txtGEWps_netto.SelectAll()
     End Sub

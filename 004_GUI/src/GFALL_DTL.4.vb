@@ -148,7 +148,7 @@ Partial Public Class GFALL_DTL
     End Function
 
 
-    Private Sub TxtXXXbenutzer_EditorButtonClick(sender As Object, e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs)
+    Private Sub TxtXXXbenutzer_EditorButtonClick(sender As Object, e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles TxtXXXbenutzer.EditorButtonClick
 
         VELLENIA.syKonstanten.gMousePosX = MousePosition.X
         VELLENIA.syKonstanten.gMousePosY = MousePosition.Y
@@ -290,7 +290,7 @@ Partial Public Class GFALL_DTL
         TxtGFdatum.SelectAll()
     End Sub
 
-    Private Sub txtGFwvdatum_GotFocus(sender As Object, e As System.EventArgs)
+    Private Sub txtGFwvdatum_GotFocus(sender As Object, e As System.EventArgs) Handles TxtGFwvdatum.GotFocus
         Me.TxtGFwvdatum.SelectAll()
     End Sub
 
@@ -299,7 +299,7 @@ Partial Public Class GFALL_DTL
         Me.TxtGFgfnummer.SelectAll()
     End Sub
 
-    Private Sub txtGFgfvorlagenr_GotFocus(sender As Object, e As System.EventArgs)
+    Private Sub txtGFgfvorlagenr_GotFocus(sender As Object, e As System.EventArgs) Handles TxtGFgfvorlagenr.GotFocus
         Me.TxtGFgfvorlagenr.SelectAll()
     End Sub
     Private Sub txtGFkvertragsnr_GotFocus(sender As Object, e As System.EventArgs) Handles TxtGFkvertragsnr.GotFocus
@@ -308,7 +308,7 @@ Partial Public Class GFALL_DTL
     Private Sub txtGFmvertragsnr_GotFocus(sender As Object, e As System.EventArgs) Handles txtGFmvertragsnr.GotFocus
         Me.txtGFmvertragsnr.SelectAll()
     End Sub
-    Private Sub txtGFwvertragsnr_GotFocus(sender As Object, e As System.EventArgs)
+    Private Sub txtGFwvertragsnr_GotFocus(sender As Object, e As System.EventArgs) Handles TxtGFwvertragsnr.GotFocus
         Me.TxtGFwvertragsnr.SelectAll()
     End Sub
     Private Sub TxtGFprojektnr_GotFocus(sender As Object, e As System.EventArgs) Handles TxtGFprojektnr.GotFocus

@@ -7,13 +7,13 @@ Partial Public Class KVERTRAG_DTL_GU
    '*****************************************************************************************
    '*                      GRUNDBUCHZEILE SELECTIEREN IM FOCUS
    '*****************************************************************************************
-   Private Sub txtKVKgrundbuch_GotFocus(sender As Object, e As EventArgs)
+   Private Sub txtKVKgrundbuch_GotFocus(sender As Object, e As EventArgs) Handles txtKVKgrundbuch.GotFocus
       txtKVKgrundbuch.SelectAll()
    End Sub
    '*****************************************************************************************
    '*                      UEBERGABE SELECTIEREN IM FOCUS
    '*****************************************************************************************
-   Private Sub txtKVKuebergabe_GotFocus(sender As Object, e As EventArgs)
+   Private Sub txtKVKuebergabe_GotFocus(sender As Object, e As EventArgs) Handles txtKVKuebergabe.GotFocus
       txtKVKuebergabe.SelectAll()
    End Sub
    '*****************************************************************************************

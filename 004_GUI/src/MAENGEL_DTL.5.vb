@@ -258,7 +258,7 @@ Partial Public Class MAENGEL_DTL
 
   '##############################################################################
   ' BENUTZER AUSWAHL - MAILTO
-  Private Sub txtMNGmailto_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs)
+  Private Sub txtMNGmailto_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtMNGmailto.EditorButtonClick
     gMousePosX = MousePosition.X
     gMousePosY = MousePosition.Y
 

@@ -243,7 +243,7 @@ Partial Public Class MAENGEL_DTLa
         If Len(ws.ErgUSRbenutzer) <> 0 Then txtMNGvszust.Text = ws.ErgUSRbenutzer
     End Sub
 
-    Private Sub txtMNGmailto_EditorButtonClick(ByVal sender As Object, ByVal e As EditorButtonEventArgs)
+    Private Sub txtMNGmailto_EditorButtonClick(ByVal sender As Object, ByVal e As EditorButtonEventArgs) Handles txtMNGmailto.EditorButtonClick
         gMousePosX = MousePosition.X
         gMousePosY = MousePosition.Y
         Dim ws As New Benutzer_SEL_USRname_show("")

@@ -36,12 +36,12 @@ Partial Public Class MAENGEL_DTLa
         End If
     End Sub
 
-    Private Sub txtMNGfd6_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub txtMNGfd6_ValueChanged(sender As Object, e As EventArgs) Handles txtMNGfd6.ValueChanged
         ' Mirrors the date into the acceptance date.
         TxtMNGabnahmedatum.Value = txtMNGfd6.Value
     End Sub
 
-    Private Sub txtMNGfu6_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub txtMNGfu6_ValueChanged(sender As Object, e As EventArgs) Handles txtMNGfu6.ValueChanged
         txtMNGabnahme_von.Text = txtMNGfu6.Text
 
     End Sub

@@ -68,13 +68,13 @@ Partial Public Class MIVILOR_DTL
 	Private Sub txtSTstoreid_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSTstoreid.GotFocus
 		TxtSTstoreid.SelectAll()
 	End Sub
-	Private Sub txtSThnr_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub txtSThnr_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSThnr.GotFocus
 		TxtSThnr.SelectAll()
 	End Sub
-	Private Sub txtSTfilesize_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub txtSTfilesize_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSTfilesize.GotFocus
 		TxtSTfilesize.SelectAll()
 	End Sub
-	Private Sub txtSTrevision_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub txtSTrevision_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSTrevision.GotFocus
 		TxtSTrevision.SelectAll()
 	End Sub
 

@@ -276,10 +276,10 @@ Partial Public Class Mvertrag_DTL
     Private Sub txtMVKvpitoleranz_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMVKvpitoleranz.GotFocus
         txtMVKvpitoleranz.SelectAll()
     End Sub
-    Private Sub txtMVKindexanp1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtMVKindexanp1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMVKindexanp1.GotFocus
         txtMVKindexanp1.SelectAll()
     End Sub
-    Private Sub txtMVKindexanp2_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtMVKindexanp2_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMVKindexanp2.GotFocus
         txtMVKindexanp2.SelectAll()
     End Sub
     Private Sub txtMVKlaufzeit_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMVKlaufzeit.GotFocus

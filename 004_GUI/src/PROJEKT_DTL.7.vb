@@ -61,7 +61,7 @@ Partial Public Class PROJEKT_DTL
         txtPJmwstproz.SelectAll()
     End Sub
 
-    Private Sub txtPJsollzins_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPJsollzins_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPJsollzins.GotFocus
         txtPJsollzins.SelectAll()
     End Sub
 

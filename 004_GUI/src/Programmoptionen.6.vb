@@ -135,7 +135,7 @@ Partial Public Class Programmoptionen
 
 #Region "Projektadressen generieren"
     '================================================================================
-    Private Sub cmdProjektadressen_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub cmdProjektadressen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdProjektadressen.Click
         '================================================================================
         Dim vbjn As MsgBoxResult, i As Long, WVL As WVERTRAGListe, WV As WVERTRAG, anz As Long
 
@@ -163,7 +163,7 @@ Partial Public Class Programmoptionen
 
 #Region "Eigenablage AMS einrichten"
     '================================================================================
-    Private Sub KM2x3_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub KM2x3_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KM2x3.ValueChanged
         '================================================================================
 
         If KM2x3.SelectedItem.DataValue <> "N" Then

@@ -293,15 +293,15 @@ l0:
         txtTOPprojektnr.SelectAll()
     End Sub
 
-    Private Sub txtTOPzimmer_GotFocus(sender As Object, e As EventArgs)
+    Private Sub txtTOPzimmer_GotFocus(sender As Object, e As EventArgs) Handles txtTOPzimmer.GotFocus
         txtTOPzimmer.SelectAll()
     End Sub
 
-    Private Sub txtTOPnutzwert_GotFocus(sender As Object, e As EventArgs)
+    Private Sub txtTOPnutzwert_GotFocus(sender As Object, e As EventArgs) Handles txtTOPnutzwert.GotFocus
         txtTOPnutzwert.SelectAll()
     End Sub
 
-    Private Sub txtTOPgrundbuchsanteil_GotFocus(sender As Object, e As EventArgs)
+    Private Sub txtTOPgrundbuchsanteil_GotFocus(sender As Object, e As EventArgs) Handles txtTOPgrundbuchsanteil.GotFocus
         txtTOPgrundbuchsanteil.SelectAll()
     End Sub
 
