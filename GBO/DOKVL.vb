@@ -39,8 +39,8 @@ End Class
 Public Class DOKVLListe
     Private mListe As New List(Of DOKVL)
 
-    Public Sub Load_DOKVL_Liste(ByVal nLimit As String, ByVal nWhere As String)
-        mListe = Lesen(Of DOKVL)(gCnn, "SELECT " & nLimit & " * FROM DOKVL " & nWhere, "DOKVL")
+    Public Sub Load_DOKVL_Liste(ByVal nLimit As String, ByVal nWhere As String, ByVal ParamArray nWerte() As Object)
+        mListe = Lesen(Of DOKVL)(gCnn, "SELECT " & nLimit & " * FROM DOKVL " & nWhere, "DOKVL", nWerte)
     End Sub
 
     Public ReadOnly Property Count_DOKVL As Long

@@ -28,6 +28,16 @@ Partial Public Class KVERTRAG_DTL
             Länderversion = rPJ.PJland
             lblHeader.Text = "Kaufvertrag » " & mRec.KVKvertragsnr & " «"
 
+            ' Dokumentenvorlagen des Projekts (wie im Werkvertrag): bei mehreren ein Menüeintrag je Vorlage
+            dlKV.Load_DOKVL_Liste("", "WHERE DVLprojektnr = ? AND DVLbereich LIKE 'KV%' ORDER BY DVLbereich, DVLlfdnr", mRec.KVKprojektnr)
+            If dlKV.Count_DOKVL > 0 Then dxKV = 1
+            If dlKV.Count_DOKVL > 1 Then
+                cmdVertragNeu.MenuItems.Clear()
+                For j As Integer = 1 To dlKV.Count_DOKVL
+                    cmdVertragNeu.MenuItems.Add(dlKV.Get_DOKVL(j).DVLbezeichnung, New System.EventHandler(AddressOf cmdVertragNeu_Sub_Click))
+                Next
+            End If
+
             ' Code-Tabellen
             TxtKVKvertragsart.DataSource = A_BO.LadeCodetabelle("VERTRAGSART", "A")
             TxtKVKsteuertyp.DataSource = A_BO.LadeCodetabelle("STEUERTYP", "A")
