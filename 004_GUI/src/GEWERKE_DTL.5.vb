@@ -65,7 +65,7 @@ Partial Public Class GEWERKE_DTL
         Fertigstellung.DataSource = dt
         Fertigstellung.Refresh()
     End Sub
-    Private Sub Fertigstellung_BeforeRowUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CancelableRowEventArgs)
+    Private Sub Fertigstellung_BeforeRowUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CancelableRowEventArgs) Handles Fertigstellung.BeforeRowUpdate
         ' An empty date or one before 1900 is rejected, and a percentage of 0 counts as missing.
         If CheckDBNull(Fertigstellung.ActiveRow.Cells("Datum").Value, enumObjectType.DateType) < New DateTime(1900, 1, 1) Or CheckDBNull(Fertigstellung.ActiveRow.Cells("Datum").Value, enumObjectType.DateType) = Nothing Then
             MsgBox("Datum fehlt", , "Fertigstellung")
@@ -75,7 +75,7 @@ Partial Public Class GEWERKE_DTL
             e.Cancel = True
         End If
     End Sub
-    Private Sub Fertigstellung_AfterRowUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.RowEventArgs)
+    Private Sub Fertigstellung_AfterRowUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.RowEventArgs) Handles Fertigstellung.AfterRowUpdate
         Dim xGFS As New GBO.GEWFST
         If CheckDBNull(Fertigstellung.ActiveRow.Cells("Datum"), enumObjectType.DateType).Value.Day > 1 Then
             ' Moves the date back to the first of its month, e.g. the 17th minus 16 days gives the

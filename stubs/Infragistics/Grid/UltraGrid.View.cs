@@ -13,7 +13,8 @@ namespace Infragistics.Win.UltraWinGrid
 {
     public partial class UltraGrid
     {
-        private int quiet;
+        private int quiet, cellMove;
+        private bool refreshPending;
         private Point editCell = new Point(-1, -1);
         private bool cellActivationCancelled, colPosPending;
         private UltraGridColumn pendingPosColumn;
@@ -107,6 +108,13 @@ namespace Infragistics.Win.UltraWinGrid
         internal void RefreshView()
         {
             if (initializing || rebuilding || updateCount > 0) { layoutDirty = true; return; }
+            if (cellMove > 0 && IsHandleCreated)
+            {
+                // DataGridView is still moving its current cell: the view is rebuilt once the move has ended
+                layoutDirty = true;
+                if (!refreshPending) { refreshPending = true; BeginInvoke((Action)(() => { refreshPending = false; RefreshView(); })); }
+                return;
+            }
             layoutDirty = false;
             var band = DisplayLayout.FirstBand;
             var keepActive = activeRow;
@@ -367,7 +375,12 @@ namespace Infragistics.Win.UltraWinGrid
             var newCell = cur == null ? null : CellAt(cur.RowIndex, cur.ColumnIndex);
             if (newRow != activeRow)
             {
-                if (editingRow != null && editingRow != newRow) CommitRow(editingRow);
+                if (editingRow != null && editingRow != newRow)
+                {
+                    cellMove++;
+                    try { CommitRow(editingRow); }
+                    finally { cellMove--; }
+                }
                 if (newRow != null) BeforeRowActivate?.Invoke(this, new RowEventArgs(newRow));
                 activeRow = newRow;
                 if (newRow != null) AfterRowActivate?.Invoke(this, EventArgs.Empty);

@@ -460,6 +460,7 @@ namespace Infragistics.Win.UltraWinGrid
         {
             var values = new Dictionary<UltraGridColumn, object>(templateRow.unboundValues);
             values[column] = value;
+            var stayColumn = activeRow == templateRow && activeCell != null ? activeCell.Column : column;
             object item;
             rebuilding = true;
             try
@@ -485,9 +486,12 @@ namespace Infragistics.Win.UltraWinGrid
             RefreshView();
             if (row != null)
             {
+                // the new row counts as edited: leaving it raises BeforeRowUpdate and AfterRowUpdate
+                row.originalValues = new Dictionary<UltraGridColumn, object>();
+                editingRow = row;
                 AfterRowInsert?.Invoke(this, new RowEventArgs(row));
                 int r = viewRows.IndexOf(row);
-                if (r >= 0) MoveCurrentTo(r, viewColumns.IndexOf(column));
+                if (r >= 0) MoveCurrentTo(r, viewColumns.IndexOf(stayColumn));
             }
         }
 
@@ -598,7 +602,6 @@ namespace Infragistics.Win.UltraWinGrid
             var e = new CancelableRowEventArgs(row);
             BeforeRowUpdate?.Invoke(this, e);
             if (e.Cancel) return false;
-            row.originalValues = null;
             if (editingRow == row) editingRow = null;
             try
             {
@@ -611,6 +614,9 @@ namespace Infragistics.Win.UltraWinGrid
                 return false;
             }
             AfterRowUpdate?.Invoke(this, new RowEventArgs(row));
+            // OriginalValue answers the values from before the edit until AfterRowUpdate has run
+            row.originalValues = null;
+            if (editingRow == row) editingRow = null;
             InvalidateRow(row);
             footer.Invalidate();
             return true;

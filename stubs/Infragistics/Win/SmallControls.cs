@@ -269,7 +269,7 @@ namespace Infragistics.Win.UltraWinDataSource
     }
 
     /// <summary>An in-memory table that grids bind like any list (IListSource answers the table's view).</summary>
-    public class UltraDataSource : Component, IListSource
+    public class UltraDataSource : Component, IListSource, ISupportInitialize
     {
         readonly DataTable table = new DataTable("Band 0");
 
@@ -281,5 +281,7 @@ namespace Infragistics.Win.UltraWinDataSource
 
         bool IListSource.ContainsListCollection => false;
         IList IListSource.GetList() => table.DefaultView;
+        public void BeginInit() { }
+        public void EndInit() { }
     }
 }
