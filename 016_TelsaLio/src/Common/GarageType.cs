@@ -1,0 +1,27 @@
+namespace TelsaLio.Common
+{
+    using System.Xml.Serialization;
+    using System;
+
+    /// <remarks/>
+    [System.Xml.Serialization.XmlTypeAttribute(Namespace="http://rest.immobilienscout24.de/schema/common/1.0")]
+    [System.SerializableAttribute()]
+    [System.CodeDom.Compiler.GeneratedCodeAttribute("XmlSchemaClassGenerator", "2.0.214.0")]
+    public enum GarageType {
+        
+        /// <remarks/>
+        UNDERGROUND_GARAGE,
+        
+        /// <remarks/>
+        STREET_PARKING,
+        
+        /// <remarks/>
+        GARAGE,
+        
+        /// <remarks/>
+        CARPORT,
+        
+        /// <remarks/>
+        DUPLEX,
+    }
+}

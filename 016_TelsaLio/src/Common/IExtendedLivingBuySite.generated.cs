@@ -1,0 +1,15 @@
+namespace TelsaLio.Common
+{
+
+    /// <remarks/>
+    [System.CodeDom.Compiler.GeneratedCodeAttribute("XmlSchemaClassGenerator", "2.0.214.0")]
+    public interface IExtendedLivingBuySite
+    {
+
+        /// <remarks/>
+        CommercializationType CommercializationType { get; set; }
+
+        /// <remarks/>
+        System.Nullable<int> Tenancy { get; set; }
+    }
+}
