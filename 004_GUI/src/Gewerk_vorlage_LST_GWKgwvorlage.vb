@@ -48,8 +48,10 @@ Public Class Gewerk_vorlage_LST_GWKgwvorlage
     End Sub
 
     Protected Overrides Sub Werkzeug(ByVal nKey As String)
-        If nKey <> "Kopieren" OrElse UltraGrid1.ActiveRow Is Nothing Then Exit Sub
-        Dim vorlage As String = CStr(UltraGrid1.ActiveRow.Cells("Vorlage").Value)
+        If nKey <> "Kopieren" Then Exit Sub
+        Dim r As DataRow = Aktive_Zeile()
+        If r Is Nothing Then Exit Sub
+        Dim vorlage As String = CStr(r("Vorlage"))
         Dim cpy As New GEWERK_VORLAGE_CPY
         cpy.GEWERK_VORLAGE_CPY_show("", Vorlage_Args(vorlage))
         Zeigen(cpy, vorlage, "   Kopieren")

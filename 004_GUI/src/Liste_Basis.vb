@@ -160,7 +160,7 @@ Public Class Liste_Basis
         Return If(v Is Nothing, Nothing, v.Row)
     End Function
 
-    Private Function Aktive_Zeile() As DataRow
+    Protected Function Aktive_Zeile() As DataRow
         If UltraGrid1.ActiveRow Is Nothing Then
             MsgBox("Kein Datensatz ausgewählt", MsgBoxStyle.Critical, "Fehler in ToolBar")
             Return Nothing

@@ -68,11 +68,8 @@ Public Class Mvertrag_VS_LST_MVVmonat
     Protected Overrides Sub Werkzeug(ByVal nKey As String)
         Select Case nKey
             Case "Zahlungseingang"
-                If UltraGrid1.ActiveRow Is Nothing Then
-                    MsgBox("Kein Datensatz ausgewählt", MsgBoxStyle.Critical, "Fehler in ToolBar")
-                Else
-                    Ändern(CType(UltraGrid1.ActiveRow.ListObject, DataRowView).Row)
-                End If
+                Dim r As DataRow = Aktive_Zeile()
+                If r IsNot Nothing Then Ändern(r)
         End Select
     End Sub
 End Class
