@@ -131,10 +131,14 @@ CREATE TABLE CLOUD (
 -- Seed: the administrator who can sign on, the database version, the code tables the screens load
 -- and the default values of the invoices (*STD).
 INSERT INTO BENUTZER (USRbenutzer, USRname, USRkurzz, USRpassword, USRland, USRbereich, USRbereichStd, USRvertraulich,
+  USRabteilung, USRkategorie, USRdokklasse, USRpdf, USRwvctl, USRmailsubject, USRstyle, USRcontactFolder,
+  USRchdr1, USRchdr2, USRcgridh1, USRcgridh2, USRcgridr, USRcbot1, USRcbot2, USRctab1, USRctab2, USRctaba1, USRctaba2, USRctabc1, USRctabc2,
   USRbersystem, USRberbenutzer, USRberbasis, USRberadresse, USRbercrm, USRberkvertrag, USRberar, USRberprojekt,
   USRberwvertrag, USRberer, USRbermaengel, USRberelba, USRberERctl, USRberERfrei, USRbermietverwaltung,
   USRbersperreVK, USRbersperrePR, USRberdb1, USRberreport, USRberportal, USRbererbuch)
 VALUES ('pelvetor', 'Administrator', 'ADM', '', 'A', '0', '0', '0',
+  '0', '0', '', 'pdf', 'C', 'N', 'Pelvetor', '',
+  '-8743201', '-2562824', '-13538619', '-1', '-921630', '-8743201', '-2562824', '-8743201', '-8743201', '-8743201', '-16755485', '-16755485', '-1',
   '2', '2', '2', '2', '2', '2', '2', '2', '2', '2', '2', '2', '2', '2', '2', '2', '2', '2', '2', '2', '');
 
 INSERT INTO PGMUPDATE (UPDart, UPDversion, UPDaction, UPDfile, UPDfield1, UPDfield2) VALUES ('V', '0001', '', '', 1, '');
@@ -292,7 +296,7 @@ INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPsort, CTPtxt1, CTPtx
   ('FÄLLIGKEIT', '14', 'A', 1, '14 Tage', '', '', '', '', '', 14),
   ('FÄLLIGKEIT', '30', 'A', 2, '30 Tage', '', '', '', '', '', 30),
   ('BANKVERBINDUNG', '1', 'A', 1, 'Hausbank', '', '', '', '', '', 0),
-  ('DOKUMENTKLASSE', '0', 'A', 1, 'allgemein', '', '', '', '', '', 0),
+  ('DOKUMENTKLASSE', '0', 'A', 1, 'allgemein', 'NNN', '', '', '', '', 0),
   ('MVINDEX', 'VPI2020', 'A', 1, 'Verbraucherpreisindex 2020', '', '', '', '', '', 0),
   ('BINDUNG', '0', 'A', 1, 'keine', '', '', '', '', '', 0),
   ('VERKAUFSSTEUERUNG', '1', 'A', 1, 'Standard', '', '', '', '', '', 0),
@@ -2175,3 +2179,226 @@ CREATE TABLE EMLLOG (
   EMLfolder VARCHAR(255) DEFAULT '', EMLprojektnr BIGINT DEFAULT 0, EMLgfnummer BIGINT DEFAULT 0,
   EMLeruser VARCHAR(50) DEFAULT '', EMLerda DATETIME
 );
+
+-- ==== Seed of what the screens read (parts 002, 003, 004, 005) ====
+-- The code tables that the screens load (A_BO.LadeCodetabelle*, LadeCodebezeichnung*, LadeCodeNum1,
+-- LadeCodeMemo, Read_/Lade_CODE_POS, CODE_POS lists with CTPcodename = '...') and the value each
+-- new-record path presets (in brackets). * = rows added by this section, the others stand above.
+--   ABRUFART, ABRUFTYP (CodeText2 = Steuertyp, "ZA" only with PARVK1.x2 = "ZA"), ABRUFTYP_GU*,
+--   ABRUFTYP_IT* (country IT), ABTEILUNG ("0"), ABZUGSART* (A E H HB R S Z ZS 1; CodeText2 WV|ER),
+--   ADRESSHERKUNFT ("0", PARKMP.x4), AKTIVITÄTSART* (E N S D), ANREDE ("1"), ARBEITEN ("0" in the
+--   work contract, project address, defect), ARBEITEN_GRUPPE*, AUSFÜHRUNG* ("0" unit),
+--   BANKVERBINDUNG, BERECHNUNG* (GEWberechnung PAU PM2 PM3 PEH BK%), BERECHNUNGSBASIS* ("1" "3" "4"
+--   in the retention screens), BERECHTIGUNG, BEREICH* ("0" project, enquiry), BEZUGSGROESSE*
+--   ("1" "2" "4"), BINDUNG ("0"), CODEART* ("B" group), DOKUMENTGRUPPE* ("0"), DOKUMENTKLASSE
+--   ("0"; CodeText2 three J/N flags), EHSTATUS, EINHEITENART ("W"), ER_BARCODE* (standort: the
+--   first two digits of its barcode numbers; CodeText2 prefix, 3 printer, 4 label file under
+--   Report, 6 "J" = use that printer; CTPnum1 = last number), FAMILIENSTAND* ("0"), FINANZIERUNG*
+--   (first row, project), FINANZIERUNGKV* (trustee), FUNKTION ("0"), FÄLLIGKEIT (PARSTD.x2),
+--   GARANTIEART* ("E"; "GE" opens the EG tab of Haftbriefe), GARANTIEART-L* ("E"), GESCHOSS*
+--   ("0" unit), GEWGRUPPE, GEWGRUPPE_D, GEWSUMME, GEW_VARIANTE, GFALLKLASSE ("0"), GÜTERSTAND* and
+--   GÜTERSTAND_IT* ("0"), HAUPTGRUPPE ("0" group), KATEGORIE ("0"), KONTAKTART* (AD_CI kinds 001..006),
+--   KOSTENART*, LAND ("A"), MANDANT, MVINDEX, MWST (PARSTD.x1), MÄNGELART, MÄNGELSTATUS ("0"),
+--   MÄNGELZUSTÄNDIG, NACHTRAGSART*, OBJEKTART* ("K" unit), POSITIONSART* ("1" sales contract
+--   position, "V" GU), PROJEKTART* ("0" project; CodeText2 checks, CodeText3 "GU"), PROJEKTSTATUS,
+--   RAUM* ("0" defect), RECHNUNGSART, RECHNUNGSERMITTLUNG* (first row), RECHNUNGSTYP* (instant
+--   invoice; also read as "Rechnungstyp"), REGION ("0" added by the code), RENRKREIS* ("0" = none),
+--   REPORT1* REPORT2* REPORT3* (print lists of REPA, REPP, REPM: CodeText name, 2 report file under
+--   Report, 3 and 4 the twelve selection and input flags), SONSTFLAECHE ("0"), SORTIERUNG ("0"),
+--   SPRACHE ("0"), STAATSBÜRGERSCH* ("0"), STEUERTYP* ("1" "2" "3"), TITEL ("0"), TITELB* ("0"),
+--   VERKAUFSSTEUERUNG (first row), VERKÄUFER* ("0"), VERTRAGSART* ("1" sales contract, "2" GU),
+--   VERTRAULICH ("0"), VKSTATUS, VKSTATUS_ART, WEITERVERRECHNUNG*, WÄHRUNG ("EUR"), ZAHLUNGSTERMIN
+--   (PARVK3.x3), ZFORMAT* ZGATTUNG* ZMEDIUM* ZRUBRIK* ("0" campaign), ZUSATZINFO* ("0"),
+--   ZUSENDEKENNZEICHEN ("P" "H"); NUMBERS holds the record-id counters (A_BO.GetNewRecordID).
+-- Left without rows: they switch a feature on only when present, as the code reads them:
+--   VORLAGEN and VORLAGEN_xx (index EM1 EM2 LIB LIQ MGF MML MN2 MNG RE8 STB STI VOK ZF1..3: templates
+--   of optional documents and mails), VORLAGEN_RE8, TOPDOKUMENTE (tools of the unit list), PORTALE
+--   (property portals), EXPOSE (PDF text layout), the country tables NAME_xx (ANREDE_, ARBEITEN_,
+--   GEWGRUPPE_, ZAHLUNGSTERMIN_ ...: the code falls back to NAME), and the address's own fields
+--   (FLDREF with FLDcodeart).
+-- The program options: "*PAR" index XXX is Programmoptionen.PARXXX (x1..x6 = CTPtxt1..6, z1/z2 =
+-- CTPnum1/2, m1 = CTPmemo1), "*STD" index 1 is PARSTD (above). Read by the options screen PGMOPT
+-- and by SY1-9, VK0-6, KM1-9, KMP, PC1-5, FB1-2, PJA, PJ0, OL1, PLT, WWW, WWY, WWZ, TAP, MNG, ELB,
+-- IN1 in the screens. Each holds what the options screen shows for an empty value; a switch keeps
+-- the code's default (a "J" test gets "N", a "<> N" test "J"); a choice without one gets the
+-- screen's first offer (VK0.x1 "1", VK1.x1 "M", VK1.x2 "ZA", KM3.x3 "N", KM4.x1 "J", SY3/SY4
+-- date formats); SY2.x3 is the mail font, a font this machine has (fonts-dejavu).
+-- "*OPT" index CustOptNN sets gCustOptNN at start (A_BO.InitCodetabelle): the code's defaults.
+-- The user pelvetor holds what BENUTZER_DTL gives a new user (colours are the system colours that
+-- it takes, as Mono answers them) and the BENUTZER_OPT row that it writes for one.
+-- Templates (db/Vorlagen, copied into the firm's template folder Daten\Vorlagen): Brief.docx for the
+-- business-case template below, Kaufvertrag.docx (project area KV1), Mietindex.docx (MV1); the
+-- label Barcode.lbx and the reports *.rpt go to Report beside the program.
+
+INSERT INTO CODE (CTKcodename, CTKcodeart, CTKtxt1) VALUES
+  ('ABRUFTYP_GU', 'A', 'Bezeichnung'), ('ABRUFTYP_IT', 'A', 'Bezeichnung'), ('AKTIVITÄTSART', 'S', 'Bezeichnung'),
+  ('ARBEITEN_GRUPPE', 'A', 'Bezeichnung'), ('AUSFÜHRUNG', 'A', 'Bezeichnung'), ('BERECHNUNG', 'A', 'Bezeichnung'),
+  ('BEZUGSGROESSE', 'S', 'Bezeichnung'), ('DOKUMENTGRUPPE', 'A', 'Bezeichnung'), ('ER_BARCODE', 'A', 'Standort'),
+  ('FAMILIENSTAND', 'A', 'Bezeichnung'), ('FINANZIERUNG', 'A', 'Bezeichnung'), ('FINANZIERUNGKV', 'A', 'Bezeichnung'),
+  ('GARANTIEART', 'S', 'Bezeichnung'), ('GARANTIEART-L', 'S', 'Bezeichnung'), ('GÜTERSTAND', 'A', 'Bezeichnung'),
+  ('GÜTERSTAND_IT', 'A', 'Bezeichnung'), ('KONTAKTART', 'A', 'Bezeichnung'), ('KOSTENART', 'A', 'Bezeichnung'),
+  ('NACHTRAGSART', 'A', 'Bezeichnung'), ('OBJEKTART', 'S', 'Bezeichnung'), ('RECHNUNGSERMITTLUNG', 'S', 'Bezeichnung'),
+  ('RECHNUNGSTYP', 'S', 'Bezeichnung'), ('RENRKREIS', 'A', 'Bezeichnung'), ('REPORT1', 'S', 'Liste'),
+  ('REPORT2', 'S', 'Liste'), ('REPORT3', 'S', 'Liste'), ('STAATSBÜRGERSCH', 'A', 'Bezeichnung'),
+  ('TITELB', 'A', 'Bezeichnung'), ('VERKÄUFER', 'A', 'Bezeichnung'), ('VERTRAGSART', 'S', 'Bezeichnung'),
+  ('WEITERVERRECHNUNG', 'A', 'Bezeichnung'), ('ZFORMAT', 'A', 'Bezeichnung'), ('ZGATTUNG', 'A', 'Bezeichnung'),
+  ('ZMEDIUM', 'A', 'Bezeichnung'), ('ZRUBRIK', 'A', 'Bezeichnung'), ('ZUSATZINFO', 'A', 'Bezeichnung');
+
+INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPsort, CTPtxt1, CTPtxt2, CTPtxt3, CTPtxt4, CTPtxt5, CTPtxt6, CTPnum1) VALUES
+  ('ABRUFTYP_GU', 'AZ', 'A', 1, 'Anzahlung', '', '', '', '', '', 0),
+  ('ABRUFTYP_GU', 'TR', 'A', 2, 'Teilrechnung', '', '', '', '', '', 0),
+  ('ABRUFTYP_GU', 'SR', 'A', 3, 'Schlussrechnung', '', '', '', '', '', 0),
+  ('ABRUFTYP_IT', 'AZ', 'A', 1, 'Anzahlung', '', '', '', '', '', 0),
+  ('ABRUFTYP_IT', 'TR', 'A', 2, 'Teilrechnung', '', '', '', '', '', 0),
+  ('ABRUFTYP_IT', 'SR', 'A', 3, 'Schlussrechnung', '', '', '', '', '', 0),
+  ('ABZUGSART', 'A', 'A', 3, 'Abzug', 'WV|ER', '', '', '', '', 0),
+  ('ABZUGSART', 'E', 'A', 4, 'Einbehalt', 'WV|ER', '', '', '', '', 0),
+  ('ABZUGSART', 'H', 'A', 5, 'Haftrücklass', 'WV|ER', '', '', '', '', 0),
+  ('ABZUGSART', 'HB', 'A', 6, 'Haftungsbetrag', 'WV|ER', '', '', '', '', 0),
+  ('ABZUGSART', 'Z', 'A', 7, 'Zusatz', 'WV|ER', '', '', '', '', 0),
+  ('ABZUGSART', 'ZS', 'A', 8, 'Steuerrückbehalt', 'WV|ER', '', '', '', '', 0),
+  ('ABZUGSART', '1', 'A', 9, 'Leistungskorrektur', 'ER', '', '', '', '', 0),
+  ('AKTIVITÄTSART', 'E', 'S', 1, 'Brief (Word)', '', '', '', '', '', 0),
+  ('AKTIVITÄTSART', 'N', 'S', 2, 'Notiz', '', '', '', '', '', 0),
+  ('AKTIVITÄTSART', 'S', 'S', 3, 'Serienbrief', '', '', '', '', '', 0),
+  ('AKTIVITÄTSART', 'D', 'S', 4, 'Dokument', '', '', '', '', '', 0),
+  ('ARBEITEN_GRUPPE', '0', 'A', 1, 'allgemein', '', '', '', '', '', 0),
+  ('AUSFÜHRUNG', '0', 'A', 1, 'Standard', '', '', '', '', '', 0),
+  ('BERECHNUNG', 'PAU', 'A', 1, 'pauschal', '', '', '', '', '', 0),
+  ('BERECHNUNG', 'PM2', 'A', 2, 'je m²', '', '', '', '', '', 0),
+  ('BERECHNUNG', 'PM3', 'A', 3, 'je m³', '', '', '', '', '', 0),
+  ('BERECHNUNG', 'PEH', 'A', 4, 'je Einheit', '', '', '', '', '', 0),
+  ('BERECHNUNG', 'BK%', 'A', 5, '% der Baukosten', '', '', '', '', '', 0),
+  ('BERECHNUNGSBASIS', '1', 'A', 3, 'Auftragssumme', '', '', '', '', '', 0),
+  ('BERECHNUNGSBASIS', '3', 'A', 4, 'Rechnungsbetrag brutto', '', '', '', '', '', 0),
+  ('BERECHNUNGSBASIS', '4', 'A', 5, 'Zahlbetrag', '', '', '', '', '', 0),
+  ('BEREICH', '0', 'A', 0, 'ohne Bereich', '', '', '', '', '', 0),
+  ('BEZUGSGROESSE', '1', 'S', 1, 'Teilrechnungen', '', '', '', '', '', 0),
+  ('BEZUGSGROESSE', '2', 'S', 2, 'Schlussrechnung', '', '', '', '', '', 0),
+  ('BEZUGSGROESSE', '4', 'S', 3, 'alle Rechnungen', '', '', '', '', '', 0),
+  ('CODEART', 'B', 'S', 3, 'Benutzer', '', '', '', '', '', 0),
+  ('DOKUMENTGRUPPE', '0', 'A', 1, 'allgemein', '', '', '', '', '', 0),
+  ('ER_BARCODE', '10', 'A', 1, 'Zentrale', 'ER', '', 'Barcode.lbx', '', 'N', 1000000),
+  ('FAMILIENSTAND', '0', 'A', 1, 'keine Angabe', '', '', '', '', '', 0),
+  ('FAMILIENSTAND', '1', 'A', 2, 'ledig', '', '', '', '', '', 0),
+  ('FAMILIENSTAND', '2', 'A', 3, 'verheiratet', '', '', '', '', '', 0),
+  ('FINANZIERUNG', '0', 'A', 1, 'Eigenmittel', '', '', '', '', '', 0),
+  ('FINANZIERUNGKV', '0', 'A', 1, 'keine Angabe', '', '', '', '', '', 0),
+  ('FINANZIERUNGKV', 'EBG', 'A', 2, 'Eigenmittel mit Bankgarantie', '', '', '', '', '', 0),
+  ('GARANTIEART', 'E', 'S', 1, 'Bankgarantie', '', '', '', '', '', 0),
+  ('GARANTIEART', 'G', 'S', 2, 'Haftrücklassgarantie', '', '', '', '', '', 0),
+  ('GARANTIEART', 'GE', 'S', 3, 'Erfüllungsgarantie', '', '', '', '', '', 0),
+  ('GARANTIEART-L', 'E', 'S', 1, 'Erfüllungsgarantie', '', '', '', '', '', 0),
+  ('GARANTIEART-L', 'H', 'S', 2, 'Haftrücklassgarantie', '', '', '', '', '', 0),
+  ('GESCHOSS', '0', 'A', 0, 'keine Angabe', '', '', '', '', '', 0),
+  ('GÜTERSTAND', '0', 'A', 1, 'keine Angabe', '', '', '', '', '', 0),
+  ('GÜTERSTAND_IT', '0', 'A', 1, 'keine Angabe', '', '', '', '', '', 0),
+  ('KONTAKTART', '001', 'A', 1, 'Telefon', '', '', '', '', '', 0),
+  ('KONTAKTART', '003', 'A', 2, 'E-Mail 2', '', '', '', '', '', 0),
+  ('KOSTENART', '0', 'A', 1, 'Baukosten', '', '', '', '', '', 0),
+  ('NACHTRAGSART', '1', 'A', 1, 'Nachtrag', 'NT', '', '', '', '', 0),
+  ('OBJEKTART', 'K', 'S', 1, 'Kauf', '', '', '', '', '', 0),
+  ('OBJEKTART', 'M', 'S', 2, 'Miete', '', '', '', '', '', 0),
+  ('POSITIONSART', '1', 'A', 0, 'Kaufpreis', '', '', '', '', '', 0),
+  ('PROJEKTART', '0', 'A', 0, 'allgemein', '', '', '', '', '', 0),
+  ('RAUM', '0', 'A', 0, 'allgemein', '', '', '', '', '', 0),
+  ('RECHNUNGSERMITTLUNG', 'E', 'S', 1, 'Einzelrechnung', '', '', '', '', '', 0),
+  ('RECHNUNGSERMITTLUNG', 'A', 'S', 2, 'aufbauende Rechnung', '', '', '', '', '', 0),
+  ('RECHNUNGSTYP', 'R', 'S', 1, 'Rechnung', '', '', '', '', '', 0),
+  ('RECHNUNGSTYP', 'G', 'S', 2, 'Gutschrift', '', '', '', '', '', 0),
+  ('RENRKREIS', '0', 'A', 1, 'Standard', '', '', '', '', '', 0),
+  ('REPORT1', '01', 'S', 1, 'Adressliste', 'Adressliste', '000000000000', '000000000000', '', '', 0),
+  ('REPORT2', '01', 'S', 1, 'Projektliste', 'Projektliste', '100000000000', '000000000000', '', '', 0),
+  ('REPORT3', '01', 'S', 1, 'Mietvertragsliste', 'Mietvertragsliste', '000000000000', '000000000000', '', '', 0),
+  ('STAATSBÜRGERSCH', '0', 'A', 1, 'keine Angabe', '', '', '', '', '', 0),
+  ('STAATSBÜRGERSCH', 'A', 'A', 2, 'Österreich', '', '', '', '', '', 0),
+  ('STEUERTYP', '3', 'A', 3, 'Anleger brutto', 'brutto', '', '', '', '', 0),
+  ('TITELB', '0', 'A', 1, '', '', '', '', '', '', 0),
+  ('TITELB', '1', 'A', 2, 'MBA', '', '', '', '', '', 0),
+  ('VERKÄUFER', '0', 'A', 1, 'Bauträger', '', '', '', '', '', 0),
+  ('VERTRAGSART', '1', 'S', 1, 'Kaufvertrag', '', '', '', '', '', 0),
+  ('VERTRAGSART', '2', 'S', 2, 'GU-Auftrag', '', '', '', '', '', 0),
+  ('WEITERVERRECHNUNG', '1', 'A', 1, 'Weiterverrechnung', '', '', '', '', '', 0),
+  ('ZFORMAT', '0', 'A', 1, 'keine Angabe', '', '', '', '', '', 0),
+  ('ZGATTUNG', '0', 'A', 1, 'keine Angabe', '', '', '', '', '', 0),
+  ('ZMEDIUM', '0', 'A', 1, 'keine Angabe', '', '', '', '', '', 0),
+  ('ZRUBRIK', '0', 'A', 1, 'keine Angabe', '', '', '', '', '', 0),
+  ('ZUSATZINFO', '0', 'A', 1, 'keine', '', '', '', '', '', 0);
+
+INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPtxt1, CTPtxt2, CTPtxt3, CTPtxt4, CTPtxt5, CTPtxt6, CTPnum1, CTPnum2, CTPmemo1) VALUES
+  ('*PAR', 'SY1', 'S', 'N', '', 'N', 'N', 'J', 'N', 0, 0, ''),
+  ('*PAR', 'SY2', 'S', 'N', 'N', 'DejaVu Sans', 'N', 'N', 'J', 10, 0, ''),
+  ('*PAR', 'SY3', 'S', '0', 'N', 'N', 'dd.MM.yyyy', '', 'J', 0, 0, ''),
+  ('*PAR', 'SY4', 'S', 'dd.MM.yyyy', 'N', 'Mehrwertsteuer', 'N', 'N', '', 0, 0, ''),
+  ('*PAR', 'SY5', 'S', '', '', '', 'N', 'N', 'N', 0, 0, ''),
+  ('*PAR', 'SY6', 'S', 'N', 'N', 'N', 'N', 'N', 'J', 0, 0, ''),
+  ('*PAR', 'SY7', 'S', 'N', 'N', 'A', '', 'N', 'N', 0, 0, ''),
+  ('*PAR', 'SY8', 'S', 'N', 'N', 'N', 'A', 'N', 'N', 0, 0, ''),
+  ('*PAR', 'SY9', 'S', 'N', 'N', 'N', 'N', '', '', 0, 0, ''),
+  ('*PAR', 'VK0', 'S', '1', 'B', 'N', '0', 'N', '', 0, 0, ''),
+  ('*PAR', 'VK1', 'S', 'M', 'ZA', 'N', '', 'J', '', 0, 0, ''),
+  ('*PAR', 'VK2', 'S', '', '', '', '', '', '', 0, 0, ''),
+  ('*PAR', 'VK3', 'S', '', '', '01', '', '', '', 0, 0, ''),
+  ('*PAR', 'VK4', 'S', 'K', 'N', 'J', '0', '', '', 0, 0, ''),
+  ('*PAR', 'VK5', 'S', '', '', '', '', '', '', 0, 0, ''),
+  ('*PAR', 'VK6', 'S', '', 'E', 'N', 'N', 'N', 'V', 0, 0, 'N'),
+  ('*PAR', 'KM1', 'S', 'N', 'N', 'N', '1', 'J', '1', 0, 0, ''),
+  ('*PAR', 'KM2', 'S', 'N', 'N', 'N', 'N', 'N', 'C', 0, 0, ''),
+  ('*PAR', 'KM3', 'S', '0', '0', 'N', 'N', 'J', 'N', 0, 0, ''),
+  ('*PAR', 'KM4', 'S', 'J', 'N', 'N', 'N', 'J', 'N', 0, 0, ''),
+  ('*PAR', 'KM5', 'S', 'N', 'N', 'J', 'A', '', 'N', 0, 0, ''),
+  ('*PAR', 'KM6', 'S', 'N', 'N', 'N', 'N', 'N', 'J', 0, 0, ''),
+  ('*PAR', 'KM7', 'S', 'Detailbeschreibung-1', 'Detailbeschreibung-2', 'N', 'J', 'N', 'N', 0, 0, ''),
+  ('*PAR', 'KM8', 'S', 'Geprüfte Rechnungssumme', 'Anerkannte Rechnungssumme', 'Reduzierte Rechnungssumme', 'N', 'N', 'N', 0, 0, ''),
+  ('*PAR', 'KM9', 'S', '', '', '', '', '', 'N', 0, 0, ''),
+  ('*PAR', 'KMP', 'S', 'N', '', '', '0', '', '', 0, 0, ''),
+  ('*PAR', 'PC1', 'S', '0', '', 'A', '', '', '', 0, 0, ''),
+  ('*PAR', 'PC2', 'S', '', '', '', '', '', 'Projekt *P1*-*P2*: Neue / geänderte Pläne abrufbar', 0, 0, ''),
+  ('*PAR', 'PC3', 'S', '', '', 'N', '', '', '', 0, 0, ''),
+  ('*PAR', 'PC4', 'S', '', '', '', '', '', '', 0, 0, ''),
+  ('*PAR', 'PC5', 'S', '', '', '', '', '', '', 0, 0, ''),
+  ('*PAR', 'FB1', 'S', 'N', 'N', 'N', 'N', '', '', 0, 0, ''),
+  ('*PAR', 'FB2', 'S', '', 'N', '', '', '', '', 0, 0, ''),
+  ('*PAR', 'PJA', 'S', '', '', '', '', '', '', 0, 0, ''),
+  ('*PAR', 'PJ0', 'S', '', '', '', '', '', '', 0, 0, ''),
+  ('*PAR', 'OL1', 'S', 'N', 'N', 'N', 'N', '', '', 0, 0, ''),
+  ('*PAR', 'PLT', 'S', '', '', '', '', '', '', 0, 0, ''),
+  ('*PAR', 'WWW', 'S', '', '', '', '', 'A', '', 0, 0, ''),
+  ('*PAR', 'WWY', 'S', '', '', '', '', '', '', 0, 0, ''),
+  ('*PAR', 'WWZ', 'S', '', '', '', '', '', '', 0, 0, ''),
+  ('*PAR', 'TAP', 'S', 'N', '', '', 'N', '', '', 0, 0, ''),
+  ('*PAR', 'MNG', 'S', 'J', 'N', 'N', 'N', 'J', 'N', 0, 0, ''),
+  ('*PAR', 'ELB', 'S', '', 'C', '', '', '', '', 0, 0, ''),
+  ('*PAR', 'IN1', 'S', 'N', 'N', '', '', '', '', 0, 0, '');
+
+INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPtxt1, CTPnum1) VALUES
+  ('*OPT', 'CustOpt01', 'S', '', 0), ('*OPT', 'CustOpt02', 'S', '', 0), ('*OPT', 'CustOpt03', 'S', '', 0),
+  ('*OPT', 'CustOpt04', 'S', '', 0), ('*OPT', 'CustOpt05', 'S', '', 0), ('*OPT', 'CustOpt06', 'S', '', 0),
+  ('*OPT', 'CustOpt07', 'S', '', 0), ('*OPT', 'CustOpt08', 'S', '', 0), ('*OPT', 'CustOpt09', 'S', '', 0),
+  ('*OPT', 'CustOpt10', 'S', '', 0), ('*OPT', 'CustOpt11', 'S', '', 0), ('*OPT', 'CustOpt13', 'S', '', 0),
+  ('*OPT', 'CustOpt14', 'S', '', 0), ('*OPT', 'CustOpt15', 'S', '', 0), ('*OPT', 'CustOpt17', 'S', '', 0),
+  ('*OPT', 'CustOpt18', 'S', '', 0), ('*OPT', 'CustOpt19', 'S', '', 0), ('*OPT', 'CustOpt20', 'S', '', 0),
+  ('*OPT', 'CustOpt21', 'S', '', 0), ('*OPT', 'CustOpt22', 'S', '', 0), ('*OPT', 'CustOpt23', 'S', '', 0),
+  ('*OPT', 'CustOpt24', 'S', '', 0), ('*OPT', 'CustOpt25', 'S', '', 0), ('*OPT', 'CustOpt26', 'S', '', 0),
+  ('*OPT', 'CustOpt27', 'S', '', 0), ('*OPT', 'CustOpt28', 'S', '', 0), ('*OPT', 'CustOpt29', 'S', '', 0),
+  ('*OPT', 'CustOpt30', 'S', '', 0), ('*OPT', 'CustOpt31', 'S', '', 0), ('*OPT', 'CustOpt32', 'S', '', 0),
+  ('*OPT', 'CustOpt33', 'S', '', 0), ('*OPT', 'CustOpt34', 'S', '', 0), ('*OPT', 'CustOpt35', 'S', '', 0),
+  ('*OPT', 'CustOpt37', 'S', 'NN', 0), ('*OPT', 'CustOpt38', 'S', '', 0), ('*OPT', 'CustOpt40', 'S', '', 0),
+  ('*OPT', 'CustOpt41', 'S', '', 0), ('*OPT', 'CustOpt42', 'S', '', 0), ('*OPT', 'CustOpt44', 'S', '', 0),
+  ('*OPT', 'CustOpt45', 'S', '', 0), ('*OPT', 'CustOpt46', 'S', '', 0), ('*OPT', 'CustOpt51', 'S', '', 0);
+
+-- The settings BENUTZER_DTL writes for a new user.
+INSERT INTO BENUTZER_OPT (USObenutzer, USOcrm1, USOcrm2, USOcrm3, USOcrm4, USOcrm5, USOcrm6, USOvkm1, USOvkm2,
+  USOout1, USOout2, USOout3, USOout4, USOtap1, USOtap2, USOtap3, USOols1, USOols2, USOols3,
+  USOft01, USOft02, USOft03, USOft04, USOft05, USOft06, USOft07, USOft08, USOft09, USOft10, USOft11, USOft12)
+VALUES ('pelvetor', 'N', '', 'N', 'N', '', '3', '0', '0', 'N', 'N', 'N', '', 'N', 'N', 'N', 'L', 'N', '00',
+  '000', '000', '000', '000', '000', '000', '000', '000', '000', '000', '000', '000');
+
+-- A business-case template with its letter, retention template "none", the document folder tree.
+INSERT INTO GFALL_VORLAGE (GVLgfvorlagenr, GVLbezeichnung, GVLbemerkung, GVLkategorie, GVLbereich, GVLprojektnr, GVLsort, GVLwvtage, GVLjournal, GVLkzprog, GVLloek)
+VALUES (1, 'Brief', '', '0', 'A', 0, 1, 0, -1, 0, '');
+INSERT INTO GFALL_VORLAGE_AKT (GVAgfvorlagenr, GVApos, GVAart, GVAbezeichnung, GVAvorlagedok, GVAsubdir_dokabl, GVAjournal, GVAloek)
+VALUES (1, 1, 'E', 'Brief', 'Brief.docx', 'GF', -1, '');
+INSERT INTO EINBEHALTE (EAKeavorlagenr, EAKbezeichnung, EAKsort, EAKtext, EAKloek) VALUES ('0', 'keine Einbehalte', 0, '', '');
+INSERT INTO DOKFLR (FLRid, FLRprojektnr, FLRparent, FLRbezeichnung) VALUES (1, 0, 0, 'Allgemein');
+INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPnum1) VALUES ('NUMBERS', 'FLR', 'S', 1);

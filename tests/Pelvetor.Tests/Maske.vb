@@ -1,0 +1,114 @@
+Imports System.IO
+Imports OleDb
+Imports VELLENIA
+Imports VELLENIA.syKonstanten
+
+''' <summary>
+''' Was Main_Load nach der Lizenzprüfung einrichtet (Verbindungen, Anmeldung als pelvetor, Codetabellen,
+''' Optionen, Benutzer; Vorlagen- und Ablageordner der Firma mit den Vorlagen aus db/Vorlagen, wie
+''' db/start sie anlegt), und eine Maske so bedienen, wie ein Benutzer es tut: Felder füllen, Knopf
+''' drücken, Meldungen mitschreiben und schließen (Rückfragen mit Ja).
+''' </summary>
+Friend Module Maske
+
+    Friend ReadOnly Ordner As String = Path.Combine(Path.GetTempPath(), "pelvetor-stammdaten")
+
+    Friend Sub Anmelden()
+        Call New dbConnection().Connect("D:\Daten\Firma1\Pelvetor.mdb", "A")
+        Call New dbConnectionT().Connect("Test\PelvetorTemp.mdb", "A")
+        gWinUser = "pelvetor"
+        syFunktionen.InitApp()
+        GBO.A_BO.InitCodetabelle("")
+        GBO.A_BO.InitWährungsKurse()
+        GBO.Parameter.Standardwerte_initialisieren()
+        GBO.A_BO.InitAppUser("")
+        gDokPath = Path.Combine(Ordner, "Vorlagen")
+        gFilePath = Path.Combine(Ordner, "Ablage")
+        gTempPath = Path.Combine(Ordner, "temp")
+        gUserApplPath = Ordner
+        For Each d As String In {gDokPath, gFilePath, gTempPath}
+            Directory.CreateDirectory(d)
+        Next
+        Dim vorlagen As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "db", "Vorlagen"))
+        For Each f As String In Directory.GetFiles(vorlagen)
+            File.Copy(f, Path.Combine(gDokPath, Path.GetFileName(f)), True)
+        Next
+    End Sub
+
+    ''' <summary>Führt nAktion aus; jedes modale Fenster wird als "Titel: Text" notiert und geschlossen.</summary>
+    Friend Function Meldungen(ByVal nAktion As Action) As List(Of String)
+        Dim l As New List(Of String)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If f.Modal Then
+                                       l.Add(f.Text & ": " & Meldungstext(f))
+                                       Dim ja = Alle(f).OfType(Of Button).FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes OrElse b.DialogResult = DialogResult.OK)
+                                       If ja IsNot Nothing Then ja.PerformClick() Else f.Close()
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            nAktion()
+            Application.DoEvents()
+        Finally
+            t.Dispose()
+        End Try
+        Return l
+    End Function
+
+    ' Monos Meldungsfenster zeichnet seinen Text selbst (Feld msgbox_text)
+    Private Function Meldungstext(ByVal f As Form) As String
+        Dim fi = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If fi IsNot Nothing Then Return CStr(fi.GetValue(f))
+        Return String.Join(" ", Alle(f).Where(Function(c) TypeOf c Is Label).Select(Function(c) c.Text))
+    End Function
+
+    Private Function Alle(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(k) {k}.Concat(Alle(k)))
+    End Function
+
+    Friend Function Feld(ByVal nMaske As Control, ByVal nName As String) As Control
+        Return nMaske.Controls.Find(nName, True).First()
+    End Function
+
+    ''' <summary>Tippt nWert ins Feld (Text, bei Zahlen- und Auswahlfeldern Value).</summary>
+    Friend Sub Tippen(ByVal nMaske As Control, ByVal nName As String, ByVal nWert As Object)
+        Dim c As Control = Feld(nMaske, nName)
+        Dim p = c.GetType.GetProperty("Value")
+        If p IsNot Nothing AndAlso p.CanWrite AndAlso Not TypeOf nWert Is String Then p.SetValue(c, nWert) Else c.Text = CStr(nWert)
+        Application.DoEvents()
+    End Sub
+
+    Friend Sub Klicken(ByVal nMaske As Control, ByVal nName As String)
+        CType(Feld(nMaske, nName), Button).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Die Maske auf einem Fenster, wie die Programme sie zeigen.</summary>
+    Friend Function Fenster(ByVal nMaske As Control) As Form
+        Dim f As New Form With {.Size = New Drawing.Size(1100, 800)}
+        f.Controls.Add(nMaske)
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    Friend Function Wert(ByVal nSql As String, ByVal ParamArray nWerte() As Object) As Object
+        Dim cmd As New OleDbCommand(nSql, gCnn)
+        For Each w In nWerte
+            cmd.Parameters.AddWithValue("?", w)
+        Next
+        Return cmd.ExecuteScalar()
+    End Function
+
+    Friend Sub Löschen(ByVal nSql As String, ByVal ParamArray nWerte() As Object)
+        Dim cmd As New OleDbCommand(nSql, gCnn)
+        For Each w In nWerte
+            cmd.Parameters.AddWithValue("?", w)
+        Next
+        cmd.ExecuteNonQuery()
+    End Sub
+End Module
