@@ -153,15 +153,16 @@ Partial Public Class A_BO
 
     ''' <summary>
     ''' Vorlagen der Kategorie für die Auswahl (Spalten Vorlage, Bezeichnung); "PROG" nur die für
-    ''' Benutzer (ohne die Vorlagen des Programms, GVLkzprog), "ALLE" alle.
+    ''' Benutzer (ohne die Vorlagen des Programms, GVLkzprog), "ALLE" alle. nKategorie ist der Code
+    ''' oder, wie GFALL_DTL beim Öffnen den Text der Auswahl gibt, seine Bezeichnung.
     ''' </summary>
     Public Shared Function LadeGeschäftsfälle(ByVal nArt As String, ByVal nKategorie As String) As DataTable
         Dim dt As New DataTable
         dt.Columns.Add("Vorlage", GetType(Long))
         dt.Columns.Add("Bezeichnung", GetType(String))
-        Dim sql As String = "SELECT * FROM GFALL_VORLAGE WHERE GVLkategorie = ? AND (GVLloek IS NULL OR GVLloek <> '*')"
+        Dim sql As String = "SELECT * FROM GFALL_VORLAGE WHERE (GVLkategorie = ? OR GVLkategorie IN (SELECT CTPindex FROM CODE_POS WHERE CTPcodename = 'KATEGORIE' AND CTPtxt1 = ?)) AND (GVLloek IS NULL OR GVLloek <> '*')"
         If nArt = "PROG" Then sql &= " AND GVLkzprog = 0"
-        For Each v As GFALL_VORLAGE In Lesen(Of GFALL_VORLAGE)(gCnn, sql & " ORDER BY GVLsort, GVLbezeichnung", "GFALL_VORLAGE", If(nKategorie, ""))
+        For Each v As GFALL_VORLAGE In Lesen(Of GFALL_VORLAGE)(gCnn, sql & " ORDER BY GVLsort, GVLbezeichnung", "GFALL_VORLAGE", If(nKategorie, ""), If(nKategorie, ""))
             dt.Rows.Add(v.GVLgfvorlagenr, v.GVLbezeichnung)
         Next
         Return dt

@@ -29,19 +29,30 @@ Friend Module Maske
         For Each d As String In {gDokPath, gFilePath, gTempPath}
             Directory.CreateDirectory(d)
         Next
+        ' das Programm setzt Windows-Pfade zusammen (Ordner & "\" & Datei); der Testhost nimmt sie, wie sie sind
         Dim vorlagen As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "db", "Vorlagen"))
         For Each f As String In Directory.GetFiles(vorlagen)
-            File.Copy(f, Path.Combine(gDokPath, Path.GetFileName(f)), True)
+            File.Copy(f, gDokPath & "\" & Path.GetFileName(f), True)
         Next
     End Sub
 
-    ''' <summary>Führt nAktion aus; jedes modale Fenster wird als "Titel: Text" notiert und geschlossen.</summary>
-    Friend Function Meldungen(ByVal nAktion As Action) As List(Of String)
+    ''' <summary>
+    ''' Führt nAktion aus; jedes modale Fenster wird als "Titel: Text" notiert und geschlossen. In einer
+    ''' Auswahlliste wird nSuche gesucht (Eingabe) und die erste Zeile ausgewählt.
+    ''' </summary>
+    Friend Function Meldungen(ByVal nAktion As Action, Optional ByVal nSuche As String = Nothing) As List(Of String)
         Dim l As New List(Of String)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
-                                   If f.Modal Then
+                                   If f.Modal AndAlso nSuche IsNot Nothing AndAlso f.Controls.Find("cmdSelect", True).Any() Then
+                                       Dim suche As Control = f.Controls.Find("txtSuche", True).First()
+                                       suche.Text = nSuche
+                                       GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(suche, {New KeyEventArgs(Keys.Enter)})
+                                       Application.DoEvents()
+                                       CType(f.Controls.Find("cmdSelect", True).First(), Button).PerformClick()
+                                       Exit For
+                                   ElseIf f.Modal Then
                                        l.Add(f.Text & ": " & Meldungstext(f))
                                        Dim ja = Alle(f).OfType(Of Button).FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes OrElse b.DialogResult = DialogResult.OK)
                                        If ja IsNot Nothing Then ja.PerformClick() Else f.Close()
@@ -58,6 +69,11 @@ Friend Module Maske
         End Try
         Return l
     End Function
+
+    ''' <summary>Keine Meldung erschienen (sonst stehen sie im Fehlertext).</summary>
+    Friend Sub Keine(ByVal nMeldungen As List(Of String))
+        Xunit.Assert.True(nMeldungen.Count = 0, String.Join(vbLf, nMeldungen))
+    End Sub
 
     ' Monos Meldungsfenster zeichnet seinen Text selbst (Feld msgbox_text)
     Private Function Meldungstext(ByVal f As Form) As String
@@ -86,6 +102,17 @@ Friend Module Maske
         CType(Feld(nMaske, nName), Button).PerformClick()
         Application.DoEvents()
     End Sub
+
+    ''' <summary>Klickt das Werkzeug nKey einer Symbolleiste oder eines Menüs der Maske.</summary>
+    Friend Sub Werkzeug(ByVal nMaske As Control, ByVal nKey As String)
+        Dim items = Alle(nMaske).OfType(Of ToolStrip).SelectMany(Function(ts) Einträge(ts.Items))
+        items.First(Function(i) i.AccessibleName = nKey).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Private Function Einträge(ByVal nItems As ToolStripItemCollection) As IEnumerable(Of ToolStripItem)
+        Return nItems.Cast(Of ToolStripItem).SelectMany(Function(i) {i}.Concat(If(TypeOf i Is ToolStripDropDownItem, Einträge(CType(i, ToolStripDropDownItem).DropDownItems), {})))
+    End Function
 
     ''' <summary>Die Maske auf einem Fenster, wie die Programme sie zeigen.</summary>
     Friend Function Fenster(ByVal nMaske As Control) As Form

@@ -24,7 +24,7 @@ Public Class OptionenTests
                                         Maske.Klicken(po, "cmdOK")
                                     End Using
                                 End Sub)
-        Assert.Empty(m)
+        Maske.Keine(m)
         Assert.Equal("ok", gCmdRC)
         Assert.Equal(vorher, Maske.Wert("SELECT CTPtxt4 FROM CODE_POS WHERE CTPcodename = '*PAR' AND CTPindex = 'SY3'"))
         Assert.Equal("DejaVu Sans", GBO.Programmoptionen.PARSY2.x3)
@@ -42,7 +42,7 @@ Public Class OptionenTests
                                     End Using
                                 End Sub)
         Try
-            Assert.Empty(m)
+            Maske.Keine(m)
             Assert.Equal("1", Maske.Wert("SELECT USOcrm6 FROM BENUTZER_OPT WHERE USObenutzer = 'pelvetor'"))
             Assert.Equal(b.USRchdr1, Maske.Wert("SELECT USRchdr1 FROM BENUTZER WHERE USRbenutzer = 'pelvetor'"))
         Finally
@@ -66,7 +66,7 @@ Public Class OptionenTests
                                 End Sub)
         Dim viewer = Application.OpenForms.OfType(Of GUI.ReportViewer).SingleOrDefault()
         Try
-            Assert.Empty(m)
+            Maske.Keine(m)
             Assert.NotNull(viewer)
             Assert.Equal("Projektliste", viewer.Text)
         Finally

@@ -1,0 +1,111 @@
+Imports Xunit
+Imports VELLENIA.syKonstanten
+
+''' <summary>
+''' Adressen und Geschäftsfälle auf der ausgelieferten Datenbank, wie ein Benutzer sie eingibt: die
+''' neuen Sätze übernehmen die Vorgaben ihrer Masken (Anrede, Titel, Familienstand, Gruppenart "B",
+''' Bereich "0" ...) aus den Codetabellen, und der Geschäftsfall aus der Briefvorlage legt sein
+''' Dokument aus der Vorlage der Firma ab.
+''' </summary>
+<Collection("Datenbank")>
+Public Class StammdatenTests
+    Implements IDisposable
+
+    Public Sub New()
+        Maske.Anmelden()
+        Dispose()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Maske.Löschen("DELETE FROM GRUPPE_MBR WHERE GRMgruppe = 'STAMMTEST'")
+        Maske.Löschen("DELETE FROM GRUPPE WHERE GRPgruppe = 'STAMMTEST'")
+        Maske.Löschen("DELETE FROM KAMPR WHERE KPRname = 'Stammtest'")
+        Maske.Löschen("DELETE FROM GFALL_VTL WHERE GFVgfnummer IN (SELECT GFgfnummer FROM GFALL WHERE GFbezeichnung = 'Stammtest')")
+        Maske.Löschen("DELETE FROM MIVILOR WHERE STstoreid IN (SELECT GFAstoreid FROM GFALL_AKT JOIN GFALL ON GFAgfnummer = GFgfnummer WHERE GFbezeichnung = 'Stammtest')")
+        Maske.Löschen("DELETE FROM GFALL_AKT WHERE GFAgfnummer IN (SELECT GFgfnummer FROM GFALL WHERE GFbezeichnung = 'Stammtest')")
+        Maske.Löschen("DELETE FROM GFALL WHERE GFbezeichnung = 'Stammtest'")
+        Maske.Löschen("DELETE FROM ADRESSE WHERE ADznf1 LIKE 'Stammtest%'")
+    End Sub
+
+    Private Shared Function Adresse_eingeben(ByVal nFirma As Long, ByVal nAnrede As String, ByVal nZuname As String, ByVal nVorname As String) As List(Of String)
+        Dim dtl As New GUI.ADRESSE_DTL
+        Return Maske.Meldungen(Sub()
+                                   dtl.ADRESSE_DTL_show("", New GUI.ADRESSE_Args(Nothing), nFirma)
+                                   Using frm = Maske.Fenster(dtl)
+                                       Maske.Tippen(dtl, "txtADanrede", nAnrede)
+                                       Maske.Tippen(dtl, "txtADznf1", nZuname)
+                                       Maske.Tippen(dtl, "txtADvnf2", nVorname)
+                                       Maske.Klicken(dtl, "cmdOK")
+                                   End Using
+                               End Sub)
+    End Function
+
+    <Fact>
+    Public Sub Adresse_FirmaUndKontaktpersonWerdenGespeichert()
+        Maske.Keine(Adresse_eingeben(0, "3", "Stammtest Bau GmbH", ""))
+        Dim firma As Long = CLng(Maske.Wert("SELECT ADadnr FROM ADRESSE WHERE ADznf1 = 'Stammtest Bau GmbH'"))
+        Maske.Keine(Adresse_eingeben(firma, "2", "Stammtest", "Anna"))
+        Assert.Equal(firma, CLng(Maske.Wert("SELECT ADfadnr FROM ADRESSE WHERE ADznf1 = 'Stammtest' AND ADvnf2 = 'Anna'")))
+        Assert.Equal("0", Maske.Wert("SELECT ADfamstand FROM ADRESSE WHERE ADfadnr = ?", firma))
+    End Sub
+
+    <Fact>
+    Public Sub Gruppe_MitMitgliedAusDerGruppenauswahl()
+        Maske.Löschen("INSERT INTO ADRESSE (ADadnr, ADznf1, ADsube, ADzuskennz) VALUES (995801, 'Stammtest Mitglied', 'Stammtest Mitglied', 'P')")
+        Dim dtl As New GUI.GRUPPE_DTL
+        Dim m = Maske.Meldungen(Sub()
+                                    dtl.GRUPPE_DTL_show("", New GUI.GRUPPE_Args(Nothing))
+                                    Using frm = Maske.Fenster(dtl)
+                                        Maske.Tippen(dtl, "TxtGRPgruppe", "STAMMTEST")
+                                        Maske.Tippen(dtl, "TxtGRPbezeichnung", "Stammtest")
+                                        Maske.Klicken(dtl, "cmdOK")
+                                    End Using
+                                End Sub)
+        Maske.Keine(m)
+        Assert.Equal("B", Maske.Wert("SELECT GRPart FROM GRUPPE WHERE GRPgruppe = 'STAMMTEST'"))
+        ' das Mitglied im Reiter Gruppen seiner Adresse zuordnen
+        Dim lst As New GUI.Gruppe_mbr_LST_GRMadnr
+        m = Maske.Meldungen(Sub()
+                                lst.Gruppe_mbr_LST_GRMadnr_show(995801, "P")
+                                Using frm = Maske.Fenster(lst)
+                                    Maske.Werkzeug(lst, "Neu")
+                                End Using
+                            End Sub, "STAMMTEST")
+        Maske.Keine(m)
+        Assert.Equal(995801L, CLng(Maske.Wert("SELECT GRMadnr FROM GRUPPE_MBR WHERE GRMgruppe = 'STAMMTEST'")))
+    End Sub
+
+    <Fact>
+    Public Sub Anfrage_WirdMitBereichGespeichert()
+        Dim dtl As New GUI.KAMPR_DTL
+        Dim m = Maske.Meldungen(Sub()
+                                    dtl.KAMPR_DTL_show("", New GUI.KAMPR_Args(Nothing), 1)
+                                    Using frm = Maske.Fenster(dtl)
+                                        Maske.Tippen(dtl, "txtKPRname", "Stammtest")
+                                        Maske.Tippen(dtl, "txtKPRart", "VK")
+                                        Maske.Klicken(dtl, "cmdOK")
+                                    End Using
+                                End Sub)
+        Maske.Keine(m)
+        Assert.Equal("0", Maske.Wert("SELECT KPRbereich FROM KAMPR WHERE KPRname = 'Stammtest'"))
+    End Sub
+
+    <Fact>
+    Public Sub Geschäftsfall_AusDerBriefvorlageLegtDasDokumentAb()
+        ' wie NEWGF: der Geschäftsfall hat seine Nummer, bevor die Maske aufgeht
+        Dim gf As New GBO.GFALL With {.GFgfnummer = GBO.A_BO.GetNewRecordID("GF")}
+        gf.Insert_GFALL(gf)
+        Dim dtl As New GUI.GFALL_DTL
+        Dim m = Maske.Meldungen(Sub()
+                                    dtl.GFALL_DTL_show("", New GUI.GFALL_Args(gf.Read_GFALL(gf.GFgfnummer)), True)
+                                    Using frm = Maske.Fenster(dtl)
+                                        Maske.Tippen(dtl, "TxtGFgfvorlagenr", 1L)
+                                        Maske.Tippen(dtl, "TxtGFbezeichnung", "Stammtest")
+                                        Maske.Klicken(dtl, "cmdOK")
+                                    End Using
+                                End Sub)
+        Maske.Keine(m)
+        Dim ablage As String = CStr(Maske.Wert("SELECT STfilename FROM MIVILOR WHERE STstoreid = (SELECT GFAstoreid FROM GFALL_AKT WHERE GFAgfnummer = ? AND GFApos = 1)", gf.GFgfnummer))
+        Assert.Contains("Stammtest", IO.File.ReadAllText(gFilePath & ablage))
+    End Sub
+End Class
