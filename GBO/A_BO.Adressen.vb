@@ -323,6 +323,8 @@ Partial Public Class A_BO
 
     ''' <summary>
     ''' Die Dokumentvorlagen des Projekts, deren Bereich mit nArt beginnt (alle DOKVL-Spalten).
+    ''' DVLbereich hält Bereich und laufende Nummer ("KV1" und 3 geben "KV13"): KVERTRAG_NEW liest
+    ''' daraus den Steuertyp (Anfang) und die Vorlage (ab der vierten Stelle).
     ''' </summary>
     Public Shared Function LadeDokvl(ByVal nProjektnr As Long, ByVal nArt As String) As DataTable
         Dim dt As New DataTable
@@ -333,7 +335,7 @@ Partial Public Class A_BO
         dt.Columns.Add("DVLfile", GetType(String))
         For Each d As DOKVL In Lesen(Of DOKVL)(gCnn, "SELECT * FROM DOKVL WHERE DVLprojektnr = ? AND DVLbereich LIKE ? ORDER BY DVLbereich, DVLlfdnr", "DOKVL",
                                                nProjektnr, If(nArt, "") & "%")
-            dt.Rows.Add(d.DVLprojektnr, d.DVLlfdnr, d.DVLbereich, d.DVLbezeichnung, d.DVLfile)
+            dt.Rows.Add(d.DVLprojektnr, d.DVLlfdnr, d.DVLbereich & d.DVLlfdnr, d.DVLbezeichnung, d.DVLfile)
         Next
         Return dt
     End Function

@@ -2186,7 +2186,7 @@ CREATE TABLE EMLLOG (
 -- new-record path presets (in brackets). * = rows added by this section, the others stand above.
 --   ABRUFART, ABRUFTYP (CodeText2 = Steuertyp, "ZA" only with PARVK1.x2 = "ZA"), ABRUFTYP_GU*,
 --   ABRUFTYP_IT* (country IT), ABTEILUNG ("0"), ABZUGSART* (A E H HB R S Z ZS 1; CodeText2 WV|ER),
---   ADRESSHERKUNFT ("0", PARKMP.x4), AKTIVITÄTSART* (E N S D), ANREDE ("1"), ARBEITEN ("0" in the
+--   ADRESSHERKUNFT ("0", PARKMP.x4), AKTIVITÄTSART* (E N S D), ANREDE ("1"), ARBEITEN* ("0" in the
 --   work contract, project address, defect), ARBEITEN_GRUPPE*, AUSFÜHRUNG* ("0" unit),
 --   BANKVERBINDUNG, BERECHNUNG* (GEWberechnung PAU PM2 PM3 PEH BK%), BERECHNUNGSBASIS* ("1" "3" "4"
 --   in the retention screens), BERECHTIGUNG, BEREICH* ("0" project, enquiry), BEZUGSGROESSE*
@@ -2262,6 +2262,7 @@ INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPsort, CTPtxt1, CTPtx
   ('AKTIVITÄTSART', 'N', 'S', 2, 'Notiz', '', '', '', '', '', 0),
   ('AKTIVITÄTSART', 'S', 'S', 3, 'Serienbrief', '', '', '', '', '', 0),
   ('AKTIVITÄTSART', 'D', 'S', 4, 'Dokument', '', '', '', '', '', 0),
+  ('ARBEITEN', '0', 'A', 0, 'keine', '', '', '', '', '', 0),
   ('ARBEITEN_GRUPPE', '0', 'A', 1, 'allgemein', '', '', '', '', '', 0),
   ('AUSFÜHRUNG', '0', 'A', 1, 'Standard', '', '', '', '', '', 0),
   ('BERECHNUNG', 'PAU', 'A', 1, 'pauschal', '', '', '', '', '', 0),
@@ -2394,11 +2395,15 @@ INSERT INTO BENUTZER_OPT (USObenutzer, USOcrm1, USOcrm2, USOcrm3, USOcrm4, USOcr
 VALUES ('pelvetor', 'N', '', 'N', 'N', '', '3', '0', '0', 'N', 'N', 'N', '', 'N', 'N', 'N', 'L', 'N', '00',
   '000', '000', '000', '000', '000', '000', '000', '000', '000', '000', '000', '000');
 
--- A business-case template with its letter, retention template "none", the document folder tree.
+-- A business-case template with its letter, retention template "none", a payment plan for sales
+-- contracts (all at handover), the document folder tree.
 INSERT INTO GFALL_VORLAGE (GVLgfvorlagenr, GVLbezeichnung, GVLbemerkung, GVLkategorie, GVLbereich, GVLprojektnr, GVLsort, GVLwvtage, GVLjournal, GVLkzprog, GVLloek)
 VALUES (1, 'Brief', '', '0', 'A', 0, 1, 0, -1, 0, '');
 INSERT INTO GFALL_VORLAGE_AKT (GVAgfvorlagenr, GVApos, GVAart, GVAbezeichnung, GVAvorlagedok, GVAsubdir_dokabl, GVAjournal, GVAloek)
 VALUES (1, 1, 'E', 'Brief', 'Brief.docx', 'GF', -1, '');
 INSERT INTO EINBEHALTE (EAKeavorlagenr, EAKbezeichnung, EAKsort, EAKtext, EAKloek) VALUES ('0', 'keine Einbehalte', 0, '', '');
+INSERT INTO ZAHLPLAN (ZPKzpname, ZPKbezeichnung, ZPKgrundlage, ZPKland, ZPKsort, ZPKloek) VALUES ('STD', 'Standard', 'KV', '', 1, '');
+INSERT INTO ZAHLPLAN_POS (ZPPzpname, ZPPposnr, ZPPbezeichnung, ZPPanteil, ZPPeinbehalt, ZPPmwst, ZPPzahlungstermin, ZPPloek)
+VALUES ('STD', 1, 'Übergabe', 100, 0, 0, '03', '');
 INSERT INTO DOKFLR (FLRid, FLRprojektnr, FLRparent, FLRbezeichnung) VALUES (1, 0, 0, 'Allgemein');
 INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPnum1) VALUES ('NUMBERS', 'FLR', 'S', 1);

@@ -37,28 +37,29 @@ Friend Module Maske
     End Sub
 
     ''' <summary>
-    ''' Führt nAktion aus; jedes modale Fenster wird als "Titel: Text" notiert und geschlossen. In einer
-    ''' Auswahlliste wird nSuche gesucht (Eingabe) und die erste Zeile ausgewählt.
+    ''' Führt nAktion aus; ein modales Fenster, das nAntwort nicht bedient, wird als "Titel: Text"
+    ''' notiert und mit Ja/OK geschlossen.
     ''' </summary>
-    Friend Function Meldungen(ByVal nAktion As Action, Optional ByVal nSuche As String = Nothing) As List(Of String)
+    Friend Function Meldungen(ByVal nAktion As Action, Optional ByVal nAntwort As Func(Of Form, Boolean) = Nothing) As List(Of String)
         Dim l As New List(Of String)
         Dim t As New Timer With {.Interval = 100}
+        Dim läuft As Boolean
         AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If f.Modal AndAlso nSuche IsNot Nothing AndAlso f.Controls.Find("cmdSelect", True).Any() Then
-                                       Dim suche As Control = f.Controls.Find("txtSuche", True).First()
-                                       suche.Text = nSuche
-                                       GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(suche, {New KeyEventArgs(Keys.Enter)})
-                                       Application.DoEvents()
-                                       CType(f.Controls.Find("cmdSelect", True).First(), Button).PerformClick()
-                                       Exit For
-                                   ElseIf f.Modal Then
+                               If läuft Then Exit Sub
+                               läuft = True
+                               Try
+                                   If Environment.GetEnvironmentVariable("MASKE_LOG") <> "" Then IO.File.AppendAllText(Environment.GetEnvironmentVariable("MASKE_LOG"), Now.ToString("HH:mm:ss ") & String.Join(" | ", Application.OpenForms.Cast(Of Form).Select(Function(x) x.GetType.Name & "/" & x.Text & "/" & x.Modal & "/" & x.Visible)) & vbLf & Environment.StackTrace & vbLf)
+                                   For Each f As Form In Application.OpenForms
+                                       If Not f.Modal Then Continue For
+                                       If nAntwort IsNot Nothing AndAlso nAntwort(f) Then Exit For
                                        l.Add(f.Text & ": " & Meldungstext(f))
                                        Dim ja = Alle(f).OfType(Of Button).FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes OrElse b.DialogResult = DialogResult.OK)
                                        If ja IsNot Nothing Then ja.PerformClick() Else f.Close()
                                        Exit For
-                                   End If
-                               Next
+                                   Next
+                               Finally
+                                   läuft = False
+                               End Try
                            End Sub
         t.Start()
         Try
@@ -68,6 +69,19 @@ Friend Module Maske
             t.Dispose()
         End Try
         Return l
+    End Function
+
+    ''' <summary>Antwort für eine Auswahlliste: nSuche suchen (Eingabe) und die erste Zeile auswählen.</summary>
+    Friend Function Auswählen(ByVal nSuche As String) As Func(Of Form, Boolean)
+        Return Function(f As Form)
+                   If Not f.Controls.Find("cmdSelect", True).Any() Then Return False
+                   Dim suche As Control = Feld(f, "txtSuche")
+                   suche.Text = nSuche
+                   GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(suche, {New KeyEventArgs(Keys.Enter)})
+                   Application.DoEvents()
+                   Klicken(f, "cmdSelect")
+                   Return True
+               End Function
     End Function
 
     ''' <summary>Keine Meldung erschienen (sonst stehen sie im Fehlertext).</summary>
@@ -115,8 +129,8 @@ Friend Module Maske
     End Function
 
     ''' <summary>Die Maske auf einem Fenster, wie die Programme sie zeigen.</summary>
-    Friend Function Fenster(ByVal nMaske As Control) As Form
-        Dim f As New Form With {.Size = New Drawing.Size(1100, 800)}
+    Friend Function Fenster(ByVal nMaske As Control, Optional ByVal nTitel As String = "") As Form
+        Dim f As New Form With {.Size = New Drawing.Size(1100, 800), .Text = nTitel}
         f.Controls.Add(nMaske)
         f.Show()
         Application.DoEvents()

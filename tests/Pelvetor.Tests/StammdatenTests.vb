@@ -70,7 +70,7 @@ Public Class StammdatenTests
                                 Using frm = Maske.Fenster(lst)
                                     Maske.Werkzeug(lst, "Neu")
                                 End Using
-                            End Sub, "STAMMTEST")
+                            End Sub, Maske.Auswählen("STAMMTEST"))
         Maske.Keine(m)
         Assert.Equal(995801L, CLng(Maske.Wert("SELECT GRMadnr FROM GRUPPE_MBR WHERE GRMgruppe = 'STAMMTEST'")))
     End Sub

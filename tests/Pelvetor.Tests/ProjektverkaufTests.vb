@@ -1,0 +1,150 @@
+Imports Xunit
+Imports VELLENIA.syKonstanten
+
+''' <summary>
+''' Projekte, Einheiten und Verkauf auf der ausgelieferten Datenbank, wie ein Benutzer sie eingibt: jede
+''' Maske speichert den neuen Satz mit den Vorgaben, die sie aus den Codetabellen und Optionen setzt
+''' (Projektart und Bereich "0", Rechnungskreis, Finanzierung, Ausführung "0", Raum "0",
+''' Garantieart "E", Vertragsart "1" ...).
+''' </summary>
+<Collection("Datenbank")>
+Public Class ProjektverkaufTests
+    Implements IDisposable
+
+    Private Const PJ As Long = 995901
+
+    Public Sub New()
+        Maske.Anmelden()
+        Dispose()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each t As String() In {New String() {"PROJEKT", "PJprojektnr"}, New String() {"TOPS", "TOPprojektnr"}, New String() {"MAENGEL", "MNGprojektnr"},
+                                   New String() {"KVERTRAG", "KVKprojektnr"}, New String() {"DOKVL", "DVLprojektnr"}, New String() {"AR", "ARKprojektnr"}}
+            Maske.Löschen("DELETE FROM " & t(0) & " WHERE " & t(1) & " IN (" & PJ & ", " & PJ + 1 & ")")
+        Next
+    End Sub
+
+    ''' <summary>Ein Projekt, wie die Projektmaske es anlegt (Land, Steuerung, Gewerkvariante aus den Vorgaben).</summary>
+    Private Shared Sub Projekt_anlegen(ByVal nProjektnr As Long)
+        Maske.Löschen("INSERT INTO PROJEKT (PJprojektnr, PJname, PJkurzzeichen, PJbereich, PJprojektart, PJland, PJland2, PJland3, PJwcd, PJrekreis)" &
+                      " VALUES (?, 'Verkaufstest', 'VT', '0', '0', 'A', '1', 'A', 'EUR', '0')", nProjektnr)
+    End Sub
+
+    <Fact>
+    Public Sub Projekt_WirdMitDenVorgabenGespeichert()
+        Dim dtl As New GUI.PROJEKT_DTL
+        Dim m = Maske.Meldungen(Sub()
+                                    dtl.PROJEKT_DTL_show("", New GUI.PROJEKT_Args(Nothing), False)
+                                    Using frm = Maske.Fenster(dtl)
+                                        Maske.Tippen(dtl, "txtPJprojektnr", PJ)
+                                        Maske.Tippen(dtl, "txtPJname", "Verkaufstest")
+                                        Maske.Tippen(dtl, "txtPJkurzzeichen", "VT")
+                                        Maske.Klicken(dtl, "cmdOK")
+                                    End Using
+                                End Sub)
+        Maske.Keine(m)
+        Assert.Equal("0", Maske.Wert("SELECT PJrekreis FROM PROJEKT WHERE PJprojektnr = ?", PJ))
+        Assert.Equal("0", Maske.Wert("SELECT PJfinanzierung FROM PROJEKT WHERE PJprojektnr = ?", PJ))
+    End Sub
+
+    <Fact>
+    Public Sub Einheit_WirdMitDenVorgabenGespeichert()
+        Projekt_anlegen(PJ)
+        Dim dtl As New GUI.TOP_DTL
+        Dim m = Maske.Meldungen(Sub()
+                                    dtl.TOP_DTL_show("", New GUI.TOP_Args(Nothing), PJ, False)
+                                    Using frm = Maske.Fenster(dtl)
+                                        Maske.Tippen(dtl, "txtTOPeinheitennr", "T1")
+                                        Maske.Tippen(dtl, "txtTOPgeschoss", "EG")
+                                        Maske.Klicken(dtl, "cmdOK")
+                                    End Using
+                                End Sub)
+        Maske.Keine(m)
+        Assert.Equal("0", Maske.Wert("SELECT TOPausführung FROM TOPS WHERE TOPprojektnr = ? AND TOPeinheitennr = 'T1'", PJ))
+    End Sub
+
+    <Fact>
+    Public Sub Mangel_WirdMitRaumGespeichert()
+        ' die Mängelliste öffnet mit der Option PARMNG.x6 "N" diese Maske
+        Projekt_anlegen(PJ)
+        Dim dtl As New GUI.MAENGEL_DTL
+        Dim m = Maske.Meldungen(Sub()
+                                    dtl.MAENGEL_DTL_show("", New GUI.MAENGEL_Args(Nothing), PJ, "")
+                                    Using frm = Maske.Fenster(dtl, "   Neuanlage")
+                                        Maske.Tippen(dtl, "TxtMNGbeschreibung", "Riss im Estrich")
+                                        Maske.Klicken(dtl, "cmdOK")
+                                    End Using
+                                End Sub)
+        Maske.Keine(m)
+        Assert.Equal("0", Maske.Wert("SELECT MNGraum FROM MAENGEL WHERE MNGprojektnr = ?", PJ))
+    End Sub
+
+    <Fact>
+    Public Sub Bankgarantie_ZumKaufvertrag()
+        Projekt_anlegen(PJ)
+        Maske.Löschen("INSERT INTO KVERTRAG (KVKvertragsnr, KVKprojektnr, KVKadnr) VALUES (?, ?, 0)", PJ, PJ)
+        Dim dtl As New GUI.KVERTRAG_BG_DTL
+        Dim m = Maske.Meldungen(Sub()
+                                    dtl.KVERTRAG_BG_DTL_show("", New GUI.KVERTRAG_BG_Args(Nothing), PJ, "")
+                                    Using frm = Maske.Fenster(dtl)
+                                        Maske.Tippen(dtl, "TxtKVBvertragsnr", PJ)
+                                        Maske.Tippen(dtl, "TxtKVBbetrag", 25000D)
+                                        Maske.Klicken(dtl, "cmdOK")
+                                    End Using
+                                End Sub)
+        Try
+            Maske.Keine(m)
+            Assert.Equal("E", Maske.Wert("SELECT KVBgarantieart FROM KVERTRAG_BG WHERE KVBvertragsnr = ?", PJ))
+        Finally
+            Maske.Löschen("DELETE FROM KVERTRAG_BG WHERE KVBvertragsnr = ?", PJ)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Kaufvertrag_MitDemAssistenten()
+        Projekt_anlegen(PJ)
+        Maske.Löschen("INSERT INTO TOPS (TOPprojektnr, TOPeinheitennr, TOPeinheitenart, TOPehstatus, TOPgeschoss) VALUES (?, 'T1', 'W', '1', '0')", PJ)
+        Maske.Löschen("INSERT INTO ADRESSE (ADadnr, ADznf1, ADsube, ADanrede, ADzuskennz, ADland) VALUES (995902, 'Käufertest', 'Käufertest', '1', 'P', 'A')")
+        ' die Vorlage, wie sie der Benutzer im Projekt unter Dokumentvorlagen einträgt
+        Maske.Löschen("INSERT INTO DOKVL (DVLprojektnr, DVLlfdnr, DVLbereich, DVLbezeichnung, DVLfile) VALUES (?, 1, 'KV1', 'Kaufvertrag', 'Kaufvertrag.docx')", PJ)
+        Dim dtl As New GUI.KVERTRAG_NEW
+        Try
+            Dim m = Maske.Meldungen(Sub()
+                                        dtl.KVERTRAG_NEW_show("", New GUI.KVERTRAG_Args(Nothing), 995902, PJ)
+                                        Using frm = Maske.Fenster(dtl)
+                                            Dim grid = CType(Maske.Feld(dtl, "UltraGrid1"), Infragistics.Win.UltraWinGrid.UltraGrid)
+                                            grid.Rows(0).Cells("Ausw").Value = True
+                                            Maske.Tippen(dtl, "txtKVKzpname", "STD")
+                                            Maske.Klicken(dtl, "cmdOK")
+                                        End Using
+                                    End Sub)
+            Maske.Keine(m)
+            Assert.Equal(1L, CLng(Maske.Wert("SELECT KVKvorlagenr FROM KVERTRAG WHERE KVKprojektnr = ?", PJ)))
+        Finally
+            Maske.Löschen("DELETE FROM KVERTRAG_TOP WHERE KVTvertragsnr IN (SELECT KVKvertragsnr FROM KVERTRAG WHERE KVKprojektnr = ?)", PJ)
+            Maske.Löschen("DELETE FROM KVERTRAG_POS WHERE KVPvertragsnr IN (SELECT KVKvertragsnr FROM KVERTRAG WHERE KVKprojektnr = ?)", PJ)
+            Maske.Löschen("DELETE FROM ADRESSE WHERE ADadnr = 995902")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Sofortrechnung_WirdGespeichert()
+        ' wie "Sofortfaktura" der Rechnungsliste: die Rechnung steht, bevor die Maske aufgeht
+        Projekt_anlegen(PJ)
+        Dim ar As New GBO.AR With {.ARKarechnungsnr = GBO.A_BO.GetNewRecordID("AR"), .ARKprojektnr = PJ, .ARKrekreis = "0", .ARKrechart = "X",
+                                   .ARKvertragsart = "R", .ARKdatum = Today, .ARKbenutzerfuer = gWinUser, .ARKuser = gWinUser, .ARKbereich = "0"}
+        Assert.True(ar.Insert_AR(ar))
+        Dim dtl As New GUI.AR_DTL_direkt
+        Dim m = Maske.Meldungen(Sub()
+                                    Using frm = Maske.Fenster(dtl, "   Neu")
+                                        dtl.AR_DTL_direkt_show("", New GUI.AR_Args(ar.Read_AR(ar.ARKarechnungsnr)))
+                                        Maske.Tippen(dtl, "txtARKbelegnummer", "SF-1")
+                                        Maske.Tippen(dtl, "txtARKnetto", 100D)
+                                        Maske.Klicken(dtl, "cmdOK")
+                                    End Using
+                                End Sub)
+        Maske.Keine(m)
+        Assert.Equal(100D, CDec(Maske.Wert("SELECT ARKnetto FROM AR WHERE ARKarechnungsnr = ?", ar.ARKarechnungsnr)))
+    End Sub
+End Class
