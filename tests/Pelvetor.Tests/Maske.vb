@@ -48,7 +48,6 @@ Friend Module Maske
                                If läuft Then Exit Sub
                                läuft = True
                                Try
-                                   If Environment.GetEnvironmentVariable("MASKE_LOG") <> "" Then IO.File.AppendAllText(Environment.GetEnvironmentVariable("MASKE_LOG"), Now.ToString("HH:mm:ss ") & String.Join(" | ", Application.OpenForms.Cast(Of Form).Select(Function(x) x.GetType.Name & "/" & x.Text & "/" & x.Modal & "/" & x.Visible)) & vbLf & Environment.StackTrace & vbLf)
                                    For Each f As Form In Application.OpenForms
                                        If Not f.Modal Then Continue For
                                        If nAntwort IsNot Nothing AndAlso nAntwort(f) Then Exit For
@@ -79,7 +78,7 @@ Friend Module Maske
                    suche.Text = nSuche
                    GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(suche, {New KeyEventArgs(Keys.Enter)})
                    Application.DoEvents()
-                   Klicken(f, "cmdSelect")
+                   CType(Feld(f, "cmdSelect"), Button).PerformClick()
                    Return True
                End Function
     End Function
@@ -101,19 +100,24 @@ Friend Module Maske
     End Function
 
     Friend Function Feld(ByVal nMaske As Control, ByVal nName As String) As Control
-        Return nMaske.Controls.Find(nName, True).First()
+        Dim c As Control = nMaske.Controls.Find(nName, True).FirstOrDefault()
+        If c Is Nothing Then Throw New ArgumentException("Feld " & nName & " fehlt in " & nMaske.Name)
+        Return c
     End Function
 
-    ''' <summary>Tippt nWert ins Feld (Text, bei Zahlen- und Auswahlfeldern Value).</summary>
+    ''' <summary>Geht ins Feld und tippt nWert (Text, bei Zahlen- und Auswahlfeldern Value).</summary>
     Friend Sub Tippen(ByVal nMaske As Control, ByVal nName As String, ByVal nWert As Object)
         Dim c As Control = Feld(nMaske, nName)
+        c.Focus()
         Dim p = c.GetType.GetProperty("Value")
         If p IsNot Nothing AndAlso p.CanWrite AndAlso Not TypeOf nWert Is String Then p.SetValue(c, nWert) Else c.Text = CStr(nWert)
         Application.DoEvents()
     End Sub
 
     Friend Sub Klicken(ByVal nMaske As Control, ByVal nName As String)
-        CType(Feld(nMaske, nName), Button).PerformClick()
+        Dim b As Button = CType(Feld(nMaske, nName), Button)
+        b.Focus()
+        b.PerformClick()
         Application.DoEvents()
     End Sub
 
@@ -145,7 +149,7 @@ Friend Module Maske
         Return cmd.ExecuteScalar()
     End Function
 
-    Friend Sub Löschen(ByVal nSql As String, ByVal ParamArray nWerte() As Object)
+    Friend Sub Ausführen(ByVal nSql As String, ByVal ParamArray nWerte() As Object)
         Dim cmd As New OleDbCommand(nSql, gCnn)
         For Each w In nWerte
             cmd.Parameters.AddWithValue("?", w)

@@ -46,7 +46,7 @@ Public Class OptionenTests
             Assert.Equal("1", Maske.Wert("SELECT USOcrm6 FROM BENUTZER_OPT WHERE USObenutzer = 'pelvetor'"))
             Assert.Equal(b.USRchdr1, Maske.Wert("SELECT USRchdr1 FROM BENUTZER WHERE USRbenutzer = 'pelvetor'"))
         Finally
-            Maske.Löschen("UPDATE BENUTZER_OPT SET USOcrm6 = '3' WHERE USObenutzer = 'pelvetor'")
+            Maske.Ausführen("UPDATE BENUTZER_OPT SET USOcrm6 = '3' WHERE USObenutzer = 'pelvetor'")
         End Try
     End Sub
 

@@ -21,13 +21,13 @@ Public Class ProjektverkaufTests
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each t As String() In {New String() {"PROJEKT", "PJprojektnr"}, New String() {"TOPS", "TOPprojektnr"}, New String() {"MAENGEL", "MNGprojektnr"},
                                    New String() {"KVERTRAG", "KVKprojektnr"}, New String() {"DOKVL", "DVLprojektnr"}, New String() {"AR", "ARKprojektnr"}}
-            Maske.Löschen("DELETE FROM " & t(0) & " WHERE " & t(1) & " IN (" & PJ & ", " & PJ + 1 & ")")
+            Maske.Ausführen("DELETE FROM " & t(0) & " WHERE " & t(1) & " IN (" & PJ & ", " & PJ + 1 & ")")
         Next
     End Sub
 
     ''' <summary>Ein Projekt, wie die Projektmaske es anlegt (Land, Steuerung, Gewerkvariante aus den Vorgaben).</summary>
     Private Shared Sub Projekt_anlegen(ByVal nProjektnr As Long)
-        Maske.Löschen("INSERT INTO PROJEKT (PJprojektnr, PJname, PJkurzzeichen, PJbereich, PJprojektart, PJland, PJland2, PJland3, PJwcd, PJrekreis)" &
+        Maske.Ausführen("INSERT INTO PROJEKT (PJprojektnr, PJname, PJkurzzeichen, PJbereich, PJprojektart, PJland, PJland2, PJland3, PJwcd, PJrekreis)" &
                       " VALUES (?, 'Verkaufstest', 'VT', '0', '0', 'A', '1', 'A', 'EUR', '0')", nProjektnr)
     End Sub
 
@@ -83,7 +83,7 @@ Public Class ProjektverkaufTests
     <Fact>
     Public Sub Bankgarantie_ZumKaufvertrag()
         Projekt_anlegen(PJ)
-        Maske.Löschen("INSERT INTO KVERTRAG (KVKvertragsnr, KVKprojektnr, KVKadnr) VALUES (?, ?, 0)", PJ, PJ)
+        Maske.Ausführen("INSERT INTO KVERTRAG (KVKvertragsnr, KVKprojektnr, KVKadnr) VALUES (?, ?, 0)", PJ, PJ)
         Dim dtl As New GUI.KVERTRAG_BG_DTL
         Dim m = Maske.Meldungen(Sub()
                                     dtl.KVERTRAG_BG_DTL_show("", New GUI.KVERTRAG_BG_Args(Nothing), PJ, "")
@@ -97,17 +97,17 @@ Public Class ProjektverkaufTests
             Maske.Keine(m)
             Assert.Equal("E", Maske.Wert("SELECT KVBgarantieart FROM KVERTRAG_BG WHERE KVBvertragsnr = ?", PJ))
         Finally
-            Maske.Löschen("DELETE FROM KVERTRAG_BG WHERE KVBvertragsnr = ?", PJ)
+            Maske.Ausführen("DELETE FROM KVERTRAG_BG WHERE KVBvertragsnr = ?", PJ)
         End Try
     End Sub
 
     <Fact>
     Public Sub Kaufvertrag_MitDemAssistenten()
         Projekt_anlegen(PJ)
-        Maske.Löschen("INSERT INTO TOPS (TOPprojektnr, TOPeinheitennr, TOPeinheitenart, TOPehstatus, TOPgeschoss) VALUES (?, 'T1', 'W', '1', '0')", PJ)
-        Maske.Löschen("INSERT INTO ADRESSE (ADadnr, ADznf1, ADsube, ADanrede, ADzuskennz, ADland) VALUES (995902, 'Käufertest', 'Käufertest', '1', 'P', 'A')")
+        Maske.Ausführen("INSERT INTO TOPS (TOPprojektnr, TOPeinheitennr, TOPeinheitenart, TOPehstatus, TOPgeschoss) VALUES (?, 'T1', 'W', '1', '0')", PJ)
+        Maske.Ausführen("INSERT INTO ADRESSE (ADadnr, ADznf1, ADsube, ADanrede, ADzuskennz, ADland) VALUES (995902, 'Käufertest', 'Käufertest', '1', 'P', 'A')")
         ' die Vorlage, wie sie der Benutzer im Projekt unter Dokumentvorlagen einträgt
-        Maske.Löschen("INSERT INTO DOKVL (DVLprojektnr, DVLlfdnr, DVLbereich, DVLbezeichnung, DVLfile) VALUES (?, 1, 'KV1', 'Kaufvertrag', 'Kaufvertrag.docx')", PJ)
+        Maske.Ausführen("INSERT INTO DOKVL (DVLprojektnr, DVLlfdnr, DVLbereich, DVLbezeichnung, DVLfile) VALUES (?, 1, 'KV1', 'Kaufvertrag', 'Kaufvertrag.docx')", PJ)
         Dim dtl As New GUI.KVERTRAG_NEW
         Try
             Dim m = Maske.Meldungen(Sub()
@@ -122,9 +122,9 @@ Public Class ProjektverkaufTests
             Maske.Keine(m)
             Assert.Equal(1L, CLng(Maske.Wert("SELECT KVKvorlagenr FROM KVERTRAG WHERE KVKprojektnr = ?", PJ)))
         Finally
-            Maske.Löschen("DELETE FROM KVERTRAG_TOP WHERE KVTvertragsnr IN (SELECT KVKvertragsnr FROM KVERTRAG WHERE KVKprojektnr = ?)", PJ)
-            Maske.Löschen("DELETE FROM KVERTRAG_POS WHERE KVPvertragsnr IN (SELECT KVKvertragsnr FROM KVERTRAG WHERE KVKprojektnr = ?)", PJ)
-            Maske.Löschen("DELETE FROM ADRESSE WHERE ADadnr = 995902")
+            Maske.Ausführen("DELETE FROM KVERTRAG_TOP WHERE KVTvertragsnr IN (SELECT KVKvertragsnr FROM KVERTRAG WHERE KVKprojektnr = ?)", PJ)
+            Maske.Ausführen("DELETE FROM KVERTRAG_POS WHERE KVPvertragsnr IN (SELECT KVKvertragsnr FROM KVERTRAG WHERE KVKprojektnr = ?)", PJ)
+            Maske.Ausführen("DELETE FROM ADRESSE WHERE ADadnr = 995902")
         End Try
     End Sub
 

@@ -17,14 +17,14 @@ Public Class StammdatenTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Maske.Löschen("DELETE FROM GRUPPE_MBR WHERE GRMgruppe = 'STAMMTEST'")
-        Maske.Löschen("DELETE FROM GRUPPE WHERE GRPgruppe = 'STAMMTEST'")
-        Maske.Löschen("DELETE FROM KAMPR WHERE KPRname = 'Stammtest'")
-        Maske.Löschen("DELETE FROM GFALL_VTL WHERE GFVgfnummer IN (SELECT GFgfnummer FROM GFALL WHERE GFbezeichnung = 'Stammtest')")
-        Maske.Löschen("DELETE FROM MIVILOR WHERE STstoreid IN (SELECT GFAstoreid FROM GFALL_AKT JOIN GFALL ON GFAgfnummer = GFgfnummer WHERE GFbezeichnung = 'Stammtest')")
-        Maske.Löschen("DELETE FROM GFALL_AKT WHERE GFAgfnummer IN (SELECT GFgfnummer FROM GFALL WHERE GFbezeichnung = 'Stammtest')")
-        Maske.Löschen("DELETE FROM GFALL WHERE GFbezeichnung = 'Stammtest'")
-        Maske.Löschen("DELETE FROM ADRESSE WHERE ADznf1 LIKE 'Stammtest%'")
+        Maske.Ausführen("DELETE FROM GRUPPE_MBR WHERE GRMgruppe = 'STAMMTEST'")
+        Maske.Ausführen("DELETE FROM GRUPPE WHERE GRPgruppe = 'STAMMTEST'")
+        Maske.Ausführen("DELETE FROM KAMPR WHERE KPRname = 'Stammtest'")
+        Maske.Ausführen("DELETE FROM GFALL_VTL WHERE GFVgfnummer IN (SELECT GFgfnummer FROM GFALL WHERE GFbezeichnung = 'Stammtest')")
+        Maske.Ausführen("DELETE FROM MIVILOR WHERE STstoreid IN (SELECT GFAstoreid FROM GFALL_AKT JOIN GFALL ON GFAgfnummer = GFgfnummer WHERE GFbezeichnung = 'Stammtest')")
+        Maske.Ausführen("DELETE FROM GFALL_AKT WHERE GFAgfnummer IN (SELECT GFgfnummer FROM GFALL WHERE GFbezeichnung = 'Stammtest')")
+        Maske.Ausführen("DELETE FROM GFALL WHERE GFbezeichnung = 'Stammtest'")
+        Maske.Ausführen("DELETE FROM ADRESSE WHERE ADznf1 LIKE 'Stammtest%'")
     End Sub
 
     Private Shared Function Adresse_eingeben(ByVal nFirma As Long, ByVal nAnrede As String, ByVal nZuname As String, ByVal nVorname As String) As List(Of String)
@@ -51,7 +51,7 @@ Public Class StammdatenTests
 
     <Fact>
     Public Sub Gruppe_MitMitgliedAusDerGruppenauswahl()
-        Maske.Löschen("INSERT INTO ADRESSE (ADadnr, ADznf1, ADsube, ADzuskennz) VALUES (995801, 'Stammtest Mitglied', 'Stammtest Mitglied', 'P')")
+        Maske.Ausführen("INSERT INTO ADRESSE (ADadnr, ADznf1, ADsube, ADzuskennz) VALUES (995801, 'Stammtest Mitglied', 'Stammtest Mitglied', 'P')")
         Dim dtl As New GUI.GRUPPE_DTL
         Dim m = Maske.Meldungen(Sub()
                                     dtl.GRUPPE_DTL_show("", New GUI.GRUPPE_Args(Nothing))
