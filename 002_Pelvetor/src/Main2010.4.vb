@@ -3,7 +3,6 @@ Imports System.Drawing.Printing
 Imports System.IO
 Imports System.Resources
 Imports System.Security.Cryptography
-Imports System.Windows
 Imports VELLENIA
 Imports GUI
 Imports GBO
