@@ -424,6 +424,10 @@ Partial Public Class Main2010
 #Region "Programm beenden"
 
     Private Sub mExit_Click(ByVal nRestart As Boolean)
+        ' Application.Exit raises Main_Closing, which calls this again; that second call ends here.
+        Static bBeendet As Boolean
+        If bBeendet Then Exit Sub
+        bBeendet = True
 
         If Not thAsync Is Nothing Then
             If thAsync.IsAlive Then

@@ -817,6 +817,10 @@ Public Class MainTH
 
     End Function
     Private Sub mExit_Click(ByVal nRestart As Boolean)
+        ' Application.Exit raises MainTH_Closing, which calls this again; that second call ends here.
+        Static bBeendet As Boolean
+        If bBeendet Then Exit Sub
+        bBeendet = True
         ' Each step has its own Try, so one failing step does not stop the remaining cleanup.
         Try
             LogoutTimer.Stop()

@@ -4,6 +4,9 @@ Partial Class FormWindow
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
+            ' Die Masken schließen ihr Fenster mit Dispose. Unter Mono gibt ShowDialog die Fenster, die es gesperrt hat,
+            ' erst in OnFormClosed wieder frei, das es für einen verworfenen Dialog nicht aufruft.
+            If Me.Modal Then Me.OnFormClosed(New FormClosedEventArgs(CloseReason.None))
             If Not (components Is Nothing) Then
                 components.Dispose()
             End If

@@ -1,7 +1,8 @@
 /* Stands in for the path rules of Windows, which the programs assume ("Daten\Vorlagen", gPath & "\x.layout"):
    preloaded (LD_PRELOAD) into Mono, it turns every "\" into "/" in the path arguments of the libc calls that
-   Mono's runtime and its file system library (libmono-native) make, and, as Windows' CreateDirectory does for
-   such a path, creates the missing parent folders when a folder is made. Paths without "\" pass unchanged. */
+   Mono's runtime and its file system library (libmono-native) make and in the arguments of a started program
+   that name an existing file, and, as Windows' CreateDirectory does for such a path, creates the missing parent
+   folders when a folder is made. Paths without "\" pass unchanged. */
 #define _GNU_SOURCE
 #include <dlfcn.h>
 #include <errno.h>
@@ -58,9 +59,23 @@ int inotify_add_watch(int fd, const char *p, uint32_t m) { REAL(int, "inotify_ad
 int link(const char *a, const char *b) { REAL(int, "link", const char *, const char *); UNIX(a); UNIX(b); return real(a, b); }
 int symlink(const char *a, const char *b) { REAL(int, "symlink", const char *, const char *); UNIX(a); UNIX(b); return real(a, b); }
 int rename(const char *a, const char *b) { REAL(int, "rename", const char *, const char *); UNIX(a); UNIX(b); return real(a, b); }
-int execv(const char *p, char *const a[]) { REAL(int, "execv", const char *, char *const *); UNIX(p); return real(p, a); }
-int execvp(const char *p, char *const a[]) { REAL(int, "execvp", const char *, char *const *); UNIX(p); return real(p, a); }
-int execve(const char *p, char *const a[], char *const e[]) { REAL(int, "execve", const char *, char *const *, char *const *); UNIX(p); return real(p, a, e); }
+/* A started program gets the arguments that name an existing file by a Windows path as Unix paths
+   (Mono finds a started .exe's folder from its path). Only the stack is used: this runs after fork. */
+#define UNIX_ARGV(a) \
+    size_t a##_n = 0; while (a[a##_n]) a##_n++; \
+    char *a##_v[a##_n + 1]; char a##_pool[8192]; size_t a##_used = 0; \
+    for (size_t i = 0; i <= a##_n; i++) { \
+        a##_v[i] = a[i]; \
+        size_t l = a[i] && strchr(a[i], '\\') ? strlen(a[i]) + 1 : 0; \
+        if (l == 0 || a##_used + l > sizeof a##_pool) continue; \
+        char *t = a##_pool + a##_used; \
+        for (size_t k = 0; k < l; k++) t[k] = a[i][k] == '\\' ? '/' : a[i][k]; \
+        if (access(t, F_OK) == 0) { a##_v[i] = t; a##_used += l; } \
+    }
+
+int execv(const char *p, char *const a[]) { REAL(int, "execv", const char *, char *const *); UNIX(p); UNIX_ARGV(a); return real(p, a_v); }
+int execvp(const char *p, char *const a[]) { REAL(int, "execvp", const char *, char *const *); UNIX(p); UNIX_ARGV(a); return real(p, a_v); }
+int execve(const char *p, char *const a[], char *const e[]) { REAL(int, "execve", const char *, char *const *, char *const *); UNIX(p); UNIX_ARGV(a); return real(p, a_v, e); }
 
 int open(const char *p, int flags, ...)
 {
