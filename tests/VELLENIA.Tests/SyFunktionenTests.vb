@@ -64,4 +64,15 @@ Public Class SyFunktionenTests
         Assert.Equal("Text", syFunktionen.CheckDBNull("Text", syKonstanten.enumObjectType.IntType))
     End Sub
 
+    <Fact>
+    Public Sub CreateDirectory_WindowsPfad_LegtFehlendeElternordnerAn()
+        ' wie Main_Load in einem neuen Benutzerkonto: gUserApplPath = ApplicationData & "\Pelvetor", ohne ApplicationData
+        Using tmp As New TempOrdner
+            Dim sPfad As String = tmp.Pfad & "/home/.config" & "\Pelvetor"
+            Assert.True(syFunktionen.CreateDirectory(sPfad & "\temp"))
+            Assert.True(syFunktionen.FolderExists(sPfad))
+            Assert.True(IO.Directory.Exists(tmp.Pfad & "/home/.config/Pelvetor/temp"))
+        End Using
+    End Sub
+
 End Class
