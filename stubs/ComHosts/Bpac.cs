@@ -57,7 +57,8 @@ namespace bpac
             return o;
         }
 
-        public bool StartPrint(string docName, PrintOptionConstants option) { this.docName = docName; job.Clear(); return template != null; }
+        // A job runs from the first StartPrint to EndPrint: a StartPrint before each label adds to it.
+        public bool StartPrint(string docName, PrintOptionConstants option) { this.docName = docName; return template != null; }
 
         public bool PrintOut(int copyCount, PrintOptionConstants option)
         {

@@ -1,0 +1,61 @@
+Imports OleDb
+Imports Xunit
+Imports VELLENIA
+Imports VELLENIA.syKonstanten
+Imports Microsoft.Win32
+
+''' <summary>
+''' ER-Buch, Barcode drucken (ERBdruck, ER_BUCH_Barcode): jede Etikette des Druckauftrags zieht eine
+''' neue Nummer des Standorts, kommt auf den Etikettendrucker des Standorts und wird im ER-Buch
+''' angelegt.
+''' </summary>
+<Collection("Datenbank")>
+Public Class BarcodeTests
+    Implements IDisposable
+
+    Private Const DRUCKER As String = "Etikettendrucker Test 97"
+    Private ReadOnly mVorlage As String = IO.Path.Combine(Application.StartupPath, "Report", "test97.lbx")
+
+    Public Sub New()
+        Call New dbConnection().Connect("D:\Daten\Firma1\Pelvetor.mdb", "A")
+        gWinUser = "pelvetor"
+        Dispose()
+        syFunktionen.OleCommand(New OleDbCommand("INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPtxt1, CTPtxt2, CTPtxt3, CTPtxt4, CTPtxt6, CTPnum1) " &
+                                                 "VALUES ('ER_BARCODE', '97', 'Teststandort', 'T97', '" & DRUCKER & "', 'test97.lbx', 'J', 9700000)", gCnn), "TEST")
+        GBO.A_BO.InitCodetabelle("")
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(mVorlage))
+        IO.File.WriteAllText(mVorlage, "Etikette")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        syFunktionen.OleCommand(New OleDbCommand("DELETE FROM ER_BUCH WHERE ERBbarcode BETWEEN 9700000 AND 9799999", gCnn), "TEST")
+        syFunktionen.OleCommand(New OleDbCommand("DELETE FROM CODE_POS WHERE CTPcodename = 'ER_BARCODE' AND CTPindex = '97'", gCnn), "TEST")
+        Registry.CurrentUser.CreateSubKey("Software\Pelvetor").DeleteValue("LastStandort", False)
+        If IO.File.Exists(mVorlage) Then IO.File.Delete(mVorlage)
+    End Sub
+
+    <Fact>
+    Public Sub ZweiEtiketten_BeideGedrucktUndAngelegt()
+        Dim mGedruckt As New List(Of String)
+        OfficeHosts.Spooler.Attach(DRUCKER, Function(t, zeilen)
+                                                mGedruckt.AddRange(zeilen.Where(Function(z) z.StartsWith("objBarcodeText:")))
+                                                Return ""
+                                            End Function)
+        Try
+            Dim frm As New GUI.ER_BUCH_Barcode
+            Dim feld = Function(n As String) GetType(GUI.ER_BUCH_Barcode).GetProperty(n, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)
+            frm.Show()
+            feld("txtStandort").Value = "97"
+            CType(feld("cmdOK"), Button).PerformClick()
+            feld("txtAnzahl").Value = 2
+            CType(feld("cmdPrint"), Button).PerformClick()
+            Assert.True(frm.IsDisposed)
+        Finally
+            OfficeHosts.Spooler.Detach(DRUCKER)
+        End Try
+
+        Assert.Equal({"objBarcodeText: 970-0001", "objBarcodeText: 970-0002"}, mGedruckt)
+        Dim lAnzahl As New OleDbCommand("SELECT COUNT(*) FROM ER_BUCH WHERE ERBbarcode IN (9700001, 9700002) AND ERBstandort = '97'", gCnn)
+        Assert.Equal(2L, CLng(lAnzahl.ExecuteScalar()))
+    End Sub
+End Class
