@@ -2,7 +2,8 @@
 // A document is plain text with bookmarks: its file holds the text, a bookmark written as [[Name]]text[[/Name]]
 // (or [[Name]] where it is empty); table rows are lines, cells are separated by tabs. Open/Add, bookmarks,
 // ranges, the selection's typing and table moves edit that text; Save/SaveAs write it; ExportAsFixedFormat and
-// PrintOut write a PDF of it (PDFsharp, through the Spooler).
+// PrintOut write a PDF of it (PDFsharp, through the Spooler). A file that is not text (a real .doc/.docx) opens
+// empty and is saved with its bytes as they were.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -73,7 +74,8 @@ namespace OfficeHosts
         {
             var path = Convert.ToString(FileName);
             if (!File.Exists(path)) throw new COMException("Das Dokument \"" + path + "\" wurde nicht gefunden.");
-            var d = new WordDocument(app, Path.GetFullPath(path), WordDocument.ReadFile(path));
+            byte[] unread;
+            var d = new WordDocument(app, Path.GetFullPath(path), WordDocument.ReadFile(path, out unread)) { unread = unread };
             list.Add(d);
             return d;
         }
@@ -81,7 +83,8 @@ namespace OfficeHosts
         public WordDocument Add(object Template = null, object NewTemplate = null, object DocumentType = null, object Visible = null)
         {
             var t = Template as string;
-            var d = new WordDocument(app, null, string.IsNullOrEmpty(t) ? "" : WordDocument.ReadFile(t));
+            byte[] unread = null;
+            var d = new WordDocument(app, null, string.IsNullOrEmpty(t) ? "" : WordDocument.ReadFile(t, out unread)) { unread = unread };
             d.name = "Dokument" + (list.Count + 1);
             list.Add(d);
             return d;
@@ -101,6 +104,7 @@ namespace OfficeHosts
         internal readonly List<Mark> marks = new List<Mark>();
         internal readonly WordSelection selection;
         internal string fullName, name;
+        internal byte[] unread;   // the bytes of a file that is not text: Save writes them back
         int protection = -1;
 
         internal WordDocument(WordApplication app, string fullName, string stored)
@@ -139,7 +143,8 @@ namespace OfficeHosts
         public void Save()
         {
             if (fullName == null) throw new COMException("Das Dokument hat noch keinen Namen; SaveAs verwenden.");
-            File.WriteAllText(fullName, Stored(), new UTF8Encoding(false));
+            if (unread != null) File.WriteAllBytes(fullName, unread);
+            else File.WriteAllText(fullName, Stored(), new UTF8Encoding(false));
             Saved = true;
         }
 
@@ -230,17 +235,18 @@ namespace OfficeHosts
             return sb.ToString();
         }
 
-        /// <summary>The stored text of a document file; a file that is not text (a real .doc/.docx) opens empty.</summary>
-        internal static string ReadFile(string path)
+        /// <summary>The stored text of a document file; a file that is not text (a real .doc/.docx) opens empty, its bytes in unread.</summary>
+        internal static string ReadFile(string path, out byte[] unread)
         {
             var bytes = File.ReadAllBytes(path);
-            if (bytes.Take(4096).Contains((byte)0)) return "";
+            unread = bytes.Take(4096).Contains((byte)0) ? bytes : null;
+            if (unread != null) return "";
             return new UTF8Encoding(false).GetString(bytes).TrimStart('\uFEFF');
         }
 
         internal string PlainTextOf(string path)
         {
-            var d = new WordDocument(app, null, ReadFile(path));
+            var d = new WordDocument(app, null, ReadFile(path, out _));
             return d.text.ToString();
         }
 
