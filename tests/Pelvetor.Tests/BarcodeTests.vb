@@ -14,7 +14,9 @@ Public Class BarcodeTests
     Implements IDisposable
 
     Private Const DRUCKER As String = "Etikettendrucker Test 97"
+    ' die Vorlage liegt, wo das Programm sie sucht: im Ordner Report neben dem laufenden Programm
     Private ReadOnly mVorlage As String = IO.Path.Combine(Application.StartupPath, "Report", "test97.lbx")
+    Private ReadOnly mReportNeu As Boolean = Not IO.Directory.Exists(IO.Path.GetDirectoryName(mVorlage))
 
     Public Sub New()
         Call New dbConnection().Connect("D:\Daten\Firma1\Pelvetor.mdb", "A")
@@ -32,6 +34,7 @@ Public Class BarcodeTests
         syFunktionen.OleCommand(New OleDbCommand("DELETE FROM CODE_POS WHERE CTPcodename = 'ER_BARCODE' AND CTPindex = '97'", gCnn), "TEST")
         Registry.CurrentUser.CreateSubKey("Software\Pelvetor").DeleteValue("LastStandort", False)
         If IO.File.Exists(mVorlage) Then IO.File.Delete(mVorlage)
+        If mReportNeu And IO.Directory.Exists(IO.Path.GetDirectoryName(mVorlage)) Then IO.Directory.Delete(IO.Path.GetDirectoryName(mVorlage))
     End Sub
 
     <Fact>
