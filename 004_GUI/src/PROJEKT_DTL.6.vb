@@ -332,6 +332,74 @@ Partial Class PROJEKT_DTL
             End If
         End If
     End Sub
+    '---- KEYDOWN / LEAVE
+    ''' <summary>
+    ''' Solange PARSY9.z1 = 0 ist, lässt ein Adressfeld nur die Taste 0 zu (48 Hauptblock, 96 Ziffernblock):
+    ''' die Adresse kommt dann aus der Auswahl (Knopf oder F4).
+    ''' </summary>
+    Private Sub txtPJad_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPJadbauherr.KeyDown, txtPJadbauleiter.KeyDown,
+            txtPJadenergie.KeyDown, txtPJadfinbank.KeyDown, txtPJadgas.KeyDown, txtPJadhausverwaltung.KeyDown, txtPJadtreuhaender.KeyDown, txtPJadversicherung.KeyDown
+        If e.KeyValue <> "48" And e.KeyValue <> "96" And GBO.Programmoptionen.PARSY9.z1 = 0 Then e.SuppressKeyPress = True
+    End Sub
+    Private Sub txtPJadbauherr_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPJadbauherr.Leave
+        Adresse_anzeigen(txtPJadbauherr, txtSUBEbauherr)
+    End Sub
+    Private Sub txtPJadbauleiter_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPJadbauleiter.Leave
+        Adresse_anzeigen(txtPJadbauleiter, txtSUBEbauleiter)
+    End Sub
+    Private Sub txtPJadenergie_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPJadenergie.Leave
+        Adresse_anzeigen(txtPJadenergie, txtSUBEenergie)
+    End Sub
+    Private Sub txtPJadfinbank_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPJadfinbank.Leave
+        Adresse_anzeigen(txtPJadfinbank, txtSUBEbank)
+    End Sub
+    Private Sub txtPJadgas_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPJadgas.Leave
+        Adresse_anzeigen(txtPJadgas, txtSUBEgas)
+    End Sub
+    Private Sub txtPJadhausverwaltung_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPJadhausverwaltung.Leave
+        Adresse_anzeigen(txtPJadhausverwaltung, txtSUBEhv)
+    End Sub
+    Private Sub txtPJadtreuhaender_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPJadtreuhaender.Leave
+        Adresse_anzeigen(txtPJadtreuhaender, txtSUBEanwalt)
+    End Sub
+    Private Sub txtPJadversicherung_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPJadversicherung.Leave
+        Adresse_anzeigen(txtPJadversicherung, txtSUBEversicherung)
+    End Sub
+    ''' <summary>
+    ''' Die Portal-Adresse hat keine Tastensperre: eine eingetippte Nummer zeigt immer ihren Suchbegriff.
+    ''' </summary>
+    Private Sub txtWWadnr_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtWWadnr.Leave
+        txtSUBEwww.Text = GBO.ADRESSE.GetF_ADsube(txtWWadnr.Value, False)
+    End Sub
+    ''' <summary>
+    ''' 0 leert den Suchbegriff neben dem Feld. Eine Nummer zeigt ihn nur, wenn PARSY9.z1 das Eintippen
+    ''' erlaubt; sonst hat ihn die Auswahl schon gesetzt.
+    ''' </summary>
+    Private Sub Adresse_anzeigen(ByVal nAdnr As Infragistics.Win.UltraWinEditors.UltraNumericEditor, ByVal nSUBE As Infragistics.Win.Misc.UltraLabel)
+        If nAdnr.Value = 0 Then nSUBE.Text = ""
+        If nAdnr.Value > 0 And GBO.Programmoptionen.PARSY9.z1 > 0 Then nSUBE.Text = GBO.ADRESSE.GetF_ADsube(nAdnr.Value, False)
+    End Sub
+
+    Private Sub txtPJprojektnrDok_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPJprojektnrDok.Leave
+        Projekt_prüfen(txtPJprojektnrDok, txtPJnameDok)
+    End Sub
+    Private Sub txtPJprojektnrMng_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPJprojektnrMng.Leave
+        Projekt_prüfen(txtPJprojektnrMng, txtPJnameMng)
+    End Sub
+    ''' <summary>
+    ''' 0 heißt: kein anderes Projekt. Eine Nummer, zu der es kein Projekt gibt, wird abgewiesen und auf 0
+    ''' gesetzt; sonst steht der Projektname daneben.
+    ''' </summary>
+    Private Sub Projekt_prüfen(ByVal nProjektnr As Infragistics.Win.UltraWinEditors.UltraNumericEditor, ByVal nName As Infragistics.Win.Misc.UltraLabel)
+        If nProjektnr.Value Is Nothing Then nProjektnr.Value = 0
+        nName.Text = ""
+        If nProjektnr.Value = 0 Then Exit Sub
+        nName.Text = GBO.PROJEKT.GetF_PJname(nProjektnr.Value)
+        If nName.Text = "" Then
+            MsgBox("Projekt " & nProjektnr.Value & " ist nicht vorhanden.", MsgBoxStyle.Exclamation, "Projekt")
+            nProjektnr.Value = 0
+        End If
+    End Sub
     '---- GOTFOCUS
     Private Sub txtPJbeginndat_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPJbeginndat.GotFocus
         ' Selecting all on focus means typing replaces the whole value instead of inserting into

@@ -209,6 +209,13 @@ Partial Public Class PROJEKT_DTL
         End If
     End Sub
 
+    ''' <summary>
+    ''' Solange keine Grundstücksfläche netto eingetragen ist, übernimmt sie die Grundstücksfläche.
+    ''' </summary>
+    Private Sub txtPJgrundflaeche_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPJgrundflaeche.Leave
+        If txtPJgrundflaechenetto.Value = 0 Then txtPJgrundflaechenetto.Value = txtPJgrundflaeche.Value
+    End Sub
+
 
 
 #End Region

@@ -193,6 +193,112 @@ Partial Public Class PROJEKT_DTL
         End If
     End Sub
 
+    ''' <summary>
+    ''' In Österreich (A, AT) gilt die Fertigstellung Rohbau auch für das Dach, wie beim Speichern.
+    ''' </summary>
+    Private Sub txtPJrohbau_ValueChanged(sender As Object, e As System.EventArgs) Handles txtPJrohbau.ValueChanged
+        If txtPJland.Value = "A" Or txtPJland.Value = "AT" Then txtPJdach.Value = txtPJrohbau.Value
+    End Sub
+
+    ''' <summary>
+    ''' In Deutschland (D, DE) gilt das Dachdatum auch für die Rohinstallation, wie beim Speichern und
+    ''' bei den Baulosen.
+    ''' </summary>
+    Private Sub txtPJdach_ValueChanged(sender As Object, e As System.EventArgs) Handles txtPJdach.ValueChanged
+        If txtPJland.Value = "D" Or txtPJland.Value = "DE" Then txtPJinstall.Value = txtPJdach.Value
+    End Sub
+
+    ''' <summary>
+    ''' Das Land bestimmt die Termine im Projektfortschritt (in Österreich gehört das Dach zum Rohbau,
+    ''' Estrich und Fliesen entfallen, wie bei den Baulosen) und, nach dem Laden, die Zahlpläne zur
+    ''' Auswahl; der gewählte Zahlplan bleibt, wenn es ihn auch für das neue Land gibt.
+    ''' </summary>
+    Private Sub txtPJland_ValueChanged(sender As Object, e As System.EventArgs) Handles txtPJland.ValueChanged
+        Dim bAT As Boolean = (txtPJland.Value = "A" Or txtPJland.Value = "AT")
+        lblPJrohbau.Text = IIf(bAT, "Fertigstellung Rohbau && Dach", "Fertigstellung Rohbau")
+        lblPJdach.Visible = Not bAT
+        txtPJdach.Visible = Not bAT
+        txtPJdachVS.Visible = Not bAT
+        lblPJfliesen.Visible = Not bAT
+        txtPJfliesen.Visible = Not bAT
+        txtPJfliesenVS.Visible = Not bAT
+        If Not LoadData Then Exit Sub
+        Dim sZahlplan As Object = txtPJzahlplan.Value
+        txtPJzahlplan.DataSource = A_BO.LadeZahlpläne("**", txtPJland.Value, True)
+        txtPJzahlplan.Value = sZahlplan
+    End Sub
+
+    ''' <summary>
+    ''' Die 4. Stelle der Verkaufssteuerung ("x") rechnet die Rechtsgebühr in Prozent vom Brutto des
+    ''' Kaufvertrags, sonst vom Netto (KVERTRAG_NEW); das Feld neben der Rechtsgebühr zeigt es an.
+    ''' </summary>
+    Private Sub txtPJland2_ValueChanged(sender As Object, e As System.EventArgs) Handles txtPJland2.ValueChanged
+        Dim sLayout As String = ""
+        If txtPJland2.SelectedItem IsNot Nothing Then sLayout = A_BO.LadeCodebezeichnung_2("VERKAUFSSTEUERUNG", txtPJland2.SelectedItem.DataValue, "A")
+        If Len(sLayout) >= 4 AndAlso sLayout.Substring(3, 1) = "x" Then
+            lblRGnetto.Text = "brutto"
+        Else
+            lblRGnetto.Text = "netto"
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Nach dem Laden: bei gesperrten Basisdaten übernimmt ein Projekt, das kein GU-Projekt ist, die
+    ''' erfassten Einheiten als geplante, wie beim Sperren.
+    ''' </summary>
+    Private Sub txtPJprojektart_ValueChanged(sender As Object, e As System.EventArgs) Handles txtPJprojektart.ValueChanged
+        If Not LoadData Or txtPJprojektart.SelectedItem Is Nothing Then Exit Sub
+        If txtPJvksperre.Value = "J" Then txtPJvksperre_ValueChanged(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Nach dem Laden übernimmt ein gewählter Zahlplan seine Anteile je Zahlungstermin in die Prozente
+    ''' der Planung; die Termine gehören zu den Daten wie in GetQuartal.
+    ''' </summary>
+    Private Sub txtPJzahlplan_ValueChanged(sender As Object, e As System.EventArgs) Handles txtPJzahlplan.ValueChanged
+        If Not LoadData Or txtPJzahlplan.SelectedItem Is Nothing Then Exit Sub
+        If Trim(txtPJzahlplan.SelectedItem.DataValue) = "" Then Exit Sub
+        Try
+            Dim dZP As New DataTable
+            Using cmd As New OleDb.OleDbCommand("SELECT ZPPzahlungstermin, ZPPanteil, ZPPloek FROM ZAHLPLAN_POS WHERE ZPPzpname = ?", gCnn)
+                cmd.Parameters.AddWithValue("?", txtPJzahlplan.SelectedItem.DataValue)
+                Using da As New OleDb.OleDbDataAdapter(cmd)
+                    da.Fill(dZP)
+                End Using
+            End Using
+            Dim nProz() As Decimal = {0, 0, 0, 0, 0, 0, 0, 0}
+            For Each r As DataRow In dZP.Rows
+                If CheckDBNull(r("ZPPloek"), enumObjectType.StrType) = "*" Then Continue For
+                Dim sTermin As String = CheckDBNull(r("ZPPzahlungstermin"), enumObjectType.StrType)
+                If Len(sTermin) < 2 Then sTermin = A_BO.LadeCodebezeichnung_2("ZAHLUNGSTERMIN", sTermin, txtPJland.Value)
+                Dim i As Integer = Array.IndexOf({"BE", "RD", "DA", "RI", "FF", "EF", "BF", "GF"}, IIf(sTermin = "BB", "BE", IIf(sTermin = "HR", "GF", sTermin)))
+                If i >= 0 Then nProz(i) += CheckDBNull(r("ZPPanteil"), enumObjectType.ObjDbl)
+            Next
+            przPQbaubeginn.Value = nProz(0)
+            przPQrohbau.Value = nProz(1)
+            przPQdach.Value = nProz(2)
+            przPQinstall.Value = nProz(3)
+            przPQfenster.Value = nProz(4)
+            przPQfliesen.Value = nProz(5)
+            przPQbezug.Value = nProz(6)
+            przPQfertigdat.Value = nProz(7)
+        Catch ex As Exception
+            MsgBox(ex.ToString, MsgBoxStyle.Critical, "Fehler in txtPJzahlplan_ValueChanged")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Die Kennzahlen aus der Grundstücksfläche netto (wie in Werte_berechnen) folgen ihr nach dem Laden.
+    ''' </summary>
+    Private Sub txtPJgrundflaechenetto_ValueChanged(sender As Object, e As System.EventArgs) Handles txtPJgrundflaechenetto.ValueChanged
+        If Not LoadData Then Exit Sub
+        If Programmoptionen.PARSY1.x6 <> "J" Then
+            If txtPJgrundflaechenetto.Value > 0 Then txtPJbaunutzungsziffer.Value = (100 * txtPJbrugeschfl.Value) / txtPJgrundflaechenetto.Value Else txtPJbaunutzungsziffer.Value = 0
+            If txtPJgrundflaechenetto.Value > 0 Then txtPJbaumassezahl.Value = (100 * txtPJkubatur.Value) / txtPJgrundflaechenetto.Value Else txtPJbaumassezahl.Value = 0
+        End If
+        If txtPJgrundflaechenetto.Value > 0 Then txtXXXbauflächenzahl.Value = (100 * txtPJbebauteflaeche.Value) / txtPJgrundflaechenetto.Value Else txtXXXbauflächenzahl.Value = 0
+    End Sub
+
 #End Region
 
 #Region "Worker Threads"
