@@ -195,6 +195,7 @@ Partial Class Gewerke_LST_GEWprojektnr
         Me.cmdKALK.Name = "cmdKALK"
         Me.cmdKALK.Size = New System.Drawing.Size(100, 21)
         Me.cmdKALK.Text = "KALK"
+        Me.cmdKALK.ContextMenu = Me.context_cmdKALK
         Me.grpHeader.Controls.Add(Me.cmdKALK)
         Me.lblCHKproz.Location = New System.Drawing.Point(608, 86)
         Me.lblCHKproz.Name = "lblCHKproz"
@@ -304,11 +305,11 @@ Partial Class Gewerke_LST_GEWprojektnr
         Me.cmdKALK_delete.Index = 1
         Me.cmdKALK_delete.Text = "KALK delete"
         Me.MenuItem1.Index = 2
-        Me.MenuItem1.Text = "MenuItem1"
+        Me.MenuItem1.Text = "-"
         Me.cmdKALK_einlesen_vorläufig.Index = 3
         Me.cmdKALK_einlesen_vorläufig.Text = "KALK einlesen vorläufig"
         Me.MenuItem3.Index = 4
-        Me.MenuItem3.Text = "MenuItem3"
+        Me.MenuItem3.Text = "-"
         Me.cmdKALK_exportieren.Index = 5
         Me.cmdKALK_exportieren.Text = "KALK exportieren"
         Dim ButtonTool1 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Neu")
@@ -347,8 +348,10 @@ Partial Class Gewerke_LST_GEWprojektnr
         ButtonTool17.SharedPropsInternal.Caption = "Leerzeilen ausblenden"
         Dim ButtonTool18 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Aktualisieren FIBU")
         ButtonTool18.SharedPropsInternal.Caption = "Aktualisieren FIBU"
-        Dim ButtonTool19 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Umrechnen")
+        Dim ButtonTool19 As New Infragistics.Win.UltraWinToolbars.ComboBoxTool("Umrechnen")
         ButtonTool19.SharedPropsInternal.Caption = "Umrechnen"
+        ButtonTool19.ValueList.ValueListItems.Add("EUR", "EUR")
+        ButtonTool19.ValueList.ValueListItems.Add("CHF", "CHF")
         Dim ButtonTool1_1 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Neu")
         Dim ButtonTool2_1 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Einfügen")
         Dim ButtonTool3_1 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Ändern")
@@ -367,7 +370,7 @@ Partial Class Gewerke_LST_GEWprojektnr
         Dim ButtonTool16_1 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Aktualisieren")
         Dim ButtonTool17_1 As New Infragistics.Win.UltraWinToolbars.StateButtonTool("Leerzeilen ausblenden")
         Dim ButtonTool18_1 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Aktualisieren FIBU")
-        Dim ButtonTool19_1 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Umrechnen")
+        Dim ButtonTool19_1 As New Infragistics.Win.UltraWinToolbars.ComboBoxTool("Umrechnen")
         Dim ButtonTool1_2 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Neu")
         Dim ButtonTool2_2 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Einfügen")
         Dim ButtonTool3_2 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Ändern")
@@ -386,7 +389,7 @@ Partial Class Gewerke_LST_GEWprojektnr
         Dim ButtonTool16_2 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Aktualisieren")
         Dim ButtonTool17_2 As New Infragistics.Win.UltraWinToolbars.StateButtonTool("Leerzeilen ausblenden")
         Dim ButtonTool18_2 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Aktualisieren FIBU")
-        Dim ButtonTool19_2 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Umrechnen")
+        Dim ButtonTool19_2 As New Infragistics.Win.UltraWinToolbars.ComboBoxTool("Umrechnen")
         Me.Toolbar.DockWithinContainer = Me
         Me.Toolbar.ShowFullMenusDelay = 500
         Me.Toolbar.Style = Infragistics.Win.UltraWinToolbars.ToolbarStyle.Office2003
