@@ -151,8 +151,9 @@ Partial Public Class Er_DTL
         If FormWindow IsNot Nothing Then AddHandler FormWindow.FormClosing, AddressOf ParentForm_FormClosing
     End Sub
     Private Sub ParentForm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
-        ' Only user closing goes through cmdExit.
-        If (e.CloseReason = CloseReason.UserClosing) Then cmdExit.PerformClick()
+        ' Only user closing goes through cmdExit. A window that OK or Exit has already disposed
+        ' (Mono reports that as UserClosing too) is not closed a second time.
+        If (e.CloseReason = CloseReason.UserClosing) And Not Me.IsDisposed Then cmdExit.PerformClick()
     End Sub
 #End Region
 

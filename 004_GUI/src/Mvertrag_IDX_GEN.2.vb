@@ -170,8 +170,8 @@ Partial Public Class Mvertrag_IDX_GEN
     ''' field gets focus. Nothing is created unless every check passes.
     ''' </summary>
     Private Sub cmdOK_Click(sender As System.Object, e As System.EventArgs) Handles cmdOK.Click
-        ' rVPV starts as a new object so the tolerance check below always has one, even when the
-        ' index lookup was skipped.
+        ' rVPV starts as a new object for when the index lookup is skipped. A month without index
+        ' value leaves it Nothing, and the tolerance check is then skipped.
         Dim rVPV As New VPV
         On Error GoTo ErrorHandler
 
@@ -240,7 +240,7 @@ Partial Public Class Mvertrag_IDX_GEN
             If SammelFlag = False And rMVK.MVKvpiwert = 0 Then
                 sMSG = sMSG & "- Basiswert in Mietvertrag fehlt" & vbNewLine
             End If
-            If SammelFlag = False And rMVK.MVKvpitoleranz > 0 Then
+            If SammelFlag = False And rMVK.MVKvpitoleranz > 0 And rVPV IsNot Nothing Then
                 Dim rMVK_IDX As New MVERTRAG_IDX
                 ' The last adjustment is the comparison base. If the contract has none, the
                 ' contract's own base value and base date are used instead.

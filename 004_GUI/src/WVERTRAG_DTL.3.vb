@@ -355,7 +355,7 @@ Partial Public Class WVERTRAG_DTL
 
                 ' The trade list depends on project, Baulos and group, so these three must be set
                 ' before it is loaded.
-                txtWVgewerknr.DataSource = A_BO.LadeGewerke(CLng(txtWVprojektnr.Text), txtWVbaulos.Text, txtWVgewgruppe.Text)
+                txtWVgewerknr.DataSource = A_BO.LadeGewerke(CLng(txtWVprojektnr.Text), txtWVbaulos.Text, txtWVgewgruppe.Value)
                 txtWVgewerknr.Text = mRec.WVgewerknr
                 txtWVgewerknr.Enabled = False
                 txtWVgewerknr.Appearance = gAppDisabled
