@@ -48,8 +48,11 @@ Partial Public Class PROJEKT_DTL
         Try
             Select Case e.Tab.Key
                 Case "Kennzahlen"
-                    If Not TabdataWerte Then Werte_berechnen()
-                    TabdataWerte = True
+                    ' Die Kennzahlen brauchen die Projektart, wie beim Speichern.
+                    If Not TabdataWerte And txtPJprojektart.SelectedItem IsNot Nothing Then
+                        Werte_berechnen()
+                        TabdataWerte = True
+                    End If
                 Case "Adressen"
                     If Not TabdataPJA Then
                         Projekt_ad_LST_PJAprojektnr2.Projekt_ad_LST_PJAprojektnr_show(txtPJprojektnr.Value)
