@@ -9,5 +9,10 @@ namespace TelsaLio.Common
     [System.Xml.Serialization.XmlTypeAttribute("CourtageInfo", Namespace = "http://rest.immobilienscout24.de/schema/common/1.0")]
     public class CourtageInfo
     {
+        [XmlElement("hasCourtage", Form = System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public YesNoNotApplicableType HasCourtage { get; set; }
+
+        [XmlElement("courtage", Form = System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public string Courtage { get; set; }
     }
 }

@@ -9,5 +9,13 @@ namespace TelsaLio.Common
     [System.Xml.Serialization.XmlTypeAttribute("Price", Namespace = "http://rest.immobilienscout24.de/schema/common/1.0")]
     public class Price
     {
+        [XmlElement("value", Form = System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public double Value { get; set; }
+
+        [XmlElement("currency", Form = System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public Currency Currency { get; set; }
+
+        [XmlElement("marketingType", Form = System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public MarketingType MarketingType { get; set; }
     }
 }

@@ -14,5 +14,8 @@ namespace TelsaLio.Common
         
         /// <remarks/>
         NOT_APPLICABLE,
+        
+        /// <remarks/>
+        NotApplicable = NOT_APPLICABLE,
     }
 }

@@ -1,0 +1,18 @@
+namespace TelsaLio.Common
+{
+    using System;
+    using System.Xml.Serialization;
+
+    [System.CodeDom.Compiler.GeneratedCodeAttribute("XmlSchemaClassGenerator", "2.0.214.0")]
+    [System.SerializableAttribute()]
+    [System.ComponentModel.DesignerCategoryAttribute("code")]
+    [System.Xml.Serialization.XmlTypeAttribute("CountryRegion", Namespace = "http://rest.immobilienscout24.de/schema/common/1.0")]
+    public class CountryRegion
+    {
+        [XmlElement("country", Form = System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public CountryCode Country { get; set; }
+
+        [XmlElement("region", Form = System.Xml.Schema.XmlSchemaForm.Unqualified)]
+        public string Region { get; set; }
+    }
+}
