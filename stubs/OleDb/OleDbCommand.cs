@@ -48,8 +48,12 @@ namespace OleDb
         public new OleDbParameter CreateParameter() { return new OleDbParameter(); }
         protected override DbParameter CreateDbParameter() { return CreateParameter(); }
 
+        // A connection runs the commands of all threads one after the other, as Jet's provider did.
+        private object SyncRoot { get { return (object)_connection ?? this; } }
+
         public override int ExecuteNonQuery()
         {
+            lock (SyncRoot)
             using (var cmd = Build())
             {
                 try { return cmd.ExecuteNonQuery(); }
@@ -59,6 +63,7 @@ namespace OleDb
 
         public override object ExecuteScalar()
         {
+            lock (SyncRoot)
             using (var cmd = Build())
             {
                 try { return OleDbDataReader.Jet(cmd.ExecuteScalar()); }
@@ -69,6 +74,7 @@ namespace OleDb
         public new OleDbDataReader ExecuteReader() { return ExecuteReader(CommandBehavior.Default); }
         public new OleDbDataReader ExecuteReader(CommandBehavior behavior)
         {
+            lock (SyncRoot)
             using (var cmd = Build())
             {
                 try
