@@ -5,7 +5,8 @@ Imports VELLENIA.syKonstanten
 ''' Auswahl für den Export auf die Immobilienportale: oben die Portale (Codetabelle PORTALE) mit
 ''' Auswahl, unten die Einheiten der Internet-Projekte (PJweb, TOPweb) mit je einer Spalte P01, P02 ...
 ''' für das erste, zweite ... Portal; angehakt ist ein Portal, das für die Einheit im Portalprotokoll
-''' (WWW_LOG) gewählt und nicht zum Löschen ("D") vermerkt ist.
+''' (WWW_LOG) gewählt und nicht zum Löschen ("D") vermerkt ist. "Export" übergibt beide Tabellen an
+''' Immo_Portale_Export.
 ''' </summary>
 Public Class Immo_Portale
     Inherits System.Windows.Forms.UserControl
@@ -13,6 +14,8 @@ Public Class Immo_Portale
     Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
     Friend WithEvents grdPortale As Infragistics.Win.UltraWinGrid.UltraGrid
     Friend WithEvents grdEinheiten As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents Toolbar As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents _Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
 
     Dim gSec As String
     Dim dP As New DataTable
@@ -23,6 +26,10 @@ Public Class Immo_Portale
         Me.SplitContainer1 = New System.Windows.Forms.SplitContainer
         Me.grdPortale = New Infragistics.Win.UltraWinGrid.UltraGrid
         Me.grdEinheiten = New Infragistics.Win.UltraWinGrid.UltraGrid
+        Me.Toolbar = New Infragistics.Win.UltraWinToolbars.UltraToolbarsManager(New System.ComponentModel.Container)
+        Me._Toolbars_Dock_Area_Top = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+        Dim UltraToolbar1 As New Infragistics.Win.UltraWinToolbars.UltraToolbar("Toolbar")
+        Dim ButtonTool1 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Export")
         Me.SuspendLayout()
         Me.SplitContainer1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SplitContainer1.Orientation = System.Windows.Forms.Orientation.Horizontal
@@ -35,7 +42,18 @@ Public Class Immo_Portale
         Me.grdEinheiten.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.True
         Me.SplitContainer1.Panel1.Controls.Add(Me.grdPortale)
         Me.SplitContainer1.Panel2.Controls.Add(Me.grdEinheiten)
+        Me.Toolbar.DockWithinContainer = Me
+        Me.Toolbar.Style = Infragistics.Win.UltraWinToolbars.ToolbarStyle.Office2003
+        ButtonTool1.SharedPropsInternal.Caption = "Export"
+        UltraToolbar1.NonInheritedTools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {New Infragistics.Win.UltraWinToolbars.ButtonTool("Export")})
+        UltraToolbar1.Text = "Toolbar"
+        Me.Toolbar.Toolbars.AddRange(New Infragistics.Win.UltraWinToolbars.UltraToolbar() {UltraToolbar1})
+        Me.Toolbar.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {ButtonTool1})
+        Me._Toolbars_Dock_Area_Top.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Top
+        Me._Toolbars_Dock_Area_Top.Name = "_Toolbars_Dock_Area_Top"
+        Me._Toolbars_Dock_Area_Top.ToolbarsManager = Me.Toolbar
         Me.Controls.Add(Me.SplitContainer1)
+        Me.Controls.Add(Me._Toolbars_Dock_Area_Top)
         Me.BackColor = System.Drawing.Color.White
         Me.Font = New System.Drawing.Font("Verdana", 8.25!)
         Me.Size = New System.Drawing.Size(744, 494)
@@ -88,6 +106,11 @@ Public Class Immo_Portale
                                                    " ORDER BY T.TOPprojektnr, T.TOPeinheitennr", gCnn)
                 da.Fill(dE)
             End Using
+            ' Der Export liest jede Einheit aus der Spalte "rTOP".
+            dE.Columns.Add("rTOP", GetType(TOPS))
+            For Each r As DataRow In dE.Rows
+                r("rTOP") = New TOPS().Read_TOPS(r("Projekt"), r("Einheit").ToString, "")
+            Next
             For n As Integer = 1 To dP.Rows.Count
                 dE.Columns.Add("P" & n.ToString("00"), GetType(Boolean))
             Next
@@ -101,6 +124,7 @@ Public Class Immo_Portale
             For Each col As Infragistics.Win.UltraWinGrid.UltraGridColumn In grdEinheiten.DisplayLayout.Bands(0).Columns
                 col.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
             Next
+            grdEinheiten.DisplayLayout.Bands(0).Columns("rTOP").Hidden = True
             For n As Integer = 1 To dP.Rows.Count
                 With grdEinheiten.DisplayLayout.Bands(0).Columns("P" & n.ToString("00"))
                     .Header.Caption = dP.Rows(n - 1)("Bezeichnung").ToString
@@ -119,5 +143,22 @@ Public Class Immo_Portale
             r("Auswahl") = False
         Next
         grdPortale.ActiveRow = Nothing
+    End Sub
+
+    Private Sub Toolbar_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles Toolbar.ToolClick
+        Try
+            Select Case e.Tool.Key
+                Case "Export"
+                    grdPortale.UpdateData()
+                    grdEinheiten.UpdateData()
+                    Dim frm As New Immo_Portale_Export
+                    frm.Immo_Portale_Export_Load(dP, dE)
+                    frm.ShowDialog()
+                    frm.Dispose()
+                    Einheiten_show()
+            End Select
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Fehler beim Export", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 End Class
