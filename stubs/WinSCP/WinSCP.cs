@@ -85,6 +85,7 @@ namespace WinSCP
             if (!Opened) throw new InvalidOperationException("Die Sitzung ist nicht geöffnet.");
             var transfers = new List<TransferEventArgs>();
             var failures = new List<SessionRemoteException>();
+            localPath = localPath.Replace('\\', Path.DirectorySeparatorChar); // a Windows path, as WinSCP takes it
             var dir = Path.GetDirectoryName(localPath);
             var files = Directory.Exists(dir ?? ".") ? Directory.GetFiles(string.IsNullOrEmpty(dir) ? "." : dir, Path.GetFileName(localPath)) : new string[0];
             if (files.Length == 0) failures.Add(new SessionRemoteException("Datei oder Ordner '" + localPath + "' existiert nicht."));
