@@ -49,12 +49,9 @@ Public Class ImmoPortaleExportTests
         For Each w As String In {"995801, 'T1', 'PT-IS'", "995801, 'T1', 'PT-OI'", "995802, 'T2', 'PT-IS'", "995802, 'T2', 'PT-OI'"}
             syFunktionen.OleCommand(New OleDbCommand("INSERT INTO WWW_LOG (WLprojektnr, WLeinheitennr, WLportal, WLaktion) VALUES (" & w & ", 'N')", gCnn), "TEST")
         Next
-        ' deutsche Ländereinstellungen, wie sie das Programm annimmt (Dateinamen aus Datum und Uhrzeit)
-        Globalization.CultureInfo.DefaultThreadCurrentCulture = New Globalization.CultureInfo("de-DE")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Globalization.CultureInfo.DefaultThreadCurrentCulture = Nothing
         Environment.SetEnvironmentVariable("PELVETOR_IS24_DIR", Nothing)
         Environment.SetEnvironmentVariable("PELVETOR_WINSCP_DIR", Nothing)
         For Each s As String In {"DELETE FROM WWW_LOG WHERE WLprojektnr IN (995801, 995802)", "DELETE FROM WWW_ANHANG WHERE WAprojektnr = 995801",
@@ -98,6 +95,16 @@ Public Class ImmoPortaleExportTests
         t.Dispose()
     End Sub
 
+    ''' <summary>Die Aktion je Objekt (objektnr_extern) der OpenImmo-Datei, die zuletzt auf den FTP-Server kam.</summary>
+    Private Function OpenImmo() As Dictionary(Of String, String)
+        Dim zip = Directory.GetFiles(Path.Combine(mFTP, "ftp.portal.test"), "OpenImmo_*.zip").OrderBy(Function(f) File.GetLastWriteTime(f)).Last
+        Using a = IO.Compression.ZipFile.OpenRead(zip)
+            Using r As New StreamReader(a.Entries.Single(Function(e) e.Name.EndsWith(".xml")).Open())
+                Return XElement.Parse(r.ReadToEnd).Descendants("verwaltung_techn").ToDictionary(Function(v) v.Element("objektnr_extern").Value, Function(v) v.Element("aktion").Attribute("aktionart").Value)
+            End Using
+        End Using
+    End Function
+
     Private Function Protokoll() As List(Of String)
         Dim l As New List(Of String)
         Using r = New OleDbCommand("SELECT LOGentry FROM PGMLOG WHERE LOGfunction = 'PORTALE'", gCnn).ExecuteReader()
@@ -122,8 +129,8 @@ Public Class ImmoPortaleExportTests
             Assert.Equal("3-Zimmer Wohnung", XElement.Load(Path.Combine(mIS24, "realestates", objekte("995801-T1") & ".xml")).Element("title").Value)
             Assert.Single(Directory.GetFiles(Path.Combine(mIS24, "realestates", objekte("995801-T1")), "*.jpg"))
             Assert.True(File.Exists(Path.Combine(mIS24, "publish", "10000", objekte("995802-T2") & ".xml")))
-            ' FTP: die OpenImmo-Datei des Portals liegt auf dem Server
-            Assert.Single(Directory.GetFiles(Path.Combine(mFTP, "ftp.portal.test"), "OpenImmo_*.zip"))
+            ' FTP: die OpenImmo-Datei des Portals mit beiden Einheiten liegt auf dem Server
+            Assert.Equal({"995801-T1=NEW", "995802-T2=NEW"}, OpenImmo.Select(Function(x) x.Key & "=" & x.Value).OrderBy(Function(x) x))
             ' die Vermerke sind abgearbeitet, jede Einheit steht im Programmprotokoll
             Assert.Equal(0, CInt(New OleDbCommand("SELECT COUNT(*) FROM WWW_LOG WHERE WLprojektnr IN (995801, 995802)", gCnn).ExecuteScalar()))
             Assert.Equal(2, Protokoll.Where(Function(z) z.StartsWith("995802 | Portaltest B | T2 |")).Count)
@@ -133,6 +140,7 @@ Public Class ImmoPortaleExportTests
             Exportieren(p)
             Assert.False(File.Exists(Path.Combine(mIS24, "publish", "10000", objekte("995802-T2") & ".xml")))
             Assert.True(File.Exists(Path.Combine(mIS24, "publish", "10000", objekte("995801-T1") & ".xml")))
+            Assert.Equal({"995802-T2=DELETE"}, OpenImmo.Select(Function(x) x.Key & "=" & x.Value))
             Assert.Equal(2, Protokoll.Where(Function(z) z.StartsWith("995802 | Portaltest B | T2 | 2-Zimmer Wohnung") AndAlso z.Contains("vom Portal entfernt")).Count)
             Assert.Equal(0, CInt(New OleDbCommand("SELECT COUNT(*) FROM WWW_LOG WHERE WLprojektnr IN (995801, 995802)", gCnn).ExecuteScalar()))
         End Using
