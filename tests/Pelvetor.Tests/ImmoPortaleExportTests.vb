@@ -117,10 +117,13 @@ Public Class ImmoPortaleExportTests
 
     <Fact>
     Public Sub Export_StelltEinheitenAufDiePortaleUndNimmtGelöschteWieder()
+        Dim vorher = Threading.SynchronizationContext.Current
         Using p As New GUI.Immo_Portale, frm As New Form With {.Size = New Drawing.Size(900, 700)}
             frm.Controls.Add(p)
             frm.Show()
             Application.DoEvents()
+            WindowsFormsSynchronizationContext.AutoInstall = False
+            Threading.SynchronizationContext.SetSynchronizationContext(New Fensterkontext(frm))
             Exportieren(p)
 
             ' IS24: je Einheit ein Objekt (mit externer Nummer Projekt-Einheit), veröffentlicht; das Bild liegt beim Objekt
@@ -144,5 +147,33 @@ Public Class ImmoPortaleExportTests
             Assert.Equal(2, Protokoll.Where(Function(z) z.StartsWith("995802 | Portaltest B | T2 | 2-Zimmer Wohnung") AndAlso z.Contains("vom Portal entfernt")).Count)
             Assert.Equal(0, CInt(New OleDbCommand("SELECT COUNT(*) FROM WWW_LOG WHERE WLprojektnr IN (995801, 995802)", gCnn).ExecuteScalar()))
         End Using
+        Threading.SynchronizationContext.SetSynchronizationContext(vorher)
+        WindowsFormsSynchronizationContext.AutoInstall = True
     End Sub
+
+    ''' <summary>
+    ''' Stellt den Fortschritt des Exports (BackgroundWorker) dem Fenster dieses Threads zu, wie im
+    ''' Programm mit seinem einen Fenster-Thread; Monos WindowsFormsSynchronizationContext stellt ihn
+    ''' dem Thread zu, der im Testlauf als erster ein Fenster anlegte.
+    ''' </summary>
+    Private Class Fensterkontext
+        Inherits Threading.SynchronizationContext
+        Private ReadOnly mFenster As Control
+
+        Public Sub New(ByVal nFenster As Control)
+            mFenster = nFenster
+        End Sub
+
+        Public Overrides Sub Post(ByVal d As Threading.SendOrPostCallback, ByVal state As Object)
+            mFenster.BeginInvoke(d, state)
+        End Sub
+
+        Public Overrides Sub Send(ByVal d As Threading.SendOrPostCallback, ByVal state As Object)
+            mFenster.Invoke(d, state)
+        End Sub
+
+        Public Overrides Function CreateCopy() As Threading.SynchronizationContext
+            Return Me
+        End Function
+    End Class
 End Class
