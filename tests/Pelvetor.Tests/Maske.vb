@@ -29,7 +29,7 @@ Friend Module Maske
         For Each d As String In {gDokPath, gFilePath, gTempPath}
             Directory.CreateDirectory(d)
         Next
-        ' das Programm setzt Windows-Pfade zusammen (Ordner & "\" & Datei); der Testhost nimmt sie, wie sie sind
+        ' die Vorlagen, wie db/start sie in den Vorlagenordner der Firma kopiert
         Dim vorlagen As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "db", "Vorlagen"))
         For Each f As String In Directory.GetFiles(vorlagen)
             File.Copy(f, gDokPath & "\" & Path.GetFileName(f), True)

@@ -11,7 +11,7 @@ Imports VELLENIA.syKonstanten
 Public Class ProjektverkaufTests
     Implements IDisposable
 
-    Private Const PJ As Long = 995901
+    Private Const PJ As Long = 996101
 
     Public Sub New()
         Maske.Anmelden()
@@ -21,7 +21,7 @@ Public Class ProjektverkaufTests
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each t As String() In {New String() {"PROJEKT", "PJprojektnr"}, New String() {"TOPS", "TOPprojektnr"}, New String() {"MAENGEL", "MNGprojektnr"},
                                    New String() {"KVERTRAG", "KVKprojektnr"}, New String() {"DOKVL", "DVLprojektnr"}, New String() {"AR", "ARKprojektnr"}}
-            Maske.Ausführen("DELETE FROM " & t(0) & " WHERE " & t(1) & " IN (" & PJ & ", " & PJ + 1 & ")")
+            Maske.Ausführen("DELETE FROM " & t(0) & " WHERE " & t(1) & " = " & PJ)
         Next
     End Sub
 
@@ -105,13 +105,13 @@ Public Class ProjektverkaufTests
     Public Sub Kaufvertrag_MitDemAssistenten()
         Projekt_anlegen(PJ)
         Maske.Ausführen("INSERT INTO TOPS (TOPprojektnr, TOPeinheitennr, TOPeinheitenart, TOPehstatus, TOPgeschoss) VALUES (?, 'T1', 'W', '1', '0')", PJ)
-        Maske.Ausführen("INSERT INTO ADRESSE (ADadnr, ADznf1, ADsube, ADanrede, ADzuskennz, ADland) VALUES (995902, 'Käufertest', 'Käufertest', '1', 'P', 'A')")
+        Maske.Ausführen("INSERT INTO ADRESSE (ADadnr, ADznf1, ADsube, ADanrede, ADzuskennz, ADland) VALUES (996111, 'Käufertest', 'Käufertest', '1', 'P', 'A')")
         ' die Vorlage, wie sie der Benutzer im Projekt unter Dokumentvorlagen einträgt
         Maske.Ausführen("INSERT INTO DOKVL (DVLprojektnr, DVLlfdnr, DVLbereich, DVLbezeichnung, DVLfile) VALUES (?, 1, 'KV1', 'Kaufvertrag', 'Kaufvertrag.docx')", PJ)
         Dim dtl As New GUI.KVERTRAG_NEW
         Try
             Dim m = Maske.Meldungen(Sub()
-                                        dtl.KVERTRAG_NEW_show("", New GUI.KVERTRAG_Args(Nothing), 995902, PJ)
+                                        dtl.KVERTRAG_NEW_show("", New GUI.KVERTRAG_Args(Nothing), 996111, PJ)
                                         Using frm = Maske.Fenster(dtl)
                                             Dim grid = CType(Maske.Feld(dtl, "UltraGrid1"), Infragistics.Win.UltraWinGrid.UltraGrid)
                                             grid.Rows(0).Cells("Ausw").Value = True
@@ -124,7 +124,7 @@ Public Class ProjektverkaufTests
         Finally
             Maske.Ausführen("DELETE FROM KVERTRAG_TOP WHERE KVTvertragsnr IN (SELECT KVKvertragsnr FROM KVERTRAG WHERE KVKprojektnr = ?)", PJ)
             Maske.Ausführen("DELETE FROM KVERTRAG_POS WHERE KVPvertragsnr IN (SELECT KVKvertragsnr FROM KVERTRAG WHERE KVKprojektnr = ?)", PJ)
-            Maske.Ausführen("DELETE FROM ADRESSE WHERE ADadnr = 995902")
+            Maske.Ausführen("DELETE FROM ADRESSE WHERE ADadnr = 996111")
         End Try
     End Sub
 

@@ -51,7 +51,7 @@ Public Class StammdatenTests
 
     <Fact>
     Public Sub Gruppe_MitMitgliedAusDerGruppenauswahl()
-        Maske.Ausführen("INSERT INTO ADRESSE (ADadnr, ADznf1, ADsube, ADzuskennz) VALUES (995801, 'Stammtest Mitglied', 'Stammtest Mitglied', 'P')")
+        Maske.Ausführen("INSERT INTO ADRESSE (ADadnr, ADznf1, ADsube, ADzuskennz) VALUES (996201, 'Stammtest Mitglied', 'Stammtest Mitglied', 'P')")
         Dim dtl As New GUI.GRUPPE_DTL
         Dim m = Maske.Meldungen(Sub()
                                     dtl.GRUPPE_DTL_show("", New GUI.GRUPPE_Args(Nothing))
@@ -66,13 +66,13 @@ Public Class StammdatenTests
         ' das Mitglied im Reiter Gruppen seiner Adresse zuordnen
         Dim lst As New GUI.Gruppe_mbr_LST_GRMadnr
         m = Maske.Meldungen(Sub()
-                                lst.Gruppe_mbr_LST_GRMadnr_show(995801, "P")
+                                lst.Gruppe_mbr_LST_GRMadnr_show(996201, "P")
                                 Using frm = Maske.Fenster(lst)
                                     Maske.Werkzeug(lst, "Neu")
                                 End Using
                             End Sub, Maske.Auswählen("STAMMTEST"))
         Maske.Keine(m)
-        Assert.Equal(995801L, CLng(Maske.Wert("SELECT GRMadnr FROM GRUPPE_MBR WHERE GRMgruppe = 'STAMMTEST'")))
+        Assert.Equal(996201L, CLng(Maske.Wert("SELECT GRMadnr FROM GRUPPE_MBR WHERE GRMgruppe = 'STAMMTEST'")))
     End Sub
 
     <Fact>
