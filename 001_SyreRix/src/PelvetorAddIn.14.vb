@@ -58,9 +58,51 @@ Partial Public NotInheritable Class PelvetorAddIn
             If opt.Outbox(0) <> "" Then SentItemsAdd1 = ns.GetFolderFromID(opt.Outbox(0)).Items
             If opt.Outbox(1) <> "" Then SentItemsAdd2 = ns.GetFolderFromID(opt.Outbox(1)).Items
             If opt.Outbox(2) <> "" Then SentItemsAdd3 = ns.GetFolderFromID(opt.Outbox(2)).Items
+
+            ' The user's project folders (BENUTZER_FLR) with their subfolders: an item added to one
+            ' goes into USFqueue, which USFtimer works off.
+            If ConnectPelvetorDB() Then
+                Dim lUSF As New GBO.BENUTZER_FLRListe
+                lUSF.Load_BENUTZER_FLR_Liste("", "", gCnn)
+                For i As Long = 1 To lUSF.Count_BENUTZER_FLR
+                    Dim oUSF As GBO.BENUTZER_FLR = lUSF.Get_BENUTZER_FLR(i)
+                    If Not String.Equals(oUSF.USFbenutzer, gWinUser, StringComparison.OrdinalIgnoreCase) Then Continue For
+                    Try
+                        Dim f As Outlook.Folder = ns.GetFolderFromID(oUSF.USFfolder)
+                        If Not PJfolder.Contains(f) Then
+                            PJfolder.Add(f)
+                            PJitems.Add(f.Items)
+                            xFolder(f.EntryID) = oUSF.USFprojektnr
+                            ProcessFolder(f, New List(Of Outlook.Folder), PJfolder, oUSF.USFprojektnr)
+                        End If
+                    Catch ex As Exception
+                        PrintLog("Startup", "-Except:Projektordner " & oUSF.USFprojektnr & " - " & ex.Message)
+                    End Try
+                Next
+                For Each it As Outlook.Items In PJitems
+                    AddHandler it.ItemAdd, AddressOf ProjektFolder_ItemAdd
+                Next
+                ClosePelvetorDB("Startup")
+            End If
         Catch ex As Exception
             PrintLog("Startup", "-Except:Folders - " & ex.ToString)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The ribbons that the VSTO runtime loads: one PelvetorRibbon for each window kind that its
+    ''' RibbonType names (explorer, read inspector), with that kind in the button's Tag, which
+    ''' PelvetorButton_Click reads.
+    ''' </summary>
+    Protected Overrides Function CreateRibbonObjects() As Microsoft.Office.Tools.Ribbon.IRibbonExtension()
+        Dim liste As New List(Of Microsoft.Office.Tools.Ribbon.IRibbonExtension)
+        For Each art As String In New PelvetorRibbon().RibbonType.Split(","c)
+            Dim r As New PelvetorRibbon
+            r.RibbonType = art.Trim
+            r.PelvetorButton.Tag = r.RibbonType
+            liste.Add(r)
+        Next
+        Return liste.ToArray
+    End Function
 
 End Class

@@ -19,6 +19,7 @@ Partial Public NotInheritable Class PelvetorAddIn
 
     Private Sub ProjektFolder_ItemAdd(Item As Object)
         Trace.WriteLine("ProjektFolder_ItemAdd: " & Item.Parent.FullFolderPath)
+        USFqueue.Enqueue(Item)
     End Sub
 
     Private Sub USFtimer_Tick(sender As Object, e As EventArgs) Handles USFtimer.Tick

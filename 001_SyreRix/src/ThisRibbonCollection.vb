@@ -1,15 +1,12 @@
 ''' <summary>
-''' The add-in's ribbons (Globals.Ribbons): one PelvetorRibbon for each window kind its RibbonType
-''' names. Each button's Tag holds that kind, so PelvetorButton_Click tells the read inspector
-''' ("Microsoft.Outlook.Mail.Read") from the explorer.
+''' The add-in's ribbons (Globals.Ribbons): those that the VSTO runtime loaded from
+''' CreateRibbonObjects, one PelvetorRibbon for each window kind.
 ''' </summary>
 Friend NotInheritable Class ThisRibbonCollection
+    Inherits Microsoft.Office.Tools.Ribbon.RibbonCollectionBase
 
-    Private ReadOnly mFactory As Microsoft.Office.Tools.Ribbon.RibbonFactory
-    Private ReadOnly mRibbons As New Dictionary(Of String, PelvetorRibbon)(StringComparer.OrdinalIgnoreCase)
-
-    Public Sub New(ByVal factory As Microsoft.Office.Tools.Ribbon.RibbonFactory)
-        mFactory = factory
+    Friend Sub New(ByVal factory As Microsoft.Office.Tools.Ribbon.RibbonFactory)
+        MyBase.New(factory)
     End Sub
 
     ''' <summary>
@@ -17,18 +14,7 @@ Friend NotInheritable Class ThisRibbonCollection
     ''' </summary>
     Friend ReadOnly Property PelvetorRibbon() As PelvetorRibbon
         Get
-            Return Item("Microsoft.Outlook.Explorer")
-        End Get
-    End Property
-
-    Default Friend ReadOnly Property Item(ByVal ribbonId As String) As PelvetorRibbon
-        Get
-            If Not mRibbons.ContainsKey(ribbonId) Then
-                Dim r As New PelvetorRibbon()
-                r.PelvetorButton.Tag = ribbonId
-                mRibbons(ribbonId) = r
-            End If
-            Return mRibbons(ribbonId)
+            Return Me.GetRibbon(Of PelvetorRibbon)()
         End Get
     End Property
 End Class

@@ -37,7 +37,7 @@ Public Class Form1
     Private Sub cmdOK_Click(sender As Object, e As EventArgs) Handles cmdOK.Click
         ' Write Registry Keys to current user
         Try
-            Dim key As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Pelvetor\OutlookAddIn", True)
+            Dim key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Pelvetor\OutlookAddIn")
             ' The text is stored as a string value, whatever it holds.
             key.SetValue("Active", Active.Text)
         Catch ex As Exception
@@ -48,7 +48,7 @@ Public Class Form1
         End Try
 
         Try
-            Dim key As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Pelvetor\OutlookAddIn", True)
+            Dim key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Pelvetor\OutlookAddIn")
             key.SetValue("PathDB", PathDB.Text)
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.OkOnly, "Error: Write registry ...")
@@ -56,7 +56,7 @@ Public Class Form1
         End Try
 
         Try
-            Dim key As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Pelvetor\OutlookAddIn", True)
+            Dim key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Pelvetor\OutlookAddIn")
             key.SetValue("PathPGM", PathPGM.Text)
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.OkOnly, "Error: Write registry ...")

@@ -18,7 +18,6 @@ namespace OfficeHosts
     {
         internal static OutlookApplication Current;
         internal readonly OutlookExplorer explorer;
-        internal OutlookInspector inspector;
         readonly OutlookInspectors inspectors = new OutlookInspectors();
 
         public OutlookApplication()
@@ -34,7 +33,7 @@ namespace OfficeHosts
         public Ol.NameSpace GetNamespace(string Type) => OutlookStore.Session;
         public Ol.Inspectors Inspectors => inspectors;
         public Ol.Explorer ActiveExplorer() => explorer;
-        public Ol.Inspector ActiveInspector() => inspector;
+        public Ol.Inspector ActiveInspector() => inspectors.Count == 0 ? null : inspectors[inspectors.Count];
 
         public object CreateItem(Ol.OlItemType ItemType) => OutlookStore.NewItem(ItemType);
 
@@ -56,11 +55,7 @@ namespace OfficeHosts
             return !cancel;
         }
 
-        internal void Show(OutlookItem item)
-        {
-            inspector = new OutlookInspector(item);
-            inspectors.Open(inspector);
-        }
+        internal void Show(OutlookItem item) => inspectors.Open(new OutlookInspector(item, inspectors));
     }
 
     /// <summary>The one mail store of this process and its MAPI session.</summary>
@@ -71,7 +66,11 @@ namespace OfficeHosts
         static int next;
         static OutlookNameSpace session;
 
-        internal static string NewId(string kind) { lock (Sync) return string.Format("{0}{1:X8}{2:N}", kind, ++next, Guid.NewGuid()).ToUpperInvariant(); }
+        /// <summary>An entry ID as Outlook shows it: the hex text of a binary ID (kind letter, number, GUID).</summary>
+        internal static string NewId(string kind) { lock (Sync) return string.Format("{0:X2}{1:X8}{2:N}", (int)kind[0], ++next, Guid.NewGuid()).ToUpperInvariant(); }
+
+        /// <summary>The binary ID behind an entry ID (what MAPI properties hold).</summary>
+        internal static byte[] IdBytes(string id) => Enumerable.Range(0, (id ?? "").Length / 2).Select(i => Convert.ToByte(id.Substring(2 * i, 2), 16)).ToArray();
 
         internal static OutlookNameSpace Session
         {
@@ -189,6 +188,8 @@ namespace OfficeHosts
         public Ol.Items Items => items;
         public object Parent => (object)parent ?? OutlookStore.Session;
         public Ol.OlItemType DefaultItemType => itemType;
+        public string DefaultMessageClass => itemType == Ol.OlItemType.olAppointmentItem ? "IPM.Appointment" : itemType == Ol.OlItemType.olContactItem ? "IPM.Contact"
+            : itemType == Ol.OlItemType.olTaskItem ? "IPM.Task" : "IPM.Note";
         internal OutlookItems ItemList => items;
 
         /// <summary>Sent mails of this folder are also kept as .msg files in PELVETOR_OUTLOOK_DIR/Name.</summary>
@@ -211,7 +212,9 @@ namespace OfficeHosts
 
         public Ol.MAPIFolder Add(string Name, object Type = null)
         {
-            var t = Type == null || Type is System.Reflection.Missing ? (owner?.itemType ?? Ol.OlItemType.olMailItem) : FolderItemType(Convert.ToInt32(Type));
+            // Outlook takes the folder's kind as a default-folder number (olFolderContacts ...); the store's own folders give their item type
+            var t = Type == null || Type is System.Reflection.Missing ? (owner?.itemType ?? Ol.OlItemType.olMailItem)
+                : Type is Ol.OlItemType it ? it : FolderItemType(Convert.ToInt32(Type));
             var f = new OutlookFolder(owner, Name, t);
             list.Add(f);
             return f;
@@ -307,6 +310,60 @@ namespace OfficeHosts
         }
         public void AddToSelection(object Item) => selection.list.Add(Item);
         public void ClearSelection() => selection.list.Clear();
+        /// <summary>The explorer's command bars, where a COM add-in puts its buttons; the window shows the bar "Standard".</summary>
+        public OutlookCommandBars CommandBars { get; } = new OutlookCommandBars();
+    }
+
+    public class OutlookCommandBars : IEnumerable
+    {
+        readonly List<OutlookCommandBar> list = new List<OutlookCommandBar> { new OutlookCommandBar("Standard") };
+        public int Count => list.Count;
+        public OutlookCommandBar this[object Index] =>
+            Index is string s ? list.FirstOrDefault(b => string.Equals(b.Name, s, StringComparison.OrdinalIgnoreCase)) ?? throw new ArgumentException("Der Wert liegt außerhalb des erwarteten Bereichs.")
+                              : list[Convert.ToInt32(Index) - 1];
+        public IEnumerator GetEnumerator() => list.ToList().GetEnumerator();
+    }
+
+    public class OutlookCommandBar
+    {
+        internal OutlookCommandBar(string name) { Name = name; }
+        public string Name { get; }
+        public OutlookCommandBarControls Controls { get; } = new OutlookCommandBarControls();
+    }
+
+    public class OutlookCommandBarControls : IEnumerable
+    {
+        internal readonly List<OutlookCommandBarButton> list = new List<OutlookCommandBarButton>();
+        public int Count => list.Count;
+        public OutlookCommandBarButton this[object Index] => list[Convert.ToInt32(Index) - 1];
+
+        /// <summary>Adds a button (the only control type asked for) at the end or before the control numbered Before.</summary>
+        public OutlookCommandBarButton Add(object Type = null, object Id = null, object Parameter = null, object Before = null, object Temporary = null)
+        {
+            var b = new OutlookCommandBarButton(this);
+            if (Before == null || Before is System.Reflection.Missing) list.Add(b); else list.Insert(Convert.ToInt32(Before) - 1, b);
+            return b;
+        }
+
+        public IEnumerator GetEnumerator() => list.ToList().GetEnumerator();
+    }
+
+    public class OutlookCommandBarButton : Microsoft.Office.Core.CommandBarButton
+    {
+        readonly OutlookCommandBarControls owner;
+        internal OutlookCommandBarButton(OutlookCommandBarControls owner) { this.owner = owner; }
+        public string Caption { get; set; } = "";
+        public string Tag { get; set; } = "";
+        public bool Visible { get; set; } = true;
+        public void Delete(object Temporary = null) => owner.list.Remove(this);
+        public event Microsoft.Office.Core._CommandBarButtonEvents_ClickEventHandler Click;
+
+        /// <summary>What Outlook does when the user clicks the button.</summary>
+        public void Execute()
+        {
+            bool cancel = false;
+            Click?.Invoke(this, ref cancel);
+        }
     }
 
     public class OutlookSelection : Ol.Selection
@@ -319,14 +376,21 @@ namespace OfficeHosts
 
     public class OutlookInspector : Ol.Inspector
     {
-        internal OutlookInspector(object item) { CurrentItem = item; }
+        readonly OutlookInspectors owner;
+        internal OutlookInspector(object item, OutlookInspectors owner) { CurrentItem = item; this.owner = owner; }
         public object CurrentItem { get; }
-        public void Close(Ol.OlInspectorClose SaveMode) => ((OutlookItem)CurrentItem).Close(SaveMode);
+
+        /// <summary>Closes the window: the item is saved or discarded, and the inspector opened before it is the active one again.</summary>
+        public void Close(Ol.OlInspectorClose SaveMode)
+        {
+            ((OutlookItem)CurrentItem).Close(SaveMode);
+            owner.list.Remove(this);
+        }
     }
 
     public class OutlookInspectors : Ol.Inspectors
     {
-        readonly List<Ol.Inspector> list = new List<Ol.Inspector>();
+        internal readonly List<Ol.Inspector> list = new List<Ol.Inspector>();
         public int Count => list.Count;
         public Ol.Inspector this[object Index] => list[Convert.ToInt32(Index) - 1];
         public IEnumerator GetEnumerator() => list.ToList().GetEnumerator();
@@ -345,9 +409,10 @@ namespace OfficeHosts
             var tag = (SchemaName ?? "").ToUpperInvariant();
             if (set[tag] != null) return set[tag];
             if (tag.EndsWith("0X007D001E") || tag.EndsWith("0X007D001F")) return item.TransportHeaders();
-            if (tag.EndsWith("0X300B0102") || tag.EndsWith("0X0FFB0102")) return Encoding.ASCII.GetBytes(item.folder?.StoreID ?? "");
-            if (tag.EndsWith("0X0E090102")) return Encoding.ASCII.GetBytes(item.folder?.EntryID ?? "");
-            if (tag.EndsWith("0X0FFF0102")) return Encoding.ASCII.GetBytes(item.EntryID ?? "");
+            if (tag.EndsWith("0X0FFB0102")) return OutlookStore.IdBytes(item.folder?.StoreID);
+            if (tag.EndsWith("0X0E090102")) return OutlookStore.IdBytes(item.folder?.EntryID);
+            // PR_SEARCH_KEY and PR_ENTRYID: the item's own key, the same wherever it is moved
+            if (tag.EndsWith("0X300B0102") || tag.EndsWith("0X0FFF0102")) return OutlookStore.IdBytes(item.EntryID);
             throw new COMException("Die Eigenschaft \"" + SchemaName + "\" ist unbekannt oder kann nicht gefunden werden.");
         }
 

@@ -1,10 +1,12 @@
 // Stands in for the VSTO runtime that hosts the Outlook add-in: OutlookAddInBase with its start-up sequence and host
 // item (the Outlook stand-in), the ribbon classes, factories, form-region and task-pane collections; only members called.
-// VstoHosts.AddInLoader plays the part of Outlook loading and unloading the add-in.
+// VstoHosts.AddInLoader plays the part of Outlook loading and unloading the add-in: it creates and loads the add-in's
+// ribbons (CreateRibbonObjects), which its factory then holds for the windows and for the add-in's ribbon collection.
 using System;
 using System.Collections;
 using System.Collections.Generic;
 using System.ComponentModel;
+using System.Linq;
 using Ol = Microsoft.Office.Interop.Outlook;
 
 namespace Microsoft.VisualStudio.Tools.Applications.Runtime
@@ -66,6 +68,8 @@ namespace Microsoft.Office.Tools.Ribbon
         public RibbonControl Control { get; }
     }
 
+    public interface IRibbonExtension { }
+
     public delegate void RibbonUIEventHandler(object sender, RibbonUIEventArgs e);
     public delegate void RibbonControlEventHandler(object sender, RibbonControlEventArgs e);
 
@@ -106,7 +110,7 @@ namespace Microsoft.Office.Tools.Ribbon
         public IList<RibbonGroup> Groups { get; } = new List<RibbonGroup>();
     }
 
-    public class RibbonBase : RibbonComponent
+    public class RibbonBase : RibbonComponent, IRibbonExtension
     {
         protected RibbonBase(RibbonFactory factory) { Factory = factory; }
         public RibbonFactory Factory { get; }
@@ -116,6 +120,17 @@ namespace Microsoft.Office.Tools.Ribbon
 
         /// <summary>What Outlook does when it shows the ribbon.</summary>
         public void OnLoad(Microsoft.Office.Core.IRibbonUI ribbonUI) => Load?.Invoke(this, new RibbonUIEventArgs(ribbonUI));
+    }
+
+    /// <summary>An add-in's ribbon collection (Globals.Ribbons): the ribbons that the runtime loaded for the add-in of this factory.</summary>
+    public abstract class RibbonCollectionBase : IEnumerable<IRibbonExtension>
+    {
+        readonly RibbonFactory factory;
+        protected RibbonCollectionBase(RibbonFactory factory) { this.factory = factory; }
+        IList<IRibbonExtension> Loaded => (factory as VstoHosts.AddInFactory)?.Ribbons ?? new List<IRibbonExtension>();
+        public TRibbon GetRibbon<TRibbon>() where TRibbon : class => Loaded.OfType<TRibbon>().FirstOrDefault();
+        public IEnumerator<IRibbonExtension> GetEnumerator() => Loaded.GetEnumerator();
+        IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
     }
 }
 
@@ -139,6 +154,9 @@ namespace Microsoft.Office.Tools.Outlook
 
     public class OutlookAddInBase : ISupportInitialize, IDisposable
     {
+        /// <summary>The ribbons of the add-in; the VSTO runtime loads what this answers.</summary>
+        protected virtual Microsoft.Office.Tools.Ribbon.IRibbonExtension[] CreateRibbonObjects() => new Microsoft.Office.Tools.Ribbon.IRibbonExtension[0];
+
         readonly Factory factory;
         readonly IServiceProvider serviceProvider;
 
@@ -173,7 +191,18 @@ namespace Microsoft.Office.Tools.Outlook
         void ISupportInitialize.EndInit() { }
         public void Dispose() { }
 
-        internal void Load() { Initialize(); InitializeDataBindings(); FinishInitialization(); }
+        /// <summary>Initialize, data bindings, the ribbons (created, kept by the factory and loaded), then start-up.</summary>
+        internal void Load()
+        {
+            Initialize();
+            InitializeDataBindings();
+            foreach (var r in CreateRibbonObjects())
+            {
+                (factory as VstoHosts.AddInFactory)?.Ribbons.Add(r);
+                (r as Microsoft.Office.Tools.Ribbon.RibbonBase)?.OnLoad(null);
+            }
+            FinishInitialization();
+        }
         internal void Unload() => OnShutdown();
     }
 }
@@ -182,9 +211,15 @@ namespace VstoHosts
 {
     using Microsoft.Office.Tools.Ribbon;
 
-    /// <summary>The factories that the VSTO runtime hands to an add-in.</summary>
+    /// <summary>The factories that the VSTO runtime hands to an add-in; it keeps the ribbons loaded for that add-in.</summary>
     public class AddInFactory : Microsoft.Office.Tools.Outlook.Factory, RibbonFactory
     {
+        public IList<IRibbonExtension> Ribbons { get; } = new List<IRibbonExtension>();
+
+        /// <summary>The loaded ribbons whose RibbonType names the window kind (e.g. Microsoft.Outlook.Explorer).</summary>
+        public IEnumerable<RibbonBase> RibbonsFor(string ribbonId) =>
+            Ribbons.OfType<RibbonBase>().Where(r => (r.RibbonType ?? "").Split(',').Any(t => string.Equals(t.Trim(), ribbonId, StringComparison.OrdinalIgnoreCase)));
+
         public RibbonFactory GetRibbonFactory() => this;
         public Microsoft.Office.Tools.CustomTaskPaneCollection CreateCustomTaskPaneCollection(object hostContext, object hostItem, string primaryCookie, string identifier, object containerComponent)
             => new Microsoft.Office.Tools.CustomTaskPaneCollection();

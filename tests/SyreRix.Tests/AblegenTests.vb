@@ -36,6 +36,31 @@ Public Class AblegenTests
     End Sub
 
     <Fact>
+    Public Sub Ablegen_NeuerKontakt_WirdAdresse()
+        Using u As New AddInUmgebung
+            ' Ein neuer Kontakt im Kontaktordner von Outlook
+            Dim kontakte As Ol.MAPIFolder = u.Outlook.GetNamespace("MAPI").GetDefaultFolder(Ol.OlDefaultFolders.olFolderContacts)
+            Dim k As Ol.ContactItem = CType(kontakte.Items.Add(), Ol.ContactItem)
+            k.Title = "Frau"
+            k.FirstName = "Susi"
+            k.LastName = "SyreRixTest Sonne"
+            k.Email1Address = "susi@syrerix.test"
+            k.Email2Address = "sonne@syrerix.test"
+            k.HomeAddressCountry = "Österreich"
+            k.Save()
+            u.Markieren(k)
+            u.Antworten("cmdOK") = Sub(f) AddInUmgebung.Klicken(f, "cmdOK")
+
+            u.Ablegen()
+
+            Assert.Equal("", String.Join(vbLf, u.Meldungen))
+            Dim adnr As Long = CLng(u.Wert("SELECT ADadnr FROM ADRESSE WHERE ADznf1 = ?", "SyreRixTest Sonne"))
+            Assert.Equal("susi@syrerix.test", u.Wert("SELECT ADemail FROM ADRESSE WHERE ADadnr = ?", adnr))
+            Assert.Equal("sonne@syrerix.test", u.Wert("SELECT ACIkontakt FROM AD_CI WHERE ACIadnr = ? AND ACIart = ?", adnr, "003"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Ablegen_OhneGewählteAdresse_LegtNichtsAn()
         Using u As New AddInUmgebung
             u.Eingang("kunde@syrerix.test", "SyreRixTest Ohne Adresse")

@@ -9,30 +9,40 @@ Imports Ol = Microsoft.Office.Interop.Outlook
 
 ''' <summary>
 ''' Lädt das COM-Add-in, wie Outlook es tut, in den Outlook-Ersatz (OnConnection nach dem Start,
-''' das ruft OnStartupComplete), gegen die Datenbanken von db/start. Benutzerordner und Ablage
-''' liegen in einem eigenen Temp-Ordner; was die Tests anlegen, beginnt mit "SyreRixTest" und
-''' wird danach gelöscht. Meldungsfenster werden mit ihrem Titel notiert und geschlossen,
-''' Dialoge beantwortet Antworten.
+''' das ruft OnStartupComplete), oder das VSTO-Add-in über den Ersatz der VSTO-Laufzeit, gegen die
+''' Datenbanken von db/start. Benutzerordner und Ablage liegen in einem eigenen Temp-Ordner; was
+''' die Tests anlegen, beginnt mit "SyreRixTest" und wird danach gelöscht. Meldungsfenster werden
+''' mit ihrem Titel notiert und geschlossen, Dialoge beantwortet Antworten.
 ''' </summary>
 Public Class AddInUmgebung
     Implements IDisposable
 
     Public Const Kunde As Long = 990001
+    Public Const Projekt As Long = 990011
     ' Pfade wie gUserApplPath & "\temp" werden unter Mono zu Namen mit "\" neben dem Ordner;
     ' sie liegen in Basis, die danach ganz gelöscht wird.
     Private ReadOnly Basis As String = Path.Combine(Path.GetTempPath(), "SyreRix.Tests." & Guid.NewGuid.ToString("N"))
     Public ReadOnly Ordner As String = Path.Combine(Basis, "Pelvetor")
     Public ReadOnly Outlook As New OfficeHosts.OutlookApplication
-    Public ReadOnly AddIn As New Connect
+    Public ReadOnly AddIn As Connect
+    Public ReadOnly VstoAddIn As PelvetorAddIn
+    Public ReadOnly Fabrik As New VstoHosts.AddInFactory
+    ' Der Projektordner des Benutzers (nur beim VSTO-Add-in, das ihn beim Start verknüpft)
+    Public ReadOnly Projektordner As Ol.MAPIFolder
     Public ReadOnly Meldungen As New List(Of String)
     ' Antwort auf einen Dialog: bekommt das Fenster und klickt, was der Test will
     Public Antworten As New Dictionary(Of String, Action(Of Form))
     Private ReadOnly mFirma As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=Test\Pelvetor.mdb")
     Private ReadOnly mAlt As String = Environment.CurrentDirectory
     Private ReadOnly mUhr As New Timer With {.Interval = 200}
+    Private ReadOnly mBeantwortet As New HashSet(Of Form)
     Private ReadOnly mRegistry As New List(Of Tuple(Of String, String, Object))
 
     Public Sub New()
+        Me.New(False)
+    End Sub
+
+    Protected Sub New(ByVal vsto As Boolean)
         Directory.CreateDirectory(Ordner)
         ' Die Ablage der Firma (FIRdir_dokabl "Daten\Ablage") liegt relativ zum aktuellen Ordner; mit
         ' MONO_IOMAP kopiert Mono in den Jahresordner, legt ihn aber nicht an, darum steht er schon da.
@@ -57,16 +67,31 @@ Public Class AddInUmgebung
 
         AddHandler mUhr.Tick, AddressOf Dialoge_beantworten
         mUhr.Start()
-        Dim custom As Array = New Object() {}
-        AddIn.OnConnection(Outlook, Extensibility.ext_ConnectMode.ext_cm_AfterStartup, Nothing, custom)
+        If vsto Then
+            ' Das VSTO-Add-in verbindet nur, wenn PelvetorMain.mdb im Pelvetor-Verzeichnis liegt
+            File.WriteAllBytes(Ordner & "\PelvetorMain.mdb", New Byte() {})
+            ' Ein Ordner unter dem Posteingang, den der Benutzer in Pelvetor mit dem Projekt verknüpft hat
+            Projektordner = Outlook.GetNamespace("MAPI").GetDefaultFolder(Ol.OlDefaultFolders.olFolderInbox).Folders.Add("SyreRixTest Projekt")
+            Sql("INSERT INTO BENUTZER_FLR (USFbenutzer, USFprojektnr, USFfolder) VALUES (?, ?, ?)", "pelvetor", Projekt, Projektordner.EntryID)
+            VstoAddIn = New PelvetorAddIn(Fabrik, Nothing)
+            VstoHosts.AddInLoader.Start(VstoAddIn)
+        Else
+            AddIn = New Connect
+            Dim custom As Array = New Object() {}
+            AddIn.OnConnection(Outlook, Extensibility.ext_ConnectMode.ext_cm_AfterStartup, Nothing, custom)
+        End If
     End Sub
 
     Private Sub Dialoge_beantworten(ByVal sender As Object, ByVal e As EventArgs)
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+        ' Das zuletzt geöffnete Fenster zuerst. Ein Dialog bekommt seine Antwort einmal; bleibt er
+        ' offen, wird er wie eine Meldung notiert und geschlossen.
+        For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse.ToList
             If Not f.Visible Then Continue For
             For Each a In Antworten
-                If f.Controls.Find(a.Key, True).Length > 0 Then
-                    a.Value.Invoke(f)
+                If Not mBeantwortet.Contains(f) AndAlso f.Controls.Find(a.Key, True).Length > 0 Then
+                    mBeantwortet.Add(f)
+                    ' Nach dem Tick geklickt: öffnet die Antwort eine Meldung, tickt die Uhr weiter
+                    f.BeginInvoke(a.Value, f)
                     Exit Sub
                 End If
             Next
@@ -103,15 +128,27 @@ Public Class AddInUmgebung
         End Using
         Dim mail As Ol.MailItem = CType(Outlook.CreateItemFromTemplate(msg), Ol.MailItem)
         mail.Move(Outlook.GetNamespace("MAPI").GetDefaultFolder(Ol.OlDefaultFolders.olFolderInbox))
-        CType(Outlook.ActiveExplorer(), OfficeHosts.OutlookExplorer).AddToSelection(mail)
+        Markieren(mail)
         Return mail
     End Function
 
+    Public Sub Markieren(ByVal item As Object)
+        CType(Outlook.ActiveExplorer(), OfficeHosts.OutlookExplorer).ClearSelection()
+        CType(Outlook.ActiveExplorer(), OfficeHosts.OutlookExplorer).AddToSelection(item)
+    End Sub
+
     ''' <summary>
-    ''' Der Knopf "Pelvetor" in Outlook (der Ersatz hat keine Befehlsleiste, darum der Aufruf selbst).
+    ''' Der Knopf des Add-ins im Explorer: "Pelvetor" in der Befehlsleiste "Standard" (COM) oder
+    ''' "Ablegen" im Menüband (VSTO).
     ''' </summary>
     Public Sub Ablegen()
-        GetType(Connect).GetMethod("Pelvetor_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(AddIn, New Object() {Nothing, False})
+        If VstoAddIn Is Nothing Then
+            Dim leiste As OfficeHosts.OutlookCommandBar = CType(Outlook.ActiveExplorer(), OfficeHosts.OutlookExplorer).CommandBars("Standard")
+            leiste.Controls.Cast(Of OfficeHosts.OutlookCommandBarButton).Single(Function(b) b.Caption = "Pelvetor").Execute()
+        Else
+            Dim band = Fabrik.RibbonsFor("Microsoft.Outlook.Explorer").Single()
+            band.Tabs.SelectMany(Function(t) t.Groups).SelectMany(Function(g) g.Items).OfType(Of Microsoft.Office.Tools.Ribbon.RibbonButton).Single(Function(b) b.Label = "Ablegen").PerformClick()
+        End If
     End Sub
 
     ''' <summary>
@@ -143,17 +180,25 @@ Public Class AddInUmgebung
     End Sub
 
     Private Sub Aufräumen()
+        Sql("DELETE FROM EMLLOG WHERE EMLgfnummer IN (SELECT GFgfnummer FROM GFALL WHERE GFbezeichnung LIKE 'SyreRixTest%')")
         Sql("DELETE FROM GFALL_VTL WHERE GFVgfnummer IN (SELECT GFgfnummer FROM GFALL WHERE GFbezeichnung LIKE 'SyreRixTest%')")
         Sql("DELETE FROM DOK_GF WHERE DGFstoreid IN (SELECT STstoreid FROM MIVILOR WHERE STtitel LIKE 'SyreRixTest%')")
         Sql("DELETE FROM MIVILOR WHERE STtitel LIKE 'SyreRixTest%'")
         Sql("DELETE FROM GFALL WHERE GFbezeichnung LIKE 'SyreRixTest%'")
         Sql("DELETE FROM ADRESSE WHERE ADadnr = ?", Kunde)
+        Sql("DELETE FROM AD_CI WHERE ACIadnr IN (SELECT ADadnr FROM ADRESSE WHERE ADznf1 LIKE 'SyreRixTest%')")
+        Sql("DELETE FROM ADRESSE WHERE ADznf1 LIKE 'SyreRixTest%'")
+        Sql("DELETE FROM BENUTZER_FLR WHERE USFprojektnr = ?", Projekt)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         mUhr.Dispose()
-        Dim custom As Array = New Object() {}
-        AddIn.OnDisconnection(Extensibility.ext_DisconnectMode.ext_dm_UserClosed, custom)
+        If VstoAddIn Is Nothing Then
+            Dim custom As Array = New Object() {}
+            AddIn.OnDisconnection(Extensibility.ext_DisconnectMode.ext_dm_UserClosed, custom)
+        Else
+            VstoHosts.AddInLoader.Stop(VstoAddIn)
+        End If
         Aufräumen()
         mFirma.Close()
         Environment.CurrentDirectory = mAlt

@@ -1,0 +1,55 @@
+Imports Xunit
+Imports Ol = Microsoft.Office.Interop.Outlook
+
+''' <summary>
+''' Das VSTO-Add-in (PelvetorAddIn), vom Ersatz der VSTO-Laufzeit geladen: der Knopf "Ablegen" in
+''' seinem Menüband und die Projektordner des Benutzers. Es lässt sich in einem Prozess nur einmal
+''' laden (Globals), darum teilen sich die Tests der Klasse eine Umgebung.
+''' </summary>
+<Collection("Datenbank")>
+Public Class VstoTests
+    Implements IClassFixture(Of VstoUmgebung)
+
+    Private ReadOnly u As VstoUmgebung
+
+    Public Sub New(ByVal umgebung As VstoUmgebung)
+        u = umgebung
+        u.Meldungen.Clear()
+        u.Antworten.Clear()
+    End Sub
+
+    <Fact>
+    Public Sub Menüband_Ablegen_EingehendeMail_WirdGeschäftsfall()
+        u.Eingang("kunde@syrerix.test", "SyreRixTest Anfrage aus dem Menüband")
+        u.Antworten("AdresseSEL") = Sub(f) AddInUmgebung.Klicken(f, "cmdSelect")
+        u.Antworten("cmdOK") = Sub(f) AddInUmgebung.Klicken(f, "cmdOK")
+
+        u.Ablegen()
+
+        Assert.Equal("", String.Join(vbLf, u.Meldungen))
+        Dim gf As Long = CLng(u.Wert("SELECT GFgfnummer FROM GFALL WHERE GFbezeichnung = ?", "SyreRixTest Anfrage aus dem Menüband"))
+        Assert.Equal(AddInUmgebung.Kunde, CLng(u.Wert("SELECT GFVadnr FROM GFALL_VTL WHERE GFVgfnummer = ?", gf)))
+    End Sub
+
+    <Fact>
+    Public Sub Projektordner_HineingelegteMail_WirdGeschäftsfallDesProjekts()
+        Dim m As Ol.MailItem = u.Eingang("kunde@syrerix.test", "SyreRixTest Mail zum Projekt")
+
+        m.Move(u.Projektordner)
+
+        Const zählen As String = "SELECT COUNT(*) FROM GFALL WHERE GFbezeichnung = ? AND GFprojektnr = ?"
+        Assert.True(u.Warten(Function() CLng(u.Wert(zählen, "SyreRixTest Mail zum Projekt", AddInUmgebung.Projekt)) = 1))
+        Assert.Equal("", String.Join(vbLf, u.Meldungen))
+        Dim gf As Long = CLng(u.Wert("SELECT GFgfnummer FROM GFALL WHERE GFbezeichnung = ?", "SyreRixTest Mail zum Projekt"))
+        Assert.Equal(AddInUmgebung.Kunde, CLng(u.Wert("SELECT GFVadnr FROM GFALL_VTL WHERE GFVgfnummer = ?", gf)))
+        Assert.Equal(AddInUmgebung.Projekt, CLng(u.Wert("SELECT EMLprojektnr FROM EMLLOG WHERE EMLgfnummer = ?", gf)))
+    End Sub
+End Class
+
+Public Class VstoUmgebung
+    Inherits AddInUmgebung
+
+    Public Sub New()
+        MyBase.New(True)
+    End Sub
+End Class
