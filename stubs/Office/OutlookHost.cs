@@ -132,6 +132,19 @@ namespace OfficeHosts
         public void Logon(object Profile = null, object Password = null, object ShowDialog = null, object NewSession = null) { }
         public void Logoff() { }
 
+        /// <summary>Fetches the mail that has arrived: each .msg in PELVETOR_OUTLOOK_DIR/Eingang goes into the inbox and leaves that folder.</summary>
+        public void SendAndReceive(bool showProgressDialog)
+        {
+            var eingang = Path.Combine(OutlookStore.MailDirectory, "Eingang");
+            if (!Directory.Exists(eingang)) return;
+            foreach (var file in Directory.GetFiles(eingang, "*.msg").OrderBy(x => x))
+            {
+                var m = OutlookMailItem.FromMsgFile(file);
+                File.Delete(file);
+                m.Move(GetDefaultFolder(Ol.OlDefaultFolders.olFolderInbox));
+            }
+        }
+
         public Ol.MAPIFolder GetDefaultFolder(Ol.OlDefaultFolders FolderType)
         {
             OutlookFolder f;
@@ -380,6 +393,13 @@ namespace OfficeHosts
         internal OutlookInspector(object item, OutlookInspectors owner) { CurrentItem = item; this.owner = owner; }
         public object CurrentItem { get; }
 
+        /// <summary>The user works in this window: it is the active inspector.</summary>
+        public void Activate()
+        {
+            owner.list.Remove(this);
+            owner.list.Add(this);
+        }
+
         /// <summary>Closes the window: the item is saved or discarded, and the inspector opened before it is the active one again.</summary>
         public void Close(Ol.OlInspectorClose SaveMode)
         {
@@ -457,8 +477,10 @@ namespace OfficeHosts
                 {
                     var s = part.Trim();
                     if (s.Length == 0) continue;
+                    // Name <address>, or Outlook's 'Name' (address)
                     var m = Regex.Match(s, @"^(.*)<([^>]+)>$");
-                    r.Add(m.Success ? new OutlookRecipient(m.Groups[2].Value.Trim(), m.Groups[1].Value.Trim().Trim('"'), type) : new OutlookRecipient(s, s, type));
+                    if (!m.Success) m = Regex.Match(s, @"^(.*)\(([^()\s]+@[^()\s]+)\)$");
+                    r.Add(m.Success ? new OutlookRecipient(m.Groups[2].Value.Trim(), m.Groups[1].Value.Trim().Trim('"', '\''), type) : new OutlookRecipient(s, s, type));
                 }
             }
             Add(mail.To, 1); Add(mail.CC, 2); Add(mail.BCC, 3);

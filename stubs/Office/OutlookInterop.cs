@@ -39,6 +39,7 @@ namespace Microsoft.Office.Interop.Outlook
         MAPIFolder GetFolderFromID(string EntryIDFolder, object EntryIDStore = null);
         void Logon(object Profile = null, object Password = null, object ShowDialog = null, object NewSession = null);
         void Logoff();
+        void SendAndReceive(bool showProgressDialog);
         object MAPIOBJECT { get; }
     }
 
