@@ -43,6 +43,13 @@ Public Class Adresse_SEL_ADemail
         Me.ResumeLayout(False)
     End Sub
 
+    ' Die Auswahl schließt das Fenster mit Dispose. Unter Mono gibt ShowDialog die Fenster, die es
+    ' gesperrt hat, erst in OnFormClosed wieder frei, das es für einen verworfenen Dialog nicht aufruft.
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso Me.Modal Then Me.OnFormClosed(New FormClosedEventArgs(CloseReason.None))
+        MyBase.Dispose(disposing)
+    End Sub
+
     Public Sub Adresse_SEL_ADemail_show(ByVal nAnfang As String, ByVal nEmail As String)
         lEmail = Trim(If(nEmail, ""))
         lblHeader.Text = If(lEmail = "", "  Adresse auswählen", "  E-Mail: " & lEmail)

@@ -8,6 +8,9 @@ Partial Class FormWindow
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
+            ' The masks close their window with Dispose. Under Mono, ShowDialog releases the windows it
+            ' disabled only in OnFormClosed, which it does not call for a disposed dialog.
+            If Me.Modal Then Me.OnFormClosed(New FormClosedEventArgs(CloseReason.None))
             If Not (components Is Nothing) Then
                 components.Dispose()
             End If
