@@ -73,12 +73,17 @@ Public Class AuswahlTests
     <Fact>
     Public Sub Projektauswahl_GibtNummerKurzzeichenUndNameDesGewähltenProjekts()
         mAntwort = Sub(g) g.ActiveRow = Zeilen(g, "Projekt", CStr(Projekt)).Single
+        ' Das Fenster, aus dem die Auswahl kommt (etwa Outlooks Explorer), sperrt der Dialog nur, solange er offen ist
+        Using fenster As New Form
+            fenster.Show()
 
-        Dim sel As New ValneRex.Projekt_SEL_PJname_show()
+            Dim sel As New ValneRex.Projekt_SEL_PJname_show()
 
-        Assert.Equal(Projekt, sel.ErgPJprojektnr)
-        Assert.Equal("VRT", sel.ErgPJprojektcode)
-        Assert.Equal("ValneRexTest Wohnpark", sel.ErgPJname)
+            Assert.Equal(Projekt, sel.ErgPJprojektnr)
+            Assert.Equal("VRT", sel.ErgPJprojektcode)
+            Assert.Equal("ValneRexTest Wohnpark", sel.ErgPJname)
+            Assert.True(fenster.Enabled)
+        End Using
     End Sub
 
     <Fact>
