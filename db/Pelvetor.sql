@@ -2195,19 +2195,19 @@ CREATE TABLE EMLLOG (
 --   ("1" "2" "4"), BINDUNG ("0"), CODEART* ("B" group), DOKUMENTGRUPPE* ("0"), DOKUMENTKLASSE
 --   ("0"; CodeText2 three J/N flags), EHSTATUS, EINHEITENART ("W"), ER_BARCODE* (standort: the
 --   first two digits of its barcode numbers; CodeText2 prefix, 3 printer, 4 label file under
---   Report, 6 "J" = use that printer; CTPnum1 = last number), FAMILIENSTAND* ("0"), FINANZIERUNG*
+--   Report, 6 "J" = use that printer; CTPnum1 = last number), FAMILIENSTAND* ("0"), FINANZIERUNG
 --   (first row, project), FINANZIERUNGKV* (trustee), FUNKTION ("0"), FÄLLIGKEIT (PARSTD.x2),
 --   GARANTIEART* ("E"; "GE" opens the EG tab of Haftbriefe), GARANTIEART-L* ("E"), GESCHOSS*
 --   ("0" unit), GEWGRUPPE, GEWGRUPPE_D, GEWSUMME, GEW_VARIANTE, GFALLKLASSE ("0"), GÜTERSTAND* and
---   GÜTERSTAND_IT* ("0"), HAUPTGRUPPE ("0" group), KATEGORIE ("0"), KONTAKTART* (AD_CI kinds 001..006),
+--   GÜTERSTAND_IT* ("0"), HAUPTGRUPPE ("0" group), KATEGORIE ("0"), KONTAKTART* (head only, below),
 --   KOSTENART*, LAND ("A"), MANDANT, MVINDEX, MWST (PARSTD.x1), MÄNGELART, MÄNGELSTATUS ("0"),
 --   MÄNGELZUSTÄNDIG, NACHTRAGSART*, OBJEKTART* ("K" unit), POSITIONSART* ("1" sales contract
 --   position, "V" GU), PROJEKTART* ("0" project; CodeText2 checks, CodeText3 "GU"), PROJEKTSTATUS,
 --   RAUM* ("0" defect), RECHNUNGSART, RECHNUNGSERMITTLUNG* (first row), RECHNUNGSTYP* (instant
---   invoice; also read as "Rechnungstyp"), REGION ("0" added by the code), RENRKREIS* ("0" = none),
+--   invoice; also read as "Rechnungstyp"), REGION ("0" added by the code), RENRKREIS ("0" = none),
 --   REPORT1* REPORT2* REPORT3* (print lists of REPA, REPP, REPM: CodeText name, 2 report file under
 --   Report, 3 and 4 the twelve selection and input flags), SONSTFLAECHE ("0"), SORTIERUNG ("0"),
---   SPRACHE ("0"), STAATSBÜRGERSCH* ("0"), STEUERTYP* ("1" "2" "3"), TITEL ("0"), TITELB* ("0"),
+--   SPRACHE ("0"), STAATSBÜRGERSCH* ("0"), STEUERTYP* ("1" "2" "3"), TITEL ("0"), TITELB ("0"),
 --   VERKAUFSSTEUERUNG (first row), VERKÄUFER* ("0"), VERTRAGSART* ("1" sales contract, "2" GU),
 --   VERTRAULICH ("0"), VKSTATUS, VKSTATUS_ART, WEITERVERRECHNUNG*, WÄHRUNG ("EUR"), ZAHLUNGSTERMIN
 --   (PARVK3.x3), ZFORMAT* ZGATTUNG* ZMEDIUM* ZRUBRIK* ("0" campaign), ZUSATZINFO* ("0"),
@@ -2216,8 +2216,10 @@ CREATE TABLE EMLLOG (
 --   VORLAGEN and VORLAGEN_xx (index EM1 EM2 LIB LIQ MGF MML MN2 MNG RE8 STB STI VOK ZF1..3: templates
 --   of optional documents and mails), VORLAGEN_RE8, TOPDOKUMENTE (tools of the unit list), PORTALE
 --   (property portals), EXPOSE (PDF text layout), the country tables NAME_xx (ANREDE_, ARBEITEN_,
---   GEWGRUPPE_, ZAHLUNGSTERMIN_ ...: the code falls back to NAME), and the address's own fields
---   (FLDREF with FLDcodeart).
+--   GEWGRUPPE_, ZAHLUNGSTERMIN_ ...: the code falls back to NAME), the address's own fields
+--   (FLDREF with FLDcodeart), and KONTAKTART (the kinds of AD_CI, 001..006): with its rows bound,
+--   the contact-info grid of the add-in's new address commits its row empty when the window shows
+--   (grid stand-in), so the kinds are left for the user to enter.
 -- The program options: "*PAR" index XXX is Programmoptionen.PARXXX (x1..x6 = CTPtxt1..6, z1/z2 =
 -- CTPnum1/2, m1 = CTPmemo1), "*STD" index 1 is PARSTD (above). Read by the options screen PGMOPT
 -- and by SY1-9, VK0-6, KM1-9, KMP, PC1-5, FB1-2, PJA, PJ0, OL1, PLT, WWW, WWY, WWZ, TAP, MNG, ELB,
@@ -2236,13 +2238,13 @@ INSERT INTO CODE (CTKcodename, CTKcodeart, CTKtxt1) VALUES
   ('ABRUFTYP_GU', 'A', 'Bezeichnung'), ('ABRUFTYP_IT', 'A', 'Bezeichnung'), ('AKTIVITÄTSART', 'S', 'Bezeichnung'),
   ('ARBEITEN_GRUPPE', 'A', 'Bezeichnung'), ('AUSFÜHRUNG', 'A', 'Bezeichnung'), ('BERECHNUNG', 'A', 'Bezeichnung'),
   ('BEZUGSGROESSE', 'S', 'Bezeichnung'), ('DOKUMENTGRUPPE', 'A', 'Bezeichnung'), ('ER_BARCODE', 'A', 'Standort'),
-  ('FAMILIENSTAND', 'A', 'Bezeichnung'), ('FINANZIERUNG', 'A', 'Bezeichnung'), ('FINANZIERUNGKV', 'A', 'Bezeichnung'),
+  ('FAMILIENSTAND', 'A', 'Bezeichnung'), ('FINANZIERUNGKV', 'A', 'Bezeichnung'),
   ('GARANTIEART', 'S', 'Bezeichnung'), ('GARANTIEART-L', 'S', 'Bezeichnung'), ('GÜTERSTAND', 'A', 'Bezeichnung'),
   ('GÜTERSTAND_IT', 'A', 'Bezeichnung'), ('KONTAKTART', 'A', 'Bezeichnung'), ('KOSTENART', 'A', 'Bezeichnung'),
   ('NACHTRAGSART', 'A', 'Bezeichnung'), ('OBJEKTART', 'S', 'Bezeichnung'), ('RECHNUNGSERMITTLUNG', 'S', 'Bezeichnung'),
-  ('RECHNUNGSTYP', 'S', 'Bezeichnung'), ('RENRKREIS', 'A', 'Bezeichnung'), ('REPORT1', 'S', 'Liste'),
+  ('RECHNUNGSTYP', 'S', 'Bezeichnung'), ('REPORT1', 'S', 'Liste'),
   ('REPORT2', 'S', 'Liste'), ('REPORT3', 'S', 'Liste'), ('STAATSBÜRGERSCH', 'A', 'Bezeichnung'),
-  ('TITELB', 'A', 'Bezeichnung'), ('VERKÄUFER', 'A', 'Bezeichnung'), ('VERTRAGSART', 'S', 'Bezeichnung'),
+  ('VERKÄUFER', 'A', 'Bezeichnung'), ('VERTRAGSART', 'S', 'Bezeichnung'),
   ('WEITERVERRECHNUNG', 'A', 'Bezeichnung'), ('ZFORMAT', 'A', 'Bezeichnung'), ('ZGATTUNG', 'A', 'Bezeichnung'),
   ('ZMEDIUM', 'A', 'Bezeichnung'), ('ZRUBRIK', 'A', 'Bezeichnung'), ('ZUSATZINFO', 'A', 'Bezeichnung');
 
@@ -2279,13 +2281,12 @@ INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPsort, CTPtxt1, CTPtx
   ('BEZUGSGROESSE', '1', 'S', 1, 'Teilrechnungen', '', '', '', '', '', 0),
   ('BEZUGSGROESSE', '2', 'S', 2, 'Schlussrechnung', '', '', '', '', '', 0),
   ('BEZUGSGROESSE', '4', 'S', 3, 'alle Rechnungen', '', '', '', '', '', 0),
-  ('CODEART', 'B', 'S', 3, 'Benutzer', '', '', '', '', '', 0),
+  ('CODEART', 'B', 'S', 3, 'Benutzergruppe', '', '', '', '', '', 0),
   ('DOKUMENTGRUPPE', '0', 'A', 1, 'allgemein', '', '', '', '', '', 0),
   ('ER_BARCODE', '10', 'A', 1, 'Zentrale', 'ER', '', 'Barcode.lbx', '', 'N', 1000000),
   ('FAMILIENSTAND', '0', 'A', 1, 'keine Angabe', '', '', '', '', '', 0),
   ('FAMILIENSTAND', '1', 'A', 2, 'ledig', '', '', '', '', '', 0),
   ('FAMILIENSTAND', '2', 'A', 3, 'verheiratet', '', '', '', '', '', 0),
-  ('FINANZIERUNG', '0', 'A', 1, 'Eigenmittel', '', '', '', '', '', 0),
   ('FINANZIERUNGKV', '0', 'A', 1, 'keine Angabe', '', '', '', '', '', 0),
   ('FINANZIERUNGKV', 'EBG', 'A', 2, 'Eigenmittel mit Bankgarantie', '', '', '', '', '', 0),
   ('GARANTIEART', 'E', 'S', 1, 'Bankgarantie', '', '', '', '', '', 0),
@@ -2296,8 +2297,6 @@ INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPsort, CTPtxt1, CTPtx
   ('GESCHOSS', '0', 'A', 0, 'keine Angabe', '', '', '', '', '', 0),
   ('GÜTERSTAND', '0', 'A', 1, 'keine Angabe', '', '', '', '', '', 0),
   ('GÜTERSTAND_IT', '0', 'A', 1, 'keine Angabe', '', '', '', '', '', 0),
-  ('KONTAKTART', '001', 'A', 1, 'Telefon', '', '', '', '', '', 0),
-  ('KONTAKTART', '003', 'A', 2, 'E-Mail 2', '', '', '', '', '', 0),
   ('KOSTENART', '0', 'A', 1, 'Baukosten', '', '', '', '', '', 0),
   ('NACHTRAGSART', '1', 'A', 1, 'Nachtrag', 'NT', '', '', '', '', 0),
   ('OBJEKTART', 'K', 'S', 1, 'Kauf', '', '', '', '', '', 0),
@@ -2309,15 +2308,12 @@ INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPsort, CTPtxt1, CTPtx
   ('RECHNUNGSERMITTLUNG', 'A', 'S', 2, 'aufbauende Rechnung', '', '', '', '', '', 0),
   ('RECHNUNGSTYP', 'R', 'S', 1, 'Rechnung', '', '', '', '', '', 0),
   ('RECHNUNGSTYP', 'G', 'S', 2, 'Gutschrift', '', '', '', '', '', 0),
-  ('RENRKREIS', '0', 'A', 1, 'Standard', '', '', '', '', '', 0),
   ('REPORT1', '01', 'S', 1, 'Adressliste', 'Adressliste', '000000000000', '000000000000', '', '', 0),
   ('REPORT2', '01', 'S', 1, 'Projektliste', 'Projektliste', '100000000000', '000000000000', '', '', 0),
   ('REPORT3', '01', 'S', 1, 'Mietvertragsliste', 'Mietvertragsliste', '000000000000', '000000000000', '', '', 0),
   ('STAATSBÜRGERSCH', '0', 'A', 1, 'keine Angabe', '', '', '', '', '', 0),
   ('STAATSBÜRGERSCH', 'A', 'A', 2, 'Österreich', '', '', '', '', '', 0),
   ('STEUERTYP', '3', 'A', 3, 'Anleger brutto', 'brutto', '', '', '', '', 0),
-  ('TITELB', '0', 'A', 1, '', '', '', '', '', '', 0),
-  ('TITELB', '1', 'A', 2, 'MBA', '', '', '', '', '', 0),
   ('VERKÄUFER', '0', 'A', 1, 'Bauträger', '', '', '', '', '', 0),
   ('VERTRAGSART', '1', 'S', 1, 'Kaufvertrag', '', '', '', '', '', 0),
   ('VERTRAGSART', '2', 'S', 2, 'GU-Auftrag', '', '', '', '', '', 0),
