@@ -55,7 +55,7 @@ Public Class ER
     Public Property ERfaellig2 As Date
     Public Property ERfbDatum As Date
     Public Property ERfbDatum2 As Date
-    Public Property ERfbStatus As String = ""
+    Public Property ERfbStatus As String = "0"
     Public Property ERfbUser As String = ""
     Public Property ERfbUser2 As String = ""
     Public Property ERfreidat As Date

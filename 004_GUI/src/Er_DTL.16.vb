@@ -13,7 +13,7 @@ Partial Public Class Er_DTL
 				If rST IsNot Nothing Then VELLENIA.syFunktionen.P_OpenFile(VELLENIA.syKonstanten.gFilePath & rST.STfilename, "VIEW")
 				Exit Sub
 			End If
-			If txtERwvnr.Value = 0 Or txtERposnr.Value = 0 Then
+			If New GBO.ER().Read_ER(CLng(txtERwvnr.Value), CLng(txtERposnr.Value)) Is Nothing Then
 				MsgBox("Die Rechnung muss zuerst gespeichert werden", MsgBoxStyle.Information, "Freigabebeleg")
 				Exit Sub
 			End If

@@ -154,8 +154,8 @@ Partial Class Er_LST_ERdatum
         ButtonTool13.SharedPropsInternal.Caption = "Wiedervorlage"
         Dim ButtonTool14 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Aktualisieren")
         ButtonTool14.SharedPropsInternal.Caption = "Aktualisieren"
-        Dim ButtonTool15 As New Infragistics.Win.UltraWinToolbars.ButtonTool("GFALL")
-        ButtonTool15.SharedPropsInternal.Caption = "GFALL"
+        Dim ButtonTool15 As New Infragistics.Win.UltraWinToolbars.PopupMenuTool("GFALL")
+        ButtonTool15.SharedPropsInternal.Caption = "Neuer Geschäftsfall ..."
         Dim ButtonTool1_1 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Neu")
         Dim ButtonTool2_1 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Ändern")
         Dim ButtonTool3_1 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Schnellerfassung")
@@ -170,7 +170,7 @@ Partial Class Er_LST_ERdatum
         Dim ButtonTool12_1 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Filter löschen")
         Dim ButtonTool13_1 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Wiedervorlage")
         Dim ButtonTool14_1 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Aktualisieren")
-        Dim ButtonTool15_1 As New Infragistics.Win.UltraWinToolbars.ButtonTool("GFALL")
+        Dim ButtonTool15_1 As New Infragistics.Win.UltraWinToolbars.PopupMenuTool("GFALL")
         Dim ButtonTool1_2 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Neu")
         Dim ButtonTool2_2 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Ändern")
         Dim ButtonTool3_2 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Schnellerfassung")
@@ -185,7 +185,7 @@ Partial Class Er_LST_ERdatum
         Dim ButtonTool12_2 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Filter löschen")
         Dim ButtonTool13_2 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Wiedervorlage")
         Dim ButtonTool14_2 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Aktualisieren")
-        Dim ButtonTool15_2 As New Infragistics.Win.UltraWinToolbars.ButtonTool("GFALL")
+        Dim ButtonTool15_2 As New Infragistics.Win.UltraWinToolbars.PopupMenuTool("GFALL")
         Me.Toolbar.DockWithinContainer = Me
         Me.Toolbar.ShowFullMenusDelay = 500
         Me.Toolbar.Style = Infragistics.Win.UltraWinToolbars.ToolbarStyle.Office2003

@@ -129,8 +129,8 @@ Partial Class Er_LST_FIBU
         ButtonTool15.SharedPropsInternal.Caption = "Wiedervorlage"
         Dim ButtonTool16 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Aktualisieren")
         ButtonTool16.SharedPropsInternal.Caption = "Aktualisieren"
-        Dim ButtonTool17 As New Infragistics.Win.UltraWinToolbars.ButtonTool("GFALL")
-        ButtonTool17.SharedPropsInternal.Caption = "GFALL"
+        Dim ButtonTool17 As New Infragistics.Win.UltraWinToolbars.PopupMenuTool("GFALL")
+        ButtonTool17.SharedPropsInternal.Caption = "Neuer Geschäftsfall ..."
         Dim ButtonTool1_1 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Neu")
         Dim ButtonTool2_1 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Ändern")
         Dim ButtonTool3_1 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Spalten")
@@ -147,7 +147,7 @@ Partial Class Er_LST_FIBU
         Dim ButtonTool14_1 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Zahlungsavis")
         Dim ButtonTool15_1 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Wiedervorlage")
         Dim ButtonTool16_1 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Aktualisieren")
-        Dim ButtonTool17_1 As New Infragistics.Win.UltraWinToolbars.ButtonTool("GFALL")
+        Dim ButtonTool17_1 As New Infragistics.Win.UltraWinToolbars.PopupMenuTool("GFALL")
         Dim ButtonTool1_2 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Neu")
         Dim ButtonTool2_2 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Ändern")
         Dim ButtonTool3_2 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Spalten")
@@ -164,7 +164,7 @@ Partial Class Er_LST_FIBU
         Dim ButtonTool14_2 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Zahlungsavis")
         Dim ButtonTool15_2 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Wiedervorlage")
         Dim ButtonTool16_2 As New Infragistics.Win.UltraWinToolbars.ButtonTool("Aktualisieren")
-        Dim ButtonTool17_2 As New Infragistics.Win.UltraWinToolbars.ButtonTool("GFALL")
+        Dim ButtonTool17_2 As New Infragistics.Win.UltraWinToolbars.PopupMenuTool("GFALL")
         Me.Toolbar.DockWithinContainer = Me
         Me.Toolbar.ShowFullMenusDelay = 500
         Me.Toolbar.Style = Infragistics.Win.UltraWinToolbars.ToolbarStyle.Office2003

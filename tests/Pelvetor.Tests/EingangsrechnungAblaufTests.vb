@@ -1,0 +1,127 @@
+Imports System.IO
+Imports OleDb
+Imports Xunit
+Imports VELLENIA
+Imports VELLENIA.syKonstanten
+
+''' <summary>
+''' Der Weg einer Eingangsrechnung ohne Werkvertrag (ERwvnr 0, wie aus der Rechnungsliste gebucht):
+''' Freigabebeleg aus der Vorlage des Projekts (Er_DTL cmdZFdoc), dann die Prüfliste
+''' (Er_LST_FIBU "P"); die Rechnungsliste baut ihr Menü "Neuer Geschäftsfall" aus den Vorlagen.
+''' </summary>
+<Collection("Datenbank")>
+Public Class EingangsrechnungAblaufTests
+    Implements IDisposable
+
+    Private Const PJ As Long = 995801
+    Private ReadOnly mOrdner As String = Path.Combine(Path.GetTempPath(), "pelvetor-freigabe")
+
+    Public Sub New()
+        Call New dbConnection().Connect("D:\Daten\Firma1\Pelvetor.mdb", "A")
+        gWinUser = "pelvetor"
+        GBO.A_BO.InitAppUser("")
+        Dispose()
+        Directory.CreateDirectory(mOrdner)
+        gFilePath = mOrdner & "/ablage"
+        File.WriteAllText(Path.Combine(mOrdner, "freigabe.txt"), "Freigabe Projekt [[Projektnummer]] Rechnung [[Rechnungsnummer]] von [[Benutzer]]")
+        Sql("INSERT INTO PROJEKT (PJprojektnr, PJname, PJzfdokument) VALUES (?, 'Freigabetest', ?)", PJ, Path.Combine(mOrdner, "freigabe.txt"))
+        Dim rER As New GBO.ER With {.ERwvnr = 0, .ERposnr = PJ, .ERprojektnr = PJ, .ERrechnungsart = "ER", .ERerechnungsnr = "R-4711",
+                                    .ERdatum = Today, .ERbrutto = 1200D, .ERfbUser2 = "pelvetor"}
+        Assert.True(rER.Insert_ER(rER))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Sql("DELETE FROM MIVILOR WHERE STstoreid IN (SELECT ERstoreid FROM ER WHERE ERprojektnr = ?)", PJ)
+        Sql("DELETE FROM GFALL_AKT WHERE GFAgfnummer IN (SELECT GFgfnummer FROM GFALL WHERE GFprojektnr = ?)", PJ)
+        Sql("DELETE FROM GFALL WHERE GFprojektnr = ?", PJ)
+        Sql("DELETE FROM GFALL_VORLAGE WHERE GVLprojektnr = ?", PJ)
+        Sql("DELETE FROM ER WHERE ERprojektnr = ?", PJ)
+        Sql("DELETE FROM PROJEKT WHERE PJprojektnr = ?", PJ)
+        If Directory.Exists(mOrdner) Then Directory.Delete(mOrdner, True)
+    End Sub
+
+    Private Shared Sub Sql(ByVal nSql As String, ByVal ParamArray nWerte() As Object)
+        Dim cmd As New OleDbCommand(nSql, gCnn)
+        For Each w As Object In nWerte
+            cmd.Parameters.AddWithValue("?", w)
+        Next
+        cmd.ExecuteNonQuery()
+    End Sub
+
+    Private Shared Function Feld(ByVal nObjekt As Object, ByVal nName As String) As Object
+        Return nObjekt.GetType().GetProperty(nName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(nObjekt)
+    End Function
+
+    <Fact>
+    Public Sub Freigabebeleg_RechnungOhneWerkvertrag_BelegEntstehtUndPrüflisteZeigtSie()
+        Dim mMeldungen As New List(Of String)
+        Using dtl As New GUI.Er_DTL, frm As New Form
+            dtl.ER_DTL_show(Nothing, New GUI.ER_Args(New GBO.ER().Read_ER(0, PJ)), PJ, 0)
+            frm.Controls.Add(dtl)
+            frm.Show()
+            Using t As New Meldungen(mMeldungen)
+                CType(Feld(dtl, "cmdZFdoc"), Button).PerformClick()
+            End Using
+        End Using
+        Assert.DoesNotContain("Freigabebeleg", mMeldungen)
+        Dim rER As GBO.ER = New GBO.ER().Read_ER(0, PJ)
+        Assert.NotEqual(0L, rER.ERstoreid)
+        Assert.NotEqual(0L, rER.ERgfnummer)
+        Assert.Equal("pelvetor", rER.ERfreivon)
+        Dim rST As GBO.MIVILOR = New GBO.MIVILOR().Read_MIVILOR(rER.ERstoreid)
+        Assert.Contains("R-4711", File.ReadAllText(gFilePath & rST.STfilename))
+
+        ' gebucht und mit Beleg steht sie in der Prüfliste ihres Prüfers
+        mMeldungen.Clear()
+        Using t As New Meldungen(mMeldungen), lst As New GUI.Er_LST_FIBU, frm As New Form
+            frm.Controls.Add(lst)
+            frm.Show()
+            lst.Er_LST_FIBU_show(PJ, "pelvetor", "P")
+            Assert.Empty(mMeldungen)
+            Dim grid = CType(Feld(lst, "UltraGrid1"), Infragistics.Win.UltraWinGrid.UltraGrid)
+            Assert.Equal(1, grid.Rows.Count)
+            Assert.Equal("R-4711", CStr(grid.Rows(0).Cells("Rechnungsnr.").Value))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Rechnungsliste_ProjektWechsel_MenüNeuerGeschäftsfallHatDieVorlagenDesProjekts()
+        Sql("INSERT INTO GFALL_VORLAGE (GVLgfvorlagenr, GVLprojektnr, GVLkategorie, GVLbezeichnung) VALUES (?, ?, 'EE', 'Mahnung Lieferant')", PJ, PJ)
+        Dim mMeldungen As New List(Of String)
+        Using t As New Meldungen(mMeldungen), lst As New GUI.Er_LST_ERdatum, frm As New Form
+            frm.Controls.Add(lst)
+            frm.Show()
+            mProjektnr = 0
+            lst.Er_LST_ERdatum_show(PJ, Nothing, 0)
+            Dim menü = CType(CType(Feld(lst, "Toolbar"), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager).Tools("GFALL"), Infragistics.Win.UltraWinToolbars.PopupMenuTool)
+            Assert.Equal({"Mahnung Lieferant"}, menü.Tools.Cast(Of Infragistics.Win.UltraWinToolbars.ToolBase).Select(Function(b) b.SharedProps.Caption))
+        End Using
+        Assert.Empty(mMeldungen)
+    End Sub
+End Class
+
+''' <summary>
+''' Notiert den Titel jedes Meldungsfensters, das während des Tests aufgeht, und schließt es.
+''' </summary>
+Public Class Meldungen
+    Implements IDisposable
+
+    Private ReadOnly mTimer As New Timer With {.Interval = 100}
+
+    Public Sub New(ByVal nTitel As List(Of String))
+        AddHandler mTimer.Tick, Sub()
+                                    For Each f As Form In Application.OpenForms
+                                        If f.Modal Then
+                                            nTitel.Add(f.Text)
+                                            f.Close()
+                                            Exit For
+                                        End If
+                                    Next
+                                End Sub
+        mTimer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mTimer.Dispose()
+    End Sub
+End Class
