@@ -555,15 +555,20 @@ Partial Public Class A_BO
     End Sub
 
     ''' <summary>
-    ''' Schreibt einen Eintrag ins Programmprotokoll PGMLOG (Zeit, Benutzer, Funktion, Text).
+    ''' Schreibt einen Eintrag ins Programmprotokoll PGMLOG (Zeit, Benutzer, Funktion, Text; ohne
+    ''' Funktion "LOG", der Bereich System). Ist die Verbindung geschlossen (Abmelden beim
+    ''' Firmenwechsel), wird sie für den Eintrag geöffnet und wieder geschlossen.
     ''' </summary>
     Public Shared Sub PelvetorLog(ByVal nText As String, ByVal nFunktion As String)
         Dim l As New PGMLOG
         l.LOGtime = Now
         l.LOGuser = gWinUser
-        l.LOGfunction = If(nFunktion, "")
+        l.LOGfunction = If(nFunktion <> "", nFunktion, "LOG")
         l.LOGentry = If(nText, "")
+        Dim zu As Boolean = gCnn.State <> ConnectionState.Open
+        If zu Then gCnn.Open()
         l.Insert_PGMLOG(l)
+        If zu Then gCnn.Close()
     End Sub
 
     ''' <summary>
@@ -653,7 +658,7 @@ Partial Public Class A_BO
             Case "WVERTRAG", "WVERTRAG_NACHTRAG", "WVERTRAG_EA", "GEWERKE", "HAFTBRIEFE" : Return "USRberwvertrag"
             Case "ER" : Return "USRberer"
             Case "MAENGEL" : Return "USRbermaengel"
-            Case "MVERTRAG" : Return "USRbermietverwaltung"
+            Case "MVERTRAG", "MIETVERWALTUNG" : Return "USRbermietverwaltung"
             Case "CODE", "CODE_POS", "WCODE", "ORT", "BANK", "FLDREF", "GEWERK_VORLAGE", "GEWERK_VORLAGE_POS",
                  "GFALL_VORLAGE", "ZAHLPLAN", "ZAHLPLAN_POS", "EINBEHALTE", "EINBEHALTE_POS" : Return "USRberbasis"
         End Select

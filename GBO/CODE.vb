@@ -7,7 +7,7 @@ Imports VELLENIA.syKonstanten
 Public Class CODE
     Public Property CTKcodename As String = ""
     Public Property CTKcodeart As String = ""
-    Public Property CTKsort As Long
+    Public Property CTKsort As String = ""
     Public Property CTKtxt1 As String = ""
     Public Property CTKtxt2 As String = ""
     Public Property CTKtxt3 As String = ""

@@ -176,16 +176,16 @@ Public Class GRUPPE_MBRListe
     ''' </summary>
     Public Sub Load_GRUPPE_MBR_Liste(ByVal nLimit As String, ByVal nWhere As String, Optional ByVal nZusatz As Object = "YES")
         Dim sql As String = "SELECT " & nLimit & " GRUPPE_MBR.*" &
-            ", ADRESSE.ADsube AS _ADsube, ADRESSE.ADadtype AS _ADadtype, ADRESSE.ADanrede AS _ADanrede, ADRESSE.ADtitel AS _ADtitel" &
-            ", ADRESSE.ADznf1 AS _ADznf1, ADRESSE.ADvnf2 AS _ADvnf2, ADRESSE.ADstrasse AS _ADstrasse, ADRESSE.ADland AS _ADland" &
-            ", ADRESSE.ADplz AS _ADplz, ADRESSE.ADort AS _ADort, ADRESSE.ADtelp AS _ADtelp, ADRESSE.ADtelf AS _ADtelf" &
-            ", ADRESSE.ADmobil1 AS _ADmobil1, ADRESSE.ADmobil2 AS _ADmobil2, ADRESSE.ADemail AS _ADemail, ADRESSE.ADnomail AS _ADnomail" &
-            ", ADRESSE.ADfadnr AS _ADfadnr, ADRESSE.ADfunktion AS _ADfunktion, ADRESSE.ADzustaendig AS _ADzustaendig, ADRESSE.ADbemerkung AS _ADbemerkung" &
-            ", (SELECT F.ADsube FROM ADRESSE F WHERE F.ADadnr = ADRESSE.ADfadnr) AS _ADsubeF" &
+            ", AD.ADsube AS _ADsube, AD.ADadtype AS _ADadtype, AD.ADanrede AS _ADanrede, AD.ADtitel AS _ADtitel" &
+            ", AD.ADznf1 AS _ADznf1, AD.ADvnf2 AS _ADvnf2, AD.ADstrasse AS _ADstrasse, AD.ADland AS _ADland" &
+            ", AD.ADplz AS _ADplz, AD.ADort AS _ADort, AD.ADtelp AS _ADtelp, AD.ADtelf AS _ADtelf" &
+            ", AD.ADmobil1 AS _ADmobil1, AD.ADmobil2 AS _ADmobil2, AD.ADemail AS _ADemail, AD.ADnomail AS _ADnomail" &
+            ", AD.ADfadnr AS _ADfadnr, AD.ADfunktion AS _ADfunktion, AD.ADzustaendig AS _ADzustaendig, AD.ADbemerkung AS _ADbemerkung" &
+            ", (SELECT F.ADsube FROM ADRESSE F WHERE F.ADadnr = AD.ADfadnr) AS _ADsubeF" &
             ", GRUPPE.GRPbezeichnung AS _GRPbezeichnung, GRUPPE.GRPauto AS _GRPauto" &
             ", (SELECT P.PJkurzzeichen FROM PROJEKT P WHERE P.PJprojektnr = GRUPPE_MBR.GRMprojektnr) AS _PJkurzzeichen" &
             ", (SELECT AVG(L.ALBgesamt) FROM AD_LB L WHERE L.ALBadnr = GRUPPE_MBR.GRMadnr) AS _Lib" &
-            " FROM (GRUPPE_MBR LEFT JOIN ADRESSE ON ADRESSE.ADadnr = GRUPPE_MBR.GRMadnr)" &
+            " FROM (GRUPPE_MBR LEFT JOIN ADRESSE AD ON AD.ADadnr = GRUPPE_MBR.GRMadnr)" &
             " LEFT JOIN GRUPPE ON GRUPPE.GRPhgruppe = GRUPPE_MBR.GRMhgruppe AND GRUPPE.GRPprojektnr = GRUPPE_MBR.GRMprojektnr AND GRUPPE.GRPgruppe = GRUPPE_MBR.GRMgruppe " & nWhere
         mListe = Lesen(Of GRUPPE_MBR)(Verbindung(nZusatz, gCnn), sql, "GRUPPE_MBR")
     End Sub

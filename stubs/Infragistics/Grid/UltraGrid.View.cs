@@ -318,6 +318,8 @@ namespace Infragistics.Win.UltraWinGrid
             var row = cell.Row;
             var old = row.GetValue(cell.Column);
             if (Equals(old, value) || (old is DBNull && value == null)) return;
+            // a value that code gives the add row (its default, e.g. in InitializeTemplateAddRow) is no cell update
+            if (row.IsTemplateAddRow && !user) { row.SetValue(cell.Column, value); return; }
             try
             {
                 if (user || row.originalValues != null || cell.Column.Descriptor == null || row.IsTemplateAddRow) row.SetValue(cell.Column, value);
