@@ -18,7 +18,7 @@ Public Class AR
     Public Property ARKbereich As String = ""
     Public Property ARKbezahlt As Decimal
     Public Property ARKbrutto As Decimal
-    Public Property ARKbuchkz As String = ""
+    Public Property ARKbuchkz As String = "0"
     Public Property ARKdatbezahlt As Date
     Public Property ARKdatum As Date
     Public Property ARKeinbehalt As Decimal

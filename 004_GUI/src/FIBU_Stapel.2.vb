@@ -4,17 +4,21 @@ Imports System.Globalization
 Partial Public Class FIBU_Stapel
 
     ''' <summary>
-    ''' Die Mandanten der Buchhaltung: jeder Mandant, der an einem Projekt steht (PJmandant).
+    ''' Die Auswahl für Übergabe: "---" (alle Mandanten) und je Mandant, der an einem Projekt steht
+    ''' (PJmandant), seine Ausgangsrechnungen, Eingangsrechnungen und die des ER-Buchs.
     ''' </summary>
     Private Function LadeMandanten() As DataTable
         Dim dt As New DataTable
         dt.Columns.Add("Mandant", GetType(String))
         dt.Columns.Add("Bezeichnung", GetType(String))
+        dt.Rows.Add("---", "--- alle Mandanten")
         Try
             Using cmd As New OleDb.OleDbCommand("SELECT DISTINCT PJmandant FROM PROJEKT WHERE PJmandant IS NOT NULL AND PJmandant <> '' ORDER BY PJmandant", VELLENIA.syKonstanten.gCnn)
                 Using rr As OleDb.OleDbDataReader = cmd.ExecuteReader()
                     While rr.Read()
-                        dt.Rows.Add(CStr(rr(0)), CStr(rr(0)))
+                        For Each sArt As String In {"Ausgangsrechnungen", "Eingangsrechnungen", "Eingangsrechnungen [ER-Buch]"}
+                            dt.Rows.Add(CStr(rr(0)), CStr(rr(0)) & " " & sArt)
+                        Next
                     End While
                 End Using
             End Using

@@ -44,6 +44,7 @@ Partial Public Class KVERTRAG_DTL
             txtKVKgueterstand.DataSource = A_BO.LadeCodetabelle(If(Länderversion = "IT", "GÜTERSTAND_IT", "GÜTERSTAND"), "A")
             txtKVKfreikonv.DataSource = A_BO.LadeCodetabelle("BINDUNG", "A")
             txtKVKverkaeufer.DataSource = A_BO.LadeCodetabelle("VERKÄUFER", "A")
+            txtKVKTHfinanzierung.DataSource = A_BO.LadeCodetabelle("FINANZIERUNGKV", "A")
 
             TxtKVKvertragsnr.Value = mRec.KVKvertragsnr
             TxtKVKvertragsnr.Enabled = False

@@ -14,17 +14,20 @@ namespace OleDb
         private static readonly Regex QuotedIdentifier =
             new Regex(@"^\s*SET\s+QUOTED_IDENTIFIER\s+(ON|OFF)\s*;?\s*$", RegexOptions.IgnoreCase);
         private static readonly Regex TopN = new Regex(@"\G\s+TOP\s+(\d+)\b", RegexOptions.IgnoreCase);
+        private static readonly Regex DeleteFromFrom = new Regex(@"^\s*DELETE\s+FROM\s+(\w+)\s+(?=FROM\s)", RegexOptions.IgnoreCase);
 
         /// <summary>
         /// #MM/dd/yyyy[ HH:mm:ss]# becomes 'yyyy-MM-dd HH:mm:ss'; [name] becomes `name`; SELECT [DISTINCT] TOP n ...
         /// becomes SELECT [DISTINCT] ... LIMIT n (at the end of its statement or bracket); TRUE/FALSE become
-        /// Jet's -1/0; each ? placeholder becomes @p0, @p1, ... in order; SET QUOTED_IDENTIFIER is dropped.
+        /// Jet's -1/0; each ? placeholder becomes @p0, @p1, ... in order; SET QUOTED_IDENTIFIER is dropped;
+        /// T-SQL's DELETE FROM t FROM t JOIN ... becomes DELETE t FROM t JOIN ....
         /// </summary>
         internal static string Rewrite(string sql, out int placeholders)
         {
             placeholders = 0;
             if (sql == null) return "";
             if (QuotedIdentifier.IsMatch(sql)) return "DO 0";
+            sql = DeleteFromFrom.Replace(sql, "DELETE $1 ");
 
             var sb = new StringBuilder(sql.Length + 16);
             int depth = 0;
