@@ -320,7 +320,7 @@ Public Module syKonstanten
     ''' </summary>
     Public Function shellexecute(ByVal hwnd As Integer, ByVal lpOperation As String, ByVal lpFile As String,
                                  ByVal lpParameters As String, ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
-        Dim sDatei As String = lpFile
+        Dim sDatei As String = If(lpFile, "").Trim(""""c)
         If Len(lpDirectory) > 0 And Not Path.IsPathRooted(sDatei) Then
             If File.Exists(Path.Combine(lpDirectory, sDatei)) Then sDatei = Path.Combine(lpDirectory, sDatei)
         End If
