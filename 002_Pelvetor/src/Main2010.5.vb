@@ -514,35 +514,35 @@ Partial Public Class Main2010
                     CTL_Eingangsrechnungen.DockMgr.DefaultPaneSettings.AllowFloating = DefaultableBoolean.True
                     CTL_Eingangsrechnungen.DockMgr.DefaultPaneSettings.DoubleClickAction = PaneDoubleClickAction.Dock
                     ' Pane visibility in the incoming-invoice panel depends on option PARKM6.x4.
-                    ' "N" closes PRUF and FIBU. "J" always closes PRUF and keeps FIBU only when
-                    ' USRberERfrei is "0". "2" keeps each pane only when its own right
-                    ' (USRberERctl, USRberERfrei) is "0". Any other value leaves both panes as the
-                    ' loaded layout has them.
+                    ' "N" closes PRUF and FIBU. "J" always closes PRUF and keeps FIBU only when the
+                    ' user has the right USRberERfrei. "2" keeps each pane only when the user has
+                    ' its own right (USRberERctl, USRberERfrei), as its list (Er_LST_FIBU) loads
+                    ' only then. Any other value leaves both panes as the loaded layout has them.
                     Select Case GBO.Programmoptionen.PARKM6.x4
                         Case "N"
                             CTL_Eingangsrechnungen.DockMgr.ControlPanes("PRUF").Close()
                             CTL_Eingangsrechnungen.DockMgr.ControlPanes("FIBU").Close()
                         Case "J"
-                            If A_BO.GetSecurity(syKonstanten.gWinUser, "USRberERfrei") = "0" Then
+                            If A_BO.GetSecurity(syKonstanten.gWinUser, "USRberERfrei") <> "0" Then
                             Else
                                 CTL_Eingangsrechnungen.DockMgr.ControlPanes("FIBU").Close()
                             End If
                             CTL_Eingangsrechnungen.DockMgr.ControlPanes("PRUF").Close()
                         Case "2"
-                            If A_BO.GetSecurity(syKonstanten.gWinUser, "USRberERctl") = "0" Then
+                            If A_BO.GetSecurity(syKonstanten.gWinUser, "USRberERctl") <> "0" Then
                             Else
                                 CTL_Eingangsrechnungen.DockMgr.ControlPanes("PRUF").Close()
                             End If
-                            If A_BO.GetSecurity(syKonstanten.gWinUser, "USRberERfrei") = "0" Then
+                            If A_BO.GetSecurity(syKonstanten.gWinUser, "USRberERfrei") <> "0" Then
                             Else
                                 CTL_Eingangsrechnungen.DockMgr.ControlPanes("FIBU").Close()
                             End If
                     End Select
-                    ' ZAVIS stays open only when option PARKM6.x5 is "J" and the user's USRberer
-                    ' right is "0". Every other option value closes it.
+                    ' ZAVIS stays open only when option PARKM6.x5 is "J" and the user has the
+                    ' USRberer right. Every other option value closes it.
                     Select Case GBO.Programmoptionen.PARKM6.x5
                         Case "J"
-                            If A_BO.GetSecurity(syKonstanten.gWinUser, "USRberer") = "0" Then
+                            If A_BO.GetSecurity(syKonstanten.gWinUser, "USRberer") <> "0" Then
                             Else
                                 CTL_Eingangsrechnungen.DockMgr.ControlPanes("ZAVIS").Close()
                             End If

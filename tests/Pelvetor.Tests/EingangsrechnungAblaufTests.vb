@@ -98,6 +98,23 @@ Public Class EingangsrechnungAblaufTests
         End Using
         Assert.Empty(mMeldungen)
     End Sub
+
+    <Fact>
+    Public Sub Eingangsrechnungen_BenutzerMitPrüfUndFreigaberecht_BehältPrüfungUndFreigabe()
+        GBO.Programmoptionen.PARKM6.x4 = "2"
+        GBO.Programmoptionen.PARKM6.x5 = "J"
+        Try
+            Using main As New Pelvetor.Main2010
+                Dim m = CType(Feld(main, "UltraToolbarsManager1"), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
+                m.GetType().GetMethod("RaiseToolClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(m, {m.Tools("ERE")})
+                Dim dm = CType(Feld(Feld(main, "CTL_Eingangsrechnungen"), "DockMgr"), Infragistics.Win.UltraWinDock.UltraDockManager)
+                Assert.Equal({False, False, False}, {"PRUF", "FIBU", "ZAVIS"}.Select(Function(k) dm.ControlPanes(k).Closed))
+            End Using
+        Finally
+            GBO.Programmoptionen.PARKM6.x4 = ""
+            GBO.Programmoptionen.PARKM6.x5 = ""
+        End Try
+    End Sub
 End Class
 
 ''' <summary>
