@@ -5,6 +5,8 @@ Imports VELLENIA.syKonstanten
 ''' Die freigegebenen Eingangsrechnungen zur Zahlung über Electronic Banking: eines Projekts
 ''' (0: aller Projekte), fällig von nVon bis nBis, mit Status "O" nur die noch nicht überwiesenen.
 ''' Suche in Unternehmer und Rechnungsnummer; Ändern (auch Doppelklick) öffnet die Rechnung.
+''' Ausgabe übergibt die gezeigten Rechnungen als Überweisungen (SEPA-Datei der FIBU-Übergabe),
+''' danach gelten sie als überwiesen.
 ''' </summary>
 Public Class Er_LST_ELBA
     Inherits Liste_Basis
@@ -15,7 +17,7 @@ Public Class Er_LST_ELBA
     Private lBis As Date
 
     Public Sub New()
-        MyBase.New(New String() {"Ändern", "Export", "Spalten", "Filter löschen", "Aktualisieren"})
+        MyBase.New(New String() {"Ändern", "Ausgabe", "Export", "Spalten", "Filter löschen", "Aktualisieren"})
     End Sub
 
     Public Sub Er_LST_ELBA_show(ByVal nProjektnr As Long, ByVal nStatus As String, ByVal nVon As Date, ByVal nBis As Date)
@@ -50,5 +52,14 @@ Public Class Er_LST_ELBA
         frm.ShowDialog()
         frm.Dispose()
         If gCmdRC = "ok" Then Liste_laden("_Schlüssel", nRow("_Schlüssel"))
+    End Sub
+
+    Protected Overrides Sub Werkzeug(ByVal nKey As String)
+        If nKey <> "Ausgabe" Then Exit Sub
+        Dim rechnungen As List(Of String) = UltraGrid1.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow) _
+            .Where(Function(r) Not r.IsFilteredOut).Select(Function(r) CStr(r.Cells("_Schlüssel").Value)).ToList
+        Using fibu As New FIBU_Detail
+            If fibu.Ausgabe_ELBA(lProjektnr, rechnungen) Then Liste_laden()
+        End Using
     End Sub
 End Class

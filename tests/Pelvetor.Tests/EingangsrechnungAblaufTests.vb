@@ -35,6 +35,8 @@ Public Class EingangsrechnungAblaufTests
         Sql("DELETE FROM GFALL_AKT WHERE GFAgfnummer IN (SELECT GFgfnummer FROM GFALL WHERE GFprojektnr = ?)", PJ)
         Sql("DELETE FROM GFALL WHERE GFprojektnr = ?", PJ)
         Sql("DELETE FROM GFALL_VORLAGE WHERE GVLprojektnr = ?", PJ)
+        Sql("DELETE FROM FIBU WHERE FIBprojektnr = ?", PJ)
+        Sql("DELETE FROM ADRESSE WHERE ADadnr = ?", PJ)
         Sql("DELETE FROM ER WHERE ERprojektnr = ?", PJ)
         Sql("DELETE FROM PROJEKT WHERE PJprojektnr = ?", PJ)
         If Directory.Exists(mOrdner) Then Directory.Delete(mOrdner, True)
@@ -97,6 +99,48 @@ Public Class EingangsrechnungAblaufTests
             Assert.Equal({"Mahnung Lieferant"}, menü.Tools.Cast(Of Infragistics.Win.UltraWinToolbars.ToolBase).Select(Function(b) b.SharedProps.Caption))
         End Using
         Assert.Empty(mMeldungen)
+    End Sub
+
+    <Fact>
+    Public Sub ElectronicBanking_Ausgabe_ÜberweisungInSepaDateiUndRechnungÜberwiesen()
+        ' freigegeben (FIBU-Eintrag, Freigabebeleg), fällig, mit Zahlbetrag und Zahldatum
+        Sql("UPDATE PROJEKT SET PJbankbic = 'BKAUATWW', PJbankiban = 'AT611904300234573201' WHERE PJprojektnr = ?", PJ)
+        Sql("INSERT INTO ADRESSE (ADadnr, ADsube, ADbankbic, ADbankiban) VALUES (?, 'Installateur Lechner', 'RZOOAT2L', 'AT483200000012345864')", PJ)
+        Sql("UPDATE ER SET ERadnr = ?, ERstoreid = 1, ERzahlbetrag = 1150, ERfaellig = ?, ERdatbezahlt = ? WHERE ERprojektnr = ?", PJ, Today, Today, PJ)
+        Dim rER As GBO.ER = New GBO.ER().Read_ER(0, PJ)
+        rER.ERfbStatus = "2"
+        Assert.True(rER.Update_ER_FB(rER, False))
+        GBO.Programmoptionen.PARELB.x1 = mOrdner
+        Dim mFenster As New List(Of String)
+        Using t As New Timer With {.Interval = 200}, lst As New GUI.Er_LST_ELBA, frm As New Form
+            AddHandler t.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms
+                                       If f.Modal Then
+                                           mFenster.Add(f.Text)
+                                           If f.AcceptButton IsNot Nothing Then f.AcceptButton.PerformClick() Else f.Close()
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+            frm.Controls.Add(lst)
+            frm.Show()
+            lst.Er_LST_ELBA_show(PJ, "O", Nothing, Today.AddDays(14))
+            Dim grid = CType(Feld(lst, "UltraGrid1"), Infragistics.Win.UltraWinGrid.UltraGrid)
+            Assert.Equal(1, grid.Rows.Count)
+            t.Start()
+            Dim m = CType(Feld(lst, "Toolbar"), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
+            m.GetType().GetMethod("RaiseToolClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(m, {m.Tools("Ausgabe")})
+            t.Stop()
+            Assert.Equal(0, grid.Rows.Count)
+        End Using
+        Assert.Equal(2, mFenster.Count)
+        ' die Datei liegt in PARELB.x1 (ohne Windows-Pfade: neben dem Ordner, mit "\" im Namen)
+        Dim datei As String = Directory.GetFiles(mOrdner, "sepa_BKAUATWW_*.xml").Concat(Directory.GetFiles(Path.GetTempPath(), "*sepa_BKAUATWW_*.xml")).Single()
+        Dim sepa As String = File.ReadAllText(datei)
+        File.Delete(datei)
+        Assert.Contains("<IBAN>AT483200000012345864</IBAN>", sepa)
+        Assert.Contains(">1150.00</InstdAmt>", sepa)
+        Assert.Equal("1", New GBO.ER().Read_ER(0, PJ).ERebStatus)
     End Sub
 
     <Fact>
