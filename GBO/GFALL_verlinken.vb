@@ -275,3 +275,29 @@ Public Class GFALL_verlinken_WVNT_ext
         Anlegen(nArt, nProjektnr, nAdnr, 0, Ablagetitel(nStoreid, ersatz), "", nStoreid, Function(g) Bezug(g, "WV", nWvnr, 0))
     End Sub
 End Class
+
+''' <summary>
+''' Eine gesendete Mail (nDatei, .msg) wird Geschäftsfall "eMail Out" (SendEmail mit nCreateGF):
+''' Empfänger nAdnr, die Adressen der Kopieliste nKopien (z.B. "17;42") als Kopieempfänger. Eine
+''' Nummer nGfnummer, zu der es den Geschäftsfall schon gibt, legt nichts mehr an.
+''' </summary>
+Public Class GFALL_verlinken_Mail
+    Inherits GFALL_verlinken
+
+    Public Sub New(ByVal nGfnummer As Long, ByVal nProjektnr As Long, ByVal nEinheitennr As String, ByVal nAdnr As Long, ByVal nKopien As String, ByVal nBetreff As String,
+                   ByVal nDatei As String, ByVal nKategorie As String, ByVal nMangelId As Long, ByVal nVertraulich As String, ByVal nKlasse As String)
+        If nGfnummer > 0 AndAlso New GFALL().Read_GFALL(nGfnummer) IsNot Nothing Then Exit Sub
+        Anlegen("GF", nProjektnr, nAdnr, 0, nBetreff, nDatei, 0,
+                Function(g)
+                    g.GFgfvorlagenr = -3 : g.GFvbez = "eMail Out" : g.GFstatus = "" : g.GFeinheitennr = If(nEinheitennr, "")
+                    g.GFkategorie = If(nKategorie, "0") : g.GFmangelId = nMangelId : g.GFvertraulich = If(nVertraulich, "0") : g.GFklasse = If(nKlasse, "0")
+                    Return g
+                End Function, nGfnummer)
+        If aaGfnummer = 0 Then Exit Sub
+        For Each s As String In Split(If(nKopien, ""), ";")
+            If Val(s) <= 0 OrElse Val(s) = nAdnr Then Continue For
+            Dim v As New GFALL_VTL With {.GFVgfnummer = aaGfnummer, .GFVadnr = CLng(Val(s)), .GFVsort = ADRESSE.GetF_ADsube(CLng(Val(s))), .GFVzuskennz = "P", .GFVkopie = True, .GFVprojektnr = nProjektnr}
+            v.Insert_GFALL_VTL(v)
+        Next
+    End Sub
+End Class

@@ -27,10 +27,13 @@ Partial Public Class syFunktionen
     End Function
 
     ''' <summary>
-    ''' Sendet eine E-Mail über SMTP mit den Einstellungen aus den Programmoptionen (PARPC4.x1 =
-    ''' Host|Port|SSL "J", PARPC4.x3 = Absender|Benutzer|Kennwort). Empfänger werden durch ";"
-    ''' getrennt; aus nAttachment werden die vorhandenen Dateien angehängt. Ergebnis True, wenn die
-    ''' Mail abgeschickt wurde.
+    ''' Sendet eine E-Mail wie die anderen Mails des Programms: sie entsteht in Outlook, aus der
+    ''' Vorlage nMSGvorlage (.msg, nBody kommt an den Anfang ihres Texts) oder neu, mit Empfängern
+    ''' (durch ";" getrennt, auch "'Name' (Adresse)") und den vorhandenen Dateien aus nAttachment. Ist
+    ''' in den Programmoptionen ein SMTP-Server eingetragen (PARPC4.x1 = Host|Port|SSL "J", PARPC4.x3 =
+    ''' Absender|Benutzer|Kennwort), geht sie über ihn, sonst über Outlook. Mit nCreateGF wird sie
+    ''' Geschäftsfall (nGFnummer oder eine neue Nummer) mit Empfänger nADnr und den Kopien aus
+    ''' nKopieList. Ergebnis True, wenn die Mail abgeschickt wurde.
     ''' </summary>
     Public Shared Function SendEmail(ByVal nProjektnr As Long, ByVal nKategorie As String, ByVal nGFnummer As Long, ByVal nADnr As Object,
                                      ByVal nTO As String, ByVal nCC As String, ByVal nBCC As String, ByVal nSubject As String, ByVal nBody As String,
@@ -44,44 +47,80 @@ Partial Public Class syFunktionen
             End If
             Dim sServer() As String = (SmtpParameter("x1") & "||").Split("|"c)
             Dim sKonto() As String = (SmtpParameter("x3") & "||").Split("|"c)
-            If Len(sServer(0)) = 0 Or Len(sKonto(0)) = 0 Then
-                MessageBox.Show("Für den E-Mail-Versand sind in den Programmoptionen kein SMTP-Server oder kein Absender eingetragen.", "E-Mail senden", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                Return False
+
+            Dim objOutlook As Object = GetObject(, "Outlook.Application")
+            Dim oMail As Object
+            If Len(nMSGvorlage) > 0 Then
+                oMail = objOutlook.CreateItemFromTemplate(nMSGvorlage)
+                nBody = HtmlMerge(nBody, oMail.HTMLBody)
+            Else
+                oMail = objOutlook.CreateItem(0)
+            End If
+            oMail.To = Empfänger(nTO)
+            oMail.CC = Empfänger(nCC)
+            oMail.BCC = Empfänger(nBCC)
+            If Len(nSubject) > 0 Then oMail.Subject = nSubject
+            If Len(nBody) > 0 Then oMail.HTMLBody = nBody
+            ' den Geschäftsfall legt SendEmail selbst an, das Add-in lässt die Mail darum aus
+            oMail.BillingInformation = "*Pelvetor*"
+            If nAttachment IsNot Nothing Then
+                For Each oDatei As Object In nAttachment
+                    If TypeOf oDatei Is String AndAlso File.Exists(oDatei) Then oMail.Attachments.Add(CStr(oDatei))
+                Next
             End If
 
-            Using myMail As New MailMessage
-                myMail.From = New MailAddress(sKonto(0))
-                For Each sAdr As String In Split(nTO & "", ";")
-                    If Len(Trim(sAdr)) > 0 Then myMail.To.Add(Trim(sAdr))
-                Next
-                For Each sAdr As String In Split(nCC & "", ";")
-                    If Len(Trim(sAdr)) > 0 Then myMail.CC.Add(Trim(sAdr))
-                Next
-                For Each sAdr As String In Split(nBCC & "", ";")
-                    If Len(Trim(sAdr)) > 0 Then myMail.Bcc.Add(Trim(sAdr))
-                Next
-                myMail.Subject = nSubject & ""
-                myMail.Body = nBody & ""
-                myMail.IsBodyHtml = myMail.Body.TrimStart.StartsWith("<")
-                If nAttachment IsNot Nothing Then
-                    For Each oDatei As Object In nAttachment
-                        If TypeOf oDatei Is String AndAlso File.Exists(oDatei) Then myMail.Attachments.Add(New Attachment(CStr(oDatei)))
+            If Len(sServer(0)) > 0 And Len(sKonto(0)) > 0 Then
+                Using myMail As New MailMessage
+                    myMail.From = New MailAddress(sKonto(0))
+                    For Each sAdr As String In Split(oMail.To & "", ";")
+                        If Len(Trim(sAdr)) > 0 Then myMail.To.Add(Trim(sAdr))
                     Next
-                End If
+                    For Each sAdr As String In Split(oMail.CC & "", ";")
+                        If Len(Trim(sAdr)) > 0 Then myMail.CC.Add(Trim(sAdr))
+                    Next
+                    For Each sAdr As String In Split(oMail.BCC & "", ";")
+                        If Len(Trim(sAdr)) > 0 Then myMail.Bcc.Add(Trim(sAdr))
+                    Next
+                    myMail.Subject = oMail.Subject & ""
+                    myMail.Body = oMail.HTMLBody & ""
+                    myMail.IsBodyHtml = True
+                    If nAttachment IsNot Nothing Then
+                        For Each oDatei As Object In nAttachment
+                            If TypeOf oDatei Is String AndAlso File.Exists(oDatei) Then myMail.Attachments.Add(New Attachment(CStr(oDatei)))
+                        Next
+                    End If
 
-                Using smtp As New SmtpClient(sServer(0))
-                    If Len(sServer(1)) > 0 Then smtp.Port = CInt(sServer(1))
-                    smtp.EnableSsl = (sServer(2) = "J")
-                    smtp.Timeout = 50000
-                    If Len(sKonto(1)) > 0 Then smtp.Credentials = New System.Net.NetworkCredential(sKonto(1), sKonto(2))
-                    smtp.Send(myMail)
+                    Using smtp As New SmtpClient(sServer(0))
+                        If Len(sServer(1)) > 0 Then smtp.Port = CInt(sServer(1))
+                        smtp.EnableSsl = (sServer(2) = "J")
+                        smtp.Timeout = 50000
+                        If Len(sKonto(1)) > 0 Then smtp.Credentials = New System.Net.NetworkCredential(sKonto(1), sKonto(2))
+                        smtp.Send(myMail)
+                    End Using
                 End Using
-            End Using
+            Else
+                oMail.Send()
+            End If
+
+            If nCreateGF Then
+                Dim sDatei As String = gTempPath & "\" & Guid.NewGuid().ToString() & ".msg"
+                oMail.SaveAs(sDatei)
+                Activator.CreateInstance(Type.GetType("GBO.GFALL_verlinken_Mail, GBO"), nGFnummer, nProjektnr, nEinheitennr & "", CLng(Val(nADnr & "")), nKopieList & "",
+                                         oMail.Subject & "", sDatei, nKategorie & "", CLng(Val(Replace(nMangelId & "", "MG:", ""))), nVertraulich & "", nGFklasse & "")
+            End If
             Return True
         Catch ex As Exception
             MessageBox.Show("Fehler beim Senden der E-Mail »" & nSubject & "«" & vbCrLf & vbCrLf & ex.Message, "E-Mail senden", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return False
         End Try
+    End Function
+
+    ''' <summary>
+    ''' Empfänger durch "; " getrennt, "'Name' (Adresse)" als "Name &lt;Adresse&gt;".
+    ''' </summary>
+    Private Shared Function Empfänger(ByVal nListe As String) As String
+        Return String.Join("; ", Split(nListe & "", ";").Select(Function(s) Trim(s)).Where(Function(s) s <> "") _
+                                 .Select(Function(s) System.Text.RegularExpressions.Regex.Replace(s, "^'(.*)'\s*\((.*)\)$", "$1 <$2>")))
     End Function
 
     ''' <summary>

@@ -1,0 +1,83 @@
+Imports System.IO
+Imports OleDb
+Imports Xunit
+Imports VELLENIA
+Imports VELLENIA.syKonstanten
+
+''' <summary>
+''' E-Mail senden (NEWMAIL, eMailversand): SendEmail bekommt, was der Mailversand übergibt, und
+''' schickt die Mail ohne SMTP-Server über Outlook (der Outlook-Ersatz legt sie als .msg unter
+''' "Gesendete Elemente" ab): aus der Vorlage, an "'Name' (Adresse)", mit Anlage, abgelegt als
+''' Geschäftsfall mit Empfänger und Kopieempfänger.
+''' </summary>
+<Collection("Datenbank")>
+Public Class MailversandTests
+    Implements IDisposable
+
+    Private Const PJ As Long = 996101
+    Private ReadOnly mOrdner As String = Path.Combine(Path.GetTempPath(), "pelvetor-mailversand")
+
+    Public Sub New()
+        Call New dbConnection().Connect("D:\Daten\Firma1\Pelvetor.mdb", "A")
+        gWinUser = "pelvetor"
+        Dispose()
+        Directory.CreateDirectory(mOrdner)
+        Environment.SetEnvironmentVariable("PELVETOR_OUTLOOK_DIR", Path.Combine(mOrdner, "outlook"))
+        gTempPath = mOrdner
+        gFilePath = mOrdner & "/ablage"
+        For Each a As Object() In {New Object() {PJ, "Lechner Installationen", "lechner@example.com"}, New Object() {PJ + 1, "Hausverwaltung Berger", "berger@example.com"}}
+            Dim cmd As New OleDbCommand("INSERT INTO ADRESSE (ADadnr, ADsube, ADemail) VALUES (?, ?, ?)", gCnn)
+            For Each w As Object In a
+                cmd.Parameters.AddWithValue("?", w)
+            Next
+            cmd.ExecuteNonQuery()
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each s As String In {"DELETE FROM MIVILOR WHERE STstoreid IN (SELECT GFAstoreid FROM GFALL_AKT WHERE GFAgfnummer IN (SELECT GFgfnummer FROM GFALL WHERE GFprojektnr = ?))",
+                                 "DELETE FROM GFALL_AKT WHERE GFAgfnummer IN (SELECT GFgfnummer FROM GFALL WHERE GFprojektnr = ?)",
+                                 "DELETE FROM GFALL_VTL WHERE GFVprojektnr = ?", "DELETE FROM GFALL WHERE GFprojektnr = ?", "DELETE FROM ADRESSE WHERE ADadnr IN (?, ? + 1)"}
+            Dim cmd As New OleDbCommand(s, gCnn)
+            For i As Integer = 1 To s.Count(Function(c) c = "?"c)
+                cmd.Parameters.AddWithValue("?", PJ)
+            Next
+            cmd.ExecuteNonQuery()
+        Next
+        Environment.SetEnvironmentVariable("PELVETOR_OUTLOOK_DIR", Nothing)
+        If Directory.Exists(mOrdner) Then Directory.Delete(mOrdner, True)
+    End Sub
+
+    <Fact>
+    Public Sub SendEmail_VorlageEmpfängerKopieAnlage_GesendetUndAlsGeschäftsfallAbgelegt()
+        ' die Vorlage, wie sie in Outlook gespeichert wurde
+        Dim ol As Object = CreateObject("Outlook.Application")
+        Dim vorlage As Object = ol.CreateItem(0)
+        vorlage.Subject = "Mängelbehebung Top 3"
+        vorlage.HTMLBody = "<html><body><p>Bitte beheben Sie den Mangel bis Monatsende.</p></body></html>"
+        vorlage.SaveAs(Path.Combine(mOrdner, "maengel.msg"))
+        File.WriteAllText(Path.Combine(mOrdner, "protokoll.txt"), "Protokoll der Begehung")
+
+        ' wie eMailversand.5.vb (Reiter Vorlagen, ein Empfänger, eine Kopie)
+        Assert.True(syFunktionen.SendEmail(PJ, "0", 0, PJ, "'Lechner Installationen' (lechner@example.com)", "", "", "",
+                                           "<HTML><BODY><p>Sehr geehrter Herr Lechner,</p></BODY></HTML>", New ArrayList From {Path.Combine(mOrdner, "protokoll.txt")},
+                                           "MG:0", "", "0", True, CStr(PJ + 1), "0", Path.Combine(mOrdner, "maengel.msg"), "Sehr geehrter Herr Lechner,", "", "", Nothing))
+
+        Using msg As New MsgReader.Outlook.Storage.Message(Directory.GetFiles(Path.Combine(mOrdner, "outlook", "Gesendete Elemente"), "*.msg").Single())
+            Assert.Equal("Mängelbehebung Top 3", msg.Subject)
+            Assert.Equal("Lechner Installationen <lechner@example.com>", msg.GetEmailRecipients(MsgReader.Outlook.RecipientType.To, False, False))
+            Assert.Matches("(?s)Sehr geehrter Herr Lechner,.*Bitte beheben Sie den Mangel", msg.BodyHtml)
+            Assert.Equal({"protokoll.txt"}, msg.Attachments.Cast(Of MsgReader.Outlook.Storage.Attachment).Select(Function(a) a.FileName))
+        End Using
+
+        Dim liste As New GBO.GFALLListe
+        liste.Load_GFALL_Liste("", "WHERE GFprojektnr = " & PJ)
+        Assert.Equal(1L, liste.Count_GFALL)
+        Dim gf As GBO.GFALL = liste.Get_GFALL(1)
+        Assert.Equal("eMail Out", gf.GFvbez)
+        Assert.Equal("Mängelbehebung Top 3", gf.GFbezeichnung)
+        Assert.True(File.Exists(gFilePath & New GBO.MIVILOR().Read_MIVILOR(gf.GFAstoreid).STfilename))
+        Assert.False(New GBO.GFALL_VTL().Read_GFALL_VTL(gf.GFgfnummer, PJ).GFVkopie)
+        Assert.True(New GBO.GFALL_VTL().Read_GFALL_VTL(gf.GFgfnummer, PJ + 1).GFVkopie)
+    End Sub
+End Class
