@@ -59,9 +59,15 @@ Public Class MailversandTests
         File.WriteAllText(Path.Combine(mOrdner, "protokoll.txt"), "Protokoll der Begehung")
 
         ' wie eMailversand.5.vb (Reiter Vorlagen, ein Empfänger, eine Kopie)
-        Assert.True(syFunktionen.SendEmail(PJ, "0", 0, PJ, "'Lechner Installationen' (lechner@example.com)", "", "", "",
-                                           "<HTML><BODY><p>Sehr geehrter Herr Lechner,</p></BODY></HTML>", New ArrayList From {Path.Combine(mOrdner, "protokoll.txt")},
-                                           "MG:0", "", "0", True, CStr(PJ + 1), "0", Path.Combine(mOrdner, "maengel.msg"), "Sehr geehrter Herr Lechner,", "", "", Nothing))
+        Dim mMeldungen As New List(Of String)
+        Dim gesendet As Boolean
+        Using t As New Meldungen(mMeldungen)
+            gesendet = syFunktionen.SendEmail(PJ, "0", 0, PJ, "'Lechner Installationen' (lechner@example.com)", "", "", "",
+                                              "<HTML><BODY><p>Sehr geehrter Herr Lechner,</p></BODY></HTML>", New ArrayList From {Path.Combine(mOrdner, "protokoll.txt")},
+                                              "MG:0", "", "0", True, CStr(PJ + 1), "0", Path.Combine(mOrdner, "maengel.msg"), "Sehr geehrter Herr Lechner,", "", "", Nothing)
+        End Using
+        Assert.Empty(mMeldungen)
+        Assert.True(gesendet)
 
         Using msg As New MsgReader.Outlook.Storage.Message(Directory.GetFiles(Path.Combine(mOrdner, "outlook", "Gesendete Elemente"), "*.msg").Single())
             Assert.Equal("Mängelbehebung Top 3", msg.Subject)
