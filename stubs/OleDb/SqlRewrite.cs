@@ -14,7 +14,8 @@ namespace OleDb
         private static readonly Regex QuotedIdentifier =
             new Regex(@"^\s*SET\s+QUOTED_IDENTIFIER\s+(ON|OFF)\s*;?\s*$", RegexOptions.IgnoreCase);
         private static readonly Regex TopN = new Regex(@"\G\s+TOP\s+(\d+)\b", RegexOptions.IgnoreCase);
-        private static readonly Regex DeleteFromFrom = new Regex(@"^\s*DELETE\s+FROM\s+(\w+)\s+(?=FROM\s)", RegexOptions.IgnoreCase);
+        private static readonly Regex DeleteFromFrom =
+            new Regex(@"^(\s*DELETE)\s+FROM(\s+[\w.\[\]`]+\s+FROM\b)", RegexOptions.IgnoreCase);
 
         /// <summary>
         /// #MM/dd/yyyy[ HH:mm:ss]# becomes 'yyyy-MM-dd HH:mm:ss'; [name] becomes `name`; SELECT [DISTINCT] TOP n ...
@@ -27,7 +28,7 @@ namespace OleDb
             placeholders = 0;
             if (sql == null) return "";
             if (QuotedIdentifier.IsMatch(sql)) return "DO 0";
-            sql = DeleteFromFrom.Replace(sql, "DELETE $1 ");
+            sql = DeleteFromFrom.Replace(sql, "$1$2");
 
             var sb = new StringBuilder(sql.Length + 16);
             int depth = 0;
