@@ -22,7 +22,10 @@ Public Class FirmenwechselTests
         GBO.A_BO.PelvetorLog("Log-Out |  I15", "")
         Assert.Equal(ConnectionState.Closed, gCnn.State)
 
-        ' das Anmeldefenster kommt; der Benutzer meldet sich mit Firma 1 an
+        ' das Anmeldefenster kommt (mit der zuletzt gewählten Firma 1); der Benutzer meldet sich an
+        Dim oKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Pelvetor")
+        Dim oFirma As Object = oKey.GetValue("LastFirma")
+        oKey.SetValue("LastFirma", "1")
         Dim mFenster As New List(Of String)
         Using t As New Timer With {.Interval = 200}
             AddHandler t.Tick, Sub()
@@ -40,8 +43,15 @@ Public Class FirmenwechselTests
                                End Sub
             t.Start()
             gCmdRC = ""
-            Dim anmeldung As New GUI.Firma_SignOn_show(gWinUser, 1)
-            Assert.Equal(1L, anmeldung.ErgFirma)
+            Try
+                Dim anmeldung As New GUI.Firma_SignOn_show(gWinUser, 1)
+                Assert.Equal(1L, anmeldung.ErgFirma)
+            Finally
+                If oFirma Is Nothing Then oKey.DeleteValue("LastFirma", False) Else oKey.SetValue("LastFirma", oFirma)
+                gCnnM.Close()
+                ' abmelden wie mExit_Click
+                If gCnn.State = ConnectionState.Open Then syFunktionen.OleCommand(New OleDbCommand("UPDATE BENUTZER SET USRlogindata = NULL WHERE USRbenutzer = 'pelvetor'", gCnn), "TEST")
+            End Try
         End Using
         Assert.Equal({"Pelvetor-Anmeldung"}, mFenster)
         Assert.Equal("ok", gCmdRC)

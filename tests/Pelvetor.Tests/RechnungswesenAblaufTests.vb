@@ -84,8 +84,12 @@ Public Class RechnungswesenAblaufTests
         Sql("INSERT INTO AR (ARKarechnungsnr, ARKprojektnr, ARKbelegnummer, ARKdatum) VALUES (?, ?, 'AR-I15', ?)", NR, NR, Today)
         Sql("INSERT INTO FIBU (FIBkzEA, FIBgebucht, FIBprojektnr, FIBarechnungsnr) VALUES ('A', '1', ?, ?)", NR, NR)
         Dim mMeldungen As New List(Of String)
+        Dim vorher = Threading.SynchronizationContext.Current
         Using t As New Meldungen(mMeldungen), stapel As New GUI.FIBU_Stapel
             stapel.Show()
+            Application.DoEvents()
+            WindowsFormsSynchronizationContext.AutoInstall = False
+            Threading.SynchronizationContext.SetSynchronizationContext(New Fensterkontext(stapel))
             Dim firma = Feld(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(stapel, "xxxFirma")
             firma.SelectedItem = firma.Items.Cast(Of Infragistics.Win.ValueListItem).First(Function(i) i.DisplayText = "I15M Ausgangsrechnungen")
             Feld(Of Button)(stapel, "cmdOK").PerformClick()
@@ -100,6 +104,8 @@ Public Class RechnungswesenAblaufTests
             Assert.Contains("   > Rechnungsdokument wurde noch nicht erstellt", zeilen)
             Assert.False(bw.IsBusy)
         End Using
+        Threading.SynchronizationContext.SetSynchronizationContext(vorher)
+        WindowsFormsSynchronizationContext.AutoInstall = True
         Assert.Empty(mMeldungen)
     End Sub
 End Class
