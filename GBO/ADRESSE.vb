@@ -281,7 +281,7 @@ Public Class ADRESSEListe
         Dim datum As Date = Date.MinValue
         If TypeOf nDatum Is Date Then datum = CDate(nDatum)
         If datum > #1/1/1900# Then sql &= ", (SELECT MAX(V.GFVaeda) FROM GFALL_VTL V WHERE V.GFVadnr = ADRESSE.ADadnr) AS _GFVaeda"
-        mListe = Lesen(Of ADRESSE)(cnn, sql & " FROM ADRESSE " & nWhere, "ADRESSE")
+        mListe = Lesen(Of ADRESSE)(cnn, sql & " FROM " & AdVon(nWhere) & " " & nWhere, "ADRESSE")
         If datum > #1/1/1900# Then mListe = mListe.Where(Function(a) a._GFVaeda < datum.Date).ToList
         Gruppen_lesen(cnn, nWhere)
     End Sub
@@ -320,7 +320,7 @@ Public Class ADRESSEListe
     Private Sub Gruppen_lesen(ByVal nCnn As OleDbConnection, ByVal nWhere As String)
         If mListe.Count = 0 Then Exit Sub
         Dim gruppen As New Dictionary(Of Long, List(Of String))
-        For Each g As GRUPPE_MBR In Lesen(Of GRUPPE_MBR)(nCnn, "SELECT GRMadnr, GRMgruppe FROM GRUPPE_MBR WHERE GRMadnr IN (SELECT ADRESSE.ADadnr FROM ADRESSE " &
+        For Each g As GRUPPE_MBR In Lesen(Of GRUPPE_MBR)(nCnn, "SELECT GRMadnr, GRMgruppe FROM GRUPPE_MBR WHERE GRMadnr IN (SELECT ADRESSE.ADadnr FROM " & AdVon(nWhere) & " " &
                                                          AdOhneOrder(nWhere) & ") ORDER BY GRMadnr, GRMgruppe", "GRUPPE_MBR")
             If Not gruppen.ContainsKey(g.GRMadnr) Then gruppen(g.GRMadnr) = New List(Of String)
             gruppen(g.GRMadnr).Add(g.GRMgruppe)

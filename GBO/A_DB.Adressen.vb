@@ -29,6 +29,15 @@ Friend Module A_DB_Adressen
     End Function
 
     ''' <summary>
+    ''' Die Tabelle einer Adressabfrage: ADRESSE, und ihre Firma als ADRESSE1, wenn die Bedingung
+    ''' diese nennt (Adresssuche).
+    ''' </summary>
+    Friend Function AdVon(ByVal nWhere As String) As String
+        If If(nWhere, "").IndexOf("ADRESSE1.", StringComparison.OrdinalIgnoreCase) < 0 Then Return "ADRESSE"
+        Return "ADRESSE LEFT JOIN ADRESSE ADRESSE1 ON ADRESSE1.ADadnr = ADRESSE.ADfadnr"
+    End Function
+
+    ''' <summary>
     ''' Der WHERE-Text ohne ORDER BY (für Unterabfragen).
     ''' </summary>
     Friend Function AdOhneOrder(ByVal nWhere As String) As String

@@ -102,12 +102,17 @@ Public Class StammdatenAblaufTests
     End Sub
 
     <Fact>
-    Public Sub Adresssuche_AufrufPerTaste_ÖffnetOhneFehler()
+    Public Sub Adresssuche_AufrufPerTaste_FindetDieAdresse()
+        Sql("INSERT INTO ADRESSE (ADadnr, ADsube, ADort) VALUES (?, 'I15 Suchtest', 'Graz')", AD)
         Dim mMeldungen As New List(Of String)
         Using t As New Meldungen(mMeldungen)
             Dim aufruf As New GUI.Adresse_SUCHEN_show("FT")
             Dim suche As Form = Application.OpenForms.Cast(Of Form).Last(Function(f) f.Text = "  Adressen suchen")
-            Assert.True(suche.Visible)
+            Dim maske As Control = suche.Controls.OfType(Of GUI.Adresse_SUCHEN).Single()
+            Feld(Of Control)(maske, "xAnfang").Text = "I15 Such"
+            Feld(Of Button)(maske, "cmdSearch").PerformClick()
+            Dim grid = Feld(Of UltraGrid)(maske, "Ultragrid1")
+            Assert.Equal({"I15 Suchtest"}, grid.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("Suchbegriff").Value)))
             suche.Close()
         End Using
         Assert.Empty(mMeldungen)
