@@ -38,6 +38,9 @@ Partial Class Er_LST_FIBU
         Me.txtStatus.Location = New System.Drawing.Point(104, 8)
         Me.txtStatus.Name = "txtStatus"
         Me.txtStatus.Size = New System.Drawing.Size(140, 21)
+        Me.txtStatus.Items.Add("P", "Rechnungen prüfen")
+        Me.txtStatus.Items.Add("F", "Freigabe FIBU")
+        Me.txtStatus.Items.Add("Z", "Zahlungsavis")
         Me.grpHeader.Controls.Add(Me.txtStatus)
         Me.lblBereich.Location = New System.Drawing.Point(250, 8)
         Me.lblBereich.Name = "lblBereich"

@@ -23,10 +23,10 @@ Public Class EingangsrechnungAblaufTests
         Dispose()
         Directory.CreateDirectory(mOrdner)
         gFilePath = mOrdner & "/ablage"
-        File.WriteAllText(Path.Combine(mOrdner, "freigabe.txt"), "Freigabe Projekt [[Projektnummer]] Rechnung [[Rechnungsnummer]] von [[Benutzer]]")
-        Sql("INSERT INTO PROJEKT (PJprojektnr, PJname, PJzfdokument) VALUES (?, 'Freigabetest', ?)", PJ, Path.Combine(mOrdner, "freigabe.txt"))
+        File.WriteAllText(Path.Combine(mOrdner, "freigabe.docx"), "Freigabe Projekt [[Projektnummer]] Rechnung [[Rechnungsnummer]] von [[Benutzer]]")
+        Sql("INSERT INTO PROJEKT (PJprojektnr, PJname, PJzfdokument) VALUES (?, 'Freigabetest', ?)", PJ, Path.Combine(mOrdner, "freigabe.docx"))
         Dim rER As New GBO.ER With {.ERwvnr = 0, .ERposnr = PJ, .ERprojektnr = PJ, .ERrechnungsart = "ER", .ERerechnungsnr = "R-4711",
-                                    .ERdatum = Today, .ERbrutto = 1200D, .ERfbUser2 = "pelvetor"}
+                                    .ERdatum = Today, .ERbrutto = 1200D, .ERfbUser2 = "pelvetor", .ERfbUser = "pelvetor"}
         Assert.True(rER.Insert_ER(rER))
     End Sub
 
@@ -83,7 +83,15 @@ Public Class EingangsrechnungAblaufTests
             Dim grid = CType(Feld(lst, "UltraGrid1"), Infragistics.Win.UltraWinGrid.UltraGrid)
             Assert.Equal(1, grid.Rows.Count)
             Assert.Equal("R-4711", CStr(grid.Rows(0).Cells("Rechnungsnr.").Value))
+            ' geprüft (Kontrolliert-OK) steht sie in der Freigabe, die der Benutzer im Status wählt
+            grid.Rows(0).Cells("Auswahl").Value = True
+            Dim m = CType(Feld(lst, "Toolbar"), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
+            m.GetType().GetMethod("RaiseToolClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(m, {m.Tools("Kontrolliert-OK")})
+            CType(Feld(lst, "txtStatus"), Infragistics.Win.UltraWinEditors.UltraComboEditor).Value = "F"
+            Assert.Equal({"R-4711"}, grid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CStr(r.Cells("Rechnungsnr.").Value)))
+            Assert.Equal({"Rechnungen prüfen"}, mMeldungen)
         End Using
+        Assert.Equal("1", New GBO.ER().Read_ER(0, PJ).ERfbStatus)
     End Sub
 
     <Fact>
