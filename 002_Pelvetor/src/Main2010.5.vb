@@ -406,8 +406,8 @@ Partial Public Class Main2010
                     CTL_Ausgangsrechnungen.DockMgr.DefaultPaneSettings.DoubleClickAction = PaneDoubleClickAction.Dock
                     CTL_Ausgangsrechnungen.DockMgr.ControlPanes("FIBU").Text = "Bearbeitung / Freigabe FIBU"
                     ' The FIBU pane closes unless option x2 or x3 of PARFB1 is "J". It also closes
-                    ' when the USRberar right is "0". Here a "0" right hides the pane, while in
-                    ' the incoming-invoice case below a "0" right keeps it.
+                    ' when the USRberar right is "0"; a "0" right hides the panes of the
+                    ' incoming-invoice case below as well.
                     If (GBO.Programmoptionen.PARFB1.x2 <> "J" And GBO.Programmoptionen.PARFB1.x3 <> "J") Or A_BO.GetSecurity(syKonstanten.gWinUser, "USRberar") = "0" Then
                         CTL_Ausgangsrechnungen.DockMgr.ControlPanes("FIBU").Close()
                     End If
