@@ -114,6 +114,7 @@ Public Class VBTAPI
 
                 NotifyIcon.Visible = True
                 syKonstanten.gTAPIline = oAddress
+                syKonstanten.gTAPIactive = True
                 Active = True
             Else
                 MsgBox("FEHLER: Leitung »" & xNebenstelle & "« konnte nicht zugeordnet werden.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Information, "Telefonmonitor")
@@ -408,6 +409,7 @@ Public Class VBTAPI
             oTAPI.Shutdown()
             oTAPI = Nothing
             syKonstanten.gTAPIline = Nothing
+            syKonstanten.gTAPIactive = False
         Catch ex As Exception
         End Try
     End Sub
