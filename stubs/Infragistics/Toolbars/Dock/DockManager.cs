@@ -1,8 +1,9 @@
 // Stand-in for the Infragistics dock manager: UltraDockManager lays its panes out in the host control, each dock
 // area docked to the side its DockedLocation names (the last one filling the rest), with splitters between areas and
 // panes, tab groups as a TabControl, a caption with close and pin buttons, unpinned panes as buttons in the unpinned
-// tab areas. It raises PaneDisplayed, AfterDockChange and AfterSplitterDrag, and SaveAsXML/LoadFromXML keep which
-// panes are closed or unpinned, the sizes and the shown tabs. The designer's docking controls are only placeholders.
+// tab areas. It raises PaneDisplayed when a pane comes into view (its host shown and not covered by a sibling in
+// front), AfterDockChange and AfterSplitterDrag, and SaveAsXML/LoadFromXML keep which panes are closed or unpinned,
+// the sizes and the shown tabs. The designer's docking controls are only placeholders.
 using System;
 using System.Collections.Generic;
 using System.ComponentModel;
@@ -62,8 +63,8 @@ namespace Infragistics.Win.UltraWinDock
     public class UltraDockManager : Component, ISupportInitialize
     {
         int initCount;
-        bool dirty, displayedOnce;
-        Control host;
+        bool dirty, inView;
+        Control host, hostParent;
         readonly List<DockControlBase> controls = new List<DockControlBase>();
         readonly List<Control> built = new List<Control>();
         readonly HashSet<DockableControlPane> displayed = new HashSet<DockableControlPane>();
@@ -99,9 +100,10 @@ namespace Infragistics.Win.UltraWinDock
             get => host;
             set
             {
-                if (host != null) { host.HandleCreated -= HostHandleCreated; host.VisibleChanged -= HostVisibleChanged; }
+                if (host != null) { host.HandleCreated -= HostHandleCreated; host.VisibleChanged -= HostVisibleChanged; host.ParentChanged -= HostParentChanged; }
                 host = value;
-                if (host != null) { host.HandleCreated += HostHandleCreated; host.VisibleChanged += HostVisibleChanged; }
+                if (host != null) { host.HandleCreated += HostHandleCreated; host.VisibleChanged += HostVisibleChanged; host.ParentChanged += HostParentChanged; }
+                HostParentChanged(null, EventArgs.Empty);
                 OnLayoutChanged();
             }
         }
@@ -162,17 +164,39 @@ namespace Infragistics.Win.UltraWinDock
 
         internal void OnTabSelected(DockableControlPane pane) { }
 
-        void HostHandleCreated(object sender, EventArgs e) { if (dirty) Rebuild(false); RaiseAllDisplayed(); }
-        void HostVisibleChanged(object sender, EventArgs e) { if (host.Visible && !displayedOnce && host.IsHandleCreated) RaiseAllDisplayed(); }
+        void HostHandleCreated(object sender, EventArgs e) { if (dirty) Rebuild(false); CheckInView(); }
+        void HostVisibleChanged(object sender, EventArgs e) => CheckInView();
+        void ParentLayout(object sender, LayoutEventArgs e) => CheckInView();
 
-        void RaiseAllDisplayed()
+        // the parent lays out again when a sibling is brought to the front
+        void HostParentChanged(object sender, EventArgs e)
         {
-            if (host == null || !host.Visible) return;
-            displayedOnce = true;
-            foreach (var p in new List<DockableControlPane>(displayed)) RaisePaneDisplayed(p);
+            if (hostParent != null) hostParent.Layout -= ParentLayout;
+            hostParent = host?.Parent;
+            if (hostParent != null) hostParent.Layout += ParentLayout;
         }
 
-        void RaisePaneDisplayed(DockableControlPane pane) => PaneDisplayed?.Invoke(this, new ControlPaneEventArgs(pane));
+        /// <summary>The host is in view when it is shown and no sibling in front of it covers it; coming into view announces its panes.</summary>
+        void CheckInView()
+        {
+            bool now = host != null && host.IsHandleCreated && host.Visible && !Covered(host);
+            if (now == inView) return;
+            inView = now;
+            if (now) foreach (var p in new List<DockableControlPane>(displayed)) RaisePaneDisplayed(p);
+        }
+
+        static bool Covered(Control c)
+        {
+            if (c.Parent == null) return false;
+            foreach (Control s in c.Parent.Controls)
+            {
+                if (s == c) return false;
+                if (s.Visible && s.Bounds.Contains(c.Bounds)) return true;
+            }
+            return false;
+        }
+
+        void RaisePaneDisplayed(DockableControlPane pane) { if (inView) PaneDisplayed?.Invoke(this, new ControlPaneEventArgs(pane)); }
 
         internal void UserClose(DockablePaneBase pane)
         {
