@@ -74,6 +74,7 @@ namespace Infragistics.Win.UltraWinStatusBar
         public UltraStatusBar()
         {
             SizingGrip = false;
+            AutoSize = false;   // keeps the width its form gives it, not the width of its panels
             Dock = DockStyle.Bottom;
             Panels = new UltraStatusPanelsCollection(this);
             appearance = new AppearanceSlot(this);

@@ -328,7 +328,8 @@ namespace Infragistics.Win.UltraWinDock
             }
             if (parts.Count == 0) return null;
             if (parts.Count == 1) return parts[0].Item2;
-            bool sideBySide = style == ChildPaneStyle.VerticalSplit;
+            // the designers place the panes of a group set to HorizontalSplit side by side too (their windows' bounds)
+            bool sideBySide = style == ChildPaneStyle.VerticalSplit || g.ChildPaneStyle == ChildPaneStyle.HorizontalSplit;
             var box = new SplitBox(sideBySide);
             foreach (var part in parts)
                 box.Add(part.Item2, Math.Max(1, sideBySide ? part.Item1.Size.Width : part.Item1.Size.Height));
