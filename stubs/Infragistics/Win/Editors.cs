@@ -248,8 +248,8 @@ namespace Infragistics.Win.UltraWinEditors
             }
         }
 
-        /// <summary>The date shown, or today when the editor is empty.</summary>
-        public DateTime DateTime { get => value ?? DateTime.Today; set => Value = value; }
+        /// <summary>The date shown, or the earliest date (1 January 1753, as the designers record) when the editor is empty.</summary>
+        public DateTime DateTime { get => value ?? minDate; set => Value = value; }
 
         bool TryParse(string s, out DateTime d)
         {
