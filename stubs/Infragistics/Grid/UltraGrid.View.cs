@@ -309,8 +309,21 @@ namespace Infragistics.Win.UltraWinGrid
             var before = new CancelableCellEventArgs(cell);
             BeforeCellUpdate?.Invoke(this, before);
             if (before.Cancel) return;
-            if (cell.Row.IsTemplateAddRow) { BeginInvokeSafe(() => CommitTemplateRow(cell.Column, value)); return; }
+            if (cell.Row.IsTemplateAddRow)
+            {
+                // the view pushes back the shown value of a cell the user left unchanged: only a change makes a row
+                if (!SameValue(cell.Row.GetValue(cell.Column), value, type)) BeginInvokeSafe(() => CommitTemplateRow(cell.Column, value));
+                return;
+            }
             SetCellValue(cell, value, true);
+        }
+
+        private static bool SameValue(object old, object value, Type type)
+        {
+            try { old = UltraGridRow.ConvertTo(old, type, false); }
+            catch (Exception ex) when (ex is FormatException || ex is InvalidCastException || ex is OverflowException) { return false; }
+            bool empty(object v) => v == null || v is DBNull || (v is string s && s.Length == 0);
+            return empty(old) ? empty(value) : Equals(old, value);
         }
 
         internal void SetCellValue(UltraGridCell cell, object value, bool user)
