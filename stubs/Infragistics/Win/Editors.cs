@@ -248,7 +248,7 @@ namespace Infragistics.Win.UltraWinEditors
             }
         }
 
-        /// <summary>The date shown, or the earliest date (1 January 1753, as the designers record) when the editor is empty.</summary>
+        /// <summary>The date shown, or the earliest date (MinDate, 1.1.1753) when the editor is empty.</summary>
         public DateTime DateTime { get => value ?? minDate; set => Value = value; }
 
         bool TryParse(string s, out DateTime d)
