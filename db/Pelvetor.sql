@@ -199,7 +199,7 @@ INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPsort, CTPtxt1, CTPtx
   ('BERECHTIGUNG', '1', 'S', 2, 'lesen', '', '', '', '', '', 0),
   ('BERECHTIGUNG', '2', 'S', 3, 'ändern', '', '', '', '', '', 0),
   ('CODEART', 'S', 'S', 1, 'System', '', '', '', '', '', 0),
-  ('CODEART', 'A', 'S', 2, 'Anwender', '', '', '', '', '', 0),
+  ('CODEART', 'A', 'S', 2, 'Benutzer', '', '', '', '', '', 0),
   ('LAND', 'A', 'A', 1, 'Österreich', '', '', '', '', '', 0),
   ('LAND', 'D', 'A', 2, 'Deutschland', '', '', '', '', '', 0),
   ('LAND', 'CH', 'A', 3, 'Schweiz', '', '', '', '', '', 0),

@@ -27,8 +27,9 @@ Public Class BereicheTests
             gWinUser = "pelvetor"
             ctl.BringToFront()
             Application.DoEvents()
+            ' die Liste der Codetabellen zeigt die Tabellen der Benutzer
             Dim grid = CType(ctl.Controls.Find("Code_LST_CTKcodename1", True)(0).Controls.Find("UltraGrid1", True)(0), UltraGrid)
-            Assert.NotEqual(0, grid.Rows.Count)
+            Assert.NotEqual(0, CType(grid.Controls(0), DataGridView).RowCount)
         End Using
     End Sub
 End Class
