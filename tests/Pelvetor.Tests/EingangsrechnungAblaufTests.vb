@@ -13,7 +13,7 @@ Imports VELLENIA.syKonstanten
 Public Class EingangsrechnungAblaufTests
     Implements IDisposable
 
-    Private Const PJ As Long = 995801
+    Private Const PJ As Long = 996201
     Private ReadOnly mOrdner As String = Path.Combine(Path.GetTempPath(), "pelvetor-freigabe")
 
     Public Sub New()

@@ -12,7 +12,7 @@ Imports Infragistics.Win.UltraWinGrid
 Public Class StammdatenAblaufTests
     Implements IDisposable
 
-    Private Const AD As Long = 995901
+    Private Const AD As Long = 996301
 
     Public Sub New()
         Call New dbConnection().Connect("D:\Daten\Firma1\Pelvetor.mdb", "A")
