@@ -241,16 +241,15 @@ Partial Public Class A_BO
     ''' </summary>
     Public Shared Function CODE_POS_GetIndexByText(ByVal nCodename As String, ByVal nText As String) As String
         Dim c As CODE_POS = CODE_POS_GetObjectByText(nCodename, nText)
+        If c Is Nothing Then Return ""
         Return c.CTPindex
     End Function
 
     ''' <summary>
-    ''' Die gültige Position mit dem Text nText (CTPtxt1); eine leere, wenn es keine gibt.
+    ''' Die gültige Position mit dem Text nText (CTPtxt1); Nothing, wenn es keine gibt.
     ''' </summary>
     Public Shared Function CODE_POS_GetObjectByText(ByVal nCodename As String, ByVal nText As String) As CODE_POS
-        Dim c As CODE_POS = LesenEins(Of CODE_POS)(gCnn, "SELECT * FROM CODE_POS WHERE CTPcodename = ? AND CTPtxt1 = ? AND (CTPloek <> '*' OR CTPloek IS NULL) ORDER BY CTPindex", "CODE_POS", nCodename, If(nText, ""))
-        If c Is Nothing Then c = New CODE_POS
-        Return c
+        Return LesenEins(Of CODE_POS)(gCnn, "SELECT * FROM CODE_POS WHERE CTPcodename = ? AND CTPtxt1 = ? AND (CTPloek <> '*' OR CTPloek IS NULL) ORDER BY CTPindex", "CODE_POS", nCodename, If(nText, ""))
     End Function
 
     ''' <summary>

@@ -190,7 +190,7 @@ Public Class ER
     Public Function Update_ER_FB(ByVal nER As ER, ByVal nAusschliessen As Boolean) As Boolean
         nER.ERaeuser = gWinUser
         nER.ERaeda = Now
-        If Not Ändern(gCnn, "ER", KDB.Leerwerte(nER), cSchlüssel, {"ERfbDatum", "ERfbDatum2", "ERfbStatus", "ERfbUser", "ERfbUser2", "Erbezahlt", "ERbuchkz", "ERstoreid", "ERgfnummer", "ERgfnrpos", "ERfreidat", "ERfreivon", "ERaeuser", "ERaeda"}) Then Return False
+        If Not Ändern(gCnn, "ER", KDB.Leerwerte(nER), cSchlüssel, {"ERfbDatum", "ERfbDatum2", "ERfbStatus", "ERfbUser", "ERfbUser2", "Erbezahlt", "ERbuchkz", "ERstoreid", "ERgfnummer", "ERgfnrpos", "ERfreidat", "ERfreivon", "ERgeprueft", "ERgeprueftam", "ERebStatus", "ERzavis", "ERaeuser", "ERaeda"}) Then Return False
         If nAusschliessen OrElse nER.ERfbStatus <> "2" Then
             Ausführen(gCnn, "DELETE FROM FIBU WHERE FIBkzEA = 'E' AND FIBrechnungsnr = ? AND FIBposnr = ? AND FIBgebucht <> '2'", "FIBU", nER.ERwvnr, nER.ERposnr)
         ElseIf KDB.Betrag(gCnn, "SELECT COUNT(*) FROM FIBU WHERE FIBkzEA = 'E' AND FIBrechnungsnr = ? AND FIBposnr = ?", "FIBU", nER.ERwvnr, nER.ERposnr) = 0 Then

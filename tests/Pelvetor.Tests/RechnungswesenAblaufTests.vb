@@ -23,6 +23,7 @@ Public Class RechnungswesenAblaufTests
         For Each c As String In {"VERTRAGSART", "GÜTERSTAND", "VERKÄUFER", "FINANZIERUNGKV"}
             Sql("INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPtxt1) VALUES (?, 'I15', 'A', ?)", c, c & " I15")
         Next
+        Sql("INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPtxt1) VALUES ('MANDANT', 'I15', 'A', 'I15M')")
         GBO.A_BO.InitCodetabelle("")
     End Sub
 
