@@ -2203,7 +2203,8 @@ CREATE TABLE EMLLOG (
 --   (first row, project), FINANZIERUNGKV* (trustee), FUNKTION ("0"), FÄLLIGKEIT (PARSTD.x2),
 --   GARANTIEART* ("E"; "GE" opens the EG tab of Haftbriefe), GARANTIEART-L* ("E"), GESCHOSS*
 --   ("0" unit), GEWGRUPPE, GEWGRUPPE_D, GEWSUMME, GEW_VARIANTE, GFALLKLASSE ("0"), GÜTERSTAND* and
---   GÜTERSTAND_IT* ("0"), HAUPTGRUPPE ("0" group), KATEGORIE ("0"), KONTAKTART* (head only, below),
+--   GÜTERSTAND_IT* ("0"), HAUPTGRUPPE ("0" group), KATEGORIE ("0"), KONTAKTART* (the kinds of AD_CI
+--   above "000" in the contact-info grids: 001..006 and 999, as the add-in and the Outlook sync use them),
 --   KOSTENART*, LAND ("A"), MANDANT, MVINDEX, MWST (PARSTD.x1), MÄNGELART, MÄNGELSTATUS ("0"),
 --   MÄNGELZUSTÄNDIG, NACHTRAGSART*, OBJEKTART* ("K" unit), POSITIONSART* ("1" sales contract
 --   position, "V" GU), PROJEKTART* ("0" project; CodeText2 checks, CodeText3 "GU"), PROJEKTSTATUS,
@@ -2220,10 +2221,8 @@ CREATE TABLE EMLLOG (
 --   VORLAGEN and VORLAGEN_xx (index EM1 EM2 LIB LIQ MGF MML MN2 MNG RE8 STB STI VOK ZF1..3: templates
 --   of optional documents and mails), VORLAGEN_RE8, TOPDOKUMENTE (tools of the unit list), PORTALE
 --   (property portals), EXPOSE (PDF text layout), the country tables NAME_xx (ANREDE_, ARBEITEN_,
---   GEWGRUPPE_, ZAHLUNGSTERMIN_ ...: the code falls back to NAME), the address's own fields
---   (FLDREF with FLDcodeart), and KONTAKTART (the kinds of AD_CI, 001..006): with its rows bound,
---   the contact-info grid of the add-in's new address commits its row empty when the window shows
---   (grid stand-in), so the kinds are left for the user to enter.
+--   GEWGRUPPE_, ZAHLUNGSTERMIN_ ...: the code falls back to NAME), and the address's own fields
+--   (FLDREF with FLDcodeart).
 -- The program options: "*PAR" index XXX is Programmoptionen.PARXXX (x1..x6 = CTPtxt1..6, z1/z2 =
 -- CTPnum1/2, m1 = CTPmemo1), "*STD" index 1 is PARSTD (above). Read by the options screen PGMOPT
 -- and by SY1-9, VK0-6, KM1-9, KMP, PC1-5, FB1-2, PJA, PJ0, OL1, PLT, WWW, WWY, WWZ, TAP, MNG, ELB,
@@ -2301,6 +2300,13 @@ INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPsort, CTPtxt1, CTPtx
   ('GESCHOSS', '0', 'A', 0, 'keine Angabe', '', '', '', '', '', 0),
   ('GÜTERSTAND', '0', 'A', 1, 'keine Angabe', '', '', '', '', '', 0),
   ('GÜTERSTAND_IT', '0', 'A', 1, 'keine Angabe', '', '', '', '', '', 0),
+  ('KONTAKTART', '001', 'A', 1, 'Telefon', '', '', '', '', '', 0),
+  ('KONTAKTART', '002', 'A', 2, 'Autotelefon', '', '', '', '', '', 0),
+  ('KONTAKTART', '003', 'A', 3, 'E-Mail 2', '', '', '', '', '', 0),
+  ('KONTAKTART', '004', 'A', 4, 'E-Mail 3', '', '', '', '', '', 0),
+  ('KONTAKTART', '005', 'A', 5, 'Telefon privat 2', '', '', '', '', '', 0),
+  ('KONTAKTART', '006', 'A', 6, 'Telefon Firma 2', '', '', '', '', '', 0),
+  ('KONTAKTART', '999', 'A', 7, 'Sonstige', '', '', '', '', '', 0),
   ('KOSTENART', '0', 'A', 1, 'Baukosten', '', '', '', '', '', 0),
   ('NACHTRAGSART', '1', 'A', 1, 'Nachtrag', 'NT', '', '', '', '', 0),
   ('OBJEKTART', 'K', 'S', 1, 'Kauf', '', '', '', '', '', 0),

@@ -24,6 +24,7 @@ Public Class StammdatenTests
         Maske.Ausführen("DELETE FROM MIVILOR WHERE STstoreid IN (SELECT GFAstoreid FROM GFALL_AKT JOIN GFALL ON GFAgfnummer = GFgfnummer WHERE GFbezeichnung = 'Stammtest')")
         Maske.Ausführen("DELETE FROM GFALL_AKT WHERE GFAgfnummer IN (SELECT GFgfnummer FROM GFALL WHERE GFbezeichnung = 'Stammtest')")
         Maske.Ausführen("DELETE FROM GFALL WHERE GFbezeichnung = 'Stammtest'")
+        Maske.Ausführen("DELETE FROM AD_CI WHERE ACIadnr IN (SELECT ADadnr FROM ADRESSE WHERE ADznf1 LIKE 'Stammtest%')")
         Maske.Ausführen("DELETE FROM ADRESSE WHERE ADznf1 LIKE 'Stammtest%'")
     End Sub
 
@@ -47,6 +48,32 @@ Public Class StammdatenTests
         Maske.Keine(Adresse_eingeben(firma, "2", "Stammtest", "Anna"))
         Assert.Equal(firma, CLng(Maske.Wert("SELECT ADfadnr FROM ADRESSE WHERE ADznf1 = 'Stammtest' AND ADvnf2 = 'Anna'")))
         Assert.Equal("0", Maske.Wert("SELECT ADfamstand FROM ADRESSE WHERE ADfadnr = ?", firma))
+    End Sub
+
+    <Fact>
+    Public Sub Adresse_KontaktinfoWirdMitIhrerArtGespeichert()
+        Dim dtl As New GUI.ADRESSE_DTL
+        Maske.Keine(Maske.Meldungen(Sub()
+                                        dtl.ADRESSE_DTL_show("", New GUI.ADRESSE_Args(Nothing), 0)
+                                        Using frm = Maske.Fenster(dtl)
+                                            Maske.Tippen(dtl, "txtADanrede", "2")
+                                            Maske.Tippen(dtl, "txtADznf1", "Stammtest Kontakt")
+                                            ' in der Eingabezeile der Kontaktinfos die Art wählen, dann die Nummer tippen
+                                            Dim grid = CType(Maske.Feld(dtl, "Kontaktinfos"), Infragistics.Win.UltraWinGrid.UltraGrid)
+                                            Dim view = CType(grid.Controls(0), DataGridView)
+                                            grid.Focus()
+                                            For Each t In {"Telefon", "0316 123456"}
+                                                view.CurrentCell = view(If(t = "Telefon", 0, 1), If(t = "Telefon", 0, view.CurrentCell.RowIndex))
+                                                view.BeginEdit(True)
+                                                view.EditingControl.Text = t
+                                                grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.NextCell)
+                                                Application.DoEvents()
+                                            Next
+                                            Maske.Klicken(dtl, "cmdOK")
+                                        End Using
+                                    End Sub))
+        Dim adnr As Long = CLng(Maske.Wert("SELECT ADadnr FROM ADRESSE WHERE ADznf1 = 'Stammtest Kontakt'"))
+        Assert.Equal("0316 123456", Maske.Wert("SELECT ACIkontakt FROM AD_CI WHERE ACIadnr = ? AND ACIart = '001'", adnr))
     End Sub
 
     <Fact>

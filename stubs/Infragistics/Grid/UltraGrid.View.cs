@@ -284,7 +284,7 @@ namespace Infragistics.Win.UltraWinGrid
                 e.Value = v == null || v is DBNull ? "" : (v is DateTime d && d.TimeOfDay == TimeSpan.Zero ? d.ToString("d", CultureInfo.CurrentCulture) : Convert.ToString(v, CultureInfo.CurrentCulture));
                 return;
             }
-            e.Value = cell.Text;
+            e.Value = cell.FormatText(v);   // not Text: entering edit mode, Mono asks this with the last edit's text still in its editor
         }
 
         private void View_CellValuePushed(object sender, DataGridViewCellValueEventArgs e)

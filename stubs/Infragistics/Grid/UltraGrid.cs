@@ -462,13 +462,17 @@ namespace Infragistics.Win.UltraWinGrid
             values[column] = value;
             var stayColumn = activeRow == templateRow && activeCell != null ? activeCell.Column : column;
             object item;
+            var original = new Dictionary<UltraGridColumn, object>();
             rebuilding = true;
             try
             {
                 item = bindingList.AddNew();
                 foreach (var kv in values)
                     if (kv.Key.Descriptor != null)
+                    {
+                        original[kv.Key] = kv.Key.Descriptor.GetValue(item);
                         kv.Key.Descriptor.SetValue(item, UltraGridRow.ConvertTo(kv.Value, kv.Key.Descriptor.PropertyType, item is DataRowView));
+                    }
                 if (bindingList is ICancelAddNew can) can.EndNew(bindingList.IndexOf(item));
                 (item as IEditableObject)?.EndEdit();
             }
@@ -486,8 +490,9 @@ namespace Infragistics.Win.UltraWinGrid
             RefreshView();
             if (row != null)
             {
-                // the new row counts as edited: leaving it raises BeforeRowUpdate and AfterRowUpdate
-                row.originalValues = new Dictionary<UltraGridColumn, object>();
+                // the new row counts as edited: leaving it raises BeforeRowUpdate and AfterRowUpdate, and OriginalValue
+                // answers the values the new item had before the user's input (empty), by which the screens tell a new row
+                row.originalValues = original;
                 editingRow = row;
                 AfterRowInsert?.Invoke(this, new RowEventArgs(row));
                 int r = viewRows.IndexOf(row);
