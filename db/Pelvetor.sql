@@ -212,10 +212,10 @@ INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPsort, CTPtxt1, CTPtx
   ('SPRACHE', '0', 'A', 1, 'Deutsch', '', '', '', '', '', 0),
   ('BEREICH', 'A', 'A', 1, 'Allgemein', '', '', '', '', '', 0),
   ('MANDANT', '001', 'A', 1, '10', '', '', '', '', '', 0),
-  ('ANREDE', '1', 'A', 1, 'Herr', '', '', '', '', '', 0),
-  ('ANREDE', '2', 'A', 2, 'Frau', '', '', '', '', '', 0),
+  ('ANREDE', '1', 'A', 1, 'Herr', '', 'Sehr geehrter Herr &,', '', '', '', 0),
+  ('ANREDE', '2', 'A', 2, 'Frau', '', 'Sehr geehrte Frau &,', '', '', '', 0),
   ('ANREDE', '3', 'A', 3, 'Firma', '', '', '', '', '', 0),
-  ('ANREDE', '5', 'A', 4, 'Familie', '', '', '', '', '', 0),
+  ('ANREDE', '5', 'A', 4, 'Familie', '', 'Sehr geehrte Familie &,', '', '', '', 0),
   ('TITEL', '0', 'A', 1, '', '', '', '', '', '', 0),
   ('TITEL', '1', 'A', 2, 'Dr.', '', '', '', '', '', 0),
   ('TITEL', '2', 'A', 3, 'Ing.', '', '', '', '', '', 0),
@@ -296,9 +296,15 @@ INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPsort, CTPtxt1, CTPtx
   ('FUNKTION', '01', 'A', 1, 'Käufer', '', '', '', '', '', 0),
   ('FUNKTION', '02', 'A', 2, 'Bauleiter', '', '', '', '', '', 0),
   ('REGION', 'W', 'A', 1, 'Wien', '', '', '', '', '', 0),
-  ('ZAHLUNGSTERMIN', '01', 'A', 1, 'Baubeginn', '', '', '', '', '', 0),
-  ('ZAHLUNGSTERMIN', '02', 'A', 2, 'Fertigstellung Rohbau', '', '', '', '', '', 0),
-  ('ZAHLUNGSTERMIN', '03', 'A', 3, 'Übergabe', '', '', '', '', '', 0),
+  ('ZAHLUNGSTERMIN', '1', 'A', 1, 'Baubeginn', 'BE', 'Baubeginn', '', '', '', 0),
+  ('ZAHLUNGSTERMIN', '2', 'A', 2, 'Fertigstellung Rohbau', 'RD', 'Fertigstellung Rohbau', '', '', '', 0),
+  ('ZAHLUNGSTERMIN', '3', 'A', 3, 'Fertigstellung Dach', 'DA', 'Fertigstellung Dach', '', '', '', 0),
+  ('ZAHLUNGSTERMIN', '4', 'A', 4, 'Rohinstallation', 'RI', 'Rohinstallation', '', '', '', 0),
+  ('ZAHLUNGSTERMIN', '5', 'A', 5, 'Fenster und Fassade', 'FF', 'Fenster und Fassade', '', '', '', 0),
+  ('ZAHLUNGSTERMIN', '6', 'A', 6, 'Estrich und Fliesen', 'EF', 'Estrich und Fliesen', '', '', '', 0),
+  ('ZAHLUNGSTERMIN', '7', 'A', 7, 'Übergabe', 'BF', 'Übergabe', '', '', '', 0),
+  ('ZAHLUNGSTERMIN', '8', 'A', 8, 'Fertigstellung Gesamtanlage', 'GF', 'Fertigstellung Gesamtanlage', '', '', '', 0),
+  ('ZAHLUNGSTERMIN', '9', 'A', 9, 'Haftrücklass', 'HR', 'Haftrücklass', '', '', '', 0),
   ('FÄLLIGKEIT', '14', 'A', 1, '14 Tage', '', '', '', '', '', 14),
   ('FÄLLIGKEIT', '30', 'A', 2, '30 Tage', '', '', '', '', '', 30),
   ('BANKVERBINDUNG', '1', 'A', 1, 'Hausbank', '', '', '', '', '', 0),
@@ -2192,7 +2198,8 @@ CREATE TABLE EMLLOG (
 -- new-record path presets (in brackets). * = rows added by this section, the others stand above.
 --   ABRUFART, ABRUFTYP (CodeText2 = Steuertyp, "ZA" only with PARVK1.x2 = "ZA"), ABRUFTYP_GU*,
 --   ABRUFTYP_IT* (country IT), ABTEILUNG ("0"), ABZUGSART* (A E H HB R S Z ZS 1; CodeText2 WV|ER),
---   ADRESSHERKUNFT ("0", PARKMP.x4), AKTIVITÄTSART* (E N S D), ANREDE ("1"), ARBEITEN* ("0" in the
+--   ADRESSHERKUNFT ("0", PARKMP.x4), AKTIVITÄTSART* (E N S D), ANREDE ("1"; CodeText3 the letter
+--   salutation of Adresse_aufbereitet and ADRESSE_DTL, "&" = title and name), ARBEITEN* ("0" in the
 --   work contract, project address, defect), ARBEITEN_GRUPPE*, AUSFÜHRUNG* ("0" unit),
 --   BANKVERBINDUNG, BERECHNUNG* (GEWberechnung PAU PM2 PM3 PEH BK%), BERECHNUNGSBASIS* ("1" "3" "4"
 --   in the retention screens), BERECHTIGUNG, BEREICH* ("0" project, enquiry), BEZUGSGROESSE*
@@ -2214,28 +2221,35 @@ CREATE TABLE EMLLOG (
 --   Report, 3 and 4 the twelve selection and input flags), SONSTFLAECHE ("0"), SORTIERUNG ("0"),
 --   SPRACHE ("0"), STAATSBÜRGERSCH* ("0"), STEUERTYP* ("1" "2" "3"), TITEL ("0"), TITELB ("0"),
 --   VERKAUFSSTEUERUNG (first row), VERKÄUFER* ("0"), VERTRAGSART* ("1" sales contract, "2" GU),
---   VERTRAULICH ("0"), VKSTATUS, VKSTATUS_ART, WEITERVERRECHNUNG*, WÄHRUNG ("EUR"), ZAHLUNGSTERMIN
---   (PARVK3.x3), ZFORMAT* ZGATTUNG* ZMEDIUM* ZRUBRIK* ("0" campaign), ZUSATZINFO* ("0"),
---   ZUSENDEKENNZEICHEN ("P" "H"); NUMBERS holds the record-id counters (A_BO.GetNewRecordID).
+--   VERTRAULICH ("0"), VKSTATUS, VKSTATUS_ART, VORLAGEN* (only RE8: the outgoing invoice's template,
+--   CodeText file under the firm's templates, 2 its name in the menu, 3 number range, "0" = the
+--   project's; AR_DTL_direkt), WEITERVERRECHNUNG*, WÄHRUNG ("EUR"), ZAHLUNGSTERMIN (PARVK3.x3;
+--   one-character codes, CodeText2 the milestone that the liquidity plan and the instalment
+--   invoices read: BE RD DA RI FF EF BF GF HR; CodeText3 the trustee's text), ZFORMAT* ZGATTUNG*
+--   ZMEDIUM* ZRUBRIK* ("0" campaign), ZUSATZINFO* ("0"), ZUSENDEKENNZEICHEN ("P" "H"); NUMBERS holds
+--   the record-id counters (A_BO.GetNewRecordID).
 -- Left without rows: they switch a feature on only when present, as the code reads them:
---   VORLAGEN and VORLAGEN_xx (index EM1 EM2 LIB LIQ MGF MML MN2 MNG RE8 STB STI VOK ZF1..3: templates
---   of optional documents and mails), VORLAGEN_RE8, TOPDOKUMENTE (tools of the unit list), PORTALE
---   (property portals), EXPOSE (PDF text layout), the country tables NAME_xx (ANREDE_, ARBEITEN_,
---   GEWGRUPPE_, ZAHLUNGSTERMIN_ ...: the code falls back to NAME), and the address's own fields
---   (FLDREF with FLDcodeart).
+--   VORLAGEN's other indexes and VORLAGEN_xx (EM1 EM2 LIB LIQ MGF MML MN2 MNG STB STI VOK ZF1..3:
+--   templates of optional documents and mails), VORLAGEN_RE8, TOPDOKUMENTE (tools of the unit
+--   list), PORTALE (property portals), EXPOSE (PDF text layout), the country tables NAME_xx
+--   (ANREDE_, ARBEITEN_, GEWGRUPPE_, ZAHLUNGSTERMIN_ ...: the code falls back to NAME), and the
+--   address's own fields (FLDREF with FLDcodeart).
 -- The program options: "*PAR" index XXX is Programmoptionen.PARXXX (x1..x6 = CTPtxt1..6, z1/z2 =
 -- CTPnum1/2, m1 = CTPmemo1), "*STD" index 1 is PARSTD (above). Read by the options screen PGMOPT
 -- and by SY1-9, VK0-6, KM1-9, KMP, PC1-5, FB1-2, PJA, PJ0, OL1, PLT, WWW, WWY, WWZ, TAP, MNG, ELB,
 -- IN1 in the screens. Each holds what the options screen shows for an empty value; a switch keeps
 -- the code's default (a "J" test gets "N", a "<> N" test "J"); a choice without one gets the
 -- screen's first offer (VK0.x1 "1", VK1.x1 "M", VK1.x2 "ZA", KM3.x3 "N", KM4.x1 "J", SY3/SY4
--- date formats); SY2.x3 is the mail font, a font this machine has (fonts-dejavu).
+-- date formats); SY2.x3 is the mail font, a font this machine has (fonts-dejavu); ELB.x1 is the
+-- folder of the e-banking hand-over's SEPA file (its save dialog starts there and takes it as part
+-- of the file name, so a full path): Daten\Banking, which db/start makes full where it runs.
 -- "*OPT" index CustOptNN sets gCustOptNN at start (A_BO.InitCodetabelle): the code's defaults.
 -- The user pelvetor holds what BENUTZER_DTL gives a new user (colours are the system colours that
 -- it takes, as Mono answers them) and the BENUTZER_OPT row that it writes for one.
 -- Templates (db/Vorlagen, copied into the firm's template folder Daten\Vorlagen): Brief.docx for the
--- business-case template below, Kaufvertrag.docx (project area KV1), Mietindex.docx (MV1); the
--- label Barcode.lbx and the reports *.rpt go to Report beside the program.
+-- business-case template below, Kaufvertrag.docx (project area KV1), Mietindex.docx (MV1),
+-- Rechnung.docx (VORLAGEN RE8: the marks that AR_DTL_direkt fills, its positions a row of
+-- tab-separated cells); the label Barcode.lbx and the reports *.rpt go to Report beside the program.
 
 INSERT INTO CODE (CTKcodename, CTKcodeart, CTKtxt1) VALUES
   ('ABRUFTYP_GU', 'A', 'Bezeichnung'), ('ABRUFTYP_IT', 'A', 'Bezeichnung'), ('AKTIVITÄTSART', 'S', 'Bezeichnung'),
@@ -2247,7 +2261,7 @@ INSERT INTO CODE (CTKcodename, CTKcodeart, CTKtxt1) VALUES
   ('NACHTRAGSART', 'A', 'Bezeichnung'), ('OBJEKTART', 'S', 'Bezeichnung'), ('RECHNUNGSERMITTLUNG', 'S', 'Bezeichnung'),
   ('RECHNUNGSTYP', 'S', 'Bezeichnung'), ('REPORT1', 'S', 'Liste'),
   ('REPORT2', 'S', 'Liste'), ('REPORT3', 'S', 'Liste'), ('STAATSBÜRGERSCH', 'A', 'Bezeichnung'),
-  ('VERKÄUFER', 'A', 'Bezeichnung'), ('VERTRAGSART', 'S', 'Bezeichnung'),
+  ('VERKÄUFER', 'A', 'Bezeichnung'), ('VERTRAGSART', 'S', 'Bezeichnung'), ('VORLAGEN', 'S', 'Vorlage'),
   ('WEITERVERRECHNUNG', 'A', 'Bezeichnung'), ('ZFORMAT', 'A', 'Bezeichnung'), ('ZGATTUNG', 'A', 'Bezeichnung'),
   ('ZMEDIUM', 'A', 'Bezeichnung'), ('ZRUBRIK', 'A', 'Bezeichnung'), ('ZUSATZINFO', 'A', 'Bezeichnung');
 
@@ -2327,6 +2341,7 @@ INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPsort, CTPtxt1, CTPtx
   ('VERKÄUFER', '0', 'A', 1, 'Bauträger', '', '', '', '', '', 0),
   ('VERTRAGSART', '1', 'S', 1, 'Kaufvertrag', '', '', '', '', '', 0),
   ('VERTRAGSART', '2', 'S', 2, 'GU-Auftrag', '', '', '', '', '', 0),
+  ('VORLAGEN', 'RE8', 'S', 1, 'Rechnung.docx', 'Rechnung', '0', '', '', '', 0),
   ('WEITERVERRECHNUNG', '1', 'A', 1, 'Weiterverrechnung', '', '', '', '', '', 0),
   ('ZFORMAT', '0', 'A', 1, 'keine Angabe', '', '', '', '', '', 0),
   ('ZGATTUNG', '0', 'A', 1, 'keine Angabe', '', '', '', '', '', 0),
@@ -2347,7 +2362,7 @@ INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPtxt1, CTPtxt2, CTPtx
   ('*PAR', 'VK0', 'S', '1', 'B', 'N', '0', 'N', '', 0, 0, ''),
   ('*PAR', 'VK1', 'S', 'M', 'ZA', 'N', '', 'J', '', 0, 0, ''),
   ('*PAR', 'VK2', 'S', '', '', '', '', '', '', 0, 0, ''),
-  ('*PAR', 'VK3', 'S', '', '', '01', '', '', '', 0, 0, ''),
+  ('*PAR', 'VK3', 'S', '', '', '1', '', '', '', 0, 0, ''),
   ('*PAR', 'VK4', 'S', 'K', 'N', 'J', '0', '', '', 0, 0, ''),
   ('*PAR', 'VK5', 'S', '', '', '', '', '', '', 0, 0, ''),
   ('*PAR', 'VK6', 'S', '', 'E', 'N', 'N', 'N', 'V', 0, 0, 'N'),
@@ -2377,7 +2392,7 @@ INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPtxt1, CTPtxt2, CTPtx
   ('*PAR', 'WWZ', 'S', '', '', '', '', '', '', 0, 0, ''),
   ('*PAR', 'TAP', 'S', 'N', '', '', 'N', '', '', 0, 0, ''),
   ('*PAR', 'MNG', 'S', 'J', 'N', 'N', 'N', 'J', 'N', 0, 0, ''),
-  ('*PAR', 'ELB', 'S', '', 'C', '', '', '', '', 0, 0, ''),
+  ('*PAR', 'ELB', 'S', 'Daten\Banking', 'C', '', '', '', '', 0, 0, ''),
   ('*PAR', 'IN1', 'S', 'N', 'N', '', '', '', '', 0, 0, '');
 
 INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPtxt1, CTPnum1) VALUES
@@ -2404,7 +2419,7 @@ VALUES ('pelvetor', 'N', '', 'N', 'N', '', '3', '0', '0', 'N', 'N', 'N', '', 'N'
   '000', '000', '000', '000', '000', '000', '000', '000', '000', '000', '000', '000');
 
 -- A business-case template with its letter, retention template "none", a payment plan for sales
--- contracts (all at handover), the document folder tree.
+-- contracts (all at handover, ZAHLUNGSTERMIN "7"), the document folder tree.
 INSERT INTO GFALL_VORLAGE (GVLgfvorlagenr, GVLbezeichnung, GVLbemerkung, GVLkategorie, GVLbereich, GVLprojektnr, GVLsort, GVLwvtage, GVLjournal, GVLkzprog, GVLloek)
 VALUES (1, 'Brief', '', '0', 'A', 0, 1, 0, -1, 0, '');
 INSERT INTO GFALL_VORLAGE_AKT (GVAgfvorlagenr, GVApos, GVAart, GVAbezeichnung, GVAvorlagedok, GVAsubdir_dokabl, GVAjournal, GVAloek)
@@ -2412,6 +2427,6 @@ VALUES (1, 1, 'E', 'Brief', 'Brief.docx', 'GF', -1, '');
 INSERT INTO EINBEHALTE (EAKeavorlagenr, EAKbezeichnung, EAKsort, EAKtext, EAKloek) VALUES ('0', 'keine Einbehalte', 0, '', '');
 INSERT INTO ZAHLPLAN (ZPKzpname, ZPKbezeichnung, ZPKgrundlage, ZPKland, ZPKsort, ZPKloek) VALUES ('STD', 'Standard', 'KV', '', 1, '');
 INSERT INTO ZAHLPLAN_POS (ZPPzpname, ZPPposnr, ZPPbezeichnung, ZPPanteil, ZPPeinbehalt, ZPPmwst, ZPPzahlungstermin, ZPPloek)
-VALUES ('STD', 1, 'Übergabe', 100, 0, 0, '03', '');
+VALUES ('STD', 1, 'Übergabe', 100, 0, 0, '7', '');
 INSERT INTO DOKFLR (FLRid, FLRprojektnr, FLRparent, FLRbezeichnung) VALUES (1, 0, 0, 'Allgemein');
 INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPnum1) VALUES ('NUMBERS', 'FLR', 'S', 1);

@@ -1,0 +1,60 @@
+Imports Xunit
+Imports VELLENIA.syKonstanten
+
+''' <summary>
+''' Eine Sofortrechnung an Frau Lang bekommt mit "Rechnung" ihr Dokument aus der Vorlage der Firma
+''' (VORLAGEN RE8) und wird danach in der Freigabeliste (AR_LST_FIBU) freigegeben.
+''' </summary>
+<Collection("Datenbank")>
+Public Class AusgangsrechnungDokumentTests
+    Implements IDisposable
+
+    Private Const PJ As Long = 996231
+
+    Public Sub New()
+        Maske.Anmelden()
+        Dispose()
+        Maske.Ausführen("INSERT INTO PROJEKT (PJprojektnr, PJname, PJkurzzeichen, PJrekreis, PJwcd) VALUES (?, 'Rechnungstest', 'RT', '0', 'EUR')", PJ)
+        Maske.Ausführen("INSERT INTO ADRESSE (ADadnr, ADznf1, ADsube, ADanrede, ADzuskennz, ADland) VALUES (?, 'Lang', 'Lang', '2', 'P', 'A')", PJ)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each s As String In {"MIVILOR WHERE STstoreid IN (SELECT ARKstoreid FROM AR WHERE ARKprojektnr = ?)", "AR_TXT WHERE ARTarechnungsnr IN (SELECT ARKarechnungsnr FROM AR WHERE ARKprojektnr = ?)",
+                                 "GFALL_AKT WHERE GFAgfnummer IN (SELECT GFgfnummer FROM GFALL WHERE GFprojektnr = ?)", "GFALL_VTL WHERE GFVprojektnr = ?", "GFALL WHERE GFprojektnr = ?",
+                                 "AR WHERE ARKprojektnr = ?", "PROJEKT WHERE PJprojektnr = ?", "ADRESSE WHERE ADadnr = ?"}
+            Maske.Ausführen("DELETE FROM " & s, PJ)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Sofortrechnung_BekommtIhrDokumentUndWirdFreigegeben()
+        Dim ar As New GBO.AR With {.ARKarechnungsnr = GBO.A_BO.GetNewRecordID("AR"), .ARKprojektnr = PJ, .ARKadnr = PJ, .ARKrekreis = "0", .ARKrechart = "X",
+                                   .ARKvertragsart = "R", .ARKdatum = Today, .ARKbenutzerfuer = gWinUser, .ARKuser = gWinUser, .ARKbereich = "0"}
+        Assert.True(ar.Insert_AR(ar))
+        Maske.Ausführen("INSERT INTO AR_TXT (ARTarechnungsnr, ARTarechnungspos, ARTbetrag, ARTmwst, ARTtext) VALUES (?, 1, 100, '20', 'Planungsleistung')", ar.ARKarechnungsnr)
+        Dim dtl As New GUI.AR_DTL_direkt
+        Dim m = Maske.Meldungen(Sub()
+                                    Using frm = Maske.Fenster(dtl)
+                                        dtl.AR_DTL_direkt_show("", New GUI.AR_Args(ar.Read_AR(ar.ARKarechnungsnr)))
+                                        Maske.Tippen(dtl, "txtARKbelegnummer", "RE-23")
+                                        Maske.Klicken(dtl, "cmdAR")
+                                    End Using
+                                End Sub)
+        ' zuletzt zeigt die Maske das Dokument; ein Programm dafür hat dieser Rechner nicht
+        Assert.All(m, Sub(x) Assert.StartsWith("Fehler in Programmausführung", x))
+        ar = ar.Read_AR(ar.ARKarechnungsnr)
+        Dim dokument As String = IO.File.ReadAllText(gFilePath & New GBO.MIVILOR().Read_MIVILOR(ar.ARKstoreid).STfilename)
+        Assert.Contains("Sehr geehrte Frau Lang,", dokument)
+        Assert.Contains("Planungsleistung" & vbTab & "EUR" & vbTab & "100,00", dokument)
+
+        Using lst As New GUI.AR_LST_FIBU, frm = Maske.Fenster(lst)
+            lst.AR_LST_FIBU_show(PJ, "")
+            Dim grid = CType(Maske.Feld(lst, "UltraGrid1"), Infragistics.Win.UltraWinGrid.UltraGrid)
+            grid.Rows(0).Cells("Auswahl").Value = True
+            Dim t = CType(lst.GetType().GetProperty("Toolbar", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(lst), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
+            m = Maske.Meldungen(Sub() t.GetType().GetMethod("RaiseToolClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(t, {t.Tools("Kontrolliert-OK")}))
+        End Using
+        Assert.Equal({"Rechnungen freigeben: 1 Rechnungen freigegeben"}, m)
+        Assert.Equal("1", Maske.Wert("SELECT ARKbuchkz FROM AR WHERE ARKarechnungsnr = ?", ar.ARKarechnungsnr))
+    End Sub
+End Class
