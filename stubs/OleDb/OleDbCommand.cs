@@ -108,7 +108,7 @@ namespace OleDb
             if (_connection == null || _connection.State != ConnectionState.Open)
                 throw new InvalidOperationException("The command needs an open and available connection.");
             int count;
-            string text = SqlRewrite.Rewrite(CommandText, out count);
+            string text = SqlRewrite.Rewrite(CommandText, out count, _connection.IsDateColumn);
             if (count > _parameters.Count)
                 throw new OleDbException("No value given for one or more required parameters (" + count + " placeholders, "
                                          + _parameters.Count + " parameters): " + CommandText, null);

@@ -120,6 +120,17 @@ namespace OleDb
 
         public object Clone() { return new OleDbConnection(_connectionString); }
 
+        /// <summary>Whether a column of that name in the open database holds dates (date, datetime, timestamp).</summary>
+        internal bool IsDateColumn(string column)
+        {
+            using (var cmd = new MySqlCommand("SELECT COUNT(*) FROM information_schema.COLUMNS WHERE TABLE_SCHEMA = DATABASE()"
+                                              + " AND COLUMN_NAME = @c AND DATA_TYPE IN ('date', 'datetime', 'timestamp')", Inner))
+            {
+                cmd.Parameters.AddWithValue("@c", column);
+                return Convert.ToInt64(cmd.ExecuteScalar()) > 0;
+            }
+        }
+
         /// <summary>
         /// Jet: "Data Source=C:\x\Pelvetor.mdb" gives "Pelvetor" (the file name without its extension);
         /// SQL Server: "Initial Catalog=Pelvetor" gives "Pelvetor".

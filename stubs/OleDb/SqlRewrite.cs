@@ -1,6 +1,6 @@
 // Stands in for the SQL dialects of System.Data.OleDb's Jet and SQL Server providers: rewrites the few tokens
 // of Access SQL and T-SQL that MariaDB does not run, before MySqlConnector sends the text. Text inside
-// '...' and "..." literals stays as it is.
+// '...' and "..." literals stays as it is, but for a German date compared with a date column.
 using System;
 using System.Collections.Generic;
 using System.Globalization;
@@ -16,14 +16,18 @@ namespace OleDb
         private static readonly Regex TopN = new Regex(@"\G\s+TOP\s+(\d+)\b", RegexOptions.IgnoreCase);
         private static readonly Regex DeleteFromFrom =
             new Regex(@"^(\s*DELETE)\s+FROM(\s+[\w.\[\]`]+\s+FROM\b)", RegexOptions.IgnoreCase);
+        private static readonly Regex ComparedColumn = new Regex(@"(\w+)`?\s*(<=|>=|<>|!=|=|<|>)\s*$", RegexOptions.RightToLeft);
+        private static readonly string[] GermanDate = { "d.M.yyyy", "d.M.yyyy H:mm", "d.M.yyyy H:mm:ss" };
 
         /// <summary>
         /// #MM/dd/yyyy[ HH:mm:ss]# becomes 'yyyy-MM-dd HH:mm:ss'; [name] becomes `name`; SELECT [DISTINCT] TOP n ...
         /// becomes SELECT [DISTINCT] ... LIMIT n (at the end of its statement or bracket); TRUE/FALSE become
         /// Jet's -1/0; each ? placeholder becomes @p0, @p1, ... in order; SET QUOTED_IDENTIFIER is dropped;
-        /// T-SQL's DELETE FROM t FROM t JOIN ... becomes DELETE t FROM t JOIN ....
+        /// T-SQL's DELETE FROM t FROM t JOIN ... becomes DELETE t FROM t JOIN ...; 'd.M.yyyy[ H:mm[:ss]]' after
+        /// a comparison with a column that isDateColumn names a date column becomes 'yyyy-MM-dd HH:mm:ss', as SQL
+        /// Server read it in German.
         /// </summary>
-        internal static string Rewrite(string sql, out int placeholders)
+        internal static string Rewrite(string sql, out int placeholders, Func<string, bool> isDateColumn)
         {
             placeholders = 0;
             if (sql == null) return "";
@@ -41,7 +45,15 @@ namespace OleDb
                 if (c == '\'' || c == '"' || c == '`')
                 {
                     int end = EndOfQuoted(sql, i, c);
-                    sb.Append(sql, i, end - i);
+                    DateTime d;
+                    Match m;
+                    if (c == '\'' && end - i > 2
+                        && DateTime.TryParseExact(sql.Substring(i + 1, end - i - 2), GermanDate, CultureInfo.InvariantCulture,
+                                                  DateTimeStyles.None, out d)
+                        && (m = ComparedColumn.Match(sb.ToString())).Success && isDateColumn(m.Groups[1].Value))
+                        sb.Append('\'').Append(d.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)).Append('\'');
+                    else
+                        sb.Append(sql, i, end - i);
                     i = end;
                     lastWord = "'";
                     continue;

@@ -6,7 +6,8 @@ Imports VELLENIA.syKonstanten
 
 ''' <summary>
 ''' Zahlungseingang einer Vorschreibung (Mvertrag_ZA_LST): die Eingabezeile ist mit dem offenen Betrag
-''' vorbelegt; nur was der Benutzer darin eingibt, wird zur Zahlung, ein bloßes Durchgehen nicht.
+''' vorbelegt; nur was der Benutzer darin eingibt, wird zur Zahlung, ein bloßes Durchgehen nicht. Ein zweiter
+''' Eingang im Monat liest die früheren (der Monat steht als deutsches Datum im SQL) und zählt sie mit.
 ''' </summary>
 <Collection("Datenbank")>
 Public Class MieteingangTests
@@ -40,39 +41,31 @@ Public Class MieteingangTests
         Application.DoEvents()
     End Sub
 
+    ' öffnet den Zahlungseingang des Monats (offen nOffen), gibt in der vorbelegten Eingabezeile (oben) Datum
+    ' und Betrag ein (zuvor nur durchgehen, falls nDurchgehen) und speichert; gibt die Meldungen zurück
+    Private Function Eingang(ByVal nOffen As Double, ByVal nDurchgehen As Boolean, ByVal nBetrag As String) As List(Of String)
+        gCmdRC = ""
+        Dim l = Maske.Meldungen(Sub()
+                                    Using frm As New Form With {.Size = New Drawing.Size(600, 300)}
+                                        Dim dlg As New GUI.Mvertrag_ZA_LST
+                                        frm.Controls.Add(dlg)
+                                        dlg.Initialisieren(MV, mMonat, nOffen)
+                                        dlg.Dock = DockStyle.Fill
+                                        frm.Show()
+                                        Dim grid = CType(dlg.Controls.Find("UltraGrid1", True)(0), UltraGrid)
+                                        If nDurchgehen Then Eingabe(grid, 0, "Betrag", Nothing)
+                                        Eingabe(grid, 0, "Datum", New Date(2024, 3, 15).ToShortDateString)
+                                        Eingabe(grid, CType(grid.Controls(0), DataGridView).CurrentCell.RowIndex, "Betrag", nBetrag)
+                                        CType(dlg.Controls.Find("cmdOK", True)(0), Button).PerformClick()
+                                    End Using
+                                End Sub)
+        If gCmdRC <> "ok" Then l.Add("gCmdRC " & gCmdRC)
+        Return l
+    End Function
+
     <Fact>
     Public Sub Zahlungseingang_NurDieEingegebeneZahlungWirdGebucht()
-        ' Meldungsfenster (etwa die Frage nach dem Aufteilen eines Mehrbetrags) werden notiert und geschlossen
-        Dim mMeldungen As New List(Of String)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If f.Modal Then
-                                       mMeldungen.Add(f.Text)
-                                       f.Close()
-                                       Exit For
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        gCmdRC = ""
-        Dim frm As New Form With {.Size = New Drawing.Size(600, 300)}
-        Dim dlg As New GUI.Mvertrag_ZA_LST
-        frm.Controls.Add(dlg)
-        dlg.Initialisieren(MV, mMonat, 935)
-        dlg.Dock = DockStyle.Fill
-        frm.Show()
-        Dim grid = CType(dlg.Controls.Find("UltraGrid1", True)(0), UltraGrid)
-        Dim view = CType(grid.Controls(0), DataGridView)
-        ' die vorbelegte Eingabezeile (oben) nur durchgehen, dann darin Datum und Betrag eingeben
-        Eingabe(grid, 0, "Betrag", Nothing)
-        Eingabe(grid, 0, "Datum", New Date(2024, 3, 15).ToShortDateString)
-        Eingabe(grid, view.CurrentCell.RowIndex, "Betrag", "500")
-        CType(dlg.Controls.Find("cmdOK", True)(0), Button).PerformClick()
-        t.Dispose()
-        frm.Dispose()
-        Assert.Empty(mMeldungen)
-        Assert.Equal("ok", gCmdRC)
+        Assert.Empty(Eingang(935, True, "500"))
         Dim l As New List(Of String)
         Using r = New OleDbCommand("SELECT MVZdatum, MVZbetrag FROM MVERTRAG_ZA WHERE MVZvertragsnr = " & MV, gCnn).ExecuteReader()
             While r.Read()
@@ -80,5 +73,14 @@ Public Class MieteingangTests
             End While
         End Using
         Assert.Equal({"2024-03-15=500.00"}, l)
+    End Sub
+
+    <Fact>
+    Public Sub Zahlungseingang_ZweiterEingangEinesMonatsZaehltDenErsten()
+        ' von 1045 gehen im Monat 500, dann 545 ein: bezahlt sind 1045
+        syFunktionen.OleCommand(New OleDbCommand("UPDATE MVERTRAG_VS SET MVVbruttoG = 1045 WHERE MVVvertragsnr = " & MV, gCnn), "TEST")
+        Assert.Empty(Eingang(1045, False, "500"))
+        Assert.Empty(Eingang(1045, False, "545"))
+        Assert.Equal(1045D, CDec(New OleDbCommand("SELECT MVVbezahlt FROM MVERTRAG_VS WHERE MVVvertragsnr = " & MV, gCnn).ExecuteScalar()))
     End Sub
 End Class
