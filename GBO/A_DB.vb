@@ -87,7 +87,7 @@ Friend Module A_DB
             Dim p As PropertyInfo = Prop(nObj, s)
             If p IsNot Nothing Then
                 namen.Add(s)
-                werte.Add(p.GetValue(nObj, Nothing))
+                werte.Add(If(p.GetValue(nObj, Nothing), If(p.PropertyType Is GetType(String), "", Nothing)))
             End If
         Next
         Dim sql As String = "INSERT INTO " & nTabelle & " (" & String.Join(", ", namen) & ") VALUES (" _
@@ -106,7 +106,7 @@ Friend Module A_DB
             Dim p As PropertyInfo = Prop(nObj, s)
             If p IsNot Nothing AndAlso Not nSchlüssel.Contains(s, StringComparer.OrdinalIgnoreCase) Then
                 namen.Add(s & " = ?")
-                werte.Add(p.GetValue(nObj, Nothing))
+                werte.Add(If(p.GetValue(nObj, Nothing), If(p.PropertyType Is GetType(String), "", Nothing)))
             End If
         Next
         For Each k As String In nSchlüssel
@@ -154,7 +154,8 @@ Friend Module A_DB
     End Function
 
     ''' <summary>
-    ''' Das leere Datum und Nothing gehen als NULL, ein leerer Text als "".
+    ''' Das leere Datum und Nothing gehen als NULL, ein leerer Text als "" (Einfügen und Ändern
+    ''' geben für einen Text, der Nothing ist, "").
     ''' </summary>
     Private Function DbWert(ByVal nWert As Object) As Object
         If nWert Is Nothing Then Return DBNull.Value

@@ -2,7 +2,8 @@ Imports GBO
 Imports VELLENIA.syKonstanten
 
 ''' <summary>
-''' Die freigegebenen Eingangsrechnungen zur Zahlung über Electronic Banking: eines Projekts
+''' Die freigegebenen Eingangsrechnungen mit Zahlungsfreigabe-Beleg (ERstoreid, wie die Übergabe sie
+''' nimmt) zur Zahlung über Electronic Banking: eines Projekts
 ''' (0: aller Projekte), fällig von nVon bis nBis, mit Status "O" nur die noch nicht überwiesenen.
 ''' Suche in Unternehmer und Rechnungsnummer; Ändern (auch Doppelklick) öffnet die Rechnung.
 ''' Ausgabe übergibt die gezeigten Rechnungen als Überweisungen (SEPA-Datei der FIBU-Übergabe),
@@ -35,7 +36,7 @@ Public Class Er_LST_ELBA
                        " A.ADsube AS Unternehmer, E.ERerechnungsnr AS Rechnungsnr, E.ERdatum AS Datum, E.ERfaellig2 AS FälligSkonto, E.ERfaellig AS Fällig," &
                        " E.ERwcode AS WCD, E.ERbrutto2 + E.ERnavs AS Brutto, E.ERzahlbetrag AS Zahlbetrag, A.ADbankiban AS IBAN, A.ADbankbic AS BIC," &
                        " E.ERebDatum AS Überwiesen, E.ERfbUser AS Freigabe FROM ER E LEFT JOIN ADRESSE A ON A.ADadnr = E.ERadnr" &
-                       " WHERE (E.ERloek IS NULL OR E.ERloek <> '*') AND E.ERfbStatus = '2' AND (? = 0 OR E.ERprojektnr = ?)" &
+                       " WHERE (E.ERloek IS NULL OR E.ERloek <> '*') AND E.ERfbStatus = '2' AND E.ERstoreid > 0 AND (? = 0 OR E.ERprojektnr = ?)" &
                        " AND (? = 0 OR COALESCE(E.ERebStatus, '') <> '1') AND E.ERfaellig >= ? AND E.ERfaellig <= ?" &
                        " AND (COALESCE(A.ADsube, '') LIKE ? OR E.ERerechnungsnr LIKE ?) ORDER BY E.ERfaellig, A.ADsube",
                        lProjektnr, lProjektnr, If(lOffen, 1, 0), lVon, lBis, Muster(nSuche), Muster(nSuche))

@@ -302,6 +302,7 @@ Public Class Lizenzschlüssel
         gPgmEF = nLicense.IsFeatureEnabledEx(0, 32)
         gPgmWW = nLicense.IsFeatureEnabledEx(0, 64)
         gPgmEB = nLicense.IsFeatureEnabledEx(0, 128)
+        gPgmIP = If(nLicense.IsFeatureEnabledEx(0, 256), 1, 0)
         System.Diagnostics.Trace.WriteLine("MV=" & gPgmMV)
     End Sub
 End Class

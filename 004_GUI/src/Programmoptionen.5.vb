@@ -287,7 +287,7 @@ Partial Public Class Programmoptionen
 
         PARKM6.x1 = KM6x1.SelectedItem.DataValue
         PARKM6.x2 = KM6x2.SelectedItem.DataValue
-        PARKM6.x3 = KM5x3.SelectedItem.DataValue
+        PARKM6.x3 = KM6x3.SelectedItem.DataValue
         PARKM6.x4 = KM6x4.SelectedItem.DataValue
         PARKM6.x5 = KM6x5.SelectedItem.DataValue
         PARKM6.x6 = KM6x6.SelectedItem.DataValue

@@ -69,9 +69,13 @@ Public Class Adresse_SEL_ADemail
     ' Neuanlage mit der E-Mail der Mail; danach gilt die Adresse mit dieser E-Mail als gewählt.
     Private Sub cmdNeu_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdNeu.Click
         Try
-            Dim xADRESSE As New ADRESSE
-            xADRESSE.ADemail = lEmail
-            Dim x = New ADRESSE_DTL_new(xADRESSE)
+            Dim fForm As New FormWindow
+            Dim xDTL As New ADRESSE_DTL
+            fForm.Controls.Add(xDTL)
+            fForm.Text = "   Neuanlage"
+            xDTL.ADRESSE_DTL_show("", New ADRESSE_Args(Nothing), 0, lEmail)
+            fForm.ShowDialog()
+            fForm.Dispose()
             Dim nr As Long = ADRESSE.GetF_ADadnr(lEmail, "")
             If nr = 0 Then Exit Sub
             ErgADadnr = nr

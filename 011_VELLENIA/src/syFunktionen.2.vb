@@ -31,9 +31,10 @@ Partial Public Class syFunktionen
     ''' Vorlage nMSGvorlage (.msg, nBody kommt an den Anfang ihres Texts) oder neu, mit Empfängern
     ''' (durch ";" getrennt, auch "'Name' (Adresse)") und den vorhandenen Dateien aus nAttachment. Ist
     ''' in den Programmoptionen ein SMTP-Server eingetragen (PARPC4.x1 = Host|Port|SSL "J", PARPC4.x3 =
-    ''' Absender|Benutzer|Kennwort), geht sie über ihn, sonst über Outlook. Mit nCreateGF wird sie
-    ''' Geschäftsfall (nGFnummer oder eine neue Nummer) mit Empfänger nADnr und den Kopien aus
-    ''' nKopieList. Ergebnis True, wenn die Mail abgeschickt wurde.
+    ''' Absender|Benutzer|Kennwort), geht sie über ihn, sonst über Outlook. Mit nCreateGF schreibt der
+    ''' Benutzer die Mail in Outlook (Display) fertig; sendet er sie, wird sie Geschäftsfall (nGFnummer
+    ''' oder eine neue Nummer) mit Empfänger nADnr und den Kopien aus nKopieList. Ergebnis True, wenn
+    ''' die Mail abgeschickt oder angezeigt wurde.
     ''' </summary>
     Public Shared Function SendEmail(ByVal nProjektnr As Long, ByVal nKategorie As String, ByVal nGFnummer As Long, ByVal nADnr As Object,
                                      ByVal nTO As String, ByVal nCC As String, ByVal nBCC As String, ByVal nSubject As String, ByVal nBody As String,
@@ -41,7 +42,7 @@ Partial Public Class syFunktionen
                                      ByVal nCreateGF As Boolean, ByVal nKopieList As String, ByVal nGFklasse As String, ByVal nMSGvorlage As String,
                                      ByVal nAnrede As String, ByVal nSignatur As String, ByVal nEinheitennr As String, ByVal nMSGparms As Object) As Boolean
         Try
-            If Len(Trim(nTO & nCC & nBCC)) = 0 Then
+            If Len(Trim(nTO & nCC & nBCC)) = 0 And Not nCreateGF Then
                 MessageBox.Show("Für die E-Mail »" & nSubject & "« ist kein Empfänger angegeben.", "E-Mail senden", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Return False
             End If
@@ -69,7 +70,24 @@ Partial Public Class syFunktionen
                 Next
             End If
 
-            If Len(sServer(0)) > 0 And Len(sKonto(0)) > 0 Then
+            If nCreateGF Then
+                Dim oOutlook As Microsoft.Office.Interop.Outlook.Application = objOutlook
+                Dim hSenden As Microsoft.Office.Interop.Outlook.ApplicationEvents_11_ItemSendEventHandler = Nothing
+                hSenden = Sub(xItem As Object, ByRef xCancel As Boolean)
+                              If xItem IsNot oMail Then Exit Sub
+                              RemoveHandler oOutlook.ItemSend, hSenden
+                              Try
+                                  Dim sDatei As String = gTempPath & "\" & Guid.NewGuid().ToString() & ".msg"
+                                  oMail.SaveAs(sDatei)
+                                  Activator.CreateInstance(Type.GetType("GBO.GFALL_verlinken_Mail, GBO"), nGFnummer, nProjektnr, nEinheitennr & "", CLng(Val(nADnr & "")), nKopieList & "",
+                                                           oMail.Subject & "", sDatei, nKategorie & "", CLng(Val(Replace(nMangelId & "", "MG:", ""))), nVertraulich & "", nGFklasse & "")
+                              Catch ex As Exception
+                                  MessageBox.Show("Fehler beim Ablegen der E-Mail »" & oMail.Subject & "«" & vbCrLf & vbCrLf & ex.Message, "E-Mail senden", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                              End Try
+                          End Sub
+                AddHandler oOutlook.ItemSend, hSenden
+                oMail.Display()
+            ElseIf Len(sServer(0)) > 0 And Len(sKonto(0)) > 0 Then
                 Using myMail As New MailMessage
                     myMail.From = New MailAddress(sKonto(0))
                     For Each sAdr As String In Split(oMail.To & "", ";")
@@ -100,13 +118,6 @@ Partial Public Class syFunktionen
                 End Using
             Else
                 oMail.Send()
-            End If
-
-            If nCreateGF Then
-                Dim sDatei As String = gTempPath & "\" & Guid.NewGuid().ToString() & ".msg"
-                oMail.SaveAs(sDatei)
-                Activator.CreateInstance(Type.GetType("GBO.GFALL_verlinken_Mail, GBO"), nGFnummer, nProjektnr, nEinheitennr & "", CLng(Val(nADnr & "")), nKopieList & "",
-                                         oMail.Subject & "", sDatei, nKategorie & "", CLng(Val(Replace(nMangelId & "", "MG:", ""))), nVertraulich & "", nGFklasse & "")
             End If
             Return True
         Catch ex As Exception

@@ -6,9 +6,9 @@ Imports VELLENIA.syKonstanten
 
 ''' <summary>
 ''' E-Mail senden (NEWMAIL, eMailversand): SendEmail bekommt, was der Mailversand übergibt, und
-''' schickt die Mail ohne SMTP-Server über Outlook (der Outlook-Ersatz legt sie als .msg unter
-''' "Gesendete Elemente" ab): aus der Vorlage, an "'Name' (Adresse)", mit Anlage, abgelegt als
-''' Geschäftsfall mit Empfänger und Kopieempfänger.
+''' zeigt die Mail in Outlook; der Benutzer schreibt sie fertig und sendet sie (der Outlook-Ersatz legt
+''' sie als .msg unter "Gesendete Elemente" ab): aus der Vorlage, an "'Name' (Adresse)", mit Anlage,
+''' beim Senden abgelegt als Geschäftsfall mit Empfänger und Kopieempfänger.
 ''' </summary>
 <Collection("Datenbank")>
 Public Class MailversandTests
@@ -65,12 +65,16 @@ Public Class MailversandTests
             gesendet = syFunktionen.SendEmail(PJ, "0", 0, PJ, "'Lechner Installationen' (lechner@example.com)", "", "", "",
                                               "<HTML><BODY><p>Sehr geehrter Herr Lechner,</p></BODY></HTML>", New ArrayList From {Path.Combine(mOrdner, "protokoll.txt")},
                                               "MG:0", "", "0", True, CStr(PJ + 1), "0", Path.Combine(mOrdner, "maengel.msg"), "Sehr geehrter Herr Lechner,", "", "", Nothing)
+            ' die Mail steht im Outlook-Fenster; der Benutzer ergänzt den Betreff und sendet sie
+            Dim mail As Object = ol.ActiveInspector().CurrentItem
+            mail.Subject = mail.Subject & " (Bad)"
+            mail.Send()
         End Using
         Assert.Empty(mMeldungen)
         Assert.True(gesendet)
 
         Using msg As New MsgReader.Outlook.Storage.Message(Directory.GetFiles(Path.Combine(mOrdner, "outlook", "Gesendete Elemente"), "*.msg").Single())
-            Assert.Equal("Mängelbehebung Top 3", msg.Subject)
+            Assert.Equal("Mängelbehebung Top 3 (Bad)", msg.Subject)
             Assert.Equal("Lechner Installationen <lechner@example.com>", msg.GetEmailRecipients(MsgReader.Outlook.RecipientType.To, False, False))
             Assert.Matches("(?s)Sehr geehrter Herr Lechner,.*Bitte beheben Sie den Mangel", msg.BodyHtml)
             Assert.Equal({"protokoll.txt"}, msg.Attachments.Cast(Of MsgReader.Outlook.Storage.Attachment).Select(Function(a) a.FileName))
@@ -81,7 +85,7 @@ Public Class MailversandTests
         Assert.Equal(1L, liste.Count_GFALL)
         Dim gf As GBO.GFALL = liste.Get_GFALL(1)
         Assert.Equal("eMail Out", gf.GFvbez)
-        Assert.Equal("Mängelbehebung Top 3", gf.GFbezeichnung)
+        Assert.Equal("Mängelbehebung Top 3 (Bad)", gf.GFbezeichnung)
         Assert.True(File.Exists(gFilePath & New GBO.MIVILOR().Read_MIVILOR(gf.GFAstoreid).STfilename))
         Assert.False(New GBO.GFALL_VTL().Read_GFALL_VTL(gf.GFgfnummer, PJ).GFVkopie)
         Assert.True(New GBO.GFALL_VTL().Read_GFALL_VTL(gf.GFgfnummer, PJ + 1).GFVkopie)

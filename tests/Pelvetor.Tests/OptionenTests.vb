@@ -16,6 +16,7 @@ Public Class OptionenTests
     <Fact>
     Public Sub Programmoptionen_ÖffnenUndSpeichernOhneÄnderung()
         Dim vorher As Object = Maske.Wert("SELECT CTPtxt4 FROM CODE_POS WHERE CTPcodename = '*PAR' AND CTPindex = 'SY3'")
+        Dim km6 As Object = Maske.Wert("SELECT CTPtxt3 FROM CODE_POS WHERE CTPcodename = '*PAR' AND CTPindex = 'KM6'")
         gCmdRC = ""
         Dim po As New GUI.Programmoptionen
         Dim m = Maske.Meldungen(Sub()
@@ -27,6 +28,8 @@ Public Class OptionenTests
         Maske.Keine(m)
         Assert.Equal("ok", gCmdRC)
         Assert.Equal(vorher, Maske.Wert("SELECT CTPtxt4 FROM CODE_POS WHERE CTPcodename = '*PAR' AND CTPindex = 'SY3'"))
+        ' KM6 x3 behält seinen Wert (die ausgelieferte Datenbank hat KM5 x3 "J", KM6 x3 "N")
+        Assert.Equal(km6, Maske.Wert("SELECT CTPtxt3 FROM CODE_POS WHERE CTPcodename = '*PAR' AND CTPindex = 'KM6'"))
         Assert.Equal("DejaVu Sans", GBO.Programmoptionen.PARSY2.x3)
     End Sub
 

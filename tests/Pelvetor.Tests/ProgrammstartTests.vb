@@ -4,8 +4,10 @@ Imports VELLENIA.syKonstanten
 
 ''' <summary>
 ''' Der Programmstart (Main2010.Main_Load) prüft die Server-Lizenz, bevor er eine Datenbank öffnet:
-''' der Lizenz-Ersatz lehnt jeden Schlüssel ab, also endet der Start bei der Lizenzmeldung.
+''' der Lizenz-Ersatz lehnt jeden Schlüssel ab, also endet der Start bei der Lizenzmeldung; kein Modul
+''' ist frei (auch die Immo-Portale nicht, gPgmIP).
 ''' </summary>
+<Collection("Datenbank")>
 Public Class ProgrammstartTests
 
     <Fact>
@@ -29,6 +31,7 @@ Public Class ProgrammstartTests
         t.Start()
         Try
             gLicServer = Environment.MachineName
+            gPgmIP = 1
             Dim myLicObj As New GUI.Lizenzschlüssel("*Server")
             myLicObj.LizenzServer_Read()
 
@@ -37,6 +40,7 @@ Public Class ProgrammstartTests
             Assert.Equal("01", myLicObj.LicRC)
             Assert.Equal(0, myLicObj.LicClients)
             Assert.False(gPgmVM Or gPgmKM Or gPgmMV Or gPgmOL)
+            Assert.Equal(0, gPgmIP)
         Finally
             t.Dispose()
             File.Delete(sLic)

@@ -62,6 +62,8 @@ Public Class ProjektverkaufTests
                                 End Sub)
         Maske.Keine(m)
         Assert.Equal("0", Maske.Wert("SELECT TOPausführung FROM TOPS WHERE TOPprojektnr = ? AND TOPeinheitennr = 'T1'", PJ))
+        ' ohne Verkaufsstatus "" (frei), nicht NULL: der Kaufvertragsassistent wählt TOPehstatus <> '4'
+        Assert.Equal("", Maske.Wert("SELECT TOPehstatus FROM TOPS WHERE TOPprojektnr = ? AND TOPeinheitennr = 'T1'", PJ))
     End Sub
 
     <Fact>
