@@ -25,6 +25,8 @@ Public Class AktiveBenutzerTests
         Sql(mMain, "DELETE FROM FIRMA WHERE FIRRid = 99")
         mMain.Close()
         mFirma.Close()
+        ' eine Meldung, die wiederkam, lässt den Test scheitern
+        Assert.DoesNotContain(mMeldungen, Function(m) m.StartsWith("wieder: "))
     End Sub
 
     Private Sub Sql(ByVal cnn As OleDbConnection, ByVal text As String, ByVal ParamArray werte() As Object)
@@ -45,13 +47,14 @@ Public Class AktiveBenutzerTests
 
     ''' <summary>
     ''' Öffnet das Formular wie das Programm; Meldungsfenster werden mit ihrem Titel notiert und
-    ''' geschlossen.
+    ''' geschlossen (eine, die wiederkommt, auch als "wieder: Titel").
     ''' </summary>
     Private Function Öffnen() As LorleNia.Form
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As System.Windows.Forms.Form In Application.OpenForms
                                    If f.Modal Then
+                                       If mMeldungen.Contains(f.Text) Then mMeldungen.Add("wieder: " & f.Text)
                                        mMeldungen.Add(f.Text)
                                        f.Close()
                                        Exit For

@@ -29,12 +29,15 @@ Public Class AnmeldungTests
         oKey.SetValue("LastFirma", "1")
 
         ' Im Anmeldefenster auf OK klicken; andere Meldungsfenster werden mit ihrem Titel notiert und geschlossen
+        ' (das zuletzt geöffnete zuerst); kommt ein Fenster wieder, schlägt der Test fehl
         Dim mMeldungen As New List(Of String)
+        Dim gesehen As New HashSet(Of String)
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse.ToList
+                                   If f.Modal AndAlso Maske.Wieder(f, gesehen, mMeldungen) Then Exit For
                                    If f.Modal And f.Text = "Pelvetor-Anmeldung" Then
-                                       CType(f.Controls.Find("cmdOK", True)(0), Button).PerformClick()
+                                       f.BeginInvoke(New MethodInvoker(AddressOf CType(f.Controls.Find("cmdOK", True)(0), Button).PerformClick))
                                        Exit For
                                    ElseIf f.Modal Then
                                        mMeldungen.Add(f.Text)
@@ -63,7 +66,7 @@ Public Class AnmeldungTests
                 t.Dispose()
                 Environment.CurrentDirectory = sAlt
                 ' abmelden wie mExit_Click
-                syFunktionen.OleCommand(New OleDbCommand("UPDATE BENUTZER SET USRlogindata = NULL WHERE USRbenutzer = 'pelvetor'", gCnn), "TEST")
+                If gCnn.State = ConnectionState.Open Then syFunktionen.OleCommand(New OleDbCommand("UPDATE BENUTZER SET USRlogindata = NULL WHERE USRbenutzer = 'pelvetor'", gCnn), "TEST")
                 If oUser Is Nothing Then oKey.DeleteValue("LastUser", False) Else oKey.SetValue("LastUser", oUser)
                 If oFirma Is Nothing Then oKey.DeleteValue("LastFirma", False) Else oKey.SetValue("LastFirma", oFirma)
                 gCnnM.Close()

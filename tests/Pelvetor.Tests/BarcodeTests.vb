@@ -17,11 +17,14 @@ Public Class BarcodeTests
     ' die Vorlage liegt, wo das Programm sie sucht: im Ordner Report neben dem laufenden Programm
     Private ReadOnly mVorlage As String = IO.Path.Combine(Application.StartupPath, "Report", "test97.lbx")
     Private ReadOnly mReportNeu As Boolean = Not IO.Directory.Exists(IO.Path.GetDirectoryName(mVorlage))
+    ' der zuletzt gewählte Standort des Benutzers; der Test beginnt ohne und schreibt ihn zurück
+    Private ReadOnly mStandort As Object = Registry.CurrentUser.CreateSubKey("Software\Pelvetor").GetValue("LastStandort")
 
     Public Sub New()
         Call New dbConnection().Connect("D:\Daten\Firma1\Pelvetor.mdb", "A")
         gWinUser = "pelvetor"
         Dispose()
+        Registry.CurrentUser.CreateSubKey("Software\Pelvetor").DeleteValue("LastStandort", False)
         syFunktionen.OleCommand(New OleDbCommand("INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPtxt1, CTPtxt2, CTPtxt3, CTPtxt4, CTPtxt6, CTPnum1) " &
                                                  "VALUES ('ER_BARCODE', '97', 'Teststandort', 'T97', '" & DRUCKER & "', 'test97.lbx', 'J', 9700000)", gCnn), "TEST")
         GBO.A_BO.InitCodetabelle("")
@@ -32,7 +35,8 @@ Public Class BarcodeTests
     Public Sub Dispose() Implements IDisposable.Dispose
         syFunktionen.OleCommand(New OleDbCommand("DELETE FROM ER_BUCH WHERE ERBbarcode BETWEEN 9700000 AND 9799999", gCnn), "TEST")
         syFunktionen.OleCommand(New OleDbCommand("DELETE FROM CODE_POS WHERE CTPcodename = 'ER_BARCODE' AND CTPindex = '97'", gCnn), "TEST")
-        Registry.CurrentUser.CreateSubKey("Software\Pelvetor").DeleteValue("LastStandort", False)
+        Dim k As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Pelvetor")
+        If mStandort Is Nothing Then k.DeleteValue("LastStandort", False) Else k.SetValue("LastStandort", mStandort)
         If IO.File.Exists(mVorlage) Then IO.File.Delete(mVorlage)
         If mReportNeu And IO.Directory.Exists(IO.Path.GetDirectoryName(mVorlage)) Then IO.Directory.Delete(IO.Path.GetDirectoryName(mVorlage))
     End Sub

@@ -45,9 +45,11 @@ Public Class DetailmaskenTests
     End Function
 
     Private Shared Function Meldungsschließer(ByVal nMeldungen As List(Of String)) As Timer
+        Dim gesehen As New HashSet(Of String)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
+                                   If f.Modal AndAlso Maske.Wieder(f, gesehen, nMeldungen) Then Exit For
                                    If f.Modal Then
                                        ' Monos Meldungsfenster hält seinen Text in msgbox_text
                                        Dim text = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)

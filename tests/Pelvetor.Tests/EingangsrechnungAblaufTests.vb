@@ -120,12 +120,14 @@ Public Class EingangsrechnungAblaufTests
         Assert.True(rER.Update_ER_FB(rER, False))
         GBO.Programmoptionen.PARELB.x1 = mOrdner
         Dim mFenster As New List(Of String)
+        Dim gesehen As New HashSet(Of String)
         Using t As New Timer With {.Interval = 200}, lst As New GUI.Er_LST_ELBA, frm As New Form
             AddHandler t.Tick, Sub()
                                    For Each f As Form In Application.OpenForms
+                                       If f.Modal AndAlso Maske.Wieder(f, gesehen, mFenster) Then Exit For
                                        If f.Modal Then
                                            mFenster.Add(f.Text)
-                                           If f.AcceptButton IsNot Nothing Then f.AcceptButton.PerformClick() Else f.Close()
+                                           If f.AcceptButton IsNot Nothing Then f.BeginInvoke(New MethodInvoker(AddressOf f.AcceptButton.PerformClick)) Else f.Close()
                                            Exit For
                                        End If
                                    Next
@@ -178,8 +180,10 @@ Public Class Meldungen
     Private ReadOnly mTimer As New Timer With {.Interval = 100}
 
     Public Sub New(ByVal nTitel As List(Of String))
+        Dim gesehen As New HashSet(Of String)
         AddHandler mTimer.Tick, Sub()
                                     For Each f As Form In Application.OpenForms
+                                        If f.Modal AndAlso Maske.Wieder(f, gesehen, nTitel) Then Exit For
                                         If f.Modal Then
                                             nTitel.Add(f.Text)
                                             f.Close()

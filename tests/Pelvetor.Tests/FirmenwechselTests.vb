@@ -25,14 +25,19 @@ Public Class FirmenwechselTests
         ' das Anmeldefenster kommt (mit der zuletzt gewählten Firma 1); der Benutzer meldet sich an
         Dim oKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Pelvetor")
         Dim oFirma As Object = oKey.GetValue("LastFirma")
+        Dim oUser As Object = oKey.GetValue("LastUser")
         oKey.SetValue("LastFirma", "1")
+        oKey.SetValue("LastUser", gWinUser)
+        ' das zuletzt geöffnete Fenster zuerst; kommt eines wieder, schlägt der Test fehl
         Dim mFenster As New List(Of String)
+        Dim gesehen As New HashSet(Of String)
         Using t As New Timer With {.Interval = 200}
             AddHandler t.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse.ToList
+                                       If f.Modal AndAlso Maske.Wieder(f, gesehen, mFenster) Then Exit For
                                        If f.Modal AndAlso f.AcceptButton IsNot Nothing Then
                                            mFenster.Add(f.Text)
-                                           f.AcceptButton.PerformClick()
+                                           f.BeginInvoke(New MethodInvoker(AddressOf f.AcceptButton.PerformClick))
                                            Exit For
                                        ElseIf f.Modal Then
                                            mFenster.Add(f.Text)
@@ -48,6 +53,7 @@ Public Class FirmenwechselTests
                 Assert.Equal(1L, anmeldung.ErgFirma)
             Finally
                 If oFirma Is Nothing Then oKey.DeleteValue("LastFirma", False) Else oKey.SetValue("LastFirma", oFirma)
+                If oUser Is Nothing Then oKey.DeleteValue("LastUser", False) Else oKey.SetValue("LastUser", oUser)
                 gCnnM.Close()
                 ' abmelden wie mExit_Click
                 If gCnn.State = ConnectionState.Open Then syFunktionen.OleCommand(New OleDbCommand("UPDATE BENUTZER SET USRlogindata = NULL WHERE USRbenutzer = 'pelvetor'", gCnn), "TEST")

@@ -38,12 +38,14 @@ Public Class InternetExportTests
     Public Sub Export_ÜberträgtDieDateien_LogOhneFehler()
         ' Meldungen werden notiert und mit OK geschlossen
         Dim mMeldungen As New List(Of String)
+        Dim gesehen As New HashSet(Of String)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
+                                   If f.Modal AndAlso Maske.Wieder(f, gesehen, mMeldungen) Then Exit For
                                    If f.Modal Then
                                        mMeldungen.Add(f.Text)
-                                       f.AcceptButton.PerformClick()
+                                       f.BeginInvoke(New MethodInvoker(AddressOf f.AcceptButton.PerformClick))
                                        Exit For
                                    End If
                                Next

@@ -32,9 +32,11 @@ Public Class KaufvertragDokumentTests
         Dim lInhalt As Byte() = {&H50, &H4B, 3, 4, &H14, 0, 6, 0, 8, 0, 0, 0, &H21, 0, &HDF, &HA4, &HD2, &H6C, &H5A, 1, 0, 0, &H20, 5, 0, 0}
         IO.File.WriteAllBytes(mDokument, lInhalt)
         Dim mMeldungen As New List(Of String)
+        Dim gesehen As New HashSet(Of String)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
+                                   If f.Modal AndAlso Maske.Wieder(f, gesehen, mMeldungen) Then Exit For
                                    If f.Modal Then
                                        mMeldungen.Add(f.Text)
                                        f.Close()

@@ -39,9 +39,11 @@ Public Class KaufvertragVorlageTests
     Public Sub VertragNeu_ZweiterMenüeintragMerktSeineVorlage()
         ' Meldungen werden notiert und geschlossen
         Dim mMeldungen As New List(Of String)
+        Dim gesehen As New HashSet(Of String)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
+                                   If f.Modal AndAlso Maske.Wieder(f, gesehen, mMeldungen) Then Exit For
                                    If f.Modal Then
                                        mMeldungen.Add(f.Text)
                                        f.Close()

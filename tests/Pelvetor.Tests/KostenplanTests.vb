@@ -46,9 +46,11 @@ Public Class KostenplanTests
 
     ' wie der Bereich Kosten (CTL_Projekte_KM): init, dann show
     Private Shared Function Laden(ByVal frm As Form, ByVal nMeldungen As List(Of String)) As GUI.Gewerke_LST_GEWprojektnr
+        Dim gesehen As New HashSet(Of String)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
+                                   If f.Modal AndAlso Maske.Wieder(f, gesehen, nMeldungen) Then Exit For
                                    If f.Modal Then nMeldungen.Add(f.Text) : f.Close() : Exit For
                                Next
                            End Sub

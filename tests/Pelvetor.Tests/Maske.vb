@@ -37,23 +37,26 @@ Friend Module Maske
     End Sub
 
     ''' <summary>
-    ''' Führt nAktion aus; ein modales Fenster, das nAntwort nicht bedient, wird als "Titel: Text"
-    ''' notiert und mit Ja/OK geschlossen.
+    ''' Führt nAktion aus; ein modales Fenster (das zuletzt geöffnete zuerst), das nAntwort nicht bedient,
+    ''' wird als "Titel: Text" notiert und mit Ja/OK geschlossen, nach dem Tick, damit eine Meldung, die
+    ''' die Antwort öffnet, wieder beantwortet wird. Kommt ein Fenster wieder, schlägt der Test fehl.
     ''' </summary>
     Friend Function Meldungen(ByVal nAktion As Action, Optional ByVal nAntwort As Func(Of Form, Boolean) = Nothing) As List(Of String)
         Dim l As New List(Of String)
+        Dim gesehen As New HashSet(Of String)
         Dim t As New Timer With {.Interval = 100}
         Dim läuft As Boolean
         AddHandler t.Tick, Sub()
                                If läuft Then Exit Sub
                                läuft = True
                                Try
-                                   For Each f As Form In Application.OpenForms
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse.ToList
                                        If Not f.Modal Then Continue For
+                                       If Wieder(f, gesehen, l) Then Exit For
                                        If nAntwort IsNot Nothing AndAlso nAntwort(f) Then Exit For
                                        l.Add(f.Text & ": " & Meldungstext(f))
                                        Dim ja = Alle(f).OfType(Of Button).FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes OrElse b.DialogResult = DialogResult.OK)
-                                       If ja IsNot Nothing Then ja.PerformClick() Else f.Close()
+                                       If ja IsNot Nothing Then f.BeginInvoke(New MethodInvoker(AddressOf ja.PerformClick)) Else f.Close()
                                        Exit For
                                    Next
                                Finally
@@ -67,7 +70,23 @@ Friend Module Maske
         Finally
             t.Dispose()
         End Try
+        Xunit.Assert.DoesNotContain(l, Function(m) m.StartsWith("wieder: "))
         Return l
+    End Function
+
+    ''' <summary>
+    ''' Für die Helfer, die Fenster beantworten: ein Fenster, dessen Titel und Text schon kamen, kam wieder.
+    ''' Es wird nicht mehr beantwortet, sondern mit den modalen Fenstern darunter geschlossen und als
+    ''' "wieder: Titel: Text" notiert, woran der Test scheitert.
+    ''' </summary>
+    Friend Function Wieder(ByVal f As Form, ByVal nGesehen As HashSet(Of String), ByVal nListe As List(Of String)) As Boolean
+        Dim m As String = f.Text & ": " & Meldungstext(f)
+        If nGesehen.Add(m) Then Return False
+        nListe.Add("wieder: " & m)
+        For Each g As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).Reverse.ToList
+            g.Close()
+        Next
+        Return True
     End Function
 
     ''' <summary>Antwort für eine Auswahlliste: nSuche suchen (Eingabe) und die erste Zeile auswählen.</summary>
@@ -78,7 +97,7 @@ Friend Module Maske
                    suche.Text = nSuche
                    GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(suche, {New KeyEventArgs(Keys.Enter)})
                    Application.DoEvents()
-                   CType(Feld(f, "cmdSelect"), Button).PerformClick()
+                   f.BeginInvoke(New MethodInvoker(AddressOf CType(Feld(f, "cmdSelect"), Button).PerformClick))
                    Return True
                End Function
     End Function

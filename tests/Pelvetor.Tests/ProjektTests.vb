@@ -33,9 +33,11 @@ Public Class ProjektTests
     Public Sub Speichern_OhnePlandaten_SpeichertOhneMeldung()
         ' Meldungsfenster werden mit ihrem Titel notiert und geschlossen
         Dim mMeldungen As New List(Of String)
+        Dim gesehen As New HashSet(Of String)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
+                                   If f.Modal AndAlso Maske.Wieder(f, gesehen, mMeldungen) Then Exit For
                                    If f.Modal Then
                                        mMeldungen.Add(f.Text)
                                        f.Close()

@@ -37,13 +37,15 @@ Public Class ProjektadressenTests
     Public Sub Projektadressen_KnopfLegtAdressenDerWerkverträgeAn()
         ' Meldungen: die Rückfrage mit Ja beantworten, alles andere schließen
         Dim mMeldungen As New List(Of String)
+        Dim gesehen As New HashSet(Of String)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
+                                   If f.Modal AndAlso Maske.Wieder(f, gesehen, mMeldungen) Then Exit For
                                    If f.Modal Then
                                        mMeldungen.Add(f.Text)
                                        Dim ja = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes)
-                                       If ja IsNot Nothing Then ja.PerformClick() Else f.Close()
+                                       If ja IsNot Nothing Then f.BeginInvoke(New MethodInvoker(AddressOf ja.PerformClick)) Else f.Close()
                                        Exit For
                                    End If
                                Next

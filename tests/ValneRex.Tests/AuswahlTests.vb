@@ -53,14 +53,18 @@ Public Class AuswahlTests
         Sql("DELETE FROM PROJEKT WHERE PJprojektnr = ?", Projekt)
     End Sub
 
-    ' Markiert im offenen Auswahlfenster, was der Test will, und klickt "Auswählen".
+    ' Markiert im offenen Auswahlfenster, was der Test will, und klickt "Auswählen" (einmal).
     Private Sub Beantworten(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms
             Dim grid = f.Controls.Find("Ultragrid1", True)
             If f.Visible AndAlso grid.Length > 0 AndAlso mAntwort IsNot Nothing Then
                 mAntwort(CType(grid(0), UltraGrid))
                 mAntwort = Nothing
-                CType(f.Controls.Find("cmdSelect", True)(0), Button).PerformClick()
+                f.BeginInvoke(New MethodInvoker(AddressOf CType(f.Controls.Find("cmdSelect", True)(0), Button).PerformClick))
+                Exit Sub
+            ElseIf f.Visible AndAlso grid.Length > 0 AndAlso f.Modal Then
+                ' nach der Antwort noch offen: geschlossen, der Test scheitert an seiner Auswahl
+                f.Close()
                 Exit Sub
             End If
         Next
