@@ -212,10 +212,14 @@ Partial Public Class Main2010
             Dim currRC As Process = Process.GetCurrentProcess()
             Trace.WriteLine("1: " & currRC.SessionId & "|" & currRC.ProcessName)
             For Each p In aRC
+                Try
                 Trace.WriteLine("2: " & p.SessionId & "|" & p.ProcessName)
                 If p.ProcessName = currRC.ProcessName And p.SessionId = currRC.SessionId Then
                     anzRC += 1
                 End If
+                Catch ex As InvalidOperationException
+                    ' ended since GetProcesses: not counted
+                End Try
             Next
 
             ' End stops the process at once. No closing or Disposed handler runs, including the

@@ -204,6 +204,7 @@ Public Class MainTH
             Trace.WriteLine("1: " & currProcess.SessionId & "|" & currProcess.ProcessName)
 
             For Each prc As Process In mProcesses
+                Try
                 Trace.WriteLine("2: " & prc.SessionId & "|" & prc.ProcessName)
 
                 ' The current process matches itself, so i > 1 means another copy runs in the same
@@ -213,6 +214,9 @@ Public Class MainTH
            prc.SessionId = currProcess.SessionId Then
                     i += 1
                 End If
+                Catch ex As InvalidOperationException
+                    ' ended since GetProcesses: not counted
+                End Try
             Next
 
             If i > 1 Then

@@ -22,10 +22,14 @@ Public Class TelefonMonitor
             Trace.WriteLine("1: " + CStr(currentProcess.SessionId) + "|" & currentProcess.ProcessName)
             For Each item As Process In allProcesses
 
+                Try
                 Trace.WriteLine("2: " + CStr(item.SessionId) + "|" & item.ProcessName)
                 If item.ProcessName = currentProcess.ProcessName And item.SessionId = currentProcess.SessionId Then
                     instances += 1
                 End If
+                Catch ex As InvalidOperationException
+                    ' ended since GetProcesses: not counted
+                End Try
 
             Next
 
