@@ -513,6 +513,7 @@ Partial Public Class Main2010
                 ' executable must sit in the program path, and a failed launch is ignored.
                 Try
                     Process.Start(sPgmPath & "\Pelvetor Telefonmonitor.exe")
+                    gTAPIactive = True
                 Catch ex As Exception
 
                 End Try
