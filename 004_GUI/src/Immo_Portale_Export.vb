@@ -36,6 +36,8 @@ Partial Public Class Immo_Portale_Export
     'Form overrides dispose to clean up the component list.
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
+            ' Der Dialog schließt sich mit Dispose; unter Mono gibt ShowDialog die gesperrten Fenster erst in OnFormClosed frei.
+            If Me.Modal Then Me.OnFormClosed(New FormClosedEventArgs(CloseReason.None))
             If Not (components Is Nothing) Then
                 components.Dispose()
             End If

@@ -6,6 +6,8 @@ Partial Class QRcode2pdf
     <System.Diagnostics.DebuggerNonUserCode()>
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
+            ' Der Dialog schließt sich mit Dispose; unter Mono gibt ShowDialog die gesperrten Fenster erst in OnFormClosed frei.
+            If disposing AndAlso Me.Modal Then Me.OnFormClosed(New FormClosedEventArgs(CloseReason.None))
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If

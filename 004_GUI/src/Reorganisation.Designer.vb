@@ -6,6 +6,8 @@ Partial Class Reorganisation
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
+            ' Der Dialog schließt sich mit Dispose; unter Mono gibt ShowDialog die gesperrten Fenster erst in OnFormClosed frei.
+            If Me.Modal Then Me.OnFormClosed(New FormClosedEventArgs(CloseReason.None))
             If Not (components Is Nothing) Then
                 components.Dispose()
             End If
