@@ -334,6 +334,14 @@ Public Module syKonstanten
             If Len(lpDirectory) > 0 AndAlso Directory.Exists(lpDirectory) Then psi.WorkingDirectory = lpDirectory
             Process.Start(psi)
             Return 42
+        Catch ex As System.ComponentModel.Win32Exception When File.Exists(sDatei) Or Directory.Exists(sDatei)
+            ' Dokumente und Ordner startet Mono nicht selbst: sie gehen an den Öffner des Desktops (xdg-open)
+            Try
+                Process.Start(New ProcessStartInfo("xdg-open", gAZ & sDatei & gAZ) With {.UseShellExecute = False})
+                Return 42
+            Catch
+                Return 31
+            End Try
         Catch ex As System.ComponentModel.Win32Exception
             Return If(ex.NativeErrorCode > 0 And ex.NativeErrorCode <= 32, ex.NativeErrorCode, 31)
         Catch ex As Exception

@@ -3,7 +3,8 @@ Imports VELLENIA
 
 ''' <summary>
 ''' Ordner öffnen (Vorlagenordner VVZ, Dokumentation): die Aufrufer setzen den Pfad in
-''' Anführungszeichen (gAZ); P_OpenFileE findet den Ordner wie ohne sie.
+''' Anführungszeichen (gAZ); P_OpenFileE findet den Ordner wie ohne sie und öffnet ihn wie ein
+''' abgelegtes Dokument mit dem Öffner des Desktops.
 ''' </summary>
 Public Class OeffnenTests
 
@@ -13,8 +14,11 @@ Public Class OeffnenTests
             syKonstanten.gFilePath = tmp.Pfad & "/Ablage"
             Dim ohne As Integer = syFunktionen.P_OpenFileE(tmp.Pfad, "VIEW")
             Dim mit As Integer = syFunktionen.P_OpenFileE(syKonstanten.gAZ & tmp.Pfad & syKonstanten.gAZ, "VIEW")
-            Assert.NotEqual(3, mit)
+            Assert.True(mit > 32)
             Assert.Equal(ohne, mit)
+            ' ein abgelegtes Dokument geht ebenso an den Öffner des Desktops
+            IO.File.WriteAllText(tmp.Pfad & "/Brief.docx", "")
+            Assert.True(syFunktionen.P_OpenFileE(tmp.Pfad & "/Brief.docx", "VIEW") > 32)
         End Using
     End Sub
 End Class
