@@ -40,8 +40,8 @@ Public Class AusgangsrechnungDokumentTests
                                         Maske.Klicken(dtl, "cmdAR")
                                     End Using
                                 End Sub)
-        ' zuletzt zeigt die Maske das Dokument; ein Programm dafür hat dieser Rechner nicht
-        Assert.All(m, Sub(x) Assert.StartsWith("Fehler in Programmausführung", x))
+        ' zuletzt zeigt die Maske das Dokument (über den Öffner des Desktops), ohne Fehlermeldung
+        Assert.Empty(m)
         ar = ar.Read_AR(ar.ARKarechnungsnr)
         Dim dokument As String = IO.File.ReadAllText(gFilePath & New GBO.MIVILOR().Read_MIVILOR(ar.ARKstoreid).STfilename)
         Assert.Contains("Sehr geehrte Frau Lang,", dokument)
