@@ -24,7 +24,7 @@ namespace Infragistics.Win.UltraWinGrid
             private readonly UltraGrid g; public QuietScope(UltraGrid g) { this.g = g; g.quiet++; }
             public void Dispose() { g.quiet--; }
         }
-        private IDisposable Quiet() => new QuietScope(this);
+        internal IDisposable Quiet() => new QuietScope(this);
 
         private void HookView()
         {
@@ -398,6 +398,7 @@ namespace Infragistics.Win.UltraWinGrid
                 }
                 if (newRow != null) BeforeRowActivate?.Invoke(this, new RowEventArgs(newRow));
                 activeRow = newRow;
+                if (newRow != null) deactivated = false;
                 if (newRow != null) AfterRowActivate?.Invoke(this, EventArgs.Empty);
             }
             if (newCell != activeCell)
@@ -641,6 +642,19 @@ namespace Infragistics.Win.UltraWinGrid
     {
         private readonly UltraGrid owner;
         public GridView(UltraGrid owner) { this.owner = owner; DoubleBuffered = true; }
+        // Mono's view binds again and moves to its first cell when its handle is created or its form is set: a row the code deactivated stays so
+        protected override void OnHandleCreated(EventArgs e) => Rebind(() => base.OnHandleCreated(e));
+        protected override void OnBindingContextChanged(EventArgs e) => Rebind(() => base.OnBindingContextChanged(e));
+        private void Rebind(Action rebind)
+        {
+            if (!owner.deactivated) { rebind(); return; }
+            using (owner.Quiet())
+            {
+                rebind();
+                try { CurrentCell = null; } catch (InvalidOperationException) { }
+                ClearSelection();
+            }
+        }
         protected override bool ProcessDialogKey(Keys keyData)
         {
             if ((keyData & Keys.KeyCode) == Keys.Enter && (keyData & (Keys.Alt | Keys.Control)) == 0 && owner.HandleEnter(keyData)) return true;

@@ -30,6 +30,7 @@ namespace Infragistics.Win.UltraWinGrid
         private UltraGridRow initializingRow;
         private int updateCount, cellUpdateDepth;
         private bool initializing, bindPending, rebuilding, layoutDirty;
+        internal bool deactivated;   // the code set ActiveRow to Nothing: no row becomes active until one is activated
         private Point dragStart = Point.Empty;
         private bool dragRaised;
 
@@ -89,7 +90,7 @@ namespace Infragistics.Win.UltraWinGrid
                 if (value == null)
                 {
                     CommitEditingRow();
-                    activeRow = null; activeCell = null;
+                    activeRow = null; activeCell = null; deactivated = true;
                     using (Quiet()) { try { view.CurrentCell = null; } catch (Exception) { } }
                     view.Invalidate();
                     return;
