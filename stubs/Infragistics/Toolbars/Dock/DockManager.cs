@@ -2,8 +2,9 @@
 // area docked to the side its DockedLocation names (the last one filling the rest), with splitters between areas and
 // panes, tab groups as a TabControl, a caption with close and pin buttons, unpinned panes as buttons in the unpinned
 // tab areas. It raises PaneDisplayed when a pane comes into view (its host shown and not covered by a sibling in
-// front), AfterDockChange and AfterSplitterDrag, and SaveAsXML/LoadFromXML keep which panes are closed or unpinned,
-// the sizes and the shown tabs. The designer's docking controls are only placeholders.
+// front; not while its form closes or is disposed), AfterDockChange and AfterSplitterDrag, and SaveAsXML/LoadFromXML
+// keep which panes are closed or unpinned, the sizes and the shown tabs. The designer's docking controls are only
+// placeholders.
 using System;
 using System.Collections.Generic;
 using System.ComponentModel;
@@ -65,6 +66,8 @@ namespace Infragistics.Win.UltraWinDock
         int initCount;
         bool dirty, inView;
         Control host, hostParent;
+        Form form;
+        CancelEventArgs closing;
         readonly List<DockControlBase> controls = new List<DockControlBase>();
         readonly List<Control> built = new List<Control>();
         readonly HashSet<DockableControlPane> displayed = new HashSet<DockableControlPane>();
@@ -104,6 +107,7 @@ namespace Infragistics.Win.UltraWinDock
                 host = value;
                 if (host != null) { host.HandleCreated += HostHandleCreated; host.VisibleChanged += HostVisibleChanged; host.ParentChanged += HostParentChanged; }
                 HostParentChanged(null, EventArgs.Empty);
+                WatchForm();
                 OnLayoutChanged();
             }
         }
@@ -179,6 +183,7 @@ namespace Infragistics.Win.UltraWinDock
         /// <summary>The host is in view when it is shown and no sibling in front of it covers it; coming into view announces its panes.</summary>
         void CheckInView()
         {
+            WatchForm();
             bool now = host != null && host.IsHandleCreated && host.Visible && !Covered(host);
             if (now == inView) return;
             inView = now;
@@ -196,7 +201,27 @@ namespace Infragistics.Win.UltraWinDock
             return false;
         }
 
-        void RaisePaneDisplayed(DockableControlPane pane) { if (inView) PaneDisplayed?.Invoke(this, new ControlPaneEventArgs(pane)); }
+        void RaisePaneDisplayed(DockableControlPane pane) { if (inView && !Closing()) PaneDisplayed?.Invoke(this, new ControlPaneEventArgs(pane)); }
+
+        // a pane that comes into view while its form closes or is disposed is not displayed (the program has closed its connections then)
+        void WatchForm()
+        {
+            var f = host?.FindForm();
+            if (f == form) return;
+            if (form != null) { form.Closing -= FormClosing; form.FormClosing -= FormClosing; form.VisibleChanged -= FormVisibleChanged; }
+            form = f; closing = null;
+            if (form != null) { form.Closing += FormClosing; form.FormClosing += FormClosing; form.VisibleChanged += FormVisibleChanged; }
+        }
+
+        void FormClosing(object sender, CancelEventArgs e) => closing = e;   // Closing, then FormClosing with its own answer
+        void FormVisibleChanged(object sender, EventArgs e) { if (form.Visible) closing = null; }
+
+        bool Closing()
+        {
+            if (closing != null && !closing.Cancel) return true;
+            for (var c = host; c != null; c = c.Parent) if (c.Disposing || c.IsDisposed) return true;
+            return false;
+        }
 
         internal void UserClose(DockablePaneBase pane)
         {
