@@ -355,11 +355,15 @@ namespace Infragistics.Win.UltraWinEditors
             list.Width = Math.Max(Width, 120);
             list.Height = Math.Min(Math.Max(Items.Count, 1), MaxDropDownItems) * (Math.Max(list.ItemHeight, Font.Height) + 2) + 6;
             list.ItemCheck += (s, e) => ((ValueListItem)list.Items[e.Index]).CheckState = e.NewValue;
+            checkDropDown?.Dispose();
             checkDropDown = new ToolStripDropDown { Padding = Padding.Empty };
             checkDropDown.Items.Add(new ToolStripControlHost(list) { Padding = Padding.Empty, Margin = Padding.Empty, AutoSize = false, Size = list.Size });
             checkDropDown.Closed += (s, e) => AfterCloseUp?.Invoke(this, EventArgs.Empty);
             checkDropDown.Show(this, new Point(0, Height));
         }
+
+        // the list's drop-down goes with the editor (Mono keeps a drop-down that is only closed)
+        protected override void Dispose(bool disposing) { if (disposing) checkDropDown?.Dispose(); base.Dispose(disposing); }
 
         #endregion
     }

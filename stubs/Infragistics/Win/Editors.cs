@@ -310,6 +310,7 @@ namespace Infragistics.Win.UltraWinEditors
             if (c.Cancel) return;
             var cal = new MonthCalendar { MaxSelectionCount = 1, MinDate = minDate, MaxDate = maxDate };
             cal.SetDate(value ?? DateTime.Today);
+            dropDown?.Dispose();
             dropDown = new ToolStripDropDown { Padding = Padding.Empty };
             dropDown.Items.Add(new ToolStripControlHost(cal) { Padding = Padding.Empty, Margin = Padding.Empty });
             cal.DateSelected += (s, ev) =>
@@ -322,5 +323,8 @@ namespace Infragistics.Win.UltraWinEditors
             dropDown.Closed += (s, ev) => { AfterCloseUp?.Invoke(this, EventArgs.Empty); };
             dropDown.Show(this, new Point(0, Height));
         }
+
+        // the calendar's drop-down goes with the editor (Mono keeps a drop-down that is only closed)
+        protected override void Dispose(bool disposing) { if (disposing) dropDown?.Dispose(); base.Dispose(disposing); }
     }
 }

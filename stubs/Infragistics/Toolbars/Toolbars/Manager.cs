@@ -457,7 +457,7 @@ namespace Infragistics.Win.UltraWinToolbars
             return false;
         }
 
-        /// <summary>Empties an item list and disposes the items (Mono finalizes dropped drop-downs badly), but not the hosts of container tools.</summary>
+        /// <summary>Empties an item list and disposes the items with their drop-downs (Mono finalizes dropped drop-downs badly), but not the hosts of container tools.</summary>
         void DisposeItems(ToolStripItemCollection items)
         {
             var old = new List<ToolStripItem>();
@@ -466,9 +466,16 @@ namespace Infragistics.Win.UltraWinToolbars
             foreach (var i in old)
             {
                 if (i is ToolStripControlHost h && hosts.ContainsValue(h)) continue;
-                if (i is ToolStripDropDownItem dd) DisposeItems(dd.DropDownItems);
+                if (i is ToolStripDropDownItem dd && dd.HasDropDownItems) { DisposeItems(dd.DropDownItems); dd.DropDown.Dispose(); }   // Mono's item keeps its drop-down
                 i.Dispose();
             }
+        }
+
+        /// <summary>Disposes the drop-downs of the items (their strip goes with its dock area).</summary>
+        static void DisposeDropDowns(ToolStripItemCollection items)
+        {
+            foreach (ToolStripItem i in items)
+                if (i is ToolStripDropDownItem dd && dd.HasDropDownItems) { DisposeDropDowns(dd.DropDownItems); dd.DropDown.Dispose(); }
         }
 
         void Populate(ToolStripItemCollection items, IEnumerable<ToolBase> tools, Place place)
@@ -797,8 +804,11 @@ namespace Infragistics.Win.UltraWinToolbars
         {
             if (disposing)
             {
-                foreach (var pair in contextMenus) { if (pair.Key.ContextMenuStrip == pair.Value) pair.Key.ContextMenuStrip = null; pair.Value.Dispose(); }
+                foreach (var pair in contextMenus) { if (pair.Key.ContextMenuStrip == pair.Value) pair.Key.ContextMenuStrip = null; DisposeDropDowns(pair.Value.Items); pair.Value.Dispose(); }
                 contextMenus.Clear();
+                foreach (var s in strips) { DisposeDropDowns(s.Items); s.ContextMenuStrip?.Dispose(); }
+                foreach (var h in hosts.Values) h.Dispose();
+                hosts.Clear();
                 if (container != null) container.HandleCreated -= ContainerHandleCreated;
             }
             base.Dispose(disposing);
