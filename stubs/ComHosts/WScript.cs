@@ -1,6 +1,9 @@
-// Stands in for Windows Script Host objects (ProgIds WScript.Network, WScript.Shell): the default printer (the Spooler's)
-// and the user's special folders.
+// Stands in for Windows Script Host objects (ProgIds WScript.Network, WScript.Shell): the default printer (the Spooler's,
+// and the one that a new System.Drawing PrinterSettings names) and the user's special folders.
 using System;
+using System.Collections;
+using System.Drawing.Printing;
+using System.Reflection;
 using System.Runtime.InteropServices;
 using OfficeHosts;
 
@@ -12,7 +15,21 @@ namespace ComHosts
         public string UserName => Environment.UserName;
         public string ComputerName => Environment.MachineName;
         public string UserDomain => Environment.UserDomainName;
-        public void SetDefaultPrinter(string Name) => Spooler.DefaultPrinter = Name;
+
+        /// <summary>Makes Name the default printer, also the one that a new System.Drawing PrinterSettings names: Mono on Linux
+        /// keeps the printers that CUPS has (cupsGetDests) in PrintingServicesUnix.installed_printers and the one marked
+        /// is_default in default_printer; the printer joins those that CUPS has, as the PDF printers are installed ones.</summary>
+        public void SetDefaultPrinter(string Name)
+        {
+            Spooler.DefaultPrinter = Name;
+            const BindingFlags flags = BindingFlags.Static | BindingFlags.NonPublic;
+            var unix = typeof(PrinterSettings).Assembly.GetType("System.Drawing.Printing.PrintingServicesUnix");
+            var installed = (Hashtable)unix.GetField("installed_printers", flags).GetValue(null);
+            if (installed.Count == 0) unix.GetMethod("LoadPrinters", flags).Invoke(null, null);
+            if (!string.IsNullOrEmpty(Name) && !installed.ContainsKey(Name))
+                installed[Name] = Activator.CreateInstance(unix.Assembly.GetType("System.Drawing.Printing.SysPrn+Printer"), "", "", "Ready", "");
+            unix.GetField("default_printer", flags).SetValue(null, Name);
+        }
     }
 
     [ComVisible(true), ProgId("WScript.Shell")]

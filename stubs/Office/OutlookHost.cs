@@ -516,7 +516,7 @@ namespace OfficeHosts
         public Ol.Attachment Add(object Source, object Type = null, object Position = null, object DisplayName = null)
         {
             var path = Convert.ToString(Source);
-            var a = new OutlookAttachment(DisplayName is string n ? n : Path.GetFileName(path), File.ReadAllBytes(path));
+            var a = new OutlookAttachment(DisplayName is string n ? n : Path.GetFileName(path.Replace('\\', '/')), File.ReadAllBytes(path));
             list.Add(a);
             return a;
         }
