@@ -57,12 +57,12 @@ namespace bpac
             return o;
         }
 
-        // A job runs from the first StartPrint to EndPrint: a StartPrint before each label adds to it.
+        // A job runs from the first StartPrint to EndPrint: a StartPrint before each label adds to it; each label is a page.
         public bool StartPrint(string docName, PrintOptionConstants option) { this.docName = docName; return template != null; }
 
         public bool PrintOut(int copyCount, PrintOptionConstants option)
         {
-            for (int i = 0; i < Math.Max(1, copyCount); i++) { job.Add(Path.GetFileName(template)); job.AddRange(objects.Values.Select(o => o.Name + ": " + o.Text)); job.Add("\f"); }
+            for (int i = 0; i < Math.Max(1, copyCount); i++) { if (job.Count > 0) job.Add("\f"); job.Add(Path.GetFileName(template)); job.AddRange(objects.Values.Select(o => o.Name + ": " + o.Text)); }
             return true;
         }
 
