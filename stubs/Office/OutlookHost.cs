@@ -1,6 +1,8 @@
 // Stands in for the Outlook program (ProgId Outlook.Application): one mail store per process held in memory, with the
 // default folders, items, events, .msg files written and read through MsgKit/MsgReader, printouts through the Spooler.
-// A mail that is sent is also written as .msg into PELVETOR_OUTLOOK_DIR/<folder> (default: temp/pelvetor-outlook).
+// The store's folders are kept as folders under PELVETOR_OUTLOOK_DIR (default: temp/pelvetor-outlook), a folder's
+// EntryID follows from its path, so every process and every start names a folder alike; a mail that is sent is also
+// written as .msg into the folder of Gesendete Elemente.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -9,6 +11,7 @@ using System.Linq;
 using System.Runtime.InteropServices;
 using System.Text;
 using System.Text.RegularExpressions;
+using System.Windows.Forms;
 using Ol = Microsoft.Office.Interop.Outlook;
 
 namespace OfficeHosts
@@ -69,6 +72,13 @@ namespace OfficeHosts
         /// <summary>An entry ID as Outlook shows it: the hex text of a binary ID (kind letter, number, GUID).</summary>
         internal static string NewId(string kind) { lock (Sync) return string.Format("{0:X2}{1:X8}{2:N}", (int)kind[0], ++next, Guid.NewGuid()).ToUpperInvariant(); }
 
+        /// <summary>A folder's entry ID: the same form, with the number 0 and in place of the GUID the MD5 of its path.</summary>
+        internal static string FolderId(string path)
+        {
+            using (var md5 = System.Security.Cryptography.MD5.Create())
+                return string.Format("{0:X2}{1:X8}{2}", (int)'F', 0, string.Concat(md5.ComputeHash(Encoding.UTF8.GetBytes(path)).Select(b => b.ToString("X2"))));
+        }
+
         /// <summary>The binary ID behind an entry ID (what MAPI properties hold).</summary>
         internal static byte[] IdBytes(string id) => Enumerable.Range(0, (id ?? "").Length / 2).Select(i => Convert.ToByte(id.Substring(2 * i, 2), 16)).ToArray();
 
@@ -106,13 +116,14 @@ namespace OfficeHosts
     public class OutlookNameSpace : Ol.NameSpace
     {
         readonly OutlookFolders stores;
+        readonly OutlookFolder root;
         readonly Dictionary<Ol.OlDefaultFolders, OutlookFolder> defaults = new Dictionary<Ol.OlDefaultFolders, OutlookFolder>();
         readonly object mapiObject = new object();
 
         internal OutlookNameSpace()
         {
             stores = new OutlookFolders(null);
-            var root = (OutlookFolder)stores.Add("Outlook");
+            root = (OutlookFolder)stores.Add("Outlook");
             void Def(Ol.OlDefaultFolders id, string name, Ol.OlItemType type) => defaults[id] = root.AddFolder(name, type);
             Def(Ol.OlDefaultFolders.olFolderInbox, "Posteingang", Ol.OlItemType.olMailItem);
             Def(Ol.OlDefaultFolders.olFolderOutbox, "Postausgang", Ol.OlItemType.olMailItem);
@@ -124,6 +135,7 @@ namespace OfficeHosts
             Def(Ol.OlDefaultFolders.olFolderTasks, "Aufgaben", Ol.OlItemType.olTaskItem);
             Def(Ol.OlDefaultFolders.olFolderNotes, "Notizen", Ol.OlItemType.olMailItem);
             Def(Ol.OlDefaultFolders.olFolderJournal, "Journal", Ol.OlItemType.olMailItem);
+            root.Load();
         }
 
         public Ol.Folders Folders => stores;
@@ -162,14 +174,44 @@ namespace OfficeHosts
             throw new COMException("Das Element wurde nicht gefunden.");
         }
 
+        /// <summary>Also finds a folder that another process has made since (it is read from PELVETOR_OUTLOOK_DIR).</summary>
         public Ol.MAPIFolder GetFolderFromID(string EntryIDFolder, object EntryIDStore = null)
         {
+            root.Load();
             lock (OutlookStore.Sync)
             {
                 object o;
                 if (EntryIDFolder != null && OutlookStore.ById.TryGetValue(EntryIDFolder, out o) && o is OutlookFolder) return (OutlookFolder)o;
             }
             throw new COMException("Der Ordner wurde nicht gefunden.");
+        }
+
+        /// <summary>Outlook's dialog "Ordner auswählen": the store's folders as a tree; OK answers the folder chosen, Abbrechen null.</summary>
+        public Ol.MAPIFolder PickFolder()
+        {
+            root.Load();
+            using (var f = new Form { Text = "Ordner auswählen", FormBorderStyle = FormBorderStyle.FixedDialog, StartPosition = FormStartPosition.CenterParent, ClientSize = new System.Drawing.Size(330, 340), MinimizeBox = false, MaximizeBox = false })
+            {
+                var tree = new TreeView { Name = "Ordner", Location = new System.Drawing.Point(10, 10), Size = new System.Drawing.Size(310, 285), HideSelection = false };
+                var ok = new Button { Name = "OK", Text = "OK", DialogResult = DialogResult.OK, Location = new System.Drawing.Point(164, 305) };
+                var cancel = new Button { Name = "Abbrechen", Text = "Abbrechen", DialogResult = DialogResult.Cancel, Location = new System.Drawing.Point(245, 305) };
+                TreeNode Node(OutlookFolder o)
+                {
+                    var n = new TreeNode(o.Name) { Tag = o, Name = o.FullFolderPath };
+                    foreach (OutlookFolder u in o.Folders) n.Nodes.Add(Node(u));
+                    return n;
+                }
+                tree.Nodes.Add(Node(root));
+                tree.ExpandAll();
+                tree.NodeMouseDoubleClick += (s, e) => { tree.SelectedNode = e.Node; ok.PerformClick(); };
+                f.Controls.AddRange(new Control[] { tree, ok, cancel });
+                f.AcceptButton = ok;
+                f.CancelButton = cancel;
+                // Mono's tree forgets its selection when the window closes
+                OutlookFolder chosen = null;
+                f.FormClosing += (s, e) => chosen = tree.SelectedNode?.Tag as OutlookFolder;
+                return f.ShowDialog() == DialogResult.OK ? chosen : null;
+            }
         }
     }
 
@@ -185,13 +227,22 @@ namespace OfficeHosts
             this.parent = parent;
             Name = name;
             itemType = type;
-            EntryID = OutlookStore.NewId("F");
+            EntryID = OutlookStore.FolderId(FullFolderPath);
             folders = new OutlookFolders(this);
             items = new OutlookItems(this);
             lock (OutlookStore.Sync) OutlookStore.ById[EntryID] = this;
         }
 
-        internal OutlookFolder AddFolder(string name, Ol.OlItemType type) => (OutlookFolder)folders.Add(name, type);
+        internal OutlookFolder AddFolder(string name, Ol.OlItemType type) => folders.Create(name, type);
+
+        /// <summary>Takes in the folders below this one's folder on disk (made before or by another process), each of the
+        /// kind of this one; the store's folder Eingang holds the mail that arrives and is none.</summary>
+        internal void Load()
+        {
+            if (!Directory.Exists(DirectoryPath)) return;
+            foreach (var d in Directory.GetDirectories(DirectoryPath).OrderBy(x => x, StringComparer.Ordinal))
+                if (parent != null || Path.GetFileName(d) != "Eingang") folders.Create(Path.GetFileName(d), itemType).Load();
+        }
 
         public string Name { get; set; }
         public string EntryID { get; }
@@ -205,10 +256,13 @@ namespace OfficeHosts
             : itemType == Ol.OlItemType.olTaskItem ? "IPM.Task" : "IPM.Note";
         internal OutlookItems ItemList => items;
 
-        /// <summary>Sent mails of this folder are also kept as .msg files in PELVETOR_OUTLOOK_DIR/Name.</summary>
+        /// <summary>The folder on disk: PELVETOR_OUTLOOK_DIR for the store, below it one folder per folder (Posteingang\Projekt).</summary>
+        internal string DirectoryPath => parent == null ? OutlookStore.MailDirectory : Path.Combine(parent.DirectoryPath, Name);
+
+        /// <summary>Sent mails of this folder are also kept as .msg files in its folder on disk.</summary>
         internal string FileDirectory
         {
-            get { var d = Path.Combine(OutlookStore.MailDirectory, Name); Directory.CreateDirectory(d); return d; }
+            get { var d = DirectoryPath; Directory.CreateDirectory(d); return d; }
         }
     }
 
@@ -228,8 +282,16 @@ namespace OfficeHosts
             // Outlook takes the folder's kind as a default-folder number (olFolderContacts ...); the store's own folders give their item type
             var t = Type == null || Type is System.Reflection.Missing ? (owner?.itemType ?? Ol.OlItemType.olMailItem)
                 : Type is Ol.OlItemType it ? it : FolderItemType(Convert.ToInt32(Type));
-            var f = new OutlookFolder(owner, Name, t);
-            list.Add(f);
+            var f = Create(Name, t);
+            Directory.CreateDirectory(f.DirectoryPath);
+            return f;
+        }
+
+        /// <summary>The folder of that name, made if there is none (a path names one folder).</summary>
+        internal OutlookFolder Create(string name, Ol.OlItemType type)
+        {
+            var f = list.FirstOrDefault(x => string.Equals(x.Name, name, StringComparison.OrdinalIgnoreCase));
+            if (f == null) list.Add(f = new OutlookFolder(owner, name, type));
             return f;
         }
 

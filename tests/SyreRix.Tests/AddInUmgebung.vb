@@ -51,6 +51,8 @@ Public Class AddInUmgebung
         VELLENIA.syKonstanten.gUserApplPath = Ordner
         VELLENIA.syKonstanten.gProgramDataPath = Ordner
         VELLENIA.syKonstanten.gTempPath = Ordner & "\temp"
+        ' Die Ordner des Outlook-Ersatzes (der Projektordner) liegen mit in Basis
+        Environment.SetEnvironmentVariable("PELVETOR_OUTLOOK_DIR", Path.Combine(Basis, "outlook"))
         ' Jeder Test ist ein neuer Outlook-Start; das Entladen davor (OnBeginShutdown) hat die
         ' Verbindungen auf Nothing gesetzt.
         VELLENIA.syKonstanten.gCnn = New OleDbConnection
@@ -202,6 +204,7 @@ Public Class AddInUmgebung
         Aufräumen()
         mFirma.Close()
         Environment.CurrentDirectory = mAlt
+        Environment.SetEnvironmentVariable("PELVETOR_OUTLOOK_DIR", Nothing)
         For Each r In mRegistry
             Dim k As RegistryKey = Registry.CurrentUser.CreateSubKey(r.Item1)
             If r.Item3 Is Nothing Then k.DeleteValue(r.Item2, False) Else k.SetValue(r.Item2, r.Item3)
