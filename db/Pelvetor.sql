@@ -137,7 +137,7 @@ INSERT INTO BENUTZER (USRbenutzer, USRname, USRkurzz, USRpassword, USRland, USRb
   USRberwvertrag, USRberer, USRbermaengel, USRberelba, USRberERctl, USRberERfrei, USRbermietverwaltung,
   USRbersperreVK, USRbersperrePR, USRberdb1, USRberreport, USRberportal, USRbererbuch)
 VALUES ('pelvetor', 'Administrator', 'ADM', '', 'A', '0', '0', '0',
-  '0', '0', '', 'pdf', 'C', 'N', 'Pelvetor', '',
+  '0', '0', '', 'pd2', 'C', 'N', 'Pelvetor', '',
   '-8743201', '-2562824', '-13538619', '-1', '-921630', '-8743201', '-2562824', '-8743201', '-8743201', '-8743201', '-16755485', '-16755485', '-1',
   '2', '2', '2', '2', '2', '2', '2', '2', '2', '2', '2', '2', '2', '2', '2', '2', '2', '2', '2', '2', '');
 
@@ -2245,7 +2245,9 @@ CREATE TABLE EMLLOG (
 -- of the file name, so a full path): Daten\Banking, which db/start makes full where it runs.
 -- "*OPT" index CustOptNN sets gCustOptNN at start (A_BO.InitCodetabelle): the code's defaults.
 -- The user pelvetor holds what BENUTZER_DTL gives a new user (colours are the system colours that
--- it takes, as Mono answers them) and the BENUTZER_OPT row that it writes for one.
+-- it takes, as Mono answers them) and the BENUTZER_OPT row that it writes for one; but its PDF
+-- printer is PDFCreator 2 ("pd2"): PDFCreator 1's path releases its object with
+-- Marshal.ReleaseComObject, which Mono takes only for a real COM object.
 -- Templates (db/Vorlagen, copied into the firm's template folder Daten\Vorlagen): Brief.docx for the
 -- business-case template below, Kaufvertrag.docx (project area KV1), Mietindex.docx (MV1),
 -- Rechnung.docx (VORLAGEN RE8: the marks that AR_DTL_direkt fills, its positions a row of

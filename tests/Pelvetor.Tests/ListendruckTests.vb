@@ -4,7 +4,7 @@ Imports Xunit
 Imports VELLENIA.syKonstanten
 
 ''' <summary>
-''' Listendruck mit Ausgabe eMail über PDFCreator 2: der PDF-Drucker wird Standarddrucker, die Liste
+''' Listendruck mit Ausgabe eMail über PDFCreator 2 (der PDF-Drucker des Benutzers): er wird Standarddrucker, die Liste
 ''' wird als PDF gedruckt und hängt an der neuen Mail.
 ''' </summary>
 <Collection("Datenbank")>
@@ -13,7 +13,6 @@ Public Class ListendruckTests
     <Fact>
     Public Sub Adressliste_PerMail_HängtDieListeAlsPdfAn()
         Maske.Anmelden()
-        gUSRpdf = "pd2"
         Dim report As String = Path.Combine(Application.StartupPath, "Report")
         Dim neu As Boolean = Not Directory.Exists(report)
         Directory.CreateDirectory(report)
