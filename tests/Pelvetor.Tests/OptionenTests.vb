@@ -4,7 +4,8 @@ Imports VELLENIA.syKonstanten
 ''' <summary>
 ''' Die Masken der Einstellungen auf der ausgelieferten Datenbank: Programmoptionen (PGMOPT) öffnen und
 ''' speichern, was die Optionen "*PAR" halten; "Persönliche Einstellungen" (OPTION) speichern den
-''' Benutzer pelvetor mit seinen Einstellungen (BENUTZER_OPT); REPP druckt die Liste aus REPORT2.
+''' Benutzer pelvetor mit seinen Einstellungen (BENUTZER_OPT) und verknüpfen einen Outlook-Ordner als
+''' Projektordner (BENUTZER_FLR); REPP druckt die Liste aus REPORT2.
 ''' </summary>
 <Collection("Datenbank")>
 Public Class OptionenTests
@@ -51,6 +52,57 @@ Public Class OptionenTests
         Finally
             Maske.Ausführen("UPDATE BENUTZER_OPT SET USOcrm6 = '3' WHERE USObenutzer = 'pelvetor'")
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub PersönlicheEinstellungen_OutlookOrdnerAlsProjektordner()
+        Dim outlook As String = IO.Path.Combine(Maske.Ordner, "outlook-projektordner")
+        IO.Directory.CreateDirectory(IO.Path.Combine(outlook, "Posteingang", "Projekt 97001"))
+        Environment.SetEnvironmentVariable("PELVETOR_OUTLOOK_DIR", outlook)
+        Dim sql As String = gDBsql
+        gDBsql = "S"   ' die Projektordner zeigt die Maske nur mit SQL Server
+        Dim dtl As New GUI.BENUTZER_DTL
+        Dim ordner = Function(f As Form)
+                         If f.Text <> "Ordner auswählen" Then Return False
+                         Dim tree As TreeView = Maske.Feld(f, "Ordner")
+                         tree.SelectedNode = tree.Nodes.Find("\\Outlook\Posteingang\Projekt 97001", True).First()
+                         f.BeginInvoke(New MethodInvoker(AddressOf CType(Maske.Feld(f, "OK"), Button).PerformClick))
+                         Return True
+                     End Function
+        Try
+            Dim m = Maske.Meldungen(Sub()
+                                        dtl.BENUTZER_DTL_show("MAIN", New GUI.BENUTZER_Args(New GBO.BENUTZER().Read_BENUTZER("pelvetor", False)), False)
+                                        Using frm = Maske.Fenster(dtl)
+                                            Dim t1 As Object = Maske.Feld(dtl, "TabControl"), t2 As Object = Maske.Feld(dtl, "TabControl2")
+                                            t1.SelectedTab = t1.Tabs("Einstellungen")
+                                            t2.SelectedTab = t2.Tabs("AddIn2")
+                                            Application.DoEvents()
+                                            ' in der Zeile zum Anlegen das Projekt tippen, dann "..", Ordner wählen, und die Zeile verlassen
+                                            Dim v As DataGridView = Maske.Feld(dtl, "ProjektFolder").Controls.OfType(Of DataGridView).First()
+                                            Klick(v, 1, 0, 20)
+                                            v.EditingControl.Text = "97001"
+                                            Klick(v, 0, 0, v.Columns(0).Width - 5)
+                                            Klick(v, 1, 0, 20)
+                                            Assert.Equal("\\Outlook\Posteingang\Projekt 97001", CObj(Maske.Feld(dtl, "ProjektFolder")).Rows(0).Cells("Ordner").Value)
+                                        End Using
+                                    End Sub, ordner)
+            Maske.Keine(m)
+            Assert.Equal(1, CInt(Maske.Wert("SELECT COUNT(*) FROM BENUTZER_FLR WHERE USFbenutzer = 'pelvetor' AND USFprojektnr = 97001")))
+        Finally
+            Maske.Ausführen("DELETE FROM BENUTZER_FLR WHERE USFprojektnr = 97001")
+            gDBsql = sql
+            Environment.SetEnvironmentVariable("PELVETOR_OUTLOOK_DIR", Nothing)
+        End Try
+    End Sub
+
+    ' ein Mausklick nX Punkte rechts vom linken Rand der Zelle, wie Mono ihn an die Tabelle gibt
+    Private Sub Klick(ByVal v As DataGridView, ByVal nSpalte As Integer, ByVal nZeile As Integer, ByVal nX As Integer)
+        Dim r As Drawing.Rectangle = v.GetCellDisplayRectangle(nSpalte, nZeile, False)
+        Dim a As New MouseEventArgs(MouseButtons.Left, 1, r.X + nX, r.Y + r.Height \ 2, 0)
+        For Each n In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+            GetType(DataGridView).GetMethod(n, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(v, {a})
+        Next
+        Application.DoEvents()
     End Sub
 
     <Fact>

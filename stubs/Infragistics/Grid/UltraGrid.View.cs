@@ -8,6 +8,7 @@ using System.IO;
 using System.Linq;
 using System.Windows.Forms;
 using Infragistics.Win;
+using Infragistics.Win.UltraWinEditors;
 
 namespace Infragistics.Win.UltraWinGrid
 {
@@ -18,6 +19,7 @@ namespace Infragistics.Win.UltraWinGrid
         private Point editCell = new Point(-1, -1);
         private bool cellActivationCancelled, colPosPending;
         private UltraGridColumn pendingPosColumn;
+        private UltraGridRow buttonRow;
 
         private sealed class QuietScope : IDisposable
         {
@@ -38,6 +40,7 @@ namespace Infragistics.Win.UltraWinGrid
             view.CellDoubleClick += View_CellDoubleClick;
             view.RowHeaderMouseDoubleClick += (s, e) => { if (e.RowIndex >= 0 && e.RowIndex < viewRows.Count && !viewRows[e.RowIndex].IsTemplateAddRow) DoubleClickRow?.Invoke(this, new DoubleClickRowEventArgs(viewRows[e.RowIndex])); };
             view.CellContentClick += View_CellContentClick;
+            view.CellMouseClick += View_CellMouseClick;
             view.ColumnHeaderMouseClick += View_ColumnHeaderMouseClick;
             view.ColumnDisplayIndexChanged += View_ColumnDisplayIndexChanged;
             view.ColumnWidthChanged += View_ColumnWidthChanged;
@@ -237,6 +240,7 @@ namespace Infragistics.Win.UltraWinGrid
             if (c.Style == ColumnStyle.Button) return typeof(DataGridViewButtonColumn);
             if (c.ValueList == null && (IsBool(c.DataType) || c.Style == ColumnStyle.CheckBox)) return typeof(DataGridViewCheckBoxColumn);
             if (IsImage(c.DataType) || c.Style == ColumnStyle.Image) return typeof(DataGridViewImageColumn);
+            if (EditorButtonCell.Buttons(c.EditorComponent).Count > 0) return typeof(EditorButtonColumn);
             return typeof(DataGridViewTextBoxColumn);
         }
 
@@ -331,6 +335,9 @@ namespace Infragistics.Win.UltraWinGrid
             var row = cell.Row;
             var old = row.GetValue(cell.Column);
             if (Equals(old, value) || (old is DBNull && value == null)) return;
+            // what the handler of an editor button in the row sets there is the user's input: the add row becomes a row
+            user |= row == buttonRow;
+            if (row.IsTemplateAddRow && user) { CommitTemplateRow(cell.Column, value); return; }
             // a value that code gives the add row (its default, e.g. in InitializeTemplateAddRow) is no cell update
             if (row.IsTemplateAddRow && !user) { row.SetValue(cell.Column, value); return; }
             try
@@ -456,6 +463,25 @@ namespace Infragistics.Win.UltraWinGrid
             var cell = CellAt(e.RowIndex, e.ColumnIndex);
             if (cell != null && (cell.Column.Style == ColumnStyle.Button || cell.Column.Style == ColumnStyle.EditButton))
                 ClickCellButton?.Invoke(this, new CellEventArgs(cell));
+        }
+
+        /// <summary>A click on a button of the column's editor raises the editor's EditorButtonClick with the active row's cell as
+        /// context, once the click has made the row the active one (the add row a row, if it was typed into); a cell being
+        /// edited then shows what the handler set.</summary>
+        private void View_CellMouseClick(object sender, DataGridViewCellMouseEventArgs e)
+        {
+            var cell = CellAt(e.RowIndex, e.ColumnIndex);
+            var b = cell == null || e.Button != MouseButtons.Left || !(view.Columns[e.ColumnIndex] is EditorButtonColumn) ? null
+                : EditorButtonCell.ButtonAt(cell.Column.EditorComponent, view.Columns[e.ColumnIndex].Width - e.X, view.Rows.SharedRow(e.RowIndex).Height);
+            if (b == null || !b.Enabled) return;
+            BeginInvokeSafe(() =>
+            {
+                if (activeRow == null) return;
+                buttonRow = activeRow;
+                try { ((EditorControlBase)cell.Column.EditorComponent).PerformEditorButtonClick(b, activeRow.Cells[cell.Column]); }
+                finally { buttonRow = null; }
+                view.RefreshEdit();
+            });
         }
 
         private void View_KeyDown(object sender, KeyEventArgs e)
@@ -664,6 +690,57 @@ namespace Infragistics.Win.UltraWinGrid
         {
             if (e.KeyCode == Keys.Enter && !e.Alt && !e.Control && !IsCurrentCellInEditMode) return true;
             return base.ProcessDataGridViewKey(e);
+        }
+    }
+
+    /// <summary>A text column whose editor has buttons (an UltraTextEditor with ButtonsRight, e.g. "..").</summary>
+    internal sealed class EditorButtonColumn : DataGridViewTextBoxColumn
+    {
+        public EditorButtonColumn() { CellTemplate = new EditorButtonCell(); }
+    }
+
+    /// <summary>Its cell shows the editor's buttons at its right, beside the text box while it is edited.</summary>
+    internal sealed class EditorButtonCell : DataGridViewTextBoxCell
+    {
+        /// <summary>The editor's buttons on the right; the stand-in's own drop-down buttons (dates, colours) stay with their editor.</summary>
+        internal static List<EditorButtonBase> Buttons(object editor) =>
+            editor is EditorControlBase ed ? ed.ButtonsRight.Cast<EditorButtonBase>().Where(b => b.Visible && b.Key != "DropDown").ToList() : new List<EditorButtonBase>();
+
+        private static int Width(EditorButtonBase b, int height) => b is EditorButton eb && eb.Width > 0 ? eb.Width + 6 : height;
+
+        /// <summary>The button that lies fromRight pixels left of the cell's right edge.</summary>
+        internal static EditorButtonBase ButtonAt(object editor, int fromRight, int height)
+        {
+            var list = Buttons(editor);
+            for (int i = list.Count - 1, right = 0; i >= 0; i--)
+            {
+                right += Width(list[i], height);
+                if (fromRight > 0 && fromRight <= right) return list[i];
+            }
+            return null;
+        }
+
+        private List<EditorButtonBase> Own => Buttons(((UltraGridColumn)OwningColumn.Tag).EditorComponent);
+
+        public override void PositionEditingControl(bool setLocation, bool setSize, Rectangle cellBounds, Rectangle cellClip, DataGridViewCellStyle cellStyle,
+            bool singleVerticalBorderAdded, bool singleHorizontalBorderAdded, bool isFirstDisplayedColumn, bool isFirstDisplayedRow)
+        {
+            cellBounds.Width -= Own.Sum(b => Width(b, cellBounds.Height));
+            base.PositionEditingControl(setLocation, setSize, cellBounds, cellClip, cellStyle, singleVerticalBorderAdded, singleHorizontalBorderAdded, isFirstDisplayedColumn, isFirstDisplayedRow);
+        }
+
+        protected override void Paint(Graphics graphics, Rectangle clipBounds, Rectangle cellBounds, int rowIndex, DataGridViewElementStates cellState, object value,
+            object formattedValue, string errorText, DataGridViewCellStyle cellStyle, DataGridViewAdvancedBorderStyle advancedBorderStyle, DataGridViewPaintParts paintParts)
+        {
+            var own = Own;
+            int x = cellBounds.Right - own.Sum(b => Width(b, cellBounds.Height));
+            base.Paint(graphics, clipBounds, new Rectangle(cellBounds.X, cellBounds.Y, x - cellBounds.X, cellBounds.Height), rowIndex, cellState, value, formattedValue, errorText, cellStyle, advancedBorderStyle, paintParts);
+            foreach (var b in own)
+            {
+                var r = new Rectangle(x, cellBounds.Y, Width(b, cellBounds.Height), cellBounds.Height - 1);
+                ButtonRenderer.DrawButton(graphics, r, (b as EditorButton)?.Text, cellStyle.Font, false, b.Enabled ? System.Windows.Forms.VisualStyles.PushButtonState.Normal : System.Windows.Forms.VisualStyles.PushButtonState.Disabled);
+                x = r.Right;
+            }
         }
     }
 

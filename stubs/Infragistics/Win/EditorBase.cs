@@ -155,6 +155,8 @@ namespace Infragistics.Win.UltraWinEditors
         public event CancelEventHandler BeforeEnterEditMode;
 
         protected virtual void OnEditorButtonClick(EditorButtonEventArgs e) => EditorButtonClick?.Invoke(this, e);
+        /// <summary>A grid cell that this editor edits shows its buttons; their click comes here with the cell as context.</summary>
+        internal void PerformEditorButtonClick(EditorButtonBase button, object context) => OnEditorButtonClick(new EditorButtonEventArgs(button, context));
         protected virtual void OnValueChanged(EventArgs e) => ValueChanged?.Invoke(this, e);
 
         protected override void OnEnter(EventArgs e)
