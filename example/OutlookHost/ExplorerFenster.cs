@@ -61,7 +61,7 @@ namespace OutlookHost
                 foreach (ListViewItem i in liste.SelectedItems) explorer.AddToSelection(i.Tag);
             };
             liste.DoubleClick += (s, e) => Markiert().ForEach(i => i.Display());
-            outlook.Inspectors.NewInspector += i => new ElementFenster((OutlookInspector)i, Bänder).Show(this);
+            outlook.Inspectors.NewInspector += i => new ElementFenster((OutlookInspector)i, Bänder == null ? null : (Action<ToolStrip>)(b => BänderZeigen(b, Bänder.RibbonsFor("Microsoft.Outlook.Mail.Read")))).Show(this);
             OrdnerFüllen((OutlookFolder)outlook.Session.GetDefaultFolder(Microsoft.Office.Interop.Outlook.OlDefaultFolders.olFolderInbox));
         }
 

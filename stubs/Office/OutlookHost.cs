@@ -477,7 +477,12 @@ namespace OfficeHosts
         public Ol.Inspector this[object Index] => list[Convert.ToInt32(Index) - 1];
         public IEnumerator GetEnumerator() => list.ToList().GetEnumerator();
         public event Ol.InspectorsEvents_NewInspectorEventHandler NewInspector;
-        internal void Open(Ol.Inspector i) { list.Add(i); NewInspector?.Invoke(i); }
+        internal void Open(Ol.Inspector i)
+        {
+            list.Add(i);
+            // without a host that shows it (as the main client), the stand-in shows the item window itself
+            if (NewInspector != null) NewInspector(i); else new ElementFenster((OutlookInspector)i).Show();
+        }
     }
 
     public class OutlookPropertyAccessor : Ol.PropertyAccessor

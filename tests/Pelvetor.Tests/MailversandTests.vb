@@ -66,9 +66,9 @@ Public Class MailversandTests
                                               "<HTML><BODY><p>Sehr geehrter Herr Lechner,</p></BODY></HTML>", New ArrayList From {Path.Combine(mOrdner, "protokoll.txt")},
                                               "MG:0", "", "0", True, CStr(PJ + 1), "0", Path.Combine(mOrdner, "maengel.msg"), "Sehr geehrter Herr Lechner,", "", "", Nothing)
             ' die Mail steht im Outlook-Fenster; der Benutzer ergänzt den Betreff und sendet sie
-            Dim mail As Object = ol.ActiveInspector().CurrentItem
-            mail.Subject = mail.Subject & " (Bad)"
-            mail.Send()
+            Dim fenster As Form = Application.OpenForms.OfType(Of OfficeHosts.ElementFenster).Single()
+            fenster.Controls.Find("Subject", True)(0).Text &= " (Bad)"
+            CType(fenster.Controls.Find("Standard", True)(0), ToolStrip).Items("Senden").PerformClick()
         End Using
         Assert.Empty(mMeldungen)
         Assert.True(gesendet)

@@ -1,17 +1,17 @@
-// An item window of the Outlook stand-in (an inspector): the item's fields by its kind. A new mail is sent, any other
-// item saved; a mail that was received or sent is only read, with the add-in's ribbon tabs for reading mail.
+// Stands in for Outlook's item window (an inspector): the item's fields by its kind. A new mail is sent, any other
+// item saved; a mail that was received or sent is only read, with the host's ribbon tabs for reading mail if it has any.
+// The stand-in shows it for a displayed item when no host shows the inspector itself (NewInspector).
 using System;
 using System.Collections.Generic;
 using System.Drawing;
 using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
-using OfficeHosts;
 using Ol = Microsoft.Office.Interop.Outlook;
 
-namespace OutlookHost
+namespace OfficeHosts
 {
-    class ElementFenster : Form
+    public class ElementFenster : Form
     {
         // Property:Label of the fields that Outlook's form of each kind shows
         static readonly Dictionary<Type, string[]> Felder = new Dictionary<Type, string[]>
@@ -28,12 +28,13 @@ namespace OutlookHost
         readonly OutlookItem element;
         readonly List<KeyValuePair<PropertyInfo, Control>> felder = new List<KeyValuePair<PropertyInfo, Control>>();
 
-        internal ElementFenster(OutlookInspector inspector, VstoHosts.AddInFactory bänder)
+        public ElementFenster(OutlookInspector inspector, Action<ToolStrip> lesebänder = null)
         {
             element = (OutlookItem)inspector.CurrentItem;
             var mail = element as OutlookMailItem;
             bool lesen = mail != null && (mail.Sent || mail.ReceivedTime.Year < 4000) || element is OutlookReportItem;
-            Text = (ExplorerFenster.Zeile(element)[0] == "" ? "Unbenannt" : ExplorerFenster.Zeile(element)[0]) + " - " + element.MessageClass;
+            var titel = element is OutlookContactItem k ? k.FullName : element.Subject;
+            Text = (string.IsNullOrEmpty(titel) ? "Unbenannt" : titel) + " - " + element.MessageClass;
             Size = new Size(640, 520);
 
             var tabelle = new TableLayoutPanel { Dock = DockStyle.Fill, ColumnCount = 2, AutoScroll = true, Padding = new Padding(6) };
@@ -60,10 +61,10 @@ namespace OutlookHost
             }
             Controls.Add(tabelle);
 
-            if (lesen && bänder != null)
+            if (lesen && lesebänder != null)
             {
                 var band = new ToolStrip { Name = "Menüband" };
-                ExplorerFenster.BänderZeigen(band, bänder.RibbonsFor("Microsoft.Outlook.Mail.Read"));
+                lesebänder(band);
                 if (band.Items.Count > 0) Controls.Add(band);
             }
             var leiste = new ToolStrip { Name = "Standard" };
