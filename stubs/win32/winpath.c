@@ -2,7 +2,9 @@
    preloaded (LD_PRELOAD) into Mono, it turns every "\" into "/" in the path arguments of the libc calls that
    Mono's runtime and its file system library (libmono-native) make and in the arguments of a started program
    that name an existing file, and, as Windows' CreateDirectory does for such a path, creates the missing parent
-   folders when a folder is made. Paths without "\" pass unchanged. */
+   folders when a folder is made. Paths without "\" pass unchanged. As Windows' shell opens a document that is
+   started with its application, Mono starts a file that is no program (a saved .docx) through the desktop's
+   opener xdg-open. */
 #define _GNU_SOURCE
 #include <dlfcn.h>
 #include <errno.h>
@@ -38,7 +40,16 @@ static const char *unix_path(const char *p, char *buf)
 }
 #define UNIX(p) char p##_buf[PATH_MAX]; p = unix_path(p, p##_buf)
 
-int access(const char *p, int mode) { REAL(int, "access", const char *, int); UNIX(p); return real(p, mode); }
+/* a file that is no program, asked for in Mono (which asks access(X_OK) before it starts a file) */
+static int document(const char *p)
+{
+    static int mono = -1;
+    struct stat s;
+    if (mono < 0) { char e[PATH_MAX]; ssize_t n = readlink("/proc/self/exe", e, sizeof e - 1); e[n > 0 ? n : 0] = '\0'; mono = strstr(e, "mono") != NULL; }
+    return mono && stat(p, &s) == 0 && S_ISREG(s.st_mode) && !(s.st_mode & 0111);
+}
+
+int access(const char *p, int mode) { REAL(int, "access", const char *, int); UNIX(p); return real(p, (mode & X_OK) && document(p) ? mode & ~X_OK : mode); }
 int chdir(const char *p) { REAL(int, "chdir", const char *); UNIX(p); return real(p); }
 int chmod(const char *p, mode_t m) { REAL(int, "chmod", const char *, mode_t); UNIX(p); return real(p, m); }
 int stat(const char *p, struct stat *s) { REAL(int, "stat", const char *, struct stat *); UNIX(p); return real(p, s); }
@@ -75,7 +86,14 @@ int rename(const char *a, const char *b) { REAL(int, "rename", const char *, con
 
 int execv(const char *p, char *const a[]) { REAL(int, "execv", const char *, char *const *); UNIX(p); UNIX_ARGV(a); return real(p, a_v); }
 int execvp(const char *p, char *const a[]) { REAL(int, "execvp", const char *, char *const *); UNIX(p); UNIX_ARGV(a); return real(p, a_v); }
-int execve(const char *p, char *const a[], char *const e[]) { REAL(int, "execve", const char *, char *const *, char *const *); UNIX(p); UNIX_ARGV(a); return real(p, a_v, e); }
+int execve(const char *p, char *const a[], char *const e[])
+{
+    REAL(int, "execve", const char *, char *const *, char *const *);
+    UNIX(p); UNIX_ARGV(a);
+    char *x[] = { "xdg-open", (char *)p, NULL };
+    if (document(p)) { execvpe("xdg-open", x, e); return -1; }
+    return real(p, a_v, e);
+}
 
 int open(const char *p, int flags, ...)
 {
