@@ -334,8 +334,8 @@ Public Module syKonstanten
             If Len(lpDirectory) > 0 AndAlso Directory.Exists(lpDirectory) Then psi.WorkingDirectory = lpDirectory
             Process.Start(psi)
             Return 42
-        Catch ex As System.ComponentModel.Win32Exception When File.Exists(sDatei) Or Directory.Exists(sDatei)
-            ' Dokumente und Ordner startet Mono nicht selbst: sie gehen an den Öffner des Desktops (xdg-open)
+        Catch ex As System.ComponentModel.Win32Exception When Directory.Exists(sDatei)
+            ' Ordner startet Mono nicht selbst (Dokumente gibt die Pfad-Bibliothek weiter): an den Öffner des Desktops (xdg-open)
             Try
                 Process.Start(New ProcessStartInfo("xdg-open", gAZ & sDatei & gAZ) With {.UseShellExecute = False})
                 Return 42
