@@ -17,7 +17,11 @@ Public Class OptionenTests
     <Fact>
     Public Sub Programmoptionen_ÖffnenUndSpeichernOhneÄnderung()
         Dim vorher As Object = Maske.Wert("SELECT CTPtxt4 FROM CODE_POS WHERE CTPcodename = '*PAR' AND CTPindex = 'SY3'")
-        Dim km6 As Object = Maske.Wert("SELECT CTPtxt3 FROM CODE_POS WHERE CTPcodename = '*PAR' AND CTPindex = 'KM6'")
+        ' KM5 x3 "J", KM6 x3 "N" (wie ausgeliefert); danach wieder wie vorher
+        Const sKM As String = " CODE_POS WHERE CTPcodename = '*PAR' AND CTPindex = ?"
+        Dim km As Object() = {Maske.Wert("SELECT CTPtxt3 FROM" & sKM, "KM5"), Maske.Wert("SELECT CTPtxt3 FROM" & sKM, "KM6")}
+        Maske.Ausführen("UPDATE CODE_POS SET CTPtxt3 = ? WHERE CTPcodename = '*PAR' AND CTPindex = ?", "J", "KM5")
+        Maske.Ausführen("UPDATE CODE_POS SET CTPtxt3 = ? WHERE CTPcodename = '*PAR' AND CTPindex = ?", "N", "KM6")
         gCmdRC = ""
         Dim po As New GUI.Programmoptionen
         Dim m = Maske.Meldungen(Sub()
@@ -29,8 +33,10 @@ Public Class OptionenTests
         Maske.Keine(m)
         Assert.Equal("ok", gCmdRC)
         Assert.Equal(vorher, Maske.Wert("SELECT CTPtxt4 FROM CODE_POS WHERE CTPcodename = '*PAR' AND CTPindex = 'SY3'"))
-        ' KM6 x3 behält seinen Wert (die ausgelieferte Datenbank hat KM5 x3 "J", KM6 x3 "N")
-        Assert.Equal(km6, Maske.Wert("SELECT CTPtxt3 FROM CODE_POS WHERE CTPcodename = '*PAR' AND CTPindex = 'KM6'"))
+        ' KM6 x3 behält seinen Wert
+        Assert.Equal("N", Maske.Wert("SELECT CTPtxt3 FROM" & sKM, "KM6"))
+        Maske.Ausführen("UPDATE CODE_POS SET CTPtxt3 = ? WHERE CTPcodename = '*PAR' AND CTPindex = ?", km(0), "KM5")
+        Maske.Ausführen("UPDATE CODE_POS SET CTPtxt3 = ? WHERE CTPcodename = '*PAR' AND CTPindex = ?", km(1), "KM6")
         Assert.Equal("DejaVu Sans", GBO.Programmoptionen.PARSY2.x3)
     End Sub
 
