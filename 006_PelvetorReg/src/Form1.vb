@@ -40,6 +40,8 @@ Public Class Form1
             Dim key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Pelvetor\OutlookAddIn")
             ' The text is stored as a string value, whatever it holds.
             key.SetValue("Active", Active.Text)
+            ' Close writes the key at once; Mono would write it seconds later, after an Abbrechen.
+            key.Close()
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.OkOnly, "Error: Write registry ...")
             ' Stops at the first failed write. Values written before it stay changed, and later
@@ -50,6 +52,7 @@ Public Class Form1
         Try
             Dim key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Pelvetor\OutlookAddIn")
             key.SetValue("PathDB", PathDB.Text)
+            key.Close()
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.OkOnly, "Error: Write registry ...")
             Exit Sub
@@ -58,6 +61,7 @@ Public Class Form1
         Try
             Dim key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Pelvetor\OutlookAddIn")
             key.SetValue("PathPGM", PathPGM.Text)
+            key.Close()
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.OkOnly, "Error: Write registry ...")
             Exit Sub

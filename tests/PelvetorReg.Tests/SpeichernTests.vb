@@ -3,7 +3,7 @@ Imports Xunit
 
 ''' <summary>
 ''' PelvetorReg auf einem Rechner, auf dem der Schlüssel des Add-ins noch fehlt: "Speichern" legt
-''' ihn an und schreibt die eingegebenen Werte. Der Schlüssel des Benutzers wird vorher gesichert
+''' ihn an und schreibt die eingegebenen Werte sofort. Der Schlüssel des Benutzers wird vorher gesichert
 ''' und danach zurückgeschrieben (Mono hält HKCU unter ~/.mono/registry).
 ''' </summary>
 Public Class SpeichernTests
@@ -44,6 +44,9 @@ Public Class SpeichernTests
             End Using
 
             Assert.Equal({"Registry-Werte erfolgreich geändert"}, meldungen)
+            ' sofort in die Datei geschrieben, nicht erst Sekunden später: ein Abbrechen beendet den Prozess
+            Dim datei = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), ".mono/registry/CurrentUser/software/pelvetor/outlookaddin/values.xml")
+            Assert.Contains("C:\Pelvetor\AddIn\", IO.File.ReadAllText(datei))
             k = Registry.CurrentUser.OpenSubKey(Schlüssel)
             Assert.Equal("1", k.GetValue("Active"))
             Assert.Equal("C:\Pelvetor", k.GetValue("PathDB"))
