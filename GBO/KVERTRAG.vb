@@ -70,7 +70,7 @@ Public Class KVERTRAG
     Public Property KVKTHdatvertrag As Date
     Public Property KVKTHeigenmittel As Decimal
     Public Property KVKTHeigenmittelRE As Decimal
-    Public Property KVKTHfinanzierung As String = ""
+    Public Property KVKTHfinanzierung As String = "0"
     Public Property KVKthiban As String = ""
     Public Property KVKthkonto As String = ""
     Public Property KVKthkontobez As String = ""

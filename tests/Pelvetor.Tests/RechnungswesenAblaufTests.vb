@@ -81,6 +81,24 @@ Public Class RechnungswesenAblaufTests
     End Sub
 
     <Fact>
+    Public Sub Treuhänder_KaufvertragDesHauptprogramms_OhneFinanzierungGespeichert()
+        ' angelegt wie in KVERTRAG_NEW (Hauptprogramm), ohne Finanzierung
+        Dim neu As New GBO.KVERTRAG With {.KVKvertragsnr = NR, .KVKprojektnr = NR, .KVKadnr = 1, .KVKvertragsart = "I15", .KVKsteuertyp = "1", .KVKwbf = "N", .KVKchkbefr = "N",
+            .KVKgarantie = "N", .KVKgueterstand = "I15", .KVKfreikonv = "0", .KVKverkaeufer = "I15", .KVKkonto = "200001"}
+        Assert.True(neu.Insert_KVERTRAG(neu))
+        gTHpgm = True
+        Dim mMeldungen As New List(Of String)
+        Using t As New Meldungen(mMeldungen), dtl As New GUI.KVERTRAG_DTL, frm As New Form
+            dtl.KVERTRAG_DTL_show(Nothing, New GUI.KVERTRAG_Args(New GBO.KVERTRAG().Read_KVERTRAG(NR)))
+            frm.Controls.Add(dtl)
+            frm.Show()
+            Feld(Of Button)(dtl, "cmdOK").PerformClick()
+        End Using
+        Assert.Empty(mMeldungen)
+        Assert.Equal("0", New GBO.KVERTRAG().Read_KVERTRAG(NR).KVKTHfinanzierung)
+    End Sub
+
+    <Fact>
     Public Sub Stapelübergabe_AusgangsrechnungenDesMandanten_WerdenGeprüft()
         Sql("INSERT INTO AR (ARKarechnungsnr, ARKprojektnr, ARKbelegnummer, ARKdatum) VALUES (?, ?, 'AR-I15', ?)", NR, NR, Today)
         Sql("INSERT INTO FIBU (FIBkzEA, FIBgebucht, FIBprojektnr, FIBarechnungsnr) VALUES ('A', '1', ?, ?)", NR, NR)
