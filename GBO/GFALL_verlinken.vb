@@ -4,7 +4,7 @@ Imports VELLENIA.syKonstanten
 
 ''' <summary>
 ''' Legt zu einem Vorgang des Programms (Rechnung, Vertrag, Nachtrag, Reservierung, Mangel, ...)
-''' einen Geschäftsfall "aus Anwendung" an (GFgfvorlagenr -1, Status "PGM"): mit Empfängern und
+''' einen Geschäftsfall "aus Anwendung" an (GFgfvorlagenr -1, fertig, Status ""): mit Empfängern und
 ''' einem Dokument in der Ablage, das aus einer Vorlage (DOKVL des Projekts oder Datei unter
 ''' gDokPath) kopiert wird oder schon abgelegt ist. aaGfnummer 0 heißt: nichts angelegt.
 ''' </summary>
@@ -121,7 +121,7 @@ Public Class GFALL_verlinken
         Dim gf As Long = If(nGfnummer > 0, nGfnummer, A_BO.GetNewRecordID("GF"))
         Try
             Dim g As New GFALL With {.GFgfnummer = gf, .GFprojektnr = nProjektnr, .GFbezeichnung = Left(nTitel, 100), .GFdatum = Now,
-                                     .GFstatus = "PGM", .GFgfvorlagenr = -1, .GFkategorie = "0", .GFklasse = "0", .GFsortierung = "0",
+                                     .GFstatus = "", .GFgfvorlagenr = -1, .GFkategorie = "0", .GFklasse = "0", .GFsortierung = "0",
                                      .GFvertraulich = "0", .GFAart = "D", .GFAjournal = True}
             g = nBezug(g)
 

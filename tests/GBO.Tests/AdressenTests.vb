@@ -333,7 +333,7 @@ Public Class AdressenTests
             Dim g As GFALL = New GFALL().Read_GFALL(gf.aaGfnummer)
             Assert.Equal("Reservierung", g.GFbezeichnung)
             Assert.Equal(-1L, g.GFgfvorlagenr)
-            Assert.Equal("PGM", g.GFstatus)
+            Assert.Equal("", g.GFstatus)
             Assert.Equal(gf.aaStoreid, g.GFAstoreid)
             Assert.Equal("docx", New MIVILOR().Read_MIVILOR(gf.aaStoreid).STfiletype)
             Assert.Equal(2L, Zahl("SELECT COUNT(*) FROM GFALL_VTL WHERE GFVgfnummer = " & gf.aaGfnummer & " AND GFVkopie = 0"))

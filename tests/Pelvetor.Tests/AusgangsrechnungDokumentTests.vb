@@ -57,4 +57,35 @@ Public Class AusgangsrechnungDokumentTests
         Assert.Equal({"Rechnungen freigeben: 1 Rechnungen freigegeben"}, m)
         Assert.Equal("1", Maske.Wert("SELECT ARKbuchkz FROM AR WHERE ARKarechnungsnr = ?", ar.ARKarechnungsnr))
     End Sub
+
+    <Fact>
+    Public Sub Rechnungsdokument_GeschäftsfallBleibtNachÄndernUndAbbrechen()
+        Dim ar As New GBO.AR With {.ARKarechnungsnr = GBO.A_BO.GetNewRecordID("AR"), .ARKprojektnr = PJ, .ARKadnr = PJ, .ARKrekreis = "0", .ARKrechart = "X",
+                                   .ARKvertragsart = "R", .ARKdatum = Today, .ARKbenutzerfuer = gWinUser, .ARKuser = gWinUser, .ARKbereich = "0"}
+        Assert.True(ar.Insert_AR(ar))
+        Maske.Ausführen("INSERT INTO AR_TXT (ARTarechnungsnr, ARTarechnungspos, ARTbetrag, ARTmwst, ARTtext) VALUES (?, 1, 100, '20', 'Planungsleistung')", ar.ARKarechnungsnr)
+        Dim dtl As New GUI.AR_DTL_direkt
+        Maske.Keine(Maske.Meldungen(Sub()
+                                        Using frm = Maske.Fenster(dtl)
+                                            dtl.AR_DTL_direkt_show("", New GUI.AR_Args(ar.Read_AR(ar.ARKarechnungsnr)))
+                                            Maske.Tippen(dtl, "txtARKbelegnummer", "RE-24")
+                                            Maske.Klicken(dtl, "cmdAR")
+                                        End Using
+                                    End Sub))
+        ar = ar.Read_AR(ar.ARKarechnungsnr)
+        Dim datei As String = gFilePath & New GBO.MIVILOR().Read_MIVILOR(ar.ARKstoreid).STfilename
+        Try
+            ' wie die Geschäftsfallliste mit "Ändern" den Fall zeigt, verlassen mit "Abbrechen"
+            Dim gf As New GUI.GFALL_DTL
+            Maske.Keine(Maske.Meldungen(Sub()
+                                            gf.GFALL_DTL_show("", New GUI.GFALL_Args(New GBO.GFALL().Read_GFALL(ar.ARKgfnummer)), True)
+                                            Using frm = Maske.Fenster(gf, "   Ändern")
+                                                Maske.Klicken(gf, "cmdExit")
+                                            End Using
+                                        End Sub))
+            Assert.Equal(1L, CLng(Maske.Wert("SELECT COUNT(*) FROM GFALL JOIN GFALL_AKT ON GFAgfnummer = GFgfnummer JOIN MIVILOR ON STstoreid = GFAstoreid WHERE GFgfnummer = ?", ar.ARKgfnummer)))
+        Finally
+            IO.File.Delete(datei)
+        End Try
+    End Sub
 End Class
