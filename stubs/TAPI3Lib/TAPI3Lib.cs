@@ -1,8 +1,15 @@
-// Stands in for the TAPI3 telephony interop (tapi3.dll) as on a machine with no telephone line:
-// Initialize and Shutdown work, the address list is empty, so no call can be made or reported.
+// Stands in for the TAPI3 telephony interop (tapi3.dll) and the telephone system behind it. Each folder under
+// PELVETOR_TAPI_DIR (default: temp/pelvetor-tapi) is a line, named as the folder (the extension, e.g. "21").
+// A call arrives on a line registered for call notifications when a text file *.call is put into its folder:
+// line 1 the caller's number, line 2 the caller's name, line 3 the called number; the file is taken away and
+// Event raises TE_CALLNOTIFICATION. A call made on a line (CreateCall, Connect) writes the dialled number into
+// a file dialled-<time>.dial in its folder and is listed by EnumerateCalls until Disconnect.
 using System;
 using System.Collections;
 using System.Collections.Generic;
+using System.IO;
+using System.Linq;
+using System.Threading;
 
 namespace TAPI3Lib
 {
@@ -93,25 +100,32 @@ namespace TAPI3Lib
         private bool initialized;
         private int nextCookie;
         private readonly List<ITAddress> addresses = new List<ITAddress>();
+        private readonly Dictionary<Line, CALL_NOTIFICATION_EVENT> registered = new Dictionary<Line, CALL_NOTIFICATION_EVENT>();
+        private volatile Thread watcher;
 
-        // Raised for call notifications on a line; with no line it never fires.
-#pragma warning disable CS0067
         public event ITTAPIEventNotification_EventEventHandler Event;
-#pragma warning restore CS0067
 
         public int EventFilter { get; set; }
 
+        /// <summary>Finds the lines: the folders under PELVETOR_TAPI_DIR.</summary>
         public void Initialize()
         {
+            var d = Environment.GetEnvironmentVariable("PELVETOR_TAPI_DIR");
+            if (string.IsNullOrEmpty(d)) d = Path.Combine(Path.GetTempPath(), "pelvetor-tapi");
+            Directory.CreateDirectory(d);
+            addresses.Clear();
+            foreach (var f in Directory.GetDirectories(d).OrderBy(f => f, StringComparer.Ordinal))
+                addresses.Add(new Line(f));
             initialized = true;
         }
 
         public void Shutdown()
         {
             initialized = false;
+            lock (registered) registered.Clear();
+            watcher = null;
         }
 
-        /// <summary>The telephony lines of this machine: none.</summary>
         public ITCollection Addresses
         {
             get
@@ -121,12 +135,48 @@ namespace TAPI3Lib
             }
         }
 
+        /// <summary>From now on a call arriving on the line is reported (a monitor sees it as CNE_MONITOR).</summary>
         public int RegisterCallNotifications(ITAddress pAddress, bool fMonitor, bool fOwner, int lMediaTypes, int lCallbackInstance)
         {
             CheckInitialized();
             if (pAddress == null || !addresses.Contains(pAddress))
                 throw new ArgumentException("The address is not a line of this TAPI object.", nameof(pAddress));
+            lock (registered) registered[(Line)pAddress] = fMonitor ? CALL_NOTIFICATION_EVENT.CNE_MONITOR : CALL_NOTIFICATION_EVENT.CNE_OWNER;
+            if (watcher == null)
+            {
+                watcher = new Thread(Watch) { IsBackground = true, Name = "TAPI" };
+                watcher.Start();
+            }
             return ++nextCookie;
+        }
+
+        // Looks into the registered lines' folders for arriving calls until Shutdown.
+        private void Watch()
+        {
+            var self = Thread.CurrentThread;
+            while (watcher == self)
+            {
+                KeyValuePair<Line, CALL_NOTIFICATION_EVENT>[] lines;
+                lock (registered) lines = registered.ToArray();
+                // the oldest call of each line: calls arrive one after the other
+                foreach (var l in lines)
+                {
+                    var f = NextCall(l.Key.Folder);
+                    if (f == null) continue;
+                    string[] s;
+                    try { s = File.ReadAllLines(f); File.Delete(f); }
+                    catch (IOException) { continue; }
+                    if ((EventFilter & (int)TAPI_EVENT.TE_CALLNOTIFICATION) != 0 && watcher == self)
+                        Event?.Invoke(TAPI_EVENT.TE_CALLNOTIFICATION, new CallNotification(l.Value, new Call(l.Key, s)));
+                }
+                Thread.Sleep(200);
+            }
+        }
+
+        private static string NextCall(string folder)
+        {
+            try { return Directory.GetFiles(folder, "*.call").OrderBy(f => File.GetLastWriteTimeUtc(f)).ThenBy(f => f, StringComparer.Ordinal).FirstOrDefault(); }
+            catch (IOException) { return null; }
         }
 
         private void CheckInitialized()
@@ -142,6 +192,66 @@ namespace TAPI3Lib
             // TAPI collections count from 1.
             public object this[int Index] => items[Index - 1];
             public IEnumerator GetEnumerator() => items.GetEnumerator();
+        }
+
+        /// <summary>A line: its folder, and the calls made on it.</summary>
+        private sealed class Line : ITAddress, ITMediaSupport
+        {
+            public readonly string Folder;
+            public readonly List<Call> Calls = new List<Call>();
+            public Line(string folder) { Folder = folder; }
+            public string AddressName => Path.GetFileName(Folder);
+            // TAPIMEDIATYPE_AUDIO
+            public int MediaTypes => 8;
+            public ITBasicCallControl CreateCall(string pDestAddress, int lAddressType, int lMediaTypes) =>
+                new Call(this, new[] { "", "", pDestAddress });
+            public IEnumCall EnumerateCalls { get { lock (Calls) return new CallEnum(Calls.ToArray()); } }
+        }
+
+        /// <summary>A call: caller's number, caller's name, called number.</summary>
+        private sealed class Call : ITCallInfo, ITBasicCallControl
+        {
+            private readonly Line line;
+            private readonly string[] info;
+            public Call(Line line, string[] info) { this.line = line; this.info = info; }
+
+            public string get_CallInfoString(CALLINFO_STRING CallInfoString)
+            {
+                int i = CallInfoString == CALLINFO_STRING.CIS_CALLERIDNUMBER ? 0 : CallInfoString == CALLINFO_STRING.CIS_CALLERIDNAME ? 1
+                    : CallInfoString == CALLINFO_STRING.CIS_CALLEDIDNUMBER ? 2 : -1;
+                return i >= 0 && i < info.Length ? info[i].Trim() : "";
+            }
+
+            public void ReleaseUserUserInfo() { }
+
+            // The telephone system places the call: the number dialled appears in the line's folder.
+            public void Connect(bool fSync)
+            {
+                File.WriteAllText(Path.Combine(line.Folder, "dialled-" + DateTime.Now.ToString("yyyyMMdd-HHmmss-fff") + ".dial"), info[2] + Environment.NewLine);
+                lock (line.Calls) line.Calls.Add(this);
+            }
+
+            public void Disconnect(DISCONNECT_CODE code) { lock (line.Calls) line.Calls.Remove(this); }
+        }
+
+        private sealed class CallEnum : IEnumCall
+        {
+            private readonly Call[] calls;
+            private int next;
+            public CallEnum(Call[] calls) { this.calls = calls; }
+
+            public void Next(uint celt, out ITCallInfo ppElements, ref uint pceltFetched)
+            {
+                ppElements = next < calls.Length && celt > 0 ? calls[next++] : null;
+                pceltFetched = ppElements == null ? 0u : 1u;
+            }
+        }
+
+        private sealed class CallNotification : ITCallNotificationEvent
+        {
+            public CallNotification(CALL_NOTIFICATION_EVENT e, ITCallInfo call) { Event = e; Call = call; }
+            public CALL_NOTIFICATION_EVENT Event { get; }
+            public ITCallInfo Call { get; }
         }
     }
 

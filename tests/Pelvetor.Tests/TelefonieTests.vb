@@ -1,0 +1,49 @@
+Imports Xunit
+Imports VELLENIA.syKonstanten
+
+''' <summary>
+''' Ein Anruf auf der Leitung des Benutzers (VBTAPI, wie Pelvetor sie ohne Telefonmonitor öffnet; die
+''' Leitung ist ein Ordner unter PELVETOR_TAPI_DIR, der Anruf eine Datei *.call darin) findet die
+''' Adresse des Anrufers: sie steht in der Anrufliste, der Anruf im Protokoll (PGMLOG "TAPI").
+''' </summary>
+<Collection("Datenbank")>
+Public Class TelefonieTests
+
+    Public Sub New()
+        Maske.Anmelden()
+    End Sub
+
+    <Fact>
+    Public Sub Anruf_FindetDieAdresseDesAnrufers()
+        Const sLog As String = "<  0316987654 --> 21"
+        Dim tapi As String = IO.Path.Combine(Maske.Ordner, "tapi")
+        IO.Directory.CreateDirectory(IO.Path.Combine(tapi, "21"))
+        Environment.SetEnvironmentVariable("PELVETOR_TAPI_DIR", tapi)
+        Maske.Ausführen("DELETE FROM PGMLOG WHERE LOGentry = ?", sLog)
+        Dim adr As New GBO.ADRESSE With {.ADadnr = GBO.A_BO.GetNewRecordID("AD"), .ADsube = "ANRUFTEST", .ADznf1 = "Anruftest", .ADtelf = "0316 987654"}
+        adr.Insert_ADRESSE(adr)
+        Dim min As String = gTAPImin
+        gTAPImin = "K"   ' kein Anruffenster (ShowDialog)
+        Dim t As New GUI.VBTAPI("21")
+        Try
+            Assert.True(t.Active)
+            IO.File.WriteAllLines(IO.Path.Combine(tapi, "21", "1.call"), {"0316987654", "", "21"})
+            Dim liste = CType(GetType(GUI.VBTAPI).GetProperty("ContextMenu1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(t), ContextMenu)
+            Dim bis As Date = Now.AddSeconds(30)
+            While liste.MenuItems.Count = 0 AndAlso Now < bis
+                Application.DoEvents()
+                Threading.Thread.Sleep(100)
+            End While
+            Assert.EndsWith(" - ANRUFTEST [0316987654]", Assert.Single(liste.MenuItems.Cast(Of MenuItem)).Text)
+            Assert.Equal(1, CInt(Maske.Wert("SELECT COUNT(*) FROM PGMLOG WHERE LOGfunction = 'TAPI' AND LOGentry = ?", sLog)))
+        Finally
+            t.Closedown()
+            gTAPImin = min
+            Environment.SetEnvironmentVariable("PELVETOR_TAPI_DIR", Nothing)
+            IO.Directory.Delete(tapi, True)
+            Maske.Ausführen("DELETE FROM PGMLOG WHERE LOGentry = ?", sLog)
+            Maske.Ausführen("DELETE FROM AD_CI WHERE ACIadnr = ?", adr.ADadnr)
+            Maske.Ausführen("DELETE FROM ADRESSE WHERE ADadnr = ?", adr.ADadnr)
+        End Try
+    End Sub
+End Class
