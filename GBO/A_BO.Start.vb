@@ -329,7 +329,7 @@ Partial Public Class A_BO
 
     ''' <summary>
     ''' Lädt den angemeldeten Benutzer (gWinUser) nach gUSR und seine Einstellungen nach gUSO und
-    ''' übernimmt Land, PDF-Drucker, Outlook-Wiedervorlage und Mail-Betreff in die globalen Werte.
+    ''' übernimmt Land, PDF-Drucker, Outlook-Wiedervorlage, Mail-Betreff und das Anruffenster in die globalen Werte.
     ''' </summary>
     Public Shared Sub InitAppUser(ByVal nProgramm As String)
         Dim b As BENUTZER = New BENUTZER().Read_BENUTZER(gWinUser)
@@ -348,6 +348,8 @@ Partial Public Class A_BO
         gUSRpdf = b.USRpdf
         gWVOutlook = b.USRwvoutlook
         If b.USRmailsubject <> "" Then gMailsubject = b.USRmailsubject
+        gTAPIunknownMsg = (o.USOtap2 = "J")
+        If o.USOtap3 <> "" Then gTAPImin = o.USOtap3
     End Sub
 
     ''' <summary>

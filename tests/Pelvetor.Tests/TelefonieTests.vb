@@ -4,7 +4,8 @@ Imports VELLENIA.syKonstanten
 ''' <summary>
 ''' Ein Anruf auf der Leitung des Benutzers (VBTAPI, wie Pelvetor sie ohne Telefonmonitor öffnet; die
 ''' Leitung ist ein Ordner unter PELVETOR_TAPI_DIR, der Anruf eine Datei *.call darin) findet die
-''' Adresse des Anrufers: sie steht in der Anrufliste, der Anruf im Protokoll (PGMLOG "TAPI").
+''' Adresse des Anrufers: sie steht in der Anrufliste, der Anruf im Protokoll (PGMLOG "TAPI"). Ein
+''' unbekannter Anrufer kommt in die Liste, wenn der Benutzer es eingestellt hat (BENUTZER_OPT USOtap2).
 ''' </summary>
 <Collection("Datenbank")>
 Public Class TelefonieTests
@@ -23,27 +24,35 @@ Public Class TelefonieTests
         Dim adr As New GBO.ADRESSE With {.ADadnr = GBO.A_BO.GetNewRecordID("AD"), .ADsube = "ANRUFTEST", .ADznf1 = "Anruftest", .ADtelf = "0316 987654"}
         adr.Insert_ADRESSE(adr)
         Dim min As String = gTAPImin
-        gTAPImin = "K"   ' kein Anruffenster (ShowDialog)
+        ' unbekannte Anrufe anzeigen, kein Anruffenster (ShowDialog)
+        Maske.Ausführen("UPDATE BENUTZER_OPT SET USOtap2 = 'J', USOtap3 = 'K' WHERE USObenutzer = ?", gWinUser)
+        GBO.A_BO.InitAppUser("")
         Dim t As New GUI.VBTAPI("21")
         Try
             Assert.True(t.Active)
             IO.File.WriteAllLines(IO.Path.Combine(tapi, "21", "1.call"), {"0316987654", "", "21"})
+            IO.File.WriteAllLines(IO.Path.Combine(tapi, "21", "2.call"), {"0999111222", "", "21"})
             Dim liste = CType(GetType(GUI.VBTAPI).GetProperty("ContextMenu1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(t), ContextMenu)
             Dim bis As Date = Now.AddSeconds(30)
-            While liste.MenuItems.Count = 0 AndAlso Now < bis
+            While liste.MenuItems.Count < 2 AndAlso Now < bis
                 Application.DoEvents()
                 Threading.Thread.Sleep(100)
             End While
-            Assert.EndsWith(" - ANRUFTEST [0316987654]", Assert.Single(liste.MenuItems.Cast(Of MenuItem)).Text)
+            Dim texte = liste.MenuItems.Cast(Of MenuItem).Select(Function(m) m.Text.Substring(m.Text.IndexOf(" - "))).ToList
+            Assert.Contains(" - ANRUFTEST [0316987654]", texte)
+            Assert.Contains(" - Unbekannt [0999111222]", texte)
             Assert.Equal(1, CInt(Maske.Wert("SELECT COUNT(*) FROM PGMLOG WHERE LOGfunction = 'TAPI' AND LOGentry = ?", sLog)))
         Finally
             t.Closedown()
+            Maske.Ausführen("UPDATE BENUTZER_OPT SET USOtap2 = 'N', USOtap3 = 'N' WHERE USObenutzer = ?", gWinUser)
+            GBO.A_BO.InitAppUser("")
             gTAPImin = min
             Environment.SetEnvironmentVariable("PELVETOR_TAPI_DIR", Nothing)
             IO.Directory.Delete(tapi, True)
             Maske.Ausführen("DELETE FROM PGMLOG WHERE LOGentry = ?", sLog)
             Maske.Ausführen("DELETE FROM AD_CI WHERE ACIadnr = ?", adr.ADadnr)
             Maske.Ausführen("DELETE FROM ADRESSE WHERE ADadnr = ?", adr.ADadnr)
+            Maske.Ausführen("DELETE FROM PGMLOG WHERE LOGentry LIKE '<  0999111222%'")
         End Try
     End Sub
 End Class
