@@ -22,7 +22,7 @@ Public Class GFALL_verlinken
 
     ''' <summary>
     ''' Dokument aus Vorlage: nVorlage ist ein Dateiname (unter gDokPath) oder die laufende Nummer
-    ''' einer DOKVL-Vorlage; sonst gilt die Vorlage des Projekts für den Bereich nArt.
+    ''' einer DOKVL-Vorlage; sonst gilt die Vorlage des Projekts für den Bereich nArt (Bereich).
     ''' </summary>
     Public Sub New(ByVal nArt As String, ByVal nProjektnr As Long, ByVal nAdnr As Long, ByVal nAdnr2 As Long, ByVal nVertragsnr As Long, ByVal nVorlage As Object)
         Dim titel As String = ""
@@ -86,7 +86,7 @@ Public Class GFALL_verlinken
             datei = s
             nTitel = Path.GetFileNameWithoutExtension(s.Replace("\", "/"))
         Else
-            Dim d As DOKVL = New DOKVL().Read_DOKVL_Bereich(nProjektnr, nArt)
+            Dim d As DOKVL = New DOKVL().Read_DOKVL_Bereich(nProjektnr, Bereich(nArt))
             If d Is Nothing AndAlso IsNumeric(s) AndAlso CLng(s) > 0 Then d = New DOKVL().Read_DOKVL(nProjektnr, CLng(s))
             If d IsNot Nothing Then
                 datei = d.DVLfile
@@ -103,6 +103,26 @@ Public Class GFALL_verlinken
             Return ""
         End If
         Return datei
+    End Function
+
+    ''' <summary>
+    ''' Der Vorlagenbereich des Projekts zum Abruftyp einer Rechnung, nach ihrer Belegart: Anzahlung RE0,
+    ''' Zahlungsanforderung RE1, Rechnungsbeleg RE2, Mehrpreise RE3, Gebühren-, Teil-, Schlussrechnung
+    ''' RZ1..RZ3, Teil-/Schlussrechnung (GU) RE5/RE6; jede andere Art ist selbst der Bereich.
+    ''' </summary>
+    Protected Shared Function Bereich(ByVal nArt As String) As String
+        Select Case nArt
+            Case "AZ", "AG" : Return "RE0"
+            Case "ZA", "ZAn", "ZAb", "ZAs" : Return "RE1"
+            Case "IR" : Return "RE2"
+            Case "MP" : Return "RE3"
+            Case "GR" : Return "RZ1"
+            Case "TRV" : Return "RZ2"
+            Case "SRV" : Return "RZ3"
+            Case "TR", "TRE" : Return "RE5"
+            Case "SR" : Return "RE6"
+        End Select
+        Return nArt
     End Function
 
     Protected Shared Function Ablagetitel(ByVal nStoreid As Long, ByVal nErsatz As String) As String

@@ -3,7 +3,8 @@ Imports VELLENIA.syKonstanten
 
 ''' <summary>
 ''' Eine Sofortrechnung an Frau Lang bekommt mit "Rechnung" ihr Dokument aus der Vorlage der Firma
-''' (VORLAGEN RE8) und wird danach in der Freigabeliste (AR_LST_FIBU) freigegeben.
+''' (VORLAGEN RE8) und wird danach in der Freigabeliste (AR_LST_FIBU) freigegeben; ein Rechnungsabruf
+''' (AR_NEW) bekommt sein Dokument aus der Vorlage des Projekts für seine Belegart.
 ''' </summary>
 <Collection("Datenbank")>
 Public Class AusgangsrechnungDokumentTests
@@ -21,7 +22,7 @@ Public Class AusgangsrechnungDokumentTests
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each s As String In {"MIVILOR WHERE STstoreid IN (SELECT ARKstoreid FROM AR WHERE ARKprojektnr = ?)", "AR_TXT WHERE ARTarechnungsnr IN (SELECT ARKarechnungsnr FROM AR WHERE ARKprojektnr = ?)",
                                  "GFALL_AKT WHERE GFAgfnummer IN (SELECT GFgfnummer FROM GFALL WHERE GFprojektnr = ?)", "GFALL_VTL WHERE GFVprojektnr = ?", "GFALL WHERE GFprojektnr = ?",
-                                 "AR WHERE ARKprojektnr = ?", "PROJEKT WHERE PJprojektnr = ?", "ADRESSE WHERE ADadnr = ?"}
+                                 "AR WHERE ARKprojektnr = ?", "KVERTRAG WHERE KVKprojektnr = ?", "DOKVL WHERE DVLprojektnr = ?", "PROJEKT WHERE PJprojektnr = ?", "ADRESSE WHERE ADadnr = ?"}
             Maske.Ausführen("DELETE FROM " & s, PJ)
         Next
     End Sub
@@ -84,6 +85,31 @@ Public Class AusgangsrechnungDokumentTests
                                             End Using
                                         End Sub))
             Assert.Equal(1L, CLng(Maske.Wert("SELECT COUNT(*) FROM GFALL JOIN GFALL_AKT ON GFAgfnummer = GFgfnummer JOIN MIVILOR ON STstoreid = GFAstoreid WHERE GFgfnummer = ?", ar.ARKgfnummer)))
+        Finally
+            IO.File.Delete(datei)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Rechnungsabruf_Anzahlung_BekommtDieVorlageDesProjekts()
+        ' die Vorlage, wie der Benutzer sie im Projekt unter Dokumentvorlagen als "Anzahlung" einträgt
+        Maske.Ausführen("INSERT INTO DOKVL (DVLprojektnr, DVLlfdnr, DVLbereich, DVLbezeichnung, DVLfile) VALUES (?, 1, 'RE0', 'Anzahlung', 'Rechnung.docx')", PJ)
+        Maske.Ausführen("INSERT INTO KVERTRAG (KVKvertragsnr, KVKprojektnr, KVKadnr, KVKvertragsart, KVKsteuertyp) VALUES (?, ?, ?, '1', '1')", PJ, PJ, PJ)
+        Dim dtl As New GUI.AR_NEW
+        Dim m = Maske.Meldungen(Sub()
+                                    dtl.AR_NEW_show("", New GUI.AR_Args(New GBO.AR), PJ, PJ)
+                                    Using frm = Maske.Fenster(dtl, "   Neuanlage")
+                                        Maske.Tippen(dtl, "txtXXXabruftyp", "Anzahlung")
+                                        Maske.Tippen(dtl, "txtARKbrutto", 1000D)
+                                        Maske.Tippen(dtl, "txtCopies", -1)
+                                        Maske.Klicken(dtl, "cmdOK")
+                                    End Using
+                                End Sub)
+        Assert.Equal({"Rechnungsdruck: Rechnung wurde erstellt"}, m)
+        Dim st As Long = CLng(Maske.Wert("SELECT ARKstoreid FROM AR WHERE ARKprojektnr = ?", PJ))
+        Dim datei As String = gFilePath & New GBO.MIVILOR().Read_MIVILOR(st).STfilename
+        Try
+            Assert.Contains("Sehr geehrte Frau Lang,", IO.File.ReadAllText(datei))
         Finally
             IO.File.Delete(datei)
         End Try
