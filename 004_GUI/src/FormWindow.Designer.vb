@@ -5,13 +5,25 @@ Partial Class FormWindow
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
             ' Die Masken schließen ihr Fenster mit Dispose. Unter Mono gibt ShowDialog die Fenster, die es gesperrt hat,
-            ' erst in OnFormClosed wieder frei, das es für einen verworfenen Dialog nicht aufruft.
-            If Me.Modal Then Me.OnFormClosed(New FormClosedEventArgs(CloseReason.None))
+            ' erst in OnFormClosed wieder frei, das es für einen verworfenen Dialog nicht aufruft; und ein verworfener Dialog
+            ' beendet seine Schleife nicht und bleibt Hauptfenster des Threads (Aufklappmenüs und das WM_QUIT von Programm
+            ' beenden gehen an ihn). Er wird daher nur verborgen und verworfen, wenn ShowDialog danach sein Fenster zerstört.
+            If Me.Modal Then
+                Me.OnFormClosed(New FormClosedEventArgs(CloseReason.None))
+                Me.Hide()
+                bVerwerfen = True
+                Exit Sub
+            End If
             If Not (components Is Nothing) Then
                 components.Dispose()
             End If
         End If
         MyBase.Dispose(disposing)
+    End Sub
+    Private bVerwerfen As Boolean
+    Protected Overrides Sub DestroyHandle()
+        MyBase.DestroyHandle()
+        If bVerwerfen Then bVerwerfen = False : Me.Dispose()
     End Sub
     'Wird vom Windows Form-Designer benötigt.
     Private components As System.ComponentModel.IContainer
