@@ -114,6 +114,7 @@ Public Class FIBU_Stapel
                 Else
                     With objFIBU
                         ' Entries are only transferred when the code table's CTPtxt5 is "PDF".
+                        xStatus = ""
                         If objCodePos.CTPtxt5 = "PDF" Then
                             If objFIBU.FIBkzEA = "A" Then xStatus = Buchen_AR_bmd(objFIBU)
                             If objFIBU.FIBkzEA = "E" Then xStatus = Buchen_ER_bmd(objFIBU)

@@ -1,0 +1,76 @@
+Imports OleDb
+Imports Xunit
+Imports VELLENIA
+Imports VELLENIA.syKonstanten
+Imports Infragistics.Win
+
+''' <summary>
+''' Übergabestand der FIBU-Einträge: die Stapelübergabe (FIBU_Stapel) eines Mandanten, dessen
+''' Codetabelle MANDANT keinen Weg "PDF" nennt, und die FIBU-Liste (FIBU_Detail) mit ihrem Feld STATUS.
+''' </summary>
+<Collection("Datenbank")>
+Public Class FibuStatusTests
+    Implements IDisposable
+
+    Private Const NR As Long = 996031
+
+    Public Sub New()
+        Call New dbConnection().Connect("D:\Daten\Firma1\Pelvetor.mdb", "A")
+        gWinUser = "pelvetor"
+        Dispose()
+        Sql("INSERT INTO PROJEKT (PJprojektnr, PJname, PJmandant) VALUES (?, 'FIBU-Status', 'F31M')", NR)
+        Sql("INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPtxt1, CTPtxt5) VALUES ('MANDANT', 'F31', 'A', 'F31M', '')")
+        Sql("INSERT INTO AR (ARKarechnungsnr, ARKprojektnr, ARKbelegnummer, ARKdatum, ARKstoreid) VALUES (?, ?, 'AR-F31', ?, 1)", NR, NR, Today)
+        Sql("INSERT INTO AR (ARKarechnungsnr, ARKprojektnr, ARKbelegnummer, ARKdatum, ARKstoreid) VALUES (?, ?, 'AR-F31-2', ?, 1)", NR + 1, NR, Today)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Sql("DELETE FROM CODE_POS WHERE CTPcodename = 'MANDANT' AND CTPindex = 'F31'")
+        Sql("DELETE FROM FIBU WHERE FIBprojektnr = ?", NR)
+        Sql("DELETE FROM AR WHERE ARKprojektnr = ?", NR)
+        Sql("DELETE FROM PROJEKT WHERE PJprojektnr = ?", NR)
+    End Sub
+
+    Private Shared Sub Sql(ByVal nSql As String, ByVal ParamArray nWerte() As Object)
+        Dim cmd As New OleDbCommand(nSql, gCnn)
+        For Each w As Object In nWerte
+            cmd.Parameters.AddWithValue("?", w)
+        Next
+        cmd.ExecuteNonQuery()
+    End Sub
+
+    Private Shared Function Feld(Of T)(ByVal nObjekt As Object, ByVal nName As String) As T
+        Return CType(nObjekt.GetType().GetProperty(nName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(nObjekt), T)
+    End Function
+
+    <Fact>
+    Public Sub Stapelübergabe_MandantOhnePDF_ListetJedenBelegBisZumEnde()
+        Sql("INSERT INTO FIBU (FIBkzEA, FIBgebucht, FIBprojektnr, FIBarechnungsnr) VALUES ('A', '1', ?, ?)", NR, NR)
+        Sql("INSERT INTO FIBU (FIBkzEA, FIBgebucht, FIBprojektnr, FIBarechnungsnr) VALUES ('A', '1', ?, ?)", NR, NR + 1)
+        Dim mMeldungen As New List(Of String)
+        Dim zeilen As String()
+        Dim vorher = Threading.SynchronizationContext.Current
+        Using t As New Meldungen(mMeldungen), stapel As New GUI.FIBU_Stapel
+            stapel.Show()
+            Application.DoEvents()
+            WindowsFormsSynchronizationContext.AutoInstall = False
+            Threading.SynchronizationContext.SetSynchronizationContext(New Fensterkontext(stapel))
+            Dim firma = Feld(Of UltraWinEditors.UltraComboEditor)(stapel, "xxxFirma")
+            firma.SelectedItem = firma.Items.Cast(Of ValueListItem).First(Function(i) i.DisplayText = "F31M Ausgangsrechnungen")
+            Feld(Of Button)(stapel, "cmdOK").PerformClick()
+            Dim bw = Feld(Of ComponentModel.BackgroundWorker)(stapel, "BW")
+            Dim ende As Date = Now.AddSeconds(20)
+            Do While bw.IsBusy AndAlso Now < ende
+                Application.DoEvents()
+            Loop
+            Application.DoEvents()
+            zeilen = Feld(Of ListBox)(stapel, "ListBox").Items.Cast(Of Object).Select(Function(z) CStr(z)).ToArray
+        End Using
+        Threading.SynchronizationContext.SetSynchronizationContext(vorher)
+        WindowsFormsSynchronizationContext.AutoInstall = True
+        Assert.Empty(mMeldungen)
+        Assert.Contains(zeilen, Function(z) z.StartsWith("AR | " & NR & " | AR-F31 |"))
+        Assert.Contains(zeilen, Function(z) z.StartsWith("AR | " & NR & " | AR-F31-2 |"))
+        Assert.Equal("STAPELÜBERGABE ENDE", zeilen.Last())
+    End Sub
+End Class
