@@ -18,7 +18,7 @@ Partial Public Class FIBU_Detail
 
         lFIBprojektnr = nProjektnr
         lStatus = nStatus
-        txtSTATUS.Text = nStatus
+        txtSTATUS.Value = nStatus
         xLoaded = True ' form ist geladen
         gSec = GBO.A_BO.GetSecurity(VELLENIA.syKonstanten.gWinUser, "USRberelba")
         ' Without the right the method returns before the table is cleared, so the grid keeps

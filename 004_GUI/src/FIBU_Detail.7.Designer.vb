@@ -38,6 +38,10 @@ Partial Class FIBU_Detail
         Me.txtSTATUS.Location = New System.Drawing.Point(104, 8)
         Me.txtSTATUS.Name = "txtSTATUS"
         Me.txtSTATUS.Size = New System.Drawing.Size(140, 21)
+        Me.txtSTATUS.DropDownStyle = Infragistics.Win.DropDownStyle.DropDownList
+        Me.txtSTATUS.Items.Add("1", "bereit")
+        Me.txtSTATUS.Items.Add("2", "übergeben")
+        Me.txtSTATUS.Items.Add("9", "Buchhaltung")
         Me.grpHeader.Controls.Add(Me.txtSTATUS)
         Me.UltraLabel4.Location = New System.Drawing.Point(250, 8)
         Me.UltraLabel4.Name = "UltraLabel4"

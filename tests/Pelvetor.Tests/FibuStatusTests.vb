@@ -3,6 +3,7 @@ Imports Xunit
 Imports VELLENIA
 Imports VELLENIA.syKonstanten
 Imports Infragistics.Win
+Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
 ''' Übergabestand der FIBU-Einträge: die Stapelübergabe (FIBU_Stapel) eines Mandanten, dessen
@@ -72,5 +73,25 @@ Public Class FibuStatusTests
         Assert.Contains(zeilen, Function(z) z.StartsWith("AR | " & NR & " | AR-F31 |"))
         Assert.Contains(zeilen, Function(z) z.StartsWith("AR | " & NR & " | AR-F31-2 |"))
         Assert.Equal("STAPELÜBERGABE ENDE", zeilen.Last())
+    End Sub
+
+    <Fact>
+    Public Sub Liste_StatusÜbergeben_ZeigtDieÜbergebenenEinträge()
+        Sql("INSERT INTO FIBU (FIBkzEA, FIBgebucht, FIBprojektnr, FIBarechnungsnr) VALUES ('A', '1', ?, ?)", NR, NR)
+        Sql("INSERT INTO FIBU (FIBkzEA, FIBgebucht, FIBprojektnr, FIBarechnungsnr, FIBdatum) VALUES ('A', '2', ?, ?, ?)", NR, NR + 1, Today)
+        Dim mMeldungen As New List(Of String)
+        Using t As New Meldungen(mMeldungen), lst As New GUI.FIBU_Detail, frm As New Form
+            frm.Controls.Add(lst)
+            frm.Show()
+            lst.FIBU_Detail_show(NR, "1")
+            Dim status = Feld(Of UltraWinEditors.UltraComboEditor)(lst, "txtSTATUS")
+            Dim belege = Function() Feld(Of UltraGrid)(lst, "UltraGrid1").Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("Belegnummer").Value)).ToArray
+            Assert.Equal("bereit", status.Text)
+            Assert.Equal({"AR-F31"}, belege())
+            status.SelectedItem = status.Items.Cast(Of ValueListItem).First(Function(i) CStr(i.DataValue) = "2")
+            Assert.Equal("übergeben", status.Text)
+            Assert.Equal({"AR-F31-2"}, belege())
+        End Using
+        Assert.Empty(mMeldungen)
     End Sub
 End Class
