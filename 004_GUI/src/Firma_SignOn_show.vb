@@ -93,6 +93,8 @@ Public Class Firma_SignOn_show
                 ' If this throws, for example on a Nothing user, LastFirma is not saved either.
                 Hkey.SetValue("LastUser", MySignOn.ErgUser)
                 Hkey.SetValue("LastFirma", MySignOn.ErgFirma)
+                ' Flush writes the key at once; Mono would write it seconds later, after the telephone monitor started next has read it.
+                Hkey.Flush()
             Catch ex As Exception
             End Try
         End If

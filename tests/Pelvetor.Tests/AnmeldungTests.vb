@@ -74,4 +74,40 @@ Public Class AnmeldungTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Anmeldung_BenutzerGespeichert_SofortFürDenTelefonmonitor()
+        ' Main2010 startet gleich nach der Anmeldung den Telefonmonitor (008), einen anderen Prozess, der
+        ' LastUser/LastFirma liest: aus der Datei, in der Mono HKCU hält, die es sonst erst Sekunden später schreibt
+        Dim sDatei As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), ".mono/registry/CurrentUser/software/pelvetor/values.xml")
+        Dim oKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Pelvetor")
+        Dim oUser As Object = oKey.GetValue("LastUser")
+        Dim oFirma As Object = oKey.GetValue("LastFirma")
+        oKey.SetValue("LastUser", "pelvetor")
+        oKey.SetValue("LastFirma", "1")
+        oKey.Flush()
+        File.Delete(sDatei)
+
+        Call New dbConnectionM().Connect(gDBM, 1)
+        gCmdRC = ""
+        Try
+            Maske.Keine(Maske.Meldungen(Sub()
+                                            Dim cFS As New GUI.Firma_SignOn_show("pelvetor", 1)
+                                        End Sub,
+                                        Function(f)
+                                            If f.Text <> "Pelvetor-Anmeldung" Then Return False
+                                            f.BeginInvoke(New MethodInvoker(AddressOf CType(Maske.Feld(f, "cmdOK"), Button).PerformClick))
+                                            Return True
+                                        End Function))
+            Assert.Equal("ok", gCmdRC)
+            Assert.True(File.Exists(sDatei))
+            Assert.Contains(">pelvetor<", File.ReadAllText(sDatei))
+        Finally
+            If gCnn.State = ConnectionState.Open Then syFunktionen.OleCommand(New OleDbCommand("UPDATE BENUTZER SET USRlogindata = NULL WHERE USRbenutzer = 'pelvetor'", gCnn), "TEST")
+            If oUser Is Nothing Then oKey.DeleteValue("LastUser", False) Else oKey.SetValue("LastUser", oUser)
+            If oFirma Is Nothing Then oKey.DeleteValue("LastFirma", False) Else oKey.SetValue("LastFirma", oFirma)
+            oKey.Flush()
+            gCnnM.Close()
+        End Try
+    End Sub
+
 End Class
