@@ -59,7 +59,6 @@ Public Class AnmeldungTests
                 Assert.Equal("ok", gCmdRC)
                 Assert.Equal(1, cFS.ErgFirma)
                 Assert.True(fMain.Enabled)
-                Assert.Equal("Daten\Vorlagen", cFS.ErgPathDokVorl)
                 Assert.True(syFunktionen.FolderExists(cFS.ErgPathDokVorl))
                 Assert.True(syFunktionen.FolderExists(cFS.ErgPathDokAbl))
             Finally

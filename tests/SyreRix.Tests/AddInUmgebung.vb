@@ -33,6 +33,8 @@ Public Class AddInUmgebung
     ' Antwort auf einen Dialog: bekommt das Fenster und klickt, was der Test will
     Public Antworten As New Dictionary(Of String, Action(Of Form))
     Private ReadOnly mFirma As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=Test\Pelvetor.mdb")
+    Private ReadOnly mMain As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=Test\PelvetorMain.mdb")
+    Private mAblage As Object
     Private ReadOnly mAlt As String = Environment.CurrentDirectory
     Private ReadOnly mUhr As New Timer With {.Interval = 200}
     Private ReadOnly mBeantwortet As New HashSet(Of Form)
@@ -44,10 +46,13 @@ Public Class AddInUmgebung
 
     Protected Sub New(ByVal vsto As Boolean)
         Directory.CreateDirectory(Ordner)
-        ' Die Ablage der Firma (FIRdir_dokabl "Daten\Ablage") liegt relativ zum aktuellen Ordner; mit
-        ' MONO_IOMAP kopiert Mono in den Jahresordner, legt ihn aber nicht an, darum steht er schon da.
+        ' Die Ablage der Firma (FIRdir_dokabl) zeigt für den Test auf Daten\Ablage im Ordner, Dispose setzt
+        ' sie zurück; mit MONO_IOMAP kopiert Mono in den Jahresordner, legt ihn aber nicht an, darum steht er schon da.
         Environment.CurrentDirectory = Ordner
         Directory.CreateDirectory(Path.Combine(Ordner, "Daten", "Ablage", "GF", Now.Year.ToString))
+        mMain.Open()
+        mAblage = New OleDbCommand("SELECT FIRdir_dokabl FROM FIRMA WHERE FIRRid = 1", mMain).ExecuteScalar()
+        Ablage(Path.Combine(Ordner, "Daten", "Ablage"))
         VELLENIA.syKonstanten.gUserApplPath = Ordner
         VELLENIA.syKonstanten.gProgramDataPath = Ordner
         VELLENIA.syKonstanten.gTempPath = Ordner & "\temp"
@@ -112,6 +117,12 @@ Public Class AddInUmgebung
         Dim k As RegistryKey = Registry.CurrentUser.CreateSubKey(schlüssel)
         mRegistry.Add(Tuple.Create(schlüssel, name, k.GetValue(name)))
         k.SetValue(name, wert)
+    End Sub
+
+    Private Sub Ablage(ByVal wert As Object)
+        Dim cmd As New OleDbCommand("UPDATE FIRMA SET FIRdir_dokabl = ? WHERE FIRRid = 1", mMain)
+        cmd.Parameters.AddWithValue("?", wert)
+        cmd.ExecuteNonQuery()
     End Sub
 
     Public Shared Sub Klicken(ByVal f As Form, ByVal name As String)
@@ -203,6 +214,8 @@ Public Class AddInUmgebung
         End If
         Aufräumen()
         mFirma.Close()
+        Ablage(mAblage)
+        mMain.Close()
         Environment.CurrentDirectory = mAlt
         Environment.SetEnvironmentVariable("PELVETOR_OUTLOOK_DIR", Nothing)
         For Each r In mRegistry
