@@ -113,10 +113,19 @@ Public Class AR
     End Function
 
     ''' <summary>
-    ''' Buchungskennzeichen der Fibu-Übergabe.
+    ''' Buchungskennzeichen der Fibu-Übergabe. Eine freigegebene Rechnung (ARKbuchkz "1") steht in der
+    ''' FIBU zur Übergabe bereit; "0" und "9" nehmen sie heraus. Schon gebuchte FIBU-Einträge bleiben.
     ''' </summary>
     Public Function Update_AR_FB(ByVal nAR As AR) As Boolean
-        Return Ändern(gCnn, "AR", nAR, Schlüssel, {"ARKbuchkz"})
+        If Not Ändern(gCnn, "AR", nAR, Schlüssel, {"ARKbuchkz"}) Then Return False
+        If nAR.ARKbuchkz <> "1" Then
+            Ausführen(gCnn, "DELETE FROM FIBU WHERE FIBkzEA = 'A' AND FIBarechnungsnr = ? AND FIBgebucht <> '2'", "FIBU", nAR.ARKarechnungsnr)
+        ElseIf KDB.Betrag(gCnn, "SELECT COUNT(*) FROM FIBU WHERE FIBkzEA = 'A' AND FIBarechnungsnr = ?", "FIBU", nAR.ARKarechnungsnr) = 0 Then
+            Dim f As New FIBU With {.FIBkzEA = "A", .FIBarechnungsnr = nAR.ARKarechnungsnr,
+                                    .FIBprojektnr = nAR.ARKprojektnr, .FIBadnr = nAR.ARKadnr, .FIBvertragsnr = nAR.ARKvertragsnr, .FIBgebucht = "1"}
+            Einfügen(gCnn, "FIBU", KDB.Leerwerte(f))
+        End If
+        Return True
     End Function
 
     ''' <summary>

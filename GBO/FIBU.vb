@@ -107,13 +107,16 @@ Public Class FIBU
     End Function
 
     ''' <summary>
-    ''' Übergabestand (gebucht, Datum, Benutzer, Kennung, Bildkennzeichen); eine Eingangsrechnung
-    ''' trägt den Stand als Buchungskennzeichen ("2" gebucht) mit.
+    ''' Übergabestand (gebucht, Datum, Benutzer, Kennung, Bildkennzeichen); eine Eingangs- oder
+    ''' Ausgangsrechnung trägt den Stand als Buchungskennzeichen ("2" gebucht, eine Ausgangsrechnung
+    ''' sonst "1" freigegeben) mit.
     ''' </summary>
     Public Function Update_FIBU_gebucht(ByVal nFIBU As FIBU) As Boolean
         If Not Ändern(gCnn, "FIBU", KDB.Leerwerte(nFIBU), {"FIBid"}, {"FIBgebucht", "FIBdatum", "FIBuser", "FIBguid", "FIBtanimg"}) Then Return False
         If nFIBU.FIBkzEA = "E" Then
             Ausführen(gCnn, "UPDATE ER SET ERbuchkz = ? WHERE ERwvnr = ? AND ERposnr = ?", "ER", If(nFIBU.FIBgebucht = "2", "2", ""), nFIBU.FIBrechnungsnr, nFIBU.FIBposnr)
+        ElseIf nFIBU.FIBkzEA = "A" Then
+            Ausführen(gCnn, "UPDATE AR SET ARKbuchkz = ? WHERE ARKarechnungsnr = ?", "AR", If(nFIBU.FIBgebucht = "2", "2", "1"), nFIBU.FIBarechnungsnr)
         End If
         Return True
     End Function

@@ -211,7 +211,7 @@ INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPsort, CTPtxt1, CTPtx
   ('LAND', 'IT', 'A', 4, 'Italien', '', '', '', '', '', 0),
   ('SPRACHE', '0', 'A', 1, 'Deutsch', '', '', '', '', '', 0),
   ('BEREICH', 'A', 'A', 1, 'Allgemein', '', '', '', '', '', 0),
-  ('MANDANT', '001', 'A', 1, '10', '', '', '', '', '', 0),
+  ('MANDANT', '001', 'A', 1, '10', '', '', '', 'PDF', '', 0),
   ('ANREDE', '1', 'A', 1, 'Herr', '', 'Sehr geehrter Herr &,', '', '', '', 0),
   ('ANREDE', '2', 'A', 2, 'Frau', '', 'Sehr geehrte Frau &,', '', '', '', 0),
   ('ANREDE', '3', 'A', 3, 'Firma', '', '', '', '', '', 0),
@@ -2242,7 +2242,9 @@ CREATE TABLE EMLLOG (
 -- screen's first offer (VK0.x1 "1", VK1.x1 "M", VK1.x2 "ZA", KM3.x3 "N", KM4.x1 "J", SY3/SY4
 -- date formats); SY2.x3 is the mail font, a font this machine has (fonts-dejavu); ELB.x1 is the
 -- folder of the e-banking hand-over's SEPA file (its save dialog starts there and takes it as part
--- of the file name, so a full path): Daten\Banking, which db/start makes full where it runs.
+-- of the file name, so a full path): Daten\Banking, which db/start makes full where it runs; FB2.x4 is
+-- the FIBU hand-over's folder (MANDANT's CTPtxt5 'PDF' routes a firm's invoices there, as PDFs in a
+-- subfolder of the firm's digits): Daten\FIBU\, made full the same way.
 -- "*OPT" index CustOptNN sets gCustOptNN at start (A_BO.InitCodetabelle): the code's defaults.
 -- The user pelvetor holds what BENUTZER_DTL gives a new user (colours are the system colours that
 -- it takes, as Mono answers them) and the BENUTZER_OPT row that it writes for one; but its PDF
@@ -2384,7 +2386,7 @@ INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPtxt1, CTPtxt2, CTPtx
   ('*PAR', 'PC4', 'S', '', '', '', '', '', '', 0, 0, ''),
   ('*PAR', 'PC5', 'S', '', '', '', '', '', '', 0, 0, ''),
   ('*PAR', 'FB1', 'S', 'N', 'N', 'N', 'N', '', '', 0, 0, ''),
-  ('*PAR', 'FB2', 'S', '', 'N', '', '', '', '', 0, 0, ''),
+  ('*PAR', 'FB2', 'S', '', 'N', '', 'Daten\FIBU\', '', '', 0, 0, ''),
   ('*PAR', 'PJA', 'S', '', '', '', '', '', '', 0, 0, ''),
   ('*PAR', 'PJ0', 'S', '', '', '', '', '', '', 0, 0, ''),
   ('*PAR', 'OL1', 'S', 'N', 'N', 'N', 'N', '', '', 0, 0, ''),

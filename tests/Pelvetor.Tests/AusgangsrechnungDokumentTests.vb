@@ -3,7 +3,8 @@ Imports VELLENIA.syKonstanten
 
 ''' <summary>
 ''' Eine Sofortrechnung an Frau Lang bekommt mit "Rechnung" ihr Dokument aus der Vorlage der Firma
-''' (VORLAGEN RE8) und wird danach in der Freigabeliste (AR_LST_FIBU) freigegeben; ein Rechnungsabruf
+''' (VORLAGEN RE8), wird danach in der Freigabeliste (AR_LST_FIBU) freigegeben und aus der FIBU-Liste
+''' (FIBU_Detail) an die Buchhaltung übergeben; ein Rechnungsabruf
 ''' (AR_NEW) bekommt sein Dokument aus der Vorlage des Projekts für seine Belegart.
 ''' </summary>
 <Collection("Datenbank")>
@@ -15,20 +16,21 @@ Public Class AusgangsrechnungDokumentTests
     Public Sub New()
         Maske.Anmelden()
         Dispose()
-        Maske.Ausführen("INSERT INTO PROJEKT (PJprojektnr, PJname, PJkurzzeichen, PJrekreis, PJwcd) VALUES (?, 'Rechnungstest', 'RT', '0', 'EUR')", PJ)
+        Maske.Ausführen("INSERT INTO PROJEKT (PJprojektnr, PJname, PJkurzzeichen, PJrekreis, PJwcd, PJmandant) VALUES (?, 'Rechnungstest', 'RT', '0', 'EUR', 'RT31')", PJ)
+        Maske.Ausführen("INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPtxt1, CTPtxt5) VALUES ('MANDANT', ?, 'A', 'RT31', 'PDF')", PJ)
         Maske.Ausführen("INSERT INTO ADRESSE (ADadnr, ADznf1, ADsube, ADanrede, ADzuskennz, ADland) VALUES (?, 'Lang', 'Lang', '2', 'P', 'A')", PJ)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each s As String In {"MIVILOR WHERE STstoreid IN (SELECT ARKstoreid FROM AR WHERE ARKprojektnr = ?)", "AR_TXT WHERE ARTarechnungsnr IN (SELECT ARKarechnungsnr FROM AR WHERE ARKprojektnr = ?)",
                                  "GFALL_AKT WHERE GFAgfnummer IN (SELECT GFgfnummer FROM GFALL WHERE GFprojektnr = ?)", "GFALL_VTL WHERE GFVprojektnr = ?", "GFALL WHERE GFprojektnr = ?",
-                                 "AR WHERE ARKprojektnr = ?", "KVERTRAG WHERE KVKprojektnr = ?", "DOKVL WHERE DVLprojektnr = ?", "PROJEKT WHERE PJprojektnr = ?", "ADRESSE WHERE ADadnr = ?"}
+                                 "FIBU WHERE FIBprojektnr = ?", "CODE_POS WHERE CTPcodename = 'MANDANT' AND CTPindex = ?", "AR WHERE ARKprojektnr = ?", "KVERTRAG WHERE KVKprojektnr = ?", "DOKVL WHERE DVLprojektnr = ?", "PROJEKT WHERE PJprojektnr = ?", "ADRESSE WHERE ADadnr = ?"}
             Maske.Ausführen("DELETE FROM " & s, PJ)
         Next
     End Sub
 
     <Fact>
-    Public Sub Sofortrechnung_BekommtIhrDokumentUndWirdFreigegeben()
+    Public Sub Sofortrechnung_BekommtIhrDokumentWirdFreigegebenUndÜbergeben()
         Dim ar As New GBO.AR With {.ARKarechnungsnr = GBO.A_BO.GetNewRecordID("AR"), .ARKprojektnr = PJ, .ARKadnr = PJ, .ARKrekreis = "0", .ARKrechart = "X",
                                    .ARKvertragsart = "R", .ARKdatum = Today, .ARKbenutzerfuer = gWinUser, .ARKuser = gWinUser, .ARKbereich = "0"}
         Assert.True(ar.Insert_AR(ar))
@@ -57,6 +59,25 @@ Public Class AusgangsrechnungDokumentTests
         End Using
         Assert.Equal({"Rechnungen freigeben: 1 Rechnungen freigegeben"}, m)
         Assert.Equal("1", Maske.Wert("SELECT ARKbuchkz FROM AR WHERE ARKarechnungsnr = ?", ar.ARKarechnungsnr))
+
+        ' die FIBU-Liste (Status 1) führt sie, "An FIBU übergeben" legt sie als PDF in den Übergabeordner
+        Dim x4 As String = GBO.Programmoptionen.PARFB2.x4
+        GBO.Programmoptionen.PARFB2.x4 = IO.Path.Combine(Maske.Ordner, "FIBU") & "\"
+        Try
+            Using lst As New GUI.FIBU_Detail, frm = Maske.Fenster(lst)
+                lst.FIBU_Detail_show(PJ, "1")
+                Dim grid = CType(Maske.Feld(lst, "UltraGrid1"), Infragistics.Win.UltraWinGrid.UltraGrid)
+                Assert.Equal({"RE-23"}, grid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CStr(r.Cells("Belegnummer").Value)))
+                grid.Rows(0).Cells("Auswahl").Value = True
+                Dim t = CType(lst.GetType().GetProperty("Toolbar", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(lst), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
+                m = Maske.Meldungen(Sub() t.GetType().GetMethod("RaiseToolClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(t, {t.Tools("Tool-OK")}))
+            End Using
+        Finally
+            GBO.Programmoptionen.PARFB2.x4 = x4
+        End Try
+        Assert.Equal({"Rechnungen an Buchhaltung übergeben: 1 Rechnungen übergeben"}, m)
+        Assert.Equal("2", Maske.Wert("SELECT FIBgebucht FROM FIBU WHERE FIBkzEA = 'A' AND FIBarechnungsnr = ?", ar.ARKarechnungsnr))
+        Assert.Equal("2", Maske.Wert("SELECT ARKbuchkz FROM AR WHERE ARKarechnungsnr = ?", ar.ARKarechnungsnr))
     End Sub
 
     <Fact>
