@@ -319,7 +319,7 @@ Public Class GFALL_VORLAGE
     Public Property GVLkategorie As String = ""
     Public Property GVLbereich As String = ""
     Public Property GVLprojektnr As Long
-    Public Property GVLsort As Long
+    Public Property GVLsort As String = ""
     Public Property GVLwvtage As Integer
     Public Property GVLjournal As Boolean
     Public Property GVLkzprog As Boolean

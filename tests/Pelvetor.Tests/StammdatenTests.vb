@@ -26,6 +26,8 @@ Public Class StammdatenTests
         Maske.Ausführen("DELETE FROM GFALL WHERE GFbezeichnung = 'Stammtest'")
         Maske.Ausführen("DELETE FROM AD_CI WHERE ACIadnr IN (SELECT ADadnr FROM ADRESSE WHERE ADznf1 LIKE 'Stammtest%')")
         Maske.Ausführen("DELETE FROM ADRESSE WHERE ADznf1 LIKE 'Stammtest%'")
+        Maske.Ausführen("DELETE FROM GFALL_VORLAGE_AKT WHERE GVAbezeichnung = 'Stammtest'")
+        Maske.Ausführen("DELETE FROM GFALL_VORLAGE WHERE GVLbezeichnung = 'Stammtest'")
     End Sub
 
     Private Shared Function Adresse_eingeben(ByVal nFirma As Long, ByVal nAnrede As String, ByVal nZuname As String, ByVal nVorname As String) As List(Of String)
@@ -134,5 +136,20 @@ Public Class StammdatenTests
         Maske.Keine(m)
         Dim ablage As String = CStr(Maske.Wert("SELECT STfilename FROM MIVILOR WHERE STstoreid = (SELECT GFAstoreid FROM GFALL_AKT WHERE GFAgfnummer = ? AND GFApos = 1)", gf.GFgfnummer))
         Assert.Contains("Stammtest", IO.File.ReadAllText(gFilePath & ablage))
+    End Sub
+
+    <Fact>
+    Public Sub GeschäftsfallVorlage_OhneSortierfeldWirdGespeichert()
+        Dim dtl As New GUI.GFALL_VORLAGE_DTL
+        Dim m = Maske.Meldungen(Sub()
+                                    dtl.GFALL_VORLAGE_DTL_show("", New GUI.GFALL_VORLAGE_Args(Nothing))
+                                    Using frm = Maske.Fenster(dtl)
+                                        Maske.Tippen(dtl, "txtGVLbezeichnung", "Stammtest")
+                                        Maske.Tippen(dtl, "txtGVAart", "E")
+                                        Maske.Klicken(dtl, "cmdOK")
+                                    End Using
+                                End Sub)
+        Maske.Keine(m)
+        Assert.Equal("", Maske.Wert("SELECT GVLsort FROM GFALL_VORLAGE WHERE GVLbezeichnung = 'Stammtest'"))
     End Sub
 End Class
