@@ -360,7 +360,7 @@ Public Class GFALL_VORLAGEListe
             ", (SELECT GVAvorlagedok FROM GFALL_VORLAGE_AKT WHERE GVAgfvorlagenr = GFALL_VORLAGE.GVLgfvorlagenr AND GVApos = 1) AS _GVAvorlagedok" &
             ", (SELECT PJkurzzeichen FROM PROJEKT WHERE PJprojektnr = GFALL_VORLAGE.GVLprojektnr) AS _PJkurzzeichen" &
             ", (SELECT PJname FROM PROJEKT WHERE PJprojektnr = GFALL_VORLAGE.GVLprojektnr) AS _PJname" &
-            " FROM GFALL_VORLAGE " & nWhere, "GFALL_VORLAGE")
+            " FROM GFALL_VORLAGE LEFT JOIN GFALL_VORLAGE_AKT ON GVAgfvorlagenr = GVLgfvorlagenr AND GVApos = 1 " & nWhere, "GFALL_VORLAGE")
     End Sub
 
     Public ReadOnly Property Count_GFALL_VORLAGE As Long

@@ -2198,7 +2198,7 @@ CREATE TABLE EMLLOG (
 -- new-record path presets (in brackets). * = rows added by this section, the others stand above.
 --   ABRUFART, ABRUFTYP (CodeText2 = Steuertyp, "ZA" only with PARVK1.x2 = "ZA"), ABRUFTYP_GU*,
 --   ABRUFTYP_IT* (country IT), ABTEILUNG ("0"), ABZUGSART* (A E H HB R S Z ZS 1; CodeText2 WV|ER),
---   ADRESSHERKUNFT ("0", PARKMP.x4), AKTIVITÄTSART* (E N S D), ANREDE ("1"; CodeText3 the letter
+--   ADRESSHERKUNFT ("0", PARKMP.x4), AKTIVITÄTSART* (E N S D M), ANREDE ("1"; CodeText3 the letter
 --   salutation of Adresse_aufbereitet and ADRESSE_DTL, "&" = title and name), ARBEITEN* ("0" in the
 --   work contract, project address, defect), ARBEITEN_GRUPPE*, AUSFÜHRUNG* ("0" unit),
 --   BANKVERBINDUNG, BERECHNUNG* (GEWberechnung PAU PM2 PM3 PEH BK%), BERECHNUNGSBASIS* ("1" "3" "4"
@@ -2287,6 +2287,7 @@ INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPsort, CTPtxt1, CTPtx
   ('AKTIVITÄTSART', 'N', 'S', 2, 'Notiz', '', '', '', '', '', 0),
   ('AKTIVITÄTSART', 'S', 'S', 3, 'Serienbrief', '', '', '', '', '', 0),
   ('AKTIVITÄTSART', 'D', 'S', 4, 'Dokument', '', '', '', '', '', 0),
+  ('AKTIVITÄTSART', 'M', 'S', 5, 'E-Mail', '', '', '', '', '', 0),
   ('ARBEITEN', '0', 'A', 0, 'keine', '', '', '', '', '', 0),
   ('ARBEITEN_GRUPPE', '0', 'A', 1, 'allgemein', '', '', '', '', '', 0),
   ('AUSFÜHRUNG', '0', 'A', 1, 'Standard', '', '', '', '', '', 0),

@@ -37,7 +37,8 @@ Public Class MailversandTests
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each s As String In {"DELETE FROM MIVILOR WHERE STstoreid IN (SELECT GFAstoreid FROM GFALL_AKT WHERE GFAgfnummer IN (SELECT GFgfnummer FROM GFALL WHERE GFprojektnr = ?))",
                                  "DELETE FROM GFALL_AKT WHERE GFAgfnummer IN (SELECT GFgfnummer FROM GFALL WHERE GFprojektnr = ?)",
-                                 "DELETE FROM GFALL_VTL WHERE GFVprojektnr = ?", "DELETE FROM GFALL WHERE GFprojektnr = ?", "DELETE FROM ADRESSE WHERE ADadnr IN (?, ? + 1)"}
+                                 "DELETE FROM GFALL_VTL WHERE GFVprojektnr = ?", "DELETE FROM GFALL WHERE GFprojektnr = ?", "DELETE FROM ADRESSE WHERE ADadnr IN (?, ? + 1)",
+                                 "DELETE FROM GFALL_VORLAGE_AKT WHERE GVAgfvorlagenr = ?", "DELETE FROM GFALL_VORLAGE WHERE GVLgfvorlagenr = ?"}
             Dim cmd As New OleDbCommand(s, gCnn)
             For i As Integer = 1 To s.Count(Function(c) c = "?"c)
                 cmd.Parameters.AddWithValue("?", PJ)
@@ -89,5 +90,25 @@ Public Class MailversandTests
         Assert.True(File.Exists(gFilePath & New GBO.MIVILOR().Read_MIVILOR(gf.GFAstoreid).STfilename))
         Assert.False(New GBO.GFALL_VTL().Read_GFALL_VTL(gf.GFgfnummer, PJ).GFVkopie)
         Assert.True(New GBO.GFALL_VTL().Read_GFALL_VTL(gf.GFgfnummer, PJ + 1).GFVkopie)
+    End Sub
+
+    <Fact>
+    Public Sub ReiterVorlagen_ListetMailvorlage()
+        Maske.Anmelden()
+        Maske.Ausführen("INSERT INTO GFALL_VORLAGE (GVLgfvorlagenr, GVLbezeichnung, GVLbereich, GVLloek) VALUES (?, ?, ?, '')", PJ, "Mängelanzeige", "0")
+        Maske.Ausführen("INSERT INTO GFALL_VORLAGE_AKT (GVAgfvorlagenr, GVApos, GVAart) VALUES (?, 1, ?)", PJ, "M")
+        ' wie NEWMAIL (Main2010.5.vb), dann der Reiter Vorlagen
+        Dim frmM As New GUI.eMailversand
+        Dim dt As DataTable = Nothing
+        Dim m = Maske.Meldungen(Sub()
+                                    frmM.eMailversand_show(Nothing, Nothing, 0, New ArrayList, Nothing, New ArrayList, "", "MG:0", "", Nothing, 0, "", Nothing)
+                                    Using frm = Maske.Fenster(frmM)
+                                        Dim tabs As Object = Maske.Feld(frmM, "TabControl")
+                                        tabs.SelectedTab = tabs.Tabs("Vorlagen")
+                                        dt = CObj(Maske.Feld(frmM, "UltraGrid6")).DataSource
+                                    End Using
+                                End Sub)
+        Maske.Keine(m)
+        Assert.Contains(PJ, dt.Rows.Cast(Of DataRow).Select(Function(r) CLng(r("Vorlage"))))
     End Sub
 End Class
