@@ -69,8 +69,7 @@ Public Class AusgangsrechnungDokumentTests
                 Dim grid = CType(Maske.Feld(lst, "UltraGrid1"), Infragistics.Win.UltraWinGrid.UltraGrid)
                 Assert.Equal({"RE-23"}, grid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CStr(r.Cells("Belegnummer").Value)))
                 grid.Rows(0).Cells("Auswahl").Value = True
-                Dim t = CType(lst.GetType().GetProperty("Toolbar", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(lst), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
-                m = Maske.Meldungen(Sub() t.GetType().GetMethod("RaiseToolClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(t, {t.Tools("Tool-OK")}))
+                m = Maske.Meldungen(Sub() Maske.Werkzeug(lst, "Tool-OK"))
             End Using
         Finally
             GBO.Programmoptionen.PARFB2.x4 = x4

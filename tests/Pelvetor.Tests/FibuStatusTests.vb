@@ -1,4 +1,3 @@
-Imports OleDb
 Imports Xunit
 Imports VELLENIA
 Imports VELLENIA.syKonstanten
@@ -19,35 +18,23 @@ Public Class FibuStatusTests
         Call New dbConnection().Connect("D:\Daten\Firma1\Pelvetor.mdb", "A")
         gWinUser = "pelvetor"
         Dispose()
-        Sql("INSERT INTO PROJEKT (PJprojektnr, PJname, PJmandant) VALUES (?, 'FIBU-Status', 'F31M')", NR)
-        Sql("INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPtxt1, CTPtxt5) VALUES ('MANDANT', 'F31', 'A', 'F31M', '')")
-        Sql("INSERT INTO AR (ARKarechnungsnr, ARKprojektnr, ARKbelegnummer, ARKdatum, ARKstoreid) VALUES (?, ?, 'AR-F31', ?, 1)", NR, NR, Today)
-        Sql("INSERT INTO AR (ARKarechnungsnr, ARKprojektnr, ARKbelegnummer, ARKdatum, ARKstoreid) VALUES (?, ?, 'AR-F31-2', ?, 1)", NR + 1, NR, Today)
+        Maske.Ausführen("INSERT INTO PROJEKT (PJprojektnr, PJname, PJmandant) VALUES (?, 'FIBU-Status', 'F31M')", NR)
+        Maske.Ausführen("INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPtxt1, CTPtxt5) VALUES ('MANDANT', 'F31', 'A', 'F31M', '')")
+        Maske.Ausführen("INSERT INTO AR (ARKarechnungsnr, ARKprojektnr, ARKbelegnummer, ARKdatum, ARKstoreid) VALUES (?, ?, 'AR-F31', ?, 1)", NR, NR, Today)
+        Maske.Ausführen("INSERT INTO AR (ARKarechnungsnr, ARKprojektnr, ARKbelegnummer, ARKdatum, ARKstoreid) VALUES (?, ?, 'AR-F31-2', ?, 1)", NR + 1, NR, Today)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Sql("DELETE FROM CODE_POS WHERE CTPcodename = 'MANDANT' AND CTPindex = 'F31'")
-        Sql("DELETE FROM FIBU WHERE FIBprojektnr = ?", NR)
-        Sql("DELETE FROM AR WHERE ARKprojektnr = ?", NR)
-        Sql("DELETE FROM PROJEKT WHERE PJprojektnr = ?", NR)
+        Maske.Ausführen("DELETE FROM CODE_POS WHERE CTPcodename = 'MANDANT' AND CTPindex = 'F31'")
+        Maske.Ausführen("DELETE FROM FIBU WHERE FIBprojektnr = ?", NR)
+        Maske.Ausführen("DELETE FROM AR WHERE ARKprojektnr = ?", NR)
+        Maske.Ausführen("DELETE FROM PROJEKT WHERE PJprojektnr = ?", NR)
     End Sub
-
-    Private Shared Sub Sql(ByVal nSql As String, ByVal ParamArray nWerte() As Object)
-        Dim cmd As New OleDbCommand(nSql, gCnn)
-        For Each w As Object In nWerte
-            cmd.Parameters.AddWithValue("?", w)
-        Next
-        cmd.ExecuteNonQuery()
-    End Sub
-
-    Private Shared Function Feld(Of T)(ByVal nObjekt As Object, ByVal nName As String) As T
-        Return CType(nObjekt.GetType().GetProperty(nName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(nObjekt), T)
-    End Function
 
     <Fact>
     Public Sub Stapelübergabe_MandantOhnePDF_ListetJedenBelegBisZumEnde()
-        Sql("INSERT INTO FIBU (FIBkzEA, FIBgebucht, FIBprojektnr, FIBarechnungsnr) VALUES ('A', '1', ?, ?)", NR, NR)
-        Sql("INSERT INTO FIBU (FIBkzEA, FIBgebucht, FIBprojektnr, FIBarechnungsnr) VALUES ('A', '1', ?, ?)", NR, NR + 1)
+        Maske.Ausführen("INSERT INTO FIBU (FIBkzEA, FIBgebucht, FIBprojektnr, FIBarechnungsnr) VALUES ('A', '1', ?, ?)", NR, NR)
+        Maske.Ausführen("INSERT INTO FIBU (FIBkzEA, FIBgebucht, FIBprojektnr, FIBarechnungsnr) VALUES ('A', '1', ?, ?)", NR, NR + 1)
         Dim mMeldungen As New List(Of String)
         Dim zeilen As String()
         Dim vorher = Threading.SynchronizationContext.Current
@@ -56,16 +43,16 @@ Public Class FibuStatusTests
             Application.DoEvents()
             WindowsFormsSynchronizationContext.AutoInstall = False
             Threading.SynchronizationContext.SetSynchronizationContext(New Fensterkontext(stapel))
-            Dim firma = Feld(Of UltraWinEditors.UltraComboEditor)(stapel, "xxxFirma")
+            Dim firma = CType(Maske.Feld(stapel, "xxxFirma"), UltraWinEditors.UltraComboEditor)
             firma.SelectedItem = firma.Items.Cast(Of ValueListItem).First(Function(i) i.DisplayText = "F31M Ausgangsrechnungen")
-            Feld(Of Button)(stapel, "cmdOK").PerformClick()
-            Dim bw = Feld(Of ComponentModel.BackgroundWorker)(stapel, "BW")
+            Maske.Klicken(stapel, "cmdOK")
+            Dim bw = CType(stapel.GetType().GetProperty("BW", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(stapel), ComponentModel.BackgroundWorker)
             Dim ende As Date = Now.AddSeconds(20)
             Do While bw.IsBusy AndAlso Now < ende
                 Application.DoEvents()
             Loop
             Application.DoEvents()
-            zeilen = Feld(Of ListBox)(stapel, "ListBox").Items.Cast(Of Object).Select(Function(z) CStr(z)).ToArray
+            zeilen = CType(Maske.Feld(stapel, "ListBox"), ListBox).Items.Cast(Of Object).Select(Function(z) CStr(z)).ToArray
         End Using
         Threading.SynchronizationContext.SetSynchronizationContext(vorher)
         WindowsFormsSynchronizationContext.AutoInstall = True
@@ -77,15 +64,13 @@ Public Class FibuStatusTests
 
     <Fact>
     Public Sub Liste_StatusÜbergeben_ZeigtDieÜbergebenenEinträge()
-        Sql("INSERT INTO FIBU (FIBkzEA, FIBgebucht, FIBprojektnr, FIBarechnungsnr) VALUES ('A', '1', ?, ?)", NR, NR)
-        Sql("INSERT INTO FIBU (FIBkzEA, FIBgebucht, FIBprojektnr, FIBarechnungsnr, FIBdatum) VALUES ('A', '2', ?, ?, ?)", NR, NR + 1, Today)
+        Maske.Ausführen("INSERT INTO FIBU (FIBkzEA, FIBgebucht, FIBprojektnr, FIBarechnungsnr) VALUES ('A', '1', ?, ?)", NR, NR)
+        Maske.Ausführen("INSERT INTO FIBU (FIBkzEA, FIBgebucht, FIBprojektnr, FIBarechnungsnr, FIBdatum) VALUES ('A', '2', ?, ?, ?)", NR, NR + 1, Today)
         Dim mMeldungen As New List(Of String)
-        Using t As New Meldungen(mMeldungen), lst As New GUI.FIBU_Detail, frm As New Form
-            frm.Controls.Add(lst)
-            frm.Show()
+        Using t As New Meldungen(mMeldungen), lst As New GUI.FIBU_Detail, frm = Maske.Fenster(lst)
             lst.FIBU_Detail_show(NR, "1")
-            Dim status = Feld(Of UltraWinEditors.UltraComboEditor)(lst, "txtSTATUS")
-            Dim belege = Function() Feld(Of UltraGrid)(lst, "UltraGrid1").Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("Belegnummer").Value)).ToArray
+            Dim status = CType(Maske.Feld(lst, "txtSTATUS"), UltraWinEditors.UltraComboEditor)
+            Dim belege = Function() CType(Maske.Feld(lst, "UltraGrid1"), UltraGrid).Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("Belegnummer").Value)).ToArray
             Assert.Equal("bereit", status.Text)
             Assert.Equal({"AR-F31"}, belege())
             status.SelectedItem = status.Items.Cast(Of ValueListItem).First(Function(i) CStr(i.DataValue) = "2")
