@@ -302,8 +302,8 @@ Err_ToolBar:
             dr.Item("Kategorie") = GBO.A_BO.LadeCodebezeichnung("KATEGORIE", gfv.GVLkategorie, "A")
             dr.Item("Bezeichnung") = gfv.GVLbezeichnung
             dr.Item("Projekt") = gfv.GVLprojektnr
-            dr.Item("Projektcode") = gfv._PJname
-            dr.Item("Projektbezeichnung") = gfv._PJkurzzeichen
+            dr.Item("Projektcode") = gfv._PJkurzzeichen
+            dr.Item("Projektbezeichnung") = gfv._PJname
             ' Dates at or before the sentinel count as unset, and the cell stays DBNull.
             If gfv.GVLaeda > #1/1/1900# Then
                 dr.Item("geändert am") = gfv.GVLaeda

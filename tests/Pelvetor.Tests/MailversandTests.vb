@@ -38,7 +38,7 @@ Public Class MailversandTests
         For Each s As String In {"DELETE FROM MIVILOR WHERE STstoreid IN (SELECT GFAstoreid FROM GFALL_AKT WHERE GFAgfnummer IN (SELECT GFgfnummer FROM GFALL WHERE GFprojektnr = ?))",
                                  "DELETE FROM GFALL_AKT WHERE GFAgfnummer IN (SELECT GFgfnummer FROM GFALL WHERE GFprojektnr = ?)",
                                  "DELETE FROM GFALL_VTL WHERE GFVprojektnr = ?", "DELETE FROM GFALL WHERE GFprojektnr = ?", "DELETE FROM ADRESSE WHERE ADadnr IN (?, ? + 1)",
-                                 "DELETE FROM GFALL_VORLAGE_AKT WHERE GVAgfvorlagenr = ?", "DELETE FROM GFALL_VORLAGE WHERE GVLgfvorlagenr = ?"}
+                                 "DELETE FROM GFALL_VORLAGE_AKT WHERE GVAgfvorlagenr = ?", "DELETE FROM GFALL_VORLAGE WHERE GVLgfvorlagenr = ?", "DELETE FROM PROJEKT WHERE PJprojektnr = ?"}
             Dim cmd As New OleDbCommand(s, gCnn)
             For i As Integer = 1 To s.Count(Function(c) c = "?"c)
                 cmd.Parameters.AddWithValue("?", PJ)
@@ -95,7 +95,8 @@ Public Class MailversandTests
     <Fact>
     Public Sub ReiterVorlagen_ListetMailvorlage()
         Maske.Anmelden()
-        Maske.Ausführen("INSERT INTO GFALL_VORLAGE (GVLgfvorlagenr, GVLbezeichnung, GVLbereich, GVLloek) VALUES (?, ?, ?, '')", PJ, "Mängelanzeige", "0")
+        Maske.Ausführen("INSERT INTO PROJEKT (PJprojektnr, PJname, PJkurzzeichen) VALUES (?, 'Wohnpark Am See', 'WPS')", PJ)
+        Maske.Ausführen("INSERT INTO GFALL_VORLAGE (GVLgfvorlagenr, GVLbezeichnung, GVLbereich, GVLprojektnr, GVLloek) VALUES (?, ?, ?, ?, '')", PJ, "Mängelanzeige", "0", PJ)
         Maske.Ausführen("INSERT INTO GFALL_VORLAGE_AKT (GVAgfvorlagenr, GVApos, GVAart) VALUES (?, 1, ?)", PJ, "M")
         ' wie NEWMAIL (Main2010.5.vb), dann der Reiter Vorlagen
         Dim frmM As New GUI.eMailversand
@@ -109,6 +110,7 @@ Public Class MailversandTests
                                     End Using
                                 End Sub)
         Maske.Keine(m)
-        Assert.Contains(PJ, dt.Rows.Cast(Of DataRow).Select(Function(r) CLng(r("Vorlage"))))
+        Dim zeile As DataRow = dt.Rows.Cast(Of DataRow).Single(Function(r) CLng(r("Vorlage")) = PJ)
+        Assert.Equal({"WPS", "Wohnpark Am See"}, {zeile("Projektcode"), zeile("Projektbezeichnung")})
     End Sub
 End Class
