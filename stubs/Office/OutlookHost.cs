@@ -721,8 +721,8 @@ namespace OfficeHosts
         string html = "";
         public string HTMLBody
         {
-            get => html;
-            set { html = value ?? ""; BodyFormat = Ol.OlBodyFormat.olFormatHTML; Body = Regex.Replace(Regex.Replace(html, @"<br\s*/?>|</p>", "\r\n", RegexOptions.IgnoreCase), "<[^>]*>", "").Trim(); }
+            get => BodyFormat == Ol.OlBodyFormat.olFormatHTML ? html : "<html><body>" + Regex.Replace(System.Net.WebUtility.HtmlEncode(Body ?? ""), @"\r?\n", "<br>") + "</body></html>";
+            set { html = value ?? ""; BodyFormat = Ol.OlBodyFormat.olFormatHTML; Body = System.Net.WebUtility.HtmlDecode(Regex.Replace(Regex.Replace(html, @"<br\s*/?>|</p>", "\r\n", RegexOptions.IgnoreCase), "<[^>]*>", "")).Trim(); }
         }
         public Ol.OlBodyFormat BodyFormat { get; set; } = Ol.OlBodyFormat.olFormatPlain;
         public string To { get; set; } = "";
