@@ -129,10 +129,11 @@ Public Class AR
     End Function
 
     ''' <summary>
-    ''' Abgelegte Dokumente, Geschäftsfall und Bereich der Rechnung.
+    ''' Abgelegte Dokumente, Geschäftsfall, Bereich und Buchungskennzeichen der Rechnung; eine nicht
+    ''' (mehr) freigegebene nimmt Update_AR_FB aus der FIBU.
     ''' </summary>
     Public Function Update_AR_GF(ByVal nAR As AR) As Boolean
-        Return Ändern(gCnn, "AR", nAR, Schlüssel, {"ARKstoreid", "ARKstoreid2", "ARKgfnummer", "ARKgfnrpos", "ARKbereich"})
+        Return Ändern(gCnn, "AR", nAR, Schlüssel, {"ARKstoreid", "ARKstoreid2", "ARKgfnummer", "ARKgfnrpos", "ARKbereich", "ARKbuchkz"}) AndAlso (nAR.ARKbuchkz = "1" OrElse Update_AR_FB(nAR))
     End Function
 
     ''' <summary>

@@ -111,6 +111,57 @@ Public Class AusgangsrechnungDokumentTests
     End Sub
 
     <Fact>
+    Public Sub Rechnungsdokument_Löschen_NimmtDieFreigabeZurück()
+        Dim ar As New GBO.AR With {.ARKarechnungsnr = GBO.A_BO.GetNewRecordID("AR"), .ARKprojektnr = PJ, .ARKadnr = PJ, .ARKrekreis = "0", .ARKrechart = "X",
+                                   .ARKvertragsart = "R", .ARKdatum = Today, .ARKbenutzerfuer = gWinUser, .ARKuser = gWinUser, .ARKbereich = "0"}
+        Assert.True(ar.Insert_AR(ar))
+        Maske.Ausführen("INSERT INTO AR_TXT (ARTarechnungsnr, ARTarechnungspos, ARTbetrag, ARTmwst, ARTtext) VALUES (?, 1, 100, '20', 'Planungsleistung')", ar.ARKarechnungsnr)
+        Dim dtl As New GUI.AR_DTL_direkt
+        Maske.Keine(Maske.Meldungen(Sub()
+                                        Using frm = Maske.Fenster(dtl)
+                                            dtl.AR_DTL_direkt_show("", New GUI.AR_Args(ar.Read_AR(ar.ARKarechnungsnr)))
+                                            Maske.Tippen(dtl, "txtARKbelegnummer", "RE-25")
+                                            Maske.Klicken(dtl, "cmdAR")
+                                        End Using
+                                    End Sub))
+        ar = ar.Read_AR(ar.ARKarechnungsnr)
+        Dim st As Long = ar.ARKstoreid
+        Try
+            ' freigegeben, wie die Freigabeliste es tut
+            ar.ARKbuchkz = "1"
+            Assert.True(ar.Update_AR_FB(ar))
+            ' im Fenster der Rechnung "Dokument löschen", die Rückfrage mit Ja (Monos Ja-Knopf hat kein
+            ' DialogResult), und speichern
+            dtl = New GUI.AR_DTL_direkt
+            Maske.Keine(Maske.Meldungen(Sub()
+                                            Using frm = Maske.Fenster(dtl)
+                                                dtl.AR_DTL_direkt_show("", New GUI.AR_Args(ar.Read_AR(ar.ARKarechnungsnr)))
+                                                Maske.Feld(dtl, "cmdAR").ContextMenu.MenuItems.Cast(Of MenuItem).First(Function(i) i.Text = "Dokument löschen").PerformClick()
+                                                Maske.Klicken(dtl, "cmdOK")
+                                            End Using
+                                        End Sub, Function(f As Form)
+                                                     Dim ja = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text = "Yes")
+                                                     If ja IsNot Nothing Then f.BeginInvoke(New MethodInvoker(AddressOf ja.PerformClick))
+                                                     Return ja IsNot Nothing
+                                                 End Function))
+            Assert.Equal("0", Maske.Wert("SELECT ARKbuchkz FROM AR WHERE ARKarechnungsnr = ?", ar.ARKarechnungsnr))
+            Assert.Equal(0L, CLng(Maske.Wert("SELECT COUNT(*) FROM FIBU WHERE FIBarechnungsnr = ?", ar.ARKarechnungsnr)))
+
+            ' ein schon gebuchter FIBU-Eintrag bleibt, wenn die Rechnung ihre Freigabe verliert
+            ar = ar.Read_AR(ar.ARKarechnungsnr)
+            ar.ARKbuchkz = "1"
+            ar.Update_AR_FB(ar)
+            Maske.Ausführen("UPDATE FIBU SET FIBgebucht = '2' WHERE FIBarechnungsnr = ?", ar.ARKarechnungsnr)
+            ar.ARKbuchkz = "0"
+            ar.Update_AR_GF(ar)
+            Assert.Equal("2", Maske.Wert("SELECT FIBgebucht FROM FIBU WHERE FIBkzEA = 'A' AND FIBarechnungsnr = ?", ar.ARKarechnungsnr))
+        Finally
+            IO.File.Delete(gFilePath & New GBO.MIVILOR().Read_MIVILOR(st).STfilename)
+            Maske.Ausführen("DELETE FROM MIVILOR WHERE STstoreid = ?", st)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Rechnungsabruf_Anzahlung_BekommtDieVorlageDesProjekts()
         ' die Vorlage, wie der Benutzer sie im Projekt unter Dokumentvorlagen als "Anzahlung" einträgt
         Maske.Ausführen("INSERT INTO DOKVL (DVLprojektnr, DVLlfdnr, DVLbereich, DVLbezeichnung, DVLfile) VALUES (?, 1, 'RE0', 'Anzahlung', 'Rechnung.docx')", PJ)
