@@ -130,20 +130,16 @@ Public Class AusgangsrechnungDokumentTests
             ' freigegeben, wie die Freigabeliste es tut
             ar.ARKbuchkz = "1"
             Assert.True(ar.Update_AR_FB(ar))
-            ' im Fenster der Rechnung "Dokument löschen", die Rückfrage mit Ja (Monos Ja-Knopf hat kein
-            ' DialogResult), und speichern
+            ' im Fenster der Rechnung "Dokument löschen", die Rückfrage mit Ja, und speichern
             dtl = New GUI.AR_DTL_direkt
-            Maske.Keine(Maske.Meldungen(Sub()
-                                            Using frm = Maske.Fenster(dtl)
-                                                dtl.AR_DTL_direkt_show("", New GUI.AR_Args(ar.Read_AR(ar.ARKarechnungsnr)))
-                                                Maske.Feld(dtl, "cmdAR").ContextMenu.MenuItems.Cast(Of MenuItem).First(Function(i) i.Text = "Dokument löschen").PerformClick()
-                                                Maske.Klicken(dtl, "cmdOK")
-                                            End Using
-                                        End Sub, Function(f As Form)
-                                                     Dim ja = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text = "Yes")
-                                                     If ja IsNot Nothing Then f.BeginInvoke(New MethodInvoker(AddressOf ja.PerformClick))
-                                                     Return ja IsNot Nothing
-                                                 End Function))
+            Dim m = Maske.Meldungen(Sub()
+                                        Using frm = Maske.Fenster(dtl)
+                                            dtl.AR_DTL_direkt_show("", New GUI.AR_Args(ar.Read_AR(ar.ARKarechnungsnr)))
+                                            Maske.Feld(dtl, "cmdAR").ContextMenu.MenuItems.Cast(Of MenuItem).First(Function(i) i.Text = "Dokument löschen").PerformClick()
+                                            Maske.Klicken(dtl, "cmdOK")
+                                        End Using
+                                    End Sub)
+            Assert.Equal({"Rechnung bearbeiten: Bestehende Rechnung löschen ?"}, m)
             Assert.Equal("0", Maske.Wert("SELECT ARKbuchkz FROM AR WHERE ARKarechnungsnr = ?", ar.ARKarechnungsnr))
             Assert.Equal(0L, CLng(Maske.Wert("SELECT COUNT(*) FROM FIBU WHERE FIBarechnungsnr = ?", ar.ARKarechnungsnr)))
 

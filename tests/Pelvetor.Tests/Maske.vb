@@ -55,7 +55,7 @@ Friend Module Maske
                                        If Wieder(f, gesehen, l) Then Exit For
                                        If nAntwort IsNot Nothing AndAlso nAntwort(f) Then Exit For
                                        l.Add(f.Text & ": " & Meldungstext(f))
-                                       Dim ja = Alle(f).OfType(Of Button).FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes OrElse b.DialogResult = DialogResult.OK)
+                                       Dim ja = Alle(f).OfType(Of Button).FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes OrElse b.DialogResult = DialogResult.OK OrElse b.Text = "Yes" OrElse b.Text = "OK")
                                        If ja IsNot Nothing Then f.BeginInvoke(New MethodInvoker(AddressOf ja.PerformClick)) Else f.Close()
                                        Exit For
                                    Next
