@@ -61,7 +61,7 @@ Public Class ProgrammstartTests
         ' mExit_Click meldet ab und schließt die Verbindungen: hier ungeöffnete
         gCnn = New OleDb.OleDbConnection : gCnnT = New OleDb.OleDbConnection : gCnnM = New OleDb.OleDbConnection
         gUserApplPath = Maske.Ordner
-        SaveSetting("Pelvetor", "Main", "WindowState", "2")
+        SaveSetting("Pelvetor", "Main", "WindowState", "0")
         Trace.Listeners.Add(lauscher)
         ' Application.Exit (mExit_Click) fragt zuerst die Wache, die ablehnt
         Using wache As New Form, main As New Pelvetor.Main2010

@@ -316,7 +316,8 @@ namespace Infragistics.Win.UltraWinToolbars
                     extent += vertical ? s.PreferredSize.Width : s.Height;
                 }
                 if (DockAreaAppearance != null && !DockAreaAppearance.BackColor.IsEmpty) area.BackColor = DockAreaAppearance.BackColor;
-                if (vertical) area.Width = extent; else area.Height = extent;
+                // at least 1: Mono's X11 windows are never 0 wide or high, and a later layout (even a finalizer's, at exit) would move the area again
+                if (vertical) area.Width = Math.Max(extent, 1); else area.Height = Math.Max(extent, 1);
                 area.ResumeLayout(true);
             }
         }
@@ -554,6 +555,8 @@ namespace Infragistics.Win.UltraWinToolbars
                     item.Click += (o, e) => OnItemClick(tool);
                     break;
             }
+            // Not finalized: Mono's finalizer disposes the hosted control and lays out its strip after the display is closed; the control goes with its form.
+            if (item is ToolStripControlHost) GC.SuppressFinalize(item);
             item.Tag = new ItemTag { Tool = tool, Place = place, Style = style };
             item.AccessibleName = tool.Key;
             return item;
