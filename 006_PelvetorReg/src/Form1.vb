@@ -30,7 +30,9 @@ Public Class Form1
     End Sub
 
     Private Sub cmdExit_Click(sender As Object, e As EventArgs) Handles cmdExit.Click
-        ' Ends the process at once, so nothing typed is saved.
+        ' Ends the process at once, so nothing typed is saved. The form goes first: Mono finalizes
+        ' what is left after Exit, and the message box it owns then laid it out with fonts already freed.
+        Me.Dispose()
         Environment.Exit(0)
     End Sub
 
