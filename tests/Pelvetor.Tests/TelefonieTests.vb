@@ -30,14 +30,19 @@ Public Class TelefonieTests
         Dim t As New GUI.VBTAPI("21")
         Try
             Assert.True(t.Active)
-            IO.File.WriteAllLines(IO.Path.Combine(tapi, "21", "1.call"), {"0316987654", "", "21"})
-            IO.File.WriteAllLines(IO.Path.Combine(tapi, "21", "2.call"), {"0999111222", "", "21"})
             Dim liste = CType(GetType(GUI.VBTAPI).GetProperty("ContextMenu1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(t), ContextMenu)
-            Dim bis As Date = Now.AddSeconds(30)
-            While liste.MenuItems.Count < 2 AndAlso Now < bis
-                Application.DoEvents()
-                Threading.Thread.Sleep(100)
-            End While
+            ' ein Anruf nach dem anderen (jeder Anruf hat seinen eigenen Thread); die Datei wird fertig
+            ' geschrieben hingelegt
+            For Each a In {"0316987654", "0999111222"}
+                Dim n As Integer = liste.MenuItems.Count + 1
+                IO.File.WriteAllLines(IO.Path.Combine(tapi, a & ".tmp"), {a, "", "21"})
+                IO.File.Move(IO.Path.Combine(tapi, a & ".tmp"), IO.Path.Combine(tapi, "21", a & ".call"))
+                Dim bis As Date = Now.AddSeconds(30)
+                While liste.MenuItems.Count < n AndAlso Now < bis
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(100)
+                End While
+            Next
             Dim texte = liste.MenuItems.Cast(Of MenuItem).Select(Function(m) m.Text.Substring(m.Text.IndexOf(" - "))).ToList
             Assert.Contains(" - ANRUFTEST [0316987654]", texte)
             Assert.Contains(" - Unbekannt [0999111222]", texte)
