@@ -21,10 +21,11 @@ public class OutlookMSGreader
     public OutlookMSGreader(string nMSGfile)
     {
         Verteiler = new ArrayList();
+        Storage.Message mail = null;
 
         try
         {
-            Storage.Message mail = new Storage.Message(nMSGfile, FileAccess.Read);
+            mail = new Storage.Message(nMSGfile, FileAccess.Read);
             Subject = mail.Subject;
             // SentOn must have a value here; otherwise the outer catch marks the mail "Empty". The
             // header labels are German and the time is local.
@@ -162,6 +163,8 @@ public class OutlookMSGreader
             // Any failure while reading leaves "Empty" here, and properties set before the failure
             // keep their values; Datum keeps its default when no date was reached.
             IOflag = "Empty";
+            if (mail != null)
+                mail.Dispose();
         }
     }
 
