@@ -72,4 +72,17 @@ public class OutlookMSGreaderTests : IDisposable
         Assert.Equal("Empty", mail.IOflag);
         Assert.Empty(mail.Verteiler);
     }
+
+    [Fact]
+    public void MailWithoutSentDate_IsMarkedEmptyAndLeavesTheFileFree()
+    {
+        var email = new Email(new Sender("anna@firma.example", "Anna Bauer"), "Entwurf", false, false, false);
+        email.Recipients.AddTo("bernd@kunde.example", "Bernd Kunde");
+        var path = Write("entwurf.msg", email);
+
+        var mail = new OutlookMSGreader(path);
+
+        Assert.Equal("Empty", mail.IOflag);
+        using (new FileStream(path, FileMode.Open, FileAccess.ReadWrite, FileShare.None)) { }
+    }
 }
