@@ -385,64 +385,65 @@ Partial Public Class MAENGEL_DTL
                         ' Keine Vorlage hinterlegt
                     Else
                         ' CTPtxt2 is a .msg file name relative to gDokPath.
-                        Dim mailTpl As New MsgReader.Outlook.Storage.Message(VELLENIA.syKonstanten.gDokPath & "\" & rCPS.CTPtxt2, FileAccess.Read)
-                        If mailTpl.BodyHtml Is Nothing Then
-                            MsgBox("Vorlage für Email ist nicht im HTML-Format", , "Email Kunde")
-                        Else
+                        Using mailTpl As New MsgReader.Outlook.Storage.Message(VELLENIA.syKonstanten.gDokPath & "\" & rCPS.CTPtxt2, FileAccess.Read)
+                            If mailTpl.BodyHtml Is Nothing Then
+                                MsgBox("Vorlage für Email ist nicht im HTML-Format", , "Email Kunde")
+                            Else
 
-                            Dim mail As New System.Net.Mail.MailMessage()
-                            With mail
-                                .From = New System.Net.Mail.MailAddress(rPJ.PJpwaemail)
-                                .To.Add(New System.Net.Mail.MailAddress(rADR.aaEmail))
-                                ' Copies go only to addresses that differ from the main recipient.
-                                If rMsg.EmailTo <> "" And rADR.aaEmail <> rMsg.EmailTo Then
-                                    .CC.Add(New System.Net.Mail.MailAddress(rMsg.EmailTo))
+                                Dim mail As New System.Net.Mail.MailMessage()
+                                With mail
+                                    .From = New System.Net.Mail.MailAddress(rPJ.PJpwaemail)
+                                    .To.Add(New System.Net.Mail.MailAddress(rADR.aaEmail))
+                                    ' Copies go only to addresses that differ from the main recipient.
+                                    If rMsg.EmailTo <> "" And rADR.aaEmail <> rMsg.EmailTo Then
+                                        .CC.Add(New System.Net.Mail.MailAddress(rMsg.EmailTo))
+                                    End If
+                                    If rMsg.EmailCc <> "" And rADR.aaEmail <> rMsg.EmailCc Then
+                                        .CC.Add(New System.Net.Mail.MailAddress(rMsg.EmailCc))
+                                    End If
+                                    ' The subject uses plain placeholders (&P, &T, &ID, &R). The HTML
+                                    ' body stores the ampersand encoded, so the body replacements
+                                    ' below search for "&amp;P", "&amp;T" and so on.
+                                    .Subject = mailTpl.Subject.Replace("&P", rPJ.PJname).Replace("&T", rMNG.MNGeinheitennr).Replace("&ID", rMNG.MNGid).Replace("&R", GBO.A_BO.LadeCodebezeichnung("RAUM", rMNG.MNGraum, "A"))
+                                    .Body = mailTpl.BodyHtml.Replace("&amp;ID", rMNG.MNGid).Replace("&amp;A", rADR.aaAnrede).Replace("&amp;P", rPJ.PJname).Replace("&amp;T", rMNG.MNGeinheitennr).Replace("&amp;R", GBO.A_BO.LadeCodebezeichnung("RAUM", rMNG.MNGraum, "A")).Replace("&amp;B", rMNG.MNGbeschreibung.Replace(vbCrLf, "<br>")).Replace("&amp;FK", rMNG.MNGfd5.ToShortDateString)
+                                    .IsBodyHtml = True
+
+                                    ' Template attachments are added inline with their ContentId, so
+                                    ' cid references in the HTML body still resolve.
+                                    For Each item As Object In mailTpl.Attachments
+                                        Dim att As Storage.Attachment = DirectCast(item, Storage.Attachment)
+                                        Dim stream As Stream = New System.IO.MemoryStream(att.Data)
+                                        Dim attch As New System.Net.Mail.Attachment(stream, att.FileName.Substring(att.FileName.LastIndexOf(".") + 1))
+                                        attch.ContentId = att.ContentId
+                                        attch.ContentDisposition.FileName = att.FileName
+                                        attch.ContentDisposition.Inline = True
+                                        .Attachments.Add(attch)
+                                    Next
+                                End With
+
+                                Dim smtp As New System.Net.Mail.SmtpClient()
+                                ' Timeout is in milliseconds: 50000 is 50 seconds.
+                                smtp.Timeout = 50000
+                                ' PARPC4.x1 has the form "host|port|ssl", where ssl "J" enables SSL.
+                                ' PARPC4.x3 holds the user name and password at positions 1 and 2.
+                                smtp.Host = GBO.Programmoptionen.PARPC4.x1.Split("|")(0)
+                                smtp.Port = GBO.Programmoptionen.PARPC4.x1.Split("|")(1)
+                                smtp.EnableSsl = IIf(GBO.Programmoptionen.PARPC4.x1.Split("|")(2) = "J", True, False)
+                                If GBO.Programmoptionen.PARPC4.x3 <> "" Then
+                                    smtp.Credentials = New System.Net.NetworkCredential(GBO.Programmoptionen.PARPC4.x3.Split("|")(1), GBO.Programmoptionen.PARPC4.x3.Split("|")(2))
                                 End If
-                                If rMsg.EmailCc <> "" And rADR.aaEmail <> rMsg.EmailCc Then
-                                    .CC.Add(New System.Net.Mail.MailAddress(rMsg.EmailCc))
-                                End If
-                                ' The subject uses plain placeholders (&P, &T, &ID, &R). The HTML
-                                ' body stores the ampersand encoded, so the body replacements
-                                ' below search for "&amp;P", "&amp;T" and so on.
-                                .Subject = mailTpl.Subject.Replace("&P", rPJ.PJname).Replace("&T", rMNG.MNGeinheitennr).Replace("&ID", rMNG.MNGid).Replace("&R", GBO.A_BO.LadeCodebezeichnung("RAUM", rMNG.MNGraum, "A"))
-                                .Body = mailTpl.BodyHtml.Replace("&amp;ID", rMNG.MNGid).Replace("&amp;A", rADR.aaAnrede).Replace("&amp;P", rPJ.PJname).Replace("&amp;T", rMNG.MNGeinheitennr).Replace("&amp;R", GBO.A_BO.LadeCodebezeichnung("RAUM", rMNG.MNGraum, "A")).Replace("&amp;B", rMNG.MNGbeschreibung.Replace(vbCrLf, "<br>")).Replace("&amp;FK", rMNG.MNGfd5.ToShortDateString)
-                                .IsBodyHtml = True
+                                ' A send error is only shown. Update_MAENGEL_mailto below runs whether
+                                ' or not Send succeeded.
+                                Try
+                                    smtp.Send(mail)
+                                Catch ex As Exception
+                                    MsgBox("Fehler beim Senden Abschluss-Email " & vbCrLf & ex.ToString, , "Mängel bearbeiten")
+                                End Try
 
-                                ' Template attachments are added inline with their ContentId, so
-                                ' cid references in the HTML body still resolve.
-                                For Each item As Object In mailTpl.Attachments
-                                    Dim att As Storage.Attachment = DirectCast(item, Storage.Attachment)
-                                    Dim stream As Stream = New System.IO.MemoryStream(att.Data)
-                                    Dim attch As New System.Net.Mail.Attachment(stream, att.FileName.Substring(att.FileName.LastIndexOf(".") + 1))
-                                    attch.ContentId = att.ContentId
-                                    attch.ContentDisposition.FileName = att.FileName
-                                    attch.ContentDisposition.Inline = True
-                                    .Attachments.Add(attch)
-                                Next
-                            End With
-
-                            Dim smtp As New System.Net.Mail.SmtpClient()
-                            ' Timeout is in milliseconds: 50000 is 50 seconds.
-                            smtp.Timeout = 50000
-                            ' PARPC4.x1 has the form "host|port|ssl", where ssl "J" enables SSL.
-                            ' PARPC4.x3 holds the user name and password at positions 1 and 2.
-                            smtp.Host = GBO.Programmoptionen.PARPC4.x1.Split("|")(0)
-                            smtp.Port = GBO.Programmoptionen.PARPC4.x1.Split("|")(1)
-                            smtp.EnableSsl = IIf(GBO.Programmoptionen.PARPC4.x1.Split("|")(2) = "J", True, False)
-                            If GBO.Programmoptionen.PARPC4.x3 <> "" Then
-                                smtp.Credentials = New System.Net.NetworkCredential(GBO.Programmoptionen.PARPC4.x3.Split("|")(1), GBO.Programmoptionen.PARPC4.x3.Split("|")(2))
+                                ' Email-Benachrichtigung eintragen
+                                rMNG.Update_MAENGEL_mailto(rMNG)
                             End If
-                            ' A send error is only shown. Update_MAENGEL_mailto below runs whether
-                            ' or not Send succeeded.
-                            Try
-                                smtp.Send(mail)
-                            Catch ex As Exception
-                                MsgBox("Fehler beim Senden Abschluss-Email " & vbCrLf & ex.ToString, , "Mängel bearbeiten")
-                            End Try
-
-                            ' Email-Benachrichtigung eintragen
-                            rMNG.Update_MAENGEL_mailto(rMNG)
-                        End If
+                        End Using
                     End If
                 End If
             End If

@@ -362,61 +362,62 @@ eror1:
 
                 If fp.CTPtxt2 = "" Then GoTo eror2
                 ' The template is a message file under gDokPath and must have an HTML body.
-                Dim mg As New Storage.Message(VELLENIA.syKonstanten.gDokPath & "\" & fp.CTPtxt2, FileAccess.Read)
-                If mg.BodyHtml Is Nothing Then
-                    MsgBox("Vorlage für Email ist nicht im HTML-Format", 0, "Email Kunde")
-                    GoTo eror2
-                End If
+                Using mg As New Storage.Message(VELLENIA.syKonstanten.gDokPath & "\" & fp.CTPtxt2, FileAccess.Read)
+                    If mg.BodyHtml Is Nothing Then
+                        MsgBox("Vorlage für Email ist nicht im HTML-Format", 0, "Email Kunde")
+                        GoTo eror2
+                    End If
 
-                Dim msg1 As New MailMessage
-                With msg1
-                    .From = New MailAddress(rPJ.PJpwaemail)        ' hier muss PW-Account-Email stehen
-                    .To.Add(New MailAddress(ADR.aaEmail))
-                    ' A CC contact equal to the main recipient is skipped so the customer gets one
-                    ' copy.
-                    If mk.EmailTo <> "" And ADR.aaEmail <> mk.EmailTo Then .CC.Add(New MailAddress(mk.EmailTo))
-                    If mk.EmailCc <> "" And ADR.aaEmail <> mk.EmailCc Then .CC.Add(New MailAddress(mk.EmailCc))
+                    Dim msg1 As New MailMessage
+                    With msg1
+                        .From = New MailAddress(rPJ.PJpwaemail)        ' hier muss PW-Account-Email stehen
+                        .To.Add(New MailAddress(ADR.aaEmail))
+                        ' A CC contact equal to the main recipient is skipped so the customer gets one
+                        ' copy.
+                        If mk.EmailTo <> "" And ADR.aaEmail <> mk.EmailTo Then .CC.Add(New MailAddress(mk.EmailTo))
+                        If mk.EmailCc <> "" And ADR.aaEmail <> mk.EmailCc Then .CC.Add(New MailAddress(mk.EmailCc))
 
-                    .Subject = mg.Subject.Replace("&P", rPJ.PJname).Replace("&T", MNG.MNGeinheitennr).Replace("&ID", MNG.MNGid).Replace("&R", GBO.A_BO.LadeCodebezeichnung("RAUM", MNG.MNGraum, "A"))
-                    ' Placeholders in the HTML body are HTML-encoded, so "&P" is searched as
-                    ' "&amp;P". The subject is plain text and uses the raw "&P" forms.
-                    .Body = mg.BodyHtml.Replace("&amp;ID", MNG.MNGid).Replace("&amp;A", ADR.aaAnrede).Replace("&amp;P", rPJ.PJname).Replace("&amp;T", MNG.MNGeinheitennr) _
-                            .Replace("&amp;R", GBO.A_BO.LadeCodebezeichnung("RAUM", MNG.MNGraum, "A")).Replace("&amp;B", MNG.MNGbeschreibung.Replace(vbCrLf, "<br>")) _
-                            .Replace("&amp;FK", MNG.MNGfd5.ToShortDateString)
-                    .IsBodyHtml = True
-                    For Each mgrattach As Storage.Attachment In mg.Attachments
-                        Dim attachmentStream As Stream = New MemoryStream(mgrattach.Data)
-                        ' The attachment name is the text after the last dot. ContentId and Inline
-                        ' are kept so images that the HTML body references by cid still resolve.
-                        Dim attachment As System.Net.Mail.Attachment = New System.Net.Mail.Attachment(attachmentStream, mgrattach.FileName.Substring(mgrattach.FileName.LastIndexOf(".") + 1))
-                        attachment.ContentId = mgrattach.ContentId
-                        attachment.ContentDisposition.FileName = mgrattach.FileName
-                        attachment.ContentDisposition.Inline = True
-                        .Attachments.Add(attachment)
-                    Next
-                End With
+                        .Subject = mg.Subject.Replace("&P", rPJ.PJname).Replace("&T", MNG.MNGeinheitennr).Replace("&ID", MNG.MNGid).Replace("&R", GBO.A_BO.LadeCodebezeichnung("RAUM", MNG.MNGraum, "A"))
+                        ' Placeholders in the HTML body are HTML-encoded, so "&P" is searched as
+                        ' "&amp;P". The subject is plain text and uses the raw "&P" forms.
+                        .Body = mg.BodyHtml.Replace("&amp;ID", MNG.MNGid).Replace("&amp;A", ADR.aaAnrede).Replace("&amp;P", rPJ.PJname).Replace("&amp;T", MNG.MNGeinheitennr) _
+                                .Replace("&amp;R", GBO.A_BO.LadeCodebezeichnung("RAUM", MNG.MNGraum, "A")).Replace("&amp;B", MNG.MNGbeschreibung.Replace(vbCrLf, "<br>")) _
+                                .Replace("&amp;FK", MNG.MNGfd5.ToShortDateString)
+                        .IsBodyHtml = True
+                        For Each mgrattach As Storage.Attachment In mg.Attachments
+                            Dim attachmentStream As Stream = New MemoryStream(mgrattach.Data)
+                            ' The attachment name is the text after the last dot. ContentId and Inline
+                            ' are kept so images that the HTML body references by cid still resolve.
+                            Dim attachment As System.Net.Mail.Attachment = New System.Net.Mail.Attachment(attachmentStream, mgrattach.FileName.Substring(mgrattach.FileName.LastIndexOf(".") + 1))
+                            attachment.ContentId = mgrattach.ContentId
+                            attachment.ContentDisposition.FileName = mgrattach.FileName
+                            attachment.ContentDisposition.Inline = True
+                            .Attachments.Add(attachment)
+                        Next
+                    End With
 
-                ' Send-Teil
-                Dim MSGclient As New System.Net.Mail.SmtpClient()
-                ' Timeout is in milliseconds, so 50000 is 50 seconds.
-                MSGclient.Timeout = 50000
-                ' PARPC4.x1 holds host, port and "J" for SSL, separated by "|". PARPC4.x3 holds
-                ' the user in field 1 and the password in field 2; field 0 is not read here.
-                MSGclient.Host = GBO.Programmoptionen.PARPC4.x1.Split("|")(0)
-                MSGclient.Port = GBO.Programmoptionen.PARPC4.x1.Split("|")(1)
-                MSGclient.EnableSsl = IIf(GBO.Programmoptionen.PARPC4.x1.Split("|")(2) = "J", True, False)
+                    ' Send-Teil
+                    Dim MSGclient As New System.Net.Mail.SmtpClient()
+                    ' Timeout is in milliseconds, so 50000 is 50 seconds.
+                    MSGclient.Timeout = 50000
+                    ' PARPC4.x1 holds host, port and "J" for SSL, separated by "|". PARPC4.x3 holds
+                    ' the user in field 1 and the password in field 2; field 0 is not read here.
+                    MSGclient.Host = GBO.Programmoptionen.PARPC4.x1.Split("|")(0)
+                    MSGclient.Port = GBO.Programmoptionen.PARPC4.x1.Split("|")(1)
+                    MSGclient.EnableSsl = IIf(GBO.Programmoptionen.PARPC4.x1.Split("|")(2) = "J", True, False)
 
-                If GBO.Programmoptionen.PARPC4.x3 <> "" Then
-                    MSGclient.Credentials = New System.Net.NetworkCredential(GBO.Programmoptionen.PARPC4.x3.Split("|")(1), GBO.Programmoptionen.PARPC4.x3.Split("|")(2))
-                End If
+                    If GBO.Programmoptionen.PARPC4.x3 <> "" Then
+                        MSGclient.Credentials = New System.Net.NetworkCredential(GBO.Programmoptionen.PARPC4.x3.Split("|")(1), GBO.Programmoptionen.PARPC4.x3.Split("|")(2))
+                    End If
 
-                ' A send failure is only shown. Update_MAENGEL_mailto still runs afterwards.
-                Try
-                    MSGclient.Send(msg1)
-                Catch crn As Exception
-                    MsgBox("Fehler beim Senden Abschluss-Email " & vbCrLf & crn.ToString, 0, "Mängel bearbeiten")
-                End Try
-                Call MNG.Update_MAENGEL_mailto(MNG)
+                    ' A send failure is only shown. Update_MAENGEL_mailto still runs afterwards.
+                    Try
+                        MSGclient.Send(msg1)
+                    Catch crn As Exception
+                        MsgBox("Fehler beim Senden Abschluss-Email " & vbCrLf & crn.ToString, 0, "Mängel bearbeiten")
+                    End Try
+                    Call MNG.Update_MAENGEL_mailto(MNG)
+                End Using
             End If
         End If
 

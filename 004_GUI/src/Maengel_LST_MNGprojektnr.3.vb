@@ -353,52 +353,53 @@ Partial Public Class Maengel_LST_MNGprojektnr
                                 If gCustOpt37.Substring(2, 1) = "J" Then
 
                                     Try
-                                        Dim xMsgFile = New MsgReader.Outlook.Storage.Message(gDokPath & "\" & EmailWeiterleitung, FileAccess.Read)
+                                        Using xMsgFile = New MsgReader.Outlook.Storage.Message(gDokPath & "\" & EmailWeiterleitung, FileAccess.Read)
 
-                                        If xMsgFile.BodyHtml Is Nothing Then
-                                            MsgBox("Vorlage für Email ist nicht im HTML-Format", MsgBoxStyle.OkOnly, "Email Weiterleitung")
-                                        End If
-                                        Dim eMail As Net.Mail.MailMessage = New Net.Mail.MailMessage
-                                        With eMail
-                                            .From = New MailAddress(rPJ.PJpwaemail)
-                                            .To.Add(New MailAddress(x1.EmailTo))
-                                            If x1.EmailCc <> "" Then
-                                                .CC.Add(New MailAddress(x1.EmailCc))
+                                            If xMsgFile.BodyHtml Is Nothing Then
+                                                MsgBox("Vorlage für Email ist nicht im HTML-Format", MsgBoxStyle.OkOnly, "Email Weiterleitung")
                                             End If
-                                            .Subject = xMsgFile.Subject.Replace("&P", rPJ.PJname).Replace("&T", xMangel.MNGeinheitennr).Replace("&ID", xMangel.MNGid).Replace("&R", A_BO.LadeCodebezeichnung("RAUM", xMangel.MNGraum, "A"))
-                                            .Body = xMsgFile.BodyHtml.Replace("&amp;ID", xMangel.MNGid).Replace("&amp;A", x1.aAD.aaAnrede).Replace("&amp;P", rPJ.PJname).Replace("&amp;T", xMangel.MNGeinheitennr).Replace("&amp;B", xMangel.MNGbeschreibung.Replace(vbCrLf, "<br>")).Replace("&amp;R", A_BO.LadeCodebezeichnung("RAUM", xMangel.MNGraum, "A"))
-                                            .IsBodyHtml = True
-                                            For Each Attachment As MsgReader.Outlook.Storage.Attachment In xMsgFile.Attachments
-                                                Dim attachmentStream = New MemoryStream(Attachment.Data)
-                                                Dim attachment2 = New System.Net.Mail.Attachment(attachmentStream, Attachment.FileName.Substring(Attachment.FileName.LastIndexOf(".") + 1))
+                                            Dim eMail As Net.Mail.MailMessage = New Net.Mail.MailMessage
+                                            With eMail
+                                                .From = New MailAddress(rPJ.PJpwaemail)
+                                                .To.Add(New MailAddress(x1.EmailTo))
+                                                If x1.EmailCc <> "" Then
+                                                    .CC.Add(New MailAddress(x1.EmailCc))
+                                                End If
+                                                .Subject = xMsgFile.Subject.Replace("&P", rPJ.PJname).Replace("&T", xMangel.MNGeinheitennr).Replace("&ID", xMangel.MNGid).Replace("&R", A_BO.LadeCodebezeichnung("RAUM", xMangel.MNGraum, "A"))
+                                                .Body = xMsgFile.BodyHtml.Replace("&amp;ID", xMangel.MNGid).Replace("&amp;A", x1.aAD.aaAnrede).Replace("&amp;P", rPJ.PJname).Replace("&amp;T", xMangel.MNGeinheitennr).Replace("&amp;B", xMangel.MNGbeschreibung.Replace(vbCrLf, "<br>")).Replace("&amp;R", A_BO.LadeCodebezeichnung("RAUM", xMangel.MNGraum, "A"))
+                                                .IsBodyHtml = True
+                                                For Each Attachment As MsgReader.Outlook.Storage.Attachment In xMsgFile.Attachments
+                                                    Dim attachmentStream = New MemoryStream(Attachment.Data)
+                                                    Dim attachment2 = New System.Net.Mail.Attachment(attachmentStream, Attachment.FileName.Substring(Attachment.FileName.LastIndexOf(".") + 1))
 
-                                                ' Copying ContentId and marking the attachment
-                                                ' inline keeps cid: references in the HTML template
-                                                ' pointing at the embedded images.
-                                                attachment2.ContentId = Attachment.ContentId
-                                                attachment2.ContentDisposition.FileName = Attachment.FileName
-                                                attachment2.ContentDisposition.Inline = True
-                                                .Attachments.Add(attachment2)
-                                            Next
-                                        End With
+                                                    ' Copying ContentId and marking the attachment
+                                                    ' inline keeps cid: references in the HTML template
+                                                    ' pointing at the embedded images.
+                                                    attachment2.ContentId = Attachment.ContentId
+                                                    attachment2.ContentDisposition.FileName = Attachment.FileName
+                                                    attachment2.ContentDisposition.Inline = True
+                                                    .Attachments.Add(attachment2)
+                                                Next
+                                            End With
 
-                                        Dim MyClient As New SmtpClient
-                                        ' The timeout is given in milliseconds, so this is 50
-                                        ' seconds.
-                                        MyClient.Timeout = 50000
-                                        ' PARPC4.x1 holds "host|port|ssl", where "J" enables SSL.
-                                        ' The port text is converted implicitly, so a non-numeric
-                                        ' value throws.
-                                        MyClient.Host = Programmoptionen.PARPC4.x1.Split("|"c)(0)
-                                        MyClient.Port = Programmoptionen.PARPC4.x1.Split("|"c)(1)
-                                        MyClient.EnableSsl = IIf(Programmoptionen.PARPC4.x1.Split("|"c)(2) = "J", True, False)
-                                        ' x3 is read as pipe-separated, with the user name in the
-                                        ' second field and the password in the third. The first
-                                        ' field is not used here.
-                                        If Programmoptionen.PARPC4.x3 <> "" Then
-                                            MyClient.Credentials = New Net.NetworkCredential(Programmoptionen.PARPC4.x3.Split("|"c)(1), Programmoptionen.PARPC4.x3.Split("|"c)(2))
-                                        End If
-                                        MyClient.Send(eMail)
+                                            Dim MyClient As New SmtpClient
+                                            ' The timeout is given in milliseconds, so this is 50
+                                            ' seconds.
+                                            MyClient.Timeout = 50000
+                                            ' PARPC4.x1 holds "host|port|ssl", where "J" enables SSL.
+                                            ' The port text is converted implicitly, so a non-numeric
+                                            ' value throws.
+                                            MyClient.Host = Programmoptionen.PARPC4.x1.Split("|"c)(0)
+                                            MyClient.Port = Programmoptionen.PARPC4.x1.Split("|"c)(1)
+                                            MyClient.EnableSsl = IIf(Programmoptionen.PARPC4.x1.Split("|"c)(2) = "J", True, False)
+                                            ' x3 is read as pipe-separated, with the user name in the
+                                            ' second field and the password in the third. The first
+                                            ' field is not used here.
+                                            If Programmoptionen.PARPC4.x3 <> "" Then
+                                                MyClient.Credentials = New Net.NetworkCredential(Programmoptionen.PARPC4.x3.Split("|"c)(1), Programmoptionen.PARPC4.x3.Split("|"c)(2))
+                                            End If
+                                            MyClient.Send(eMail)
+                                        End Using
                                     Catch ex As Exception
                                         MsgBox(ex.ToString, MsgBoxStyle.Critical, "Email Kunde")
 
@@ -561,42 +562,43 @@ Partial Public Class Maengel_LST_MNGprojektnr
                             If MsgBox("Kunde über Nachfristsetzung informieren?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Mangel weitergeleitet") = MsgBoxResult.Yes Then
                                 If gCustOpt37.Substring(2, 1) = "J" Then
                                     Try
-                                        Dim xMsgFile = New MsgReader.Outlook.Storage.Message(gDokPath & "\" & EmailKundeNachfrist, FileAccess.Read)
+                                        Using xMsgFile = New MsgReader.Outlook.Storage.Message(gDokPath & "\" & EmailKundeNachfrist, FileAccess.Read)
 
-                                        If xMsgFile.BodyHtml Is Nothing Then
-                                            MsgBox("Vorlage für Email ist nicht im HTML-Format", MsgBoxStyle.OkOnly, "Email Weiterleitung")
-                                        End If
-                                        Dim eMail As Net.Mail.MailMessage = New Net.Mail.MailMessage
-                                        With eMail
-                                            .From = New MailAddress(rPJ.PJpwaemail)
-                                            .To.Add(New MailAddress(x1.EmailTo))
-                                            If x1.EmailCc <> "" Then
-                                                .CC.Add(New MailAddress(x1.EmailCc))
+                                            If xMsgFile.BodyHtml Is Nothing Then
+                                                MsgBox("Vorlage für Email ist nicht im HTML-Format", MsgBoxStyle.OkOnly, "Email Weiterleitung")
                                             End If
+                                            Dim eMail As Net.Mail.MailMessage = New Net.Mail.MailMessage
+                                            With eMail
+                                                .From = New MailAddress(rPJ.PJpwaemail)
+                                                .To.Add(New MailAddress(x1.EmailTo))
+                                                If x1.EmailCc <> "" Then
+                                                    .CC.Add(New MailAddress(x1.EmailCc))
+                                                End If
 
-                                            .Subject = xMsgFile.Subject.Replace("&P", rPJ.PJname).Replace("&T", xMangel.MNGeinheitennr).Replace("&ID", xMangel.MNGid).Replace("&R", A_BO.LadeCodebezeichnung("RAUM", xMangel.MNGraum, "A"))
-                                            .Body = xMsgFile.BodyHtml.Replace("&amp;ID", xMangel.MNGid).Replace("&amp;A", x1.aAD.aaAnrede).Replace("&amp;P", rPJ.PJname).Replace("&amp;T", xMangel.MNGeinheitennr).Replace("&amp;B", xMangel.MNGbeschreibung.Replace(vbCrLf, "<br>")).Replace("&amp;R", A_BO.LadeCodebezeichnung("RAUM", xMangel.MNGraum, "A"))
-                                            .IsBodyHtml = True
-                                            For Each Attachment As MsgReader.Outlook.Storage.Attachment In xMsgFile.Attachments
-                                                Dim attachmentStream = New MemoryStream(Attachment.Data)
-                                                Dim attachment2 = New System.Net.Mail.Attachment(attachmentStream, Attachment.FileName.Substring(Attachment.FileName.LastIndexOf(".") + 1))
+                                                .Subject = xMsgFile.Subject.Replace("&P", rPJ.PJname).Replace("&T", xMangel.MNGeinheitennr).Replace("&ID", xMangel.MNGid).Replace("&R", A_BO.LadeCodebezeichnung("RAUM", xMangel.MNGraum, "A"))
+                                                .Body = xMsgFile.BodyHtml.Replace("&amp;ID", xMangel.MNGid).Replace("&amp;A", x1.aAD.aaAnrede).Replace("&amp;P", rPJ.PJname).Replace("&amp;T", xMangel.MNGeinheitennr).Replace("&amp;B", xMangel.MNGbeschreibung.Replace(vbCrLf, "<br>")).Replace("&amp;R", A_BO.LadeCodebezeichnung("RAUM", xMangel.MNGraum, "A"))
+                                                .IsBodyHtml = True
+                                                For Each Attachment As MsgReader.Outlook.Storage.Attachment In xMsgFile.Attachments
+                                                    Dim attachmentStream = New MemoryStream(Attachment.Data)
+                                                    Dim attachment2 = New System.Net.Mail.Attachment(attachmentStream, Attachment.FileName.Substring(Attachment.FileName.LastIndexOf(".") + 1))
 
-                                                attachment2.ContentId = Attachment.ContentId
-                                                attachment2.ContentDisposition.FileName = Attachment.FileName
-                                                attachment2.ContentDisposition.Inline = True
-                                                .Attachments.Add(attachment2)
-                                            Next
-                                        End With
+                                                    attachment2.ContentId = Attachment.ContentId
+                                                    attachment2.ContentDisposition.FileName = Attachment.FileName
+                                                    attachment2.ContentDisposition.Inline = True
+                                                    .Attachments.Add(attachment2)
+                                                Next
+                                            End With
 
-                                        Dim MyClient As New SmtpClient
-                                        MyClient.Timeout = 50000
-                                        MyClient.Host = Programmoptionen.PARPC4.x1.Split("|"c)(0)
-                                        MyClient.Port = Programmoptionen.PARPC4.x1.Split("|"c)(1)
-                                        MyClient.EnableSsl = IIf(Programmoptionen.PARPC4.x1.Split("|"c)(2) = "J", True, False)
-                                        If Programmoptionen.PARPC4.x3 <> "" Then
-                                            MyClient.Credentials = New Net.NetworkCredential(Programmoptionen.PARPC4.x3.Split("|"c)(1), Programmoptionen.PARPC4.x3.Split("|"c)(2))
-                                        End If
-                                        MyClient.Send(eMail)
+                                            Dim MyClient As New SmtpClient
+                                            MyClient.Timeout = 50000
+                                            MyClient.Host = Programmoptionen.PARPC4.x1.Split("|"c)(0)
+                                            MyClient.Port = Programmoptionen.PARPC4.x1.Split("|"c)(1)
+                                            MyClient.EnableSsl = IIf(Programmoptionen.PARPC4.x1.Split("|"c)(2) = "J", True, False)
+                                            If Programmoptionen.PARPC4.x3 <> "" Then
+                                                MyClient.Credentials = New Net.NetworkCredential(Programmoptionen.PARPC4.x3.Split("|"c)(1), Programmoptionen.PARPC4.x3.Split("|"c)(2))
+                                            End If
+                                            MyClient.Send(eMail)
+                                        End Using
 
                                     Catch ex As Exception
                                         ' As in the contractor branch, a send failure does not

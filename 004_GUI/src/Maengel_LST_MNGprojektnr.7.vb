@@ -198,65 +198,65 @@ Partial Public Class Maengel_LST_MNGprojektnr
                         If cAPT.aaEmail = "" And cMAB.EmailTo = "" Then
                             MsgBox("Keine Mailadresse für Benachrichtigung vorhanden", MsgBoxStyle.OkOnly, "Email Kunde")
                         Else
-                            Dim MsM As MsgReader.Outlook.Storage.Message
-                            MsM = New MsgReader.Outlook.Storage.Message(gDokPath & "\" & EmailKundeAbschluss, System.IO.FileAccess.Read)
-                            If MsM.BodyHtml Is Nothing Then
-                                MsgBox("Vorlage für Email ist nicht im HTML-Format", MsgBoxStyle.OkOnly, "Mängel bearbeiten")
-                                'Nicht im HTML-Format
-                            Else
+                            Using MsM As New MsgReader.Outlook.Storage.Message(gDokPath & "\" & EmailKundeAbschluss, System.IO.FileAccess.Read)
+                                If MsM.BodyHtml Is Nothing Then
+                                    MsgBox("Vorlage für Email ist nicht im HTML-Format", MsgBoxStyle.OkOnly, "Mängel bearbeiten")
+                                    'Nicht im HTML-Format
+                                Else
 
-                                Dim msgMail As New System.Net.Mail.MailMessage
-                                With msgMail
-                                    .From = New System.Net.Mail.MailAddress(rPJ.PJpwaemail)
-                                    If cAPT.aaEmail <> "" Then .To.Add(New System.Net.Mail.MailAddress(cAPT.aaEmail))
-                                    ' A CC address equal to the To address is skipped, so the same
-                                    ' mailbox does not get two copies.
-                                    If cMAB.EmailTo <> "" And cAPT.aaEmail <> cMAB.EmailTo Then .CC.Add(New System.Net.Mail.MailAddress(cMAB.EmailTo))
-                                    If cMAB.EmailCc <> "" And cAPT.aaEmail <> cMAB.EmailCc Then .CC.Add(New System.Net.Mail.MailAddress(cMAB.EmailCc))
-                                    .Subject = MsM.Subject.Replace("&P", rPJ.PJname).Replace("&T", rMNG.MNGeinheitennr).Replace("&ID", rMNG.MNGid).Replace("&R", LadeCodebezeichnung("RAUM", rMNG.MNGraum, "A"))
-                                    ' The HTML body holds its placeholders encoded as "&amp;",
-                                    ' while the subject uses the plain "&" tokens. A new token
-                                    ' that shares a prefix with an existing one must be replaced
-                                    ' before the shorter one.
-                                    .Body = MsM.BodyHtml.Replace("&amp;ID", rMNG.MNGid).Replace("&amp;A", cAPT.aaAnrede) _
-                                            .Replace("&amp;P", rPJ.PJname).Replace("&amp;T", rMNG.MNGeinheitennr) _
-                                            .Replace("&amp;R", LadeCodebezeichnung("RAUM", rMNG.MNGraum, "A")).Replace("&amp;B", rMNG.MNGbeschreibung.Replace(vbNewLine, "<br>")) _
-                                            .Replace("&amp;FK", rMNG.MNGfd5.ToShortDateString)
-                                    .IsBodyHtml = True
+                                    Dim msgMail As New System.Net.Mail.MailMessage
+                                    With msgMail
+                                        .From = New System.Net.Mail.MailAddress(rPJ.PJpwaemail)
+                                        If cAPT.aaEmail <> "" Then .To.Add(New System.Net.Mail.MailAddress(cAPT.aaEmail))
+                                        ' A CC address equal to the To address is skipped, so the same
+                                        ' mailbox does not get two copies.
+                                        If cMAB.EmailTo <> "" And cAPT.aaEmail <> cMAB.EmailTo Then .CC.Add(New System.Net.Mail.MailAddress(cMAB.EmailTo))
+                                        If cMAB.EmailCc <> "" And cAPT.aaEmail <> cMAB.EmailCc Then .CC.Add(New System.Net.Mail.MailAddress(cMAB.EmailCc))
+                                        .Subject = MsM.Subject.Replace("&P", rPJ.PJname).Replace("&T", rMNG.MNGeinheitennr).Replace("&ID", rMNG.MNGid).Replace("&R", LadeCodebezeichnung("RAUM", rMNG.MNGraum, "A"))
+                                        ' The HTML body holds its placeholders encoded as "&amp;",
+                                        ' while the subject uses the plain "&" tokens. A new token
+                                        ' that shares a prefix with an existing one must be replaced
+                                        ' before the shorter one.
+                                        .Body = MsM.BodyHtml.Replace("&amp;ID", rMNG.MNGid).Replace("&amp;A", cAPT.aaAnrede) _
+                                                .Replace("&amp;P", rPJ.PJname).Replace("&amp;T", rMNG.MNGeinheitennr) _
+                                                .Replace("&amp;R", LadeCodebezeichnung("RAUM", rMNG.MNGraum, "A")).Replace("&amp;B", rMNG.MNGbeschreibung.Replace(vbNewLine, "<br>")) _
+                                                .Replace("&amp;FK", rMNG.MNGfd5.ToShortDateString)
+                                        .IsBodyHtml = True
 
-                                    ' Template attachments keep their ContentId and are marked
-                                    ' inline, so images referenced in the HTML body stay embedded.
-                                    For Each AttItem As MsgReader.Outlook.Storage.Attachment In MsM.Attachments
-                                        Dim memory As New System.IO.MemoryStream(AttItem.Data)
-                                        Dim attachment As New System.Net.Mail.Attachment(memory, AttItem.FileName.Substring(AttItem.FileName.LastIndexOf(".") + 1))
-                                        attachment.ContentId = AttItem.ContentId
-                                        attachment.ContentDisposition.FileName = AttItem.FileName
-                                        attachment.ContentDisposition.Inline = True
-                                        .Attachments.Add(attachment)
-                                    Next
-                                End With
+                                        ' Template attachments keep their ContentId and are marked
+                                        ' inline, so images referenced in the HTML body stay embedded.
+                                        For Each AttItem As MsgReader.Outlook.Storage.Attachment In MsM.Attachments
+                                            Dim memory As New System.IO.MemoryStream(AttItem.Data)
+                                            Dim attachment As New System.Net.Mail.Attachment(memory, AttItem.FileName.Substring(AttItem.FileName.LastIndexOf(".") + 1))
+                                            attachment.ContentId = AttItem.ContentId
+                                            attachment.ContentDisposition.FileName = AttItem.FileName
+                                            attachment.ContentDisposition.Inline = True
+                                            .Attachments.Add(attachment)
+                                        Next
+                                    End With
 
-                                Dim mailcKunde As New System.Net.Mail.SmtpClient
-                                ' 50000 ms is 50 seconds.
-                                mailcKunde.Timeout = 50000
-                                ' PARPC4.x1 is split on "|" into host, port and an SSL flag "J".
-                                ' In x3, fields 1 and 2 are used as user name and password.
-                                mailcKunde.Host = GBO.Programmoptionen.PARPC4.x1.Split("|")(0)
-                                mailcKunde.Port = GBO.Programmoptionen.PARPC4.x1.Split("|")(1)
-                                mailcKunde.EnableSsl = IIf(GBO.Programmoptionen.PARPC4.x1.Split("|")(2) = "J", True, False)
-                                If GBO.Programmoptionen.PARPC4.x3 <> "" Then
-                                    mailcKunde.Credentials = New System.Net.NetworkCredential(GBO.Programmoptionen.PARPC4.x3.Split("|")(1), GBO.Programmoptionen.PARPC4.x3.Split("|")(2))
+                                    Dim mailcKunde As New System.Net.Mail.SmtpClient
+                                    ' 50000 ms is 50 seconds.
+                                    mailcKunde.Timeout = 50000
+                                    ' PARPC4.x1 is split on "|" into host, port and an SSL flag "J".
+                                    ' In x3, fields 1 and 2 are used as user name and password.
+                                    mailcKunde.Host = GBO.Programmoptionen.PARPC4.x1.Split("|")(0)
+                                    mailcKunde.Port = GBO.Programmoptionen.PARPC4.x1.Split("|")(1)
+                                    mailcKunde.EnableSsl = IIf(GBO.Programmoptionen.PARPC4.x1.Split("|")(2) = "J", True, False)
+                                    If GBO.Programmoptionen.PARPC4.x3 <> "" Then
+                                        mailcKunde.Credentials = New System.Net.NetworkCredential(GBO.Programmoptionen.PARPC4.x3.Split("|")(1), GBO.Programmoptionen.PARPC4.x3.Split("|")(2))
+                                    End If
+                                    Try
+                                        mailcKunde.Send(msgMail)
+                                    Catch ex As Exception
+                                        MsgBox("Fehler beim Senden Abschluss-Email " & Chr(13) & Chr(10) & ex.ToString, , "Mängel bearbeiten")
+                                    End Try
+                                    ' This line is also reached after a failed send, which is only
+                                    ' reported in a message box, and row5 counts that defect too.
+                                    rMNG.Update_MAENGEL_mailto(rMNG)
+                                    row5 += 1
                                 End If
-                                Try
-                                    mailcKunde.Send(msgMail)
-                                Catch ex As Exception
-                                    MsgBox("Fehler beim Senden Abschluss-Email " & Chr(13) & Chr(10) & ex.ToString, , "Mängel bearbeiten")
-                                End Try
-                                ' This line is also reached after a failed send, which is only
-                                ' reported in a message box, and row5 counts that defect too.
-                                rMNG.Update_MAENGEL_mailto(rMNG)
-                                row5 += 1
-                            End If
+                            End Using
                         End If
                     End If
                 End If
