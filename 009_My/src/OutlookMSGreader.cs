@@ -46,7 +46,7 @@ public class OutlookMSGreader
                     IOflag = "O";
                 }
             }
-            catch (Exception ex)
+            catch (Exception)
             {
                 try
                 {
@@ -59,7 +59,7 @@ public class OutlookMSGreader
                         IOflag = "O";
                     }
                 }
-                catch (Exception ex1)
+                catch (Exception)
                 {
                     IOflag = "O";
                 }
@@ -79,7 +79,7 @@ public class OutlookMSGreader
                 Trace.WriteLine("MSGreader: RecipientsEmail = " + mail.Recipients[0].Email.ToString());
                 Trace.WriteLine("MSGreader: RecipientsName  = " + mail.Recipients[0].DisplayName.ToString());
             }
-            catch (Exception ex3)
+            catch (Exception)
             {
             }
 
@@ -98,15 +98,14 @@ public class OutlookMSGreader
                     if (DateTime.Compare(Datum, new DateTime(2000, 01, 01)) < 0)
                         Datum = mail.CreationTime.Value.LocalDateTime;
                 }
-                catch (Exception ex)
+                catch (Exception)
                 {
                     // Also reached when SentOn or ReceivedOn has no value, since reading Value
                     // then throws.
                     Datum = mail.CreationTime.Value.LocalDateTime;
                 }
 
-                int loopTo = checked(mail.Recipients.Count - 1);
-                for (int i = 0; i <= loopTo; i = checked(i + 1))
+                for (int i = 0; i < mail.Recipients.Count; i++)
                 {
                     // Each recipient is tried on its own, so one unreadable entry does not drop
                     // the others.
@@ -118,7 +117,7 @@ public class OutlookMSGreader
                         if (Strings.Len(aD) > 0)
                             Verteiler.Add(aD);
                     }
-                    catch (Exception ex)
+                    catch (Exception)
                     {
                     }
                 }
@@ -134,7 +133,7 @@ public class OutlookMSGreader
                     if (DateTime.Compare(Datum, new DateTime(2000, 01, 01)) < 0)
                         Datum = mail.CreationTime.Value.LocalDateTime;
                 }
-                catch (Exception ex)
+                catch (Exception)
                 {
                     Datum = mail.CreationTime.Value.LocalDateTime;
                 }
@@ -150,7 +149,7 @@ public class OutlookMSGreader
                     if (Strings.Len(aD) > 0)
                         Verteiler.Add(aD);
                 }
-                catch (Exception ex)
+                catch (Exception)
                 {
                 }
             }
@@ -158,7 +157,7 @@ public class OutlookMSGreader
             // Not reached when an exception escapes to the outer catch.
             mail.Dispose();
         }
-        catch (Exception ex)
+        catch (Exception)
         {
             // Any failure while reading leaves "Empty" here, and properties set before the failure
             // keep their values; Datum keeps its default when no date was reached.
