@@ -117,9 +117,9 @@ Partial Public Class Maengel_LST_MNGprojektnr
                             Dim xsubject As String = xMsgFile.Subject.Replace("&P", rPJ.PJname).Replace("&T", xMangel.MNGeinheitennr).Replace("&ID", xMangel.MNGid).Replace("&R", A_BO.LadeCodebezeichnung("RAUM", xMangel.MNGraum, "A"))
                             ' The message is only built and saved to a file here. Nothing is sent;
                             ' the user sends the draft once it opens.
-                            Using iMessage As New MsgKit.Email(New Sender(rPJ.PJpwaemail, String.Empty, 2, 2), xsubject)
-                                iMessage.IconIndex = CType(0, MsgKit.Enums.MessageIconIndex)
-                                iMessage.MessageEditorFormat = CType(2, MsgKit.Enums.MessageEditorFormat)
+                            Using iMessage As New MsgKit.Email(New Sender(rPJ.PJpwaemail, String.Empty, MsgKit.Enums.AddressType.Smtp, MsgKit.Enums.MessageFormat.TextAndHtml), xsubject)
+                                iMessage.IconIndex = MsgKit.Enums.MessageIconIndex.NewMail
+                                iMessage.MessageEditorFormat = MsgKit.Enums.MessageEditorFormat.EDITOR_FORMAT_HTML
                                 iMessage.Recipients.AddTo(x1.EmailTo, "")
                                 If x1.EmailCc <> "" Then
                                     iMessage.Recipients.AddCc(x1.EmailCc, "")
@@ -203,9 +203,9 @@ Partial Public Class Maengel_LST_MNGprojektnr
                             Dim xguid As String = System.Guid.NewGuid().ToString()
                             Dim xMsgFile As New OutlookMSGreader(gDokPath & "\" & EmailKundeRückfrage)
                             Dim xsubject As String = xMsgFile.Subject.Replace("&P", rPJ.PJname).Replace("&T", xMangel.MNGeinheitennr).Replace("&ID", xMangel.MNGid).Replace("&R", A_BO.LadeCodebezeichnung("RAUM", xMangel.MNGraum, "A"))
-                            Using iMessage As New MsgKit.Email(New Sender(rPJ.PJpwaemail, String.Empty, 2, 2), xsubject)
-                                iMessage.IconIndex = CType(0, MsgKit.Enums.MessageIconIndex)
-                                iMessage.MessageEditorFormat = CType(2, MsgKit.Enums.MessageEditorFormat)
+                            Using iMessage As New MsgKit.Email(New Sender(rPJ.PJpwaemail, String.Empty, MsgKit.Enums.AddressType.Smtp, MsgKit.Enums.MessageFormat.TextAndHtml), xsubject)
+                                iMessage.IconIndex = MsgKit.Enums.MessageIconIndex.NewMail
+                                iMessage.MessageEditorFormat = MsgKit.Enums.MessageEditorFormat.EDITOR_FORMAT_HTML
                                 iMessage.Recipients.AddTo(x1.EmailTo, "")
                                 If x1.EmailCc <> "" Then
                                     iMessage.Recipients.AddCc(x1.EmailCc, "")
@@ -273,9 +273,9 @@ Partial Public Class Maengel_LST_MNGprojektnr
                             End If
                             Dim xMsgFile As New OutlookMSGreader(gDokPath & "\" & EmailUnternehmer)
                             Dim xsubject As String = xMsgFile.Subject.Replace("&P", rPJ.PJname).Replace("&T", xMangel.MNGeinheitennr).Replace("&ID", xMangel.MNGid).Replace("&R", A_BO.LadeCodebezeichnung("RAUM", xMangel.MNGraum, "A"))
-                            Using iMessage As New MsgKit.Email(New Sender(rPJ.PJpwaemail, String.Empty, 2, 2), xsubject)
-                                iMessage.IconIndex = CType(0, MsgKit.Enums.MessageIconIndex)
-                                iMessage.MessageEditorFormat = CType(2, MsgKit.Enums.MessageEditorFormat)
+                            Using iMessage As New MsgKit.Email(New Sender(rPJ.PJpwaemail, String.Empty, MsgKit.Enums.AddressType.Smtp, MsgKit.Enums.MessageFormat.TextAndHtml), xsubject)
+                                iMessage.IconIndex = MsgKit.Enums.MessageIconIndex.NewMail
+                                iMessage.MessageEditorFormat = MsgKit.Enums.MessageEditorFormat.EDITOR_FORMAT_HTML
                                 ' The contractor is addressed through EmailWV with the aADu
                                 ' salutation. &amp;K carries the aAD contact details.
                                 iMessage.Recipients.AddTo(x1.EmailWV, "")
@@ -409,9 +409,9 @@ Partial Public Class Maengel_LST_MNGprojektnr
                                         Dim xguid As String = System.Guid.NewGuid().ToString()
                                         Dim xMsgFile As New OutlookMSGreader(gDokPath & "\" & EmailWeiterleitung)
                                         Dim xsubject As String = xMsgFile.Subject.Replace("&P", rPJ.PJname).Replace("&T", xMangel.MNGeinheitennr).Replace("&ID", xMangel.MNGid).Replace("&R", A_BO.LadeCodebezeichnung("RAUM", xMangel.MNGraum, "A"))
-                                        Using iMessage As New MsgKit.Email(New Sender(rPJ.PJpwaemail, String.Empty, 2, 2), xsubject)
-                                            iMessage.IconIndex = CType(0, MsgKit.Enums.MessageIconIndex)
-                                            iMessage.MessageEditorFormat = CType(2, MsgKit.Enums.MessageEditorFormat)
+                                        Using iMessage As New MsgKit.Email(New Sender(rPJ.PJpwaemail, String.Empty, MsgKit.Enums.AddressType.Smtp, MsgKit.Enums.MessageFormat.TextAndHtml), xsubject)
+                                            iMessage.IconIndex = MsgKit.Enums.MessageIconIndex.NewMail
+                                            iMessage.MessageEditorFormat = MsgKit.Enums.MessageEditorFormat.EDITOR_FORMAT_HTML
                                             iMessage.Recipients.AddTo(x1.EmailTo, "")
                                             If x1.EmailCc <> "" Then
                                                 iMessage.Recipients.AddCc(x1.EmailCc, "")
@@ -508,9 +508,9 @@ Partial Public Class Maengel_LST_MNGprojektnr
                             Dim xguid As String = System.Guid.NewGuid().ToString()
                             Dim xMsgFile As New OutlookMSGreader(gDokPath & "\" & EmailUnternehmerNachfrist)
                             Dim xsubject As String = xMsgFile.Subject.Replace("&P", rPJ.PJname).Replace("&T", xMangel.MNGeinheitennr).Replace("&ID", xMangel.MNGid).Replace("&R", A_BO.LadeCodebezeichnung("RAUM", xMangel.MNGraum, "A"))
-                            Using iMessage As New MsgKit.Email(New Sender(rPJ.PJpwaemail, String.Empty, 2, 2), xsubject)
-                                iMessage.IconIndex = CType(0, MsgKit.Enums.MessageIconIndex)
-                                iMessage.MessageEditorFormat = CType(2, MsgKit.Enums.MessageEditorFormat)
+                            Using iMessage As New MsgKit.Email(New Sender(rPJ.PJpwaemail, String.Empty, MsgKit.Enums.AddressType.Smtp, MsgKit.Enums.MessageFormat.TextAndHtml), xsubject)
+                                iMessage.IconIndex = MsgKit.Enums.MessageIconIndex.NewMail
+                                iMessage.MessageEditorFormat = MsgKit.Enums.MessageEditorFormat.EDITOR_FORMAT_HTML
                                 iMessage.Recipients.AddTo(x1.EmailWV, "")
                                 iMessage.Subject = xsubject
                                 iMessage.BodyHtml = xMsgFile.HtmlBody.Replace("&amp;ID", xMangel.MNGid).Replace("&amp;A", x1.aADu.aaAnrede).Replace("&amp;P", rPJ.PJname).Replace("&amp;F", CStr(DateAdd(DateInterval.Day, 21, Now.Date).ToShortDateString)).Replace("&amp;T", xMangel.MNGeinheitennr).Replace("&amp;K", x1.aAD.aaNameoA & " | " & x1.aAD.aaEmail & " | " & x1.aAD.aaTelefon1).Replace("&amp;B", xMangel.MNGbeschreibung.Replace(vbCrLf, "<br>")).Replace("&amp;R", A_BO.LadeCodebezeichnung("RAUM", xMangel.MNGraum, "A"))
@@ -613,9 +613,9 @@ Partial Public Class Maengel_LST_MNGprojektnr
                                         Dim xguid As String = System.Guid.NewGuid().ToString()
                                         Dim xMsgFile As New OutlookMSGreader(gDokPath & "\" & EmailKundeNachfrist)
                                         Dim xsubject As String = xMsgFile.Subject.Replace("&P", rPJ.PJname).Replace("&T", xMangel.MNGeinheitennr).Replace("&ID", xMangel.MNGid).Replace("&R", A_BO.LadeCodebezeichnung("RAUM", xMangel.MNGraum, "A"))
-                                        Using iMessage As New MsgKit.Email(New Sender(rPJ.PJpwaemail, String.Empty, 2, 2), xsubject)
-                                            iMessage.IconIndex = CType(0, MsgKit.Enums.MessageIconIndex)
-                                            iMessage.MessageEditorFormat = CType(2, MsgKit.Enums.MessageEditorFormat)
+                                        Using iMessage As New MsgKit.Email(New Sender(rPJ.PJpwaemail, String.Empty, MsgKit.Enums.AddressType.Smtp, MsgKit.Enums.MessageFormat.TextAndHtml), xsubject)
+                                            iMessage.IconIndex = MsgKit.Enums.MessageIconIndex.NewMail
+                                            iMessage.MessageEditorFormat = MsgKit.Enums.MessageEditorFormat.EDITOR_FORMAT_HTML
                                             iMessage.Recipients.AddTo(x1.EmailTo, "")
                                             If x1.EmailCc <> "" Then
                                                 iMessage.Recipients.AddCc(x1.EmailCc, "")
