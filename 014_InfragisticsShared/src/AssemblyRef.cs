@@ -14,18 +14,18 @@ namespace Infragistics.Shared
 		public const string BaseResourceName = "Infragistics.Win.UltraWinGrid.ExcelExport.strings";
 
 		/// <summary>The assembly name.</summary>
-		internal const String AssemblyPrefix = "Fensarix";
+		internal const String AssemblyPrefix = "Infragistics4";
 		/// <summary>
 		/// Design is built from this prefix, so changing it also changes the design-time assembly
 		/// reference.
 		/// </summary>
-		internal const String DesignAssemblyPrefix = "Fensarix";
+		internal const String DesignAssemblyPrefix = "Infragistics4";
 
-		/// <summary>The assembly name of Fensarix.Win.v19.2.Design.dll</summary>
+		/// <summary>The assembly name of Infragistics4.Win.v19.2.Design.dll</summary>
 		public const String Design = DesignAssemblyPrefix + ".Win.v19.2.Design, Version=19.2.20192.476, Culture=neutral, PublicKeyToken=7dd5c3163f2cd0cb";
 
-		internal const String AssemblyName = "Fensarix.Win.UltraWinGrid.ExcelExport.v19.2";
-		internal const String AssemblyProduct = "Fensarix.Win.UltraWinGrid.ExcelExport";
+		internal const String AssemblyName = "Infragistics4.Win.UltraWinGrid.ExcelExport.v19.2";
+		internal const String AssemblyProduct = "Infragistics4.Win.UltraWinGrid.ExcelExport";
 		internal const String AssemblyDescriptionBase = "Infragistics UltraWinGrid Excel Export class library";
 		internal const String Configuration = "Release";
 		internal const string ProductTitleSuffix = "";
