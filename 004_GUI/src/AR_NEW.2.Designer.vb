@@ -1,4 +1,0 @@
-Partial Class AR_NEW
-    Inherits System.Windows.Forms.UserControl
-
-End Class
