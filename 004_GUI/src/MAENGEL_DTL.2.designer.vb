@@ -1,4 +1,0 @@
-Partial Public Class MAENGEL_DTL
-    Inherits System.Windows.Forms.UserControl
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class MAENGEL_DTL
-    Inherits System.Windows.Forms.UserControl
-
-End Class
