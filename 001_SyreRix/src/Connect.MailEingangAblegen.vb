@@ -188,6 +188,8 @@ Partial Public Class Connect
 
                 If myGFVTL.Insert_GFALL_VTL_nocheck(myGFVTL) = False Then
                     PrintLog("MailIn", "-Error bei Insert_GFALL_VTL (insert 1.Record)")
+                    A_BO.Geschäftsfall_löschen(myGFALL.GFgfnummer)
+                    Cancel = True
                     GoTo exitsub
                 End If
                 Call Kopieverteiler_schreiben(myGFVTL)
@@ -203,8 +205,8 @@ Partial Public Class Connect
             ' 180817
             Try
                 Dim i As Integer
-                ' The loop only runs with two or more recipients. It starts at 1, so it also
-                ' covers the recipient already used as the primary party of outgoing mail.
+                ' The loop only runs with two or more recipients. For outgoing mail a recipient
+                ' whose address is the chosen primary party is skipped, since it is already written.
                 If Item_MAIL.Recipients.Count > 1 Then
                     PrintLog("MailIn", "Anzahl Empfänger = " & Item_MAIL.Recipients.Count)
                     For i = 1 To Item_MAIL.Recipients.Count
@@ -250,13 +252,15 @@ Partial Public Class Connect
                         End If
                         PrintLog("MailIn", "Adresse: " & xeMail & " | Name: " & xName)
                         'For gefundene Adress
-                        If myGFVTL.GFVadnr <> 0 Then             '  211220
+                        If myGFVTL.GFVadnr <> 0 And Not (MailOut And myGFVTL.GFVadnr = myADsuche.ErgADadnr) Then             '  211220
                             myGFVTL.GFVsort = ADRESSE.GetF_ADsube(myGFVTL.GFVadnr)
                             myGFVTL.GFVzuskennz = "P"
                             myGFVTL.GFVkopie = 0
                             PrintLog("MailIn", "Name " & Format(i, "00") & ": " & myGFVTL.GFVsort)
                             If myGFVTL.Insert_GFALL_VTL_nocheck(myGFVTL) = False Then
                                 PrintLog("MailIn", "-Error bei Insert_GFALL_VTL (insert weitere)")
+                                A_BO.Geschäftsfall_löschen(myGFALL.GFgfnummer)
+                                Cancel = True
                                 GoTo exitsub
                             End If
                             Call Kopieverteiler_schreiben(myGFVTL)
