@@ -720,6 +720,8 @@ OutgoingMail:
                     Trace.WriteLine("Fehler bei der Ermittlung Sender/Empfänger")
                 End Try
                 GoTo PelvetorKontakte
+            Else
+                CHKreceiver = True
             End If
 
 Frage4Pelvetor:
@@ -829,11 +831,16 @@ Frage4Pelvetor:
 
                                 If Not OutlookMailVerteiler.Insert_GFALL_VTL_nocheck(OutlookMailVerteiler) Then
                                     Call PrintLog("MailOut", "-Error bei Insert_GFALL_VTL (insert weitere)")
-                                    ' This exit does not remove the case; rows written for earlier
-                                    ' recipients stay.
+                                    ' This exit removes the case together with rows written for
+                                    ' earlier recipients.
+                                    GBO.A_BO.Geschäftsfall_löschen(OutlookMail.GFgfnummer, 0)
                                     GoTo DONOTHING
                                 End If
                                 Call Kopieverteiler_schreiben(OutlookMailVerteiler)
+                            End If
+
+                            If myCount = 1 Then
+                                myEmailAdr = OutlookMailVerteiler.GFVsort
                             End If
                         Next
                     End If
