@@ -34,10 +34,15 @@ Partial Public Class Connect
         If sep Is Nothing Then Exit Sub
         If sep.Length <> 3 Then Exit Sub
 
-        ' The parts are converted to Long outside any Try, so each must be numeric.
-        tgid = sep(0)
-        GFgfnr = sep(1)
-        tgv = sep(2)
+        ' The parts are converted to Long; an entry with a part that is not numeric is skipped.
+        Try
+            tgid = sep(0)
+            GFgfnr = sep(1)
+            tgv = sep(2)
+        Catch ex As Exception
+            System.Diagnostics.Trace.WriteLine(ex.ToString)
+            Exit Sub
+        End Try
 
         ' Only a third part of 0 goes on; any nonzero value skips the entry.
         If tgv Then Exit Sub
@@ -165,8 +170,9 @@ Partial Public Class Connect
             gtmpblock = Nothing
 
         Catch ex As Exception
-            ' The outer Catch only logs; CLEANUP still runs.
-            PrintLog("Termin", "Pelvetor: FAILED")
+            ' The outer Catch logs and deletes a created case; CLEANUP still runs.
+            PrintLog("Termin", "Pelvetor: FAILED - " & ex.ToString)
+            If gfid <> 0 Then GBO.A_BO.Geschäftsfall_löschen(gfid, 0)
         End Try
 
 CLEANUP:
@@ -193,8 +199,13 @@ CLEANUP:
         ' Entries still in the three-part form are left to the add handler.
         If sep.Length <> 2 Then Exit Sub
 
-        tgid = sep(0)
-        GFgfnr = sep(1)
+        Try
+            tgid = sep(0)
+            GFgfnr = sep(1)
+        Catch ex As Exception
+            System.Diagnostics.Trace.WriteLine(ex.ToString)
+            Exit Sub
+        End Try
         ' A case number of 0 means no case is linked.
         If GFgfnr = 0 Then Exit Sub
 
