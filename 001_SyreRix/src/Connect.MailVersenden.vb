@@ -280,6 +280,8 @@ Partial Public Class Connect : Implements IDTExtensibility2
 
         Catch ex As Exception
 
+            Trace.WriteLine("MailIn" & vbTab & "-Error ... Fehler bei Kopieverteiler schreiben" & vbCrLf & ex.ToString)
+
         End Try
 
     End Sub
