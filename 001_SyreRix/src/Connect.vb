@@ -255,6 +255,7 @@ Partial Public Class Connect : Implements Extensibility.IDTExtensibility2
                 VELLENIA.syKonstanten.gFirma = CLng(reg)
             Catch exp As Exception
             End Try
+            If rkey IsNot Nothing Then rkey.Close()
 
 
             rkey1 = Registry.CurrentUser.OpenSubKey("Software\Pelvetor", False)
@@ -263,6 +264,7 @@ Partial Public Class Connect : Implements Extensibility.IDTExtensibility2
                 VELLENIA.syKonstanten.gWinUser = reg1
             Catch exp As Exception
             End Try
+            If rkey1 IsNot Nothing Then rkey1.Close()
 
             Trace.WriteLine("OnConnection- LastFirma=" & reg)
             Trace.WriteLine("OnConnection- LastUser=" & reg1)
@@ -291,7 +293,11 @@ Partial Public Class Connect : Implements Extensibility.IDTExtensibility2
                     Dim key As RegistryKey
                     key = Registry.CurrentUser.OpenSubKey("Software\Pelvetor\OutlookAddIn", False)
 
-                    PathPGM = key.GetValue("PathPGM").ToString
+                    Try
+                        PathPGM = key.GetValue("PathPGM").ToString
+                    Finally
+                        If key IsNot Nothing Then key.Close()
+                    End Try
                 Catch exp As Exception
                     MsgBox("FEHLER: Pelvetor-Programmverzeichnis nicht in Registry vorhanden." & vbCrLf & _
                            "AddIn wurde deaktiviert.", MsgBoxStyle.Exclamation, "OnConnection-Reading Registry")
@@ -337,7 +343,11 @@ Partial Public Class Connect : Implements Extensibility.IDTExtensibility2
                     Dim key As RegistryKey
                     key = Registry.CurrentUser.OpenSubKey("Software\Pelvetor\OutlookAddIn", False)
 
-                    PathDB = key.GetValue("PathDB").ToString
+                    Try
+                        PathDB = key.GetValue("PathDB").ToString
+                    Finally
+                        If key IsNot Nothing Then key.Close()
+                    End Try
                 Catch exp As Exception
                     MsgBox("FEHLER: Pelvetor-Programmverzeichnis nicht in Registry vorhanden." & vbCrLf & _
                            "AddIn wurde deaktiviert.", MsgBoxStyle.Exclamation, "OnConnection-Reading Registry")
@@ -401,6 +411,7 @@ Partial Public Class Connect : Implements Extensibility.IDTExtensibility2
             Catch exp As Exception
                 AddInActive = "1"
             End Try
+            If rkey IsNot Nothing Then rkey.Close()
 
             Trace.WriteLine("OnConnection- Active=" & AddInActive)
 
