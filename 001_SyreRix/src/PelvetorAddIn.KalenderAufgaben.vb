@@ -32,10 +32,16 @@ Partial Public NotInheritable Class PelvetorAddIn
         ' untouched.
         If PelvetorRef.Length <> 3 Then Exit Sub 'nicht aus Pelvetor
         ' Each field must be numeric. The implicit String-to-Long conversion throws otherwise,
-        ' and these lines are not inside a Try.
-        Dim Mdb As Long = PelvetorRef(0)
-        Dim Aak As Long = PelvetorRef(1)
-        Dim Gfn As Long = PelvetorRef(2)
+        ' and such an item is left untouched.
+        Dim Mdb As Long, Aak As Long, Gfn As Long
+        Try
+            Mdb = PelvetorRef(0)
+            Aak = PelvetorRef(1)
+            Gfn = PelvetorRef(2)
+        Catch ex As Exception
+            Trace.WriteLine(ex.ToString)
+            Exit Sub 'nicht aus Pelvetor
+        End Try
         ' A nonzero case number means the item is already linked, so adding it again would
         ' create a duplicate case.
         If Gfn <> 0 Then Exit Sub 'schon geändert
@@ -47,6 +53,7 @@ Partial Public NotInheritable Class PelvetorAddIn
         PrintLog("Termin", "Pelvetor: " & Item.BillingInformation & " - neu")
 
         Dim FolderPath As String
+        Dim GFNr As Long
         Try 'Pelvetor-Fall
             'Get Pelvetor-DB
             Try
@@ -60,7 +67,7 @@ Partial Public NotInheritable Class PelvetorAddIn
                 GoTo EndOfAdd
             End Try
             'Write Termin -> GF
-            Dim GFNr As Long = A_BO.GetNewRecordID("GF")
+            GFNr = A_BO.GetNewRecordID("GF")
             Dim GF As GBO.GFALL
             GF = New GBO.GFALL
             Try
@@ -140,7 +147,9 @@ Partial Public NotInheritable Class PelvetorAddIn
                     GF.GFmangelId = DIA.GFXmangelid
                     GF.GFmvertragsnr = DIA.GFXmvertragsnr
                     GF.GFvertraulich = DIA.GFXvertraulich
-                    GF.Update_GFALL(GF)
+                    If GF.Update_GFALL(GF) = False Then
+                        PrintLog("Termin", "* Error bei Update_GFALL")
+                    End If
                     DIA = Nothing
                 End If
             Catch ex As Exception
@@ -158,7 +167,8 @@ Partial Public NotInheritable Class PelvetorAddIn
 
             GF = Nothing
         Catch ex As Exception
-            PrintLog("Termin", "Pelvetor: FAILED")
+            PrintLog("Termin", "Pelvetor: FAILED - " & ex.ToString)
+            If GFNr <> 0 Then A_BO.Geschäftsfall_löschen(GFNr, 0)
         End Try
 
 ' Every exit after the DB switch attempt lands here, including a failed switch, so ClosePelvetorDB
@@ -183,8 +193,14 @@ EndOfAdd:
         ' The two-field form comes from CalItems_ItemAdd after a case was created. Three-field
         ' items are still unprocessed and are left to that handler.
         If PelvetorRef.Length <> 2 Then Exit Sub 'nicht aus Pelvetor
-        Dim Mdb As Long = PelvetorRef(0)
-        Dim Gfn As Long = PelvetorRef(1)
+        Dim Mdb As Long, Gfn As Long
+        Try
+            Mdb = PelvetorRef(0)
+            Gfn = PelvetorRef(1)
+        Catch ex As Exception
+            Trace.WriteLine(ex.ToString)
+            Exit Sub 'nicht aus Pelvetor
+        End Try
         If Gfn = 0 Then Exit Sub 'nur geänderte ermitteln
 
         'START - CalItem
