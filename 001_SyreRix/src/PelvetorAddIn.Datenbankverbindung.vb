@@ -40,6 +40,7 @@ Partial Public NotInheritable Class PelvetorAddIn
             ' database.
             If aParam.Length <> 2 Then Exit Sub
 
+            If Not IsNumeric(aParam(0)) OrElse Not IsNumeric(aParam(1)) Then Exit Sub
             lPelvetorFirma = aParam(0)
             lPelvetorBGFID = aParam(1)
             ' ID 0 means no linked record. This exits before anything is logged or opened.
@@ -237,6 +238,10 @@ Erledigung_Aufgabe:
 
         Dim myFirma As New GBO.FIRMA
         myFirma = myFirma.Read_FIRMA(syKonstanten.gFirma)
+        If myFirma Is Nothing Then
+            Call PrintLog("MailOut", "* Firma " & gFirma & " nicht gefunden.")
+            Return False
+        End If
         syKonstanten.gDokPath = myFirma.FIRdir_dokvl
         syKonstanten.gFilePath = myFirma.FIRdir_dokabl
 
@@ -299,6 +304,7 @@ Erledigung_Aufgabe:
 
         Dim regOutAddInKey As Microsoft.Win32.RegistryKey
         regOutAddInKey = Registry.CurrentUser.OpenSubKey("Software\Pelvetor\OutlookAddIn", False)
+        If regOutAddInKey IsNot Nothing Then regOutAddInKey.Close()
         ' ___ Datenbank-Main öffnen
         If PathDB = "" Then
             MsgBox("FEHLER: Pelvetor-Programmverzeichnis nicht festgelegt." & vbNewLine &
@@ -334,7 +340,7 @@ Erledigung_Aufgabe:
         Dim regUsrValue As String
         regUser = Registry.CurrentUser.OpenSubKey("Software\Pelvetor", True)
         If regUser Is Nothing Then
-            Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Pelvetor")
+            Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Pelvetor").Close()
             regUser = Registry.CurrentUser.OpenSubKey("Software\Pelvetor", True)
             regUser.SetValue("LastUser", syKonstanten.gWinUser)
         End If
@@ -344,6 +350,7 @@ Erledigung_Aufgabe:
         Catch ex As Exception
 
         End Try
+        If regUser IsNot Nothing Then regUser.Close()
 
         ' ___ User und Firma festlegen------------------------------------------------------
         syKonstanten.gFirma = nFirma
@@ -475,8 +482,8 @@ Erledigung_Aufgabe:
 
     Public Function GetMailItemId(ByVal olMailItem As Outlook.MailItem) As String
 
-        ' PR_STORE_ENTRYID returns the entry ID of the store holding the mail, not of the mail
-        ' itself. Exceptions from GetProperty reach the caller.
+        ' 0x300B0102 is the mail's own search key, which stays the same when the mail is moved,
+        ' so a moved mail finds its EMLLOG row again. Exceptions from GetProperty reach the caller.
         Const PR_STORE_ENTRYID As String = _
             "http://schemas.microsoft.com/mapi/proptag/0x300B0102"
         Dim myPropertyAccessor As Outlook.PropertyAccessor
