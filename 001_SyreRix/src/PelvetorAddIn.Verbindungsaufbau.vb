@@ -56,6 +56,7 @@ Partial Public NotInheritable Class PelvetorAddIn
                 gFirma = CLng(strFirma)
             Catch exFirma As Exception
             End Try
+            If regFirma IsNot Nothing Then regFirma.Close()
             regUser = Registry.CurrentUser.OpenSubKey("Software\Pelvetor", False)
             Try
                 ' LastUser overrides the Windows name even when it is empty, which then fails the
@@ -64,6 +65,7 @@ Partial Public NotInheritable Class PelvetorAddIn
                 gWinUser = strUser
             Catch exUser As Exception
             End Try
+            If regUser IsNot Nothing Then regUser.Close()
             Trace.WriteLine("OnConnection- LastFirma=" & strFirma)
             Trace.WriteLine("OnConnection- LastUser=" & strUser)
             ' Leaving here skips every later step, so timers never start and applicationObject
@@ -81,8 +83,9 @@ Partial Public NotInheritable Class PelvetorAddIn
             End Try
             If PathPGM = "" Then
                 Try
-                    Dim regPGM As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Pelvetor\OutlookAddIn", False)
-                    PathPGM = regPGM.GetValue("PathPGM").ToString
+                    Using regPGM As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Pelvetor\OutlookAddIn", False)
+                        PathPGM = regPGM.GetValue("PathPGM").ToString
+                    End Using
                 Catch exPGM As Exception
                     MsgBox("FEHLER: AddIn-Programmverzeichnis nicht in Registry vorhanden." & vbCrLf & "AddIn wurde deaktiviert.", MsgBoxStyle.Exclamation, "OnConnection-Reading Registry")
                     ERRflag = True
@@ -113,8 +116,9 @@ Partial Public NotInheritable Class PelvetorAddIn
             End If
             If PathDB = "" Then
                 Try
-                    Dim regDB As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Pelvetor\OutlookAddIn", False)
-                    PathDB = regDB.GetValue("PathDB").ToString
+                    Using regDB As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Pelvetor\OutlookAddIn", False)
+                        PathDB = regDB.GetValue("PathDB").ToString
+                    End Using
                 Catch exDB As Exception
                     MsgBox("FEHLER: Pelvetor-Programmverzeichnis nicht in Registry vorhanden." & vbCrLf & "AddIn wurde deaktiviert.", MsgBoxStyle.Exclamation, "OnConnection-Reading Registry")
                     ERRflag = True
@@ -188,8 +192,9 @@ Partial Public NotInheritable Class PelvetorAddIn
             ' A missing Active value counts as "1". "0" sets ERRflag, which only keeps the timers
             ' from starting; the application object is still assigned.
             Try
-                Dim regActive As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Pelvetor\OutlookAddIn", False)
-                AddInActive = regActive.GetValue("Active").ToString
+                Using regActive As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Pelvetor\OutlookAddIn", False)
+                    AddInActive = regActive.GetValue("Active").ToString
+                End Using
                 If AddInActive = "0" Then
                     PrintLog("Startup", "AddIn manuell deaktiviert - Registry Active = 0")
                     ERRflag = True
