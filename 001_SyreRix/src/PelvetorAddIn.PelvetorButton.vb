@@ -148,7 +148,11 @@ Partial Public NotInheritable Class PelvetorAddIn
         ' while it is walked.
         Do While ItemDelete.Count > 0
             xx = ItemDelete.Dequeue()
-            xx.Delete()
+            Try
+                xx.Delete()
+            Catch ex As Exception
+                PrintLog("MailIn", "-Except:Delete - " & ex.ToString)
+            End Try
         Loop
 
         ' Without a target folder id, queued moves are skipped and the queue is cleared at
