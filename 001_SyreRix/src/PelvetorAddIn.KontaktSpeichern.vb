@@ -222,7 +222,7 @@ Partial Public NotInheritable Class PelvetorAddIn
             Dim xADRESSE As New GBO.ADRESSE
             ' A new record number is drawn before any of the address fields are filled.
             xADRESSE.ADadnr = GetNewRecordID("AD")
-            If xFunktion = "3" Then
+            If xAnredecode = "3" Then
                 xADRESSE.ADadtype = "F"
             Else
                 xADRESSE.ADadtype = "P"
