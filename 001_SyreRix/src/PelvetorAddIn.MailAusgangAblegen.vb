@@ -298,6 +298,17 @@ Partial Public Class PelvetorAddIn
                     .Save()
                 End With
 
+                Try
+                    Marshal.ReleaseComObject(sMailFile)
+                Catch ex1 As Exception
+                End Try
+                sMailFile = Nothing
+                Try
+                    Marshal.ReleaseComObject(RDOSession)
+                Catch ex1 As Exception
+                End Try
+                RDOSession = Nothing
+
             Catch ex As Exception
                 MsgBox(ex.ToString, MsgBoxStyle.Exclamation, "Error: Save as ...")
                 PrintLog("MailOut", "* Except on MailSaveAs - " & ex.ToString)
@@ -1063,6 +1074,17 @@ TRY2:
                 .Fields("http://schemas.microsoft.com/mapi/proptag/0x0E1F000B") = True
                 .Save()
             End With
+
+            Try
+                Marshal.ReleaseComObject(sMailFile)
+            Catch ex1 As Exception
+            End Try
+            sMailFile = Nothing
+            Try
+                Marshal.ReleaseComObject(RDOSession)
+            Catch ex1 As Exception
+            End Try
+            RDOSession = Nothing
 
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation, "Error: Save as ...")
