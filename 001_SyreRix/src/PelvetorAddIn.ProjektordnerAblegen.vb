@@ -1,4 +1,4 @@
-Imports Microsoft.Office.Interop.Outlook
+﻿Imports Microsoft.Office.Interop.Outlook
 
 Imports OL = Microsoft.Office.Interop.Outlook
 
@@ -339,11 +339,10 @@ Partial Public NotInheritable Class PelvetorAddIn
 
                     '  weitere Empfänger
                     Try
-                        ' The loop runs only when there are two or more recipients, and it
-                        ' then walks all of them from index 1. The first recipient is
-                        ' therefore visited again, and for outgoing mail that is the
-                        ' counterpart whose row was written above. With a single recipient, no
-                        ' row is added here.
+                        ' The loop runs only when there are two or more recipients. It walks
+                        ' them from index 1 for incoming mail, and from index 2 for outgoing
+                        ' mail, whose first recipient is the counterpart written above. With a
+                        ' single recipient, no row is added here.
                         If evalMail.Recipients.Count > 1 Then
                             Dim x As Integer
 
@@ -351,7 +350,7 @@ Partial Public NotInheritable Class PelvetorAddIn
 
                             ' gfVtl is reused for every recipient; each pass overwrites its
                             ' fields before the insert.
-                            For x = 1 To evalMail.Recipients.Count
+                            For x = If(mailSende, 2, 1) To evalMail.Recipients.Count
                                 Dim recvAdresse As String
                                 Dim Name As String
 
@@ -431,6 +430,9 @@ Partial Public NotInheritable Class PelvetorAddIn
                                     ' --------------------------------------------------------------
                                     If gfVtl.Insert_GFALL_VTL_nocheck(gfVtl) = False Then
                                         PrintLog("Ordner", "-Error bei Insert_GFALL_VTL (insert weitere)")
+                                        A_BO.Geschäftsfall_löschen(gf.GFgfnummer, 0)
+                                        ' --- Set BeschlussLog - Delete unterdrücken !!!
+                                        bMsgbeschlussLogDelete = True
                                         GoTo DISPOSE
                                     Else
                                         ' --------------------------------------------------------------
@@ -556,9 +558,21 @@ Partial Public NotInheritable Class PelvetorAddIn
                     ' The message saved to the temp file is reopened through Redemption, one
                     ' MAPI field is set to True, and the file is saved again. This happens
                     ' before the copy below, so the archived file carries the change.
-                    Dim rdoMessage As Object = objRDOSession.GetMessageFromMsgFile(strMsgFile)
-                    rdoMessage.Fields("http://schemas.microsoft.com/mapi/proptag/0x0E1F000B") = True
-                    rdoMessage.Save()
+                    Dim rdoMessage As Object = Nothing
+                    Try
+                        rdoMessage = objRDOSession.GetMessageFromMsgFile(strMsgFile)
+                        rdoMessage.Fields("http://schemas.microsoft.com/mapi/proptag/0x0E1F000B") = True
+                        rdoMessage.Save()
+                    Finally
+                        Try
+                            If rdoMessage IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(rdoMessage)
+                        Catch ex2 As Exception
+                        End Try
+                        Try
+                            System.Runtime.InteropServices.Marshal.ReleaseComObject(objRDOSession)
+                        Catch ex2 As Exception
+                        End Try
+                    End Try
                 Catch ex As Exception
                     '  Geschäftsfall
                     MsgBox(ex.ToString, MsgBoxStyle.Exclamation, "Error: Save as ...")
@@ -769,6 +783,14 @@ DISPOSE:
         Catch ex As Exception
             '  Error-Check
             PrintLog("Ordner", "ERROR: " + ex.ToString)
+            Try
+                If strMsgFile <> "" Then syFunktionen.FileDelete(strMsgFile)
+            Catch ex2 As Exception
+            End Try
+            Try
+                ClosePelvetorDB("Ordner")
+            Catch ex2 As Exception
+            End Try
         End Try
 
     End Sub
