@@ -12,7 +12,7 @@ Public Class PelvetorRibbon
 
         ' The tag tells the inspector ribbon apart from the explorer ribbon; matched
         ' case-insensitively.
-        If e.Control.Tag.ToLower.Contains("mail.read") Then
+        If e.Control.Tag IsNot Nothing AndAlso e.Control.Tag.ToString().ToLower.Contains("mail.read") Then
             ' Items that are not mail items, such as meetings, are silently ignored.
             Dim sourcemail As MailItem = TryCast(currentInspector.CurrentItem, MailItem)
             If sourcemail IsNot Nothing Then
