@@ -49,15 +49,15 @@ Public Class CTL_Adressen
     Public Function CTL_Adressen_init() As Boolean
         ' Initialisieren des Dock-Managers
 
-        ' Sichtbar schalten der erforderlichen Pane
-        DockMgr.ControlPanes.Item("GRP").Show()
-        ' Wenn der Bediener das Recht GRUPPEN hat, dann die Pane offen lassen aber Umrahmung rausnehmen
-        If Programmoptionen.PARSY6.x3 <> "J" And Programmoptionen.PARSY6.x3 <> "A" Then
-            ' GRP stays open only for "J" or "A", DOK only for "D" or "A", so "A" keeps both.
-            DockMgr.ControlPanes.Item("GRP").Close()
-        End If
-
         Try
+            ' Sichtbar schalten der erforderlichen Pane
+            DockMgr.ControlPanes.Item("GRP").Show()
+            ' Wenn der Bediener das Recht GRUPPEN hat, dann die Pane offen lassen aber Umrahmung rausnehmen
+            If Programmoptionen.PARSY6.x3 <> "J" And Programmoptionen.PARSY6.x3 <> "A" Then
+                ' GRP stays open only for "J" or "A", DOK only for "D" or "A", so "A" keeps both.
+                DockMgr.ControlPanes.Item("GRP").Close()
+            End If
+
             DockMgr.ControlPanes.Item("DOK").Show()
             ' Wenn der Bediener das Recht DOKUMENTE hat, dann die Pane offen lassen aber Umrahmung rausnehmen
             If Programmoptionen.PARSY6.x3 <> "D" And Programmoptionen.PARSY6.x3 <> "A" Then
