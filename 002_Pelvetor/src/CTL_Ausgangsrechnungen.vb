@@ -15,6 +15,7 @@ Partial Public Class CTL_Ausgangsrechnungen
     ''' Stays -1 until a pane has been shown.
     ''' </summary>
     Private LastProjektnr As Long = -1
+    Private LastProjektnrFIBU As Long = -1
 
     Public Sub New()
         MyBase.New()
@@ -74,8 +75,8 @@ Partial Public Class CTL_Ausgangsrechnungen
 
         Select Case e.Pane.Key
             Case "AR"
-                ' Reload only when this pane has not loaded yet or the project has changed. One
-                ' LastProjektnr serves both the AR and FIBU panes.
+                ' Reload only when this pane has not loaded yet or the project has changed. The
+                ' FIBU pane keeps its own project number in LastProjektnrFIBU.
                 If TabdataAR = False Or LastProjektnr <> VELLENIA.syKonstanten.mProjektnr Then
                     Ar_LST_ARKarechnungsnr1.Ar_LST_ARKarechnungsnr_show(VELLENIA.syKonstanten.mProjektnr, Date.MinValue)
                     ' After reloading the invoices, show payments for 0 so no invoice's payments
@@ -85,8 +86,8 @@ Partial Public Class CTL_Ausgangsrechnungen
                 LastProjektnr = VELLENIA.syKonstanten.mProjektnr
                 TabdataAR = True
             Case "FIBU"
-                If TabdataFIBU = False Or LastProjektnr <> VELLENIA.syKonstanten.mProjektnr Then AR_LST_FIBU1.AR_LST_FIBU_show(VELLENIA.syKonstanten.mProjektnr, VELLENIA.syKonstanten.gWinUser)
-                LastProjektnr = VELLENIA.syKonstanten.mProjektnr
+                If TabdataFIBU = False Or LastProjektnrFIBU <> VELLENIA.syKonstanten.mProjektnr Then AR_LST_FIBU1.AR_LST_FIBU_show(VELLENIA.syKonstanten.mProjektnr, VELLENIA.syKonstanten.gWinUser)
+                LastProjektnrFIBU = VELLENIA.syKonstanten.mProjektnr
                 TabdataFIBU = True
         End Select
     End Sub
