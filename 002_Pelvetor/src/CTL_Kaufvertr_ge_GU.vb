@@ -75,6 +75,7 @@ Public Class CTL_Kaufverträge_GU
         ' current selection; the detail lists get contract 0 until a contract is clicked.
         If Tabdata = False Or LastProjektnr <> mProjektnr Then
             Kvertrag_LST_GU_KVKvertragsnr1.Kvertrag_LST_GU_KVKvertragsnr_show(mProjektnr)
+            xVertragsnr = 0
             Ar_LST_ARKvertragsnr3.Ar_LST_ARKvertragsnr_show(0, "G")
             Zahlung_LST_ZLGvertragsnr3.Zahlung_LST_ZLGvertragsnr_show(0)
 
