@@ -282,6 +282,22 @@ Partial Public Class Main2010
             Return ""
         End Try
     End Function
+    <System.Runtime.InteropServices.DllImport("user32.dll")>
+    Private Shared Function DestroyIcon(ByVal hIcon As IntPtr) As Boolean
+    End Function
+
+    Private Function PhoneIconCopy() As System.Drawing.Icon
+        Dim hIcon As IntPtr = gIconPhone.GetHicon
+        Try
+            Return CType(System.Drawing.Icon.FromHandle(hIcon).Clone, System.Drawing.Icon)
+        Finally
+            Try
+                DestroyIcon(hIcon)
+            Catch ex As Exception
+            End Try
+        End Try
+    End Function
+
     Private Sub UltraExplorerBar1_DoubleClick(sender As Object, e As Infragistics.Win.UltraWinToolbars.ToolEventArgs) Handles UltraToolbarsManager1.ToolDoubleClick
         Dim nChannel As TAPI3Lib.ITAddress
         Dim gAppRoleID As Long
@@ -316,7 +332,7 @@ Partial Public Class Main2010
                 m.ShowInTaskbar = True
                 m.Text = Now().ToShortTimeString & " " & "- " & "unbekannt"
                 m.StartPosition = FormStartPosition.WindowsDefaultLocation
-                m.Icon = Icon.FromHandle(gIconPhone.GetHicon)
+                m.Icon = PhoneIconCopy()
 
                 ' gTAPImin "N" activates and raises the window, "M" opens it minimized, "K" never
                 ' shows it. Any other value shows it without activating.
@@ -333,7 +349,7 @@ Partial Public Class Main2010
             m.ShowInTaskbar = True
             m.Text = Now().ToShortTimeString & " " & "- " & c.CallKnownName
             m.StartPosition = FormStartPosition.CenterScreen
-            m.Icon = Icon.FromHandle(gIconPhone.GetHicon)
+            m.Icon = PhoneIconCopy()
 
             If gTAPImin = "N" Then m.Activate()
             If gTAPImin = "N" Then m.Focus()
