@@ -148,7 +148,9 @@ Partial Public Class Main2010
         End With
 
 
-        gDPI = Me.CreateGraphics.DpiX
+        Using g = Me.CreateGraphics()
+            gDPI = g.DpiX
+        End Using
 
         'Fensterposition einlesen - sonst 1,1,800,1024
         Try
@@ -200,9 +202,17 @@ Partial Public Class Main2010
         UltraToolbarsManager1.Ribbon.SelectedTab = mStartTab
 
         Try
-            If FileExists(gPath & "\PelvetorStartLogo.jpg") Then BackGroundPicture.Picture.Image = New Bitmap(Bitmap.FromFile(gPath & "\PelvetorStartLogo.jpg"))
+            If FileExists(gPath & "\PelvetorStartLogo.jpg") Then
+                Using img = Bitmap.FromFile(gPath & "\PelvetorStartLogo.jpg")
+                    BackGroundPicture.Picture.Image = New Bitmap(img)
+                End Using
+            End If
             ' The PNG is checked after the JPG, so when both files exist the PNG is shown.
-            If FileExists(gPath & "\PelvetorStartLogo.png") Then BackGroundPicture.Picture.Image = New Bitmap(Bitmap.FromFile(gPath & "\PelvetorStartLogo.png"))
+            If FileExists(gPath & "\PelvetorStartLogo.png") Then
+                Using img = Bitmap.FromFile(gPath & "\PelvetorStartLogo.png")
+                    BackGroundPicture.Picture.Image = New Bitmap(img)
+                End Using
+            End If
             BackGroundPicture.BringToFront()
             ' Counts processes with this name in this session, including this one, so users in
             ' other sessions are not counted. Example: with Get_MaxInstances = 1, one running copy
@@ -309,13 +319,15 @@ Partial Public Class Main2010
                 cM.Connect(gDBM, 1)
 
                 ' Success is judged by gCnnM's state, not by an exception from Connect.
-                If gCnnM.State <> ConnectionState.Open Then
+                Do While gCnnM.State <> ConnectionState.Open
                     ' The password placeholder is removed from the connection string before it is
-                    ' shown. Return leaves the rest of the startup undone while the window stays
-                    ' open.
-                    MessageBox.Show("Datenbank »PelvetorMain.mdb« konnte nicht geöffnet werden" & vbCrLf & vbCrLf & "ConnectionString:" & gCnnM.ConnectionString.Replace("Password=<Kennwort>", ""), "Datenbankfehler", MessageBoxButtons.RetryCancel, MessageBoxIcon.Warning)
-                    Return
-                End If
+                    ' shown. Retry connects again; Cancel closes the program through mExit_Click.
+                    If MessageBox.Show("Datenbank »PelvetorMain.mdb« konnte nicht geöffnet werden" & vbCrLf & vbCrLf & "ConnectionString:" & gCnnM.ConnectionString.Replace("Password=<Kennwort>", ""), "Datenbankfehler", MessageBoxButtons.RetryCancel, MessageBoxIcon.Warning) <> DialogResult.Retry Then
+                        mExit_Click(Nothing)
+                        Return
+                    End If
+                    cM.Connect(gDBM, 1)
+                Loop
 
                 ' For this licence server, at most 2 FIRMA entries are allowed. With 3 or more,
                 ' startup stops here.
@@ -460,15 +472,15 @@ Partial Public Class Main2010
 
             'Wegen Pfadproblemen Trustcenter setting f Word setzen
             Try
-                Dim regKey As Microsoft.Win32.RegistryKey
-                regKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Office\15.0\Word\Options")
-                regKey.SetValue("SQLSecurityCheck", 0)
+                Using regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Office\15.0\Word\Options")
+                    regKey.SetValue("SQLSecurityCheck", 0)
+                End Using
             Catch
             End Try
             Try
-                Dim regKey As Microsoft.Win32.RegistryKey
-                regKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Office\16.0\Word\Options")
-                regKey.SetValue("SQLSecurityCheck", 0)
+                Using regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Office\16.0\Word\Options")
+                    regKey.SetValue("SQLSecurityCheck", 0)
+                End Using
             Catch
             End Try
             Dim tBNu As New BENUTZER
