@@ -337,7 +337,12 @@ Partial Public Class Main2010
                     .Ribbon.Tabs("Schnittstellen").Visible = False
                 End If
             Catch ex As Exception
-
+                Try
+                    If GBO.A_BO.GetSecurity(gWinUser, "USRberportal") = "0" And GBO.A_BO.GetSecurity(gWinUser, "USRberelba") = "0" Then
+                        .Ribbon.Tabs("Schnittstellen").Visible = False
+                    End If
+                Catch
+                End Try
             End Try
 
         End With
