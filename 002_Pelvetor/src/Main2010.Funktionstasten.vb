@@ -119,8 +119,7 @@ Partial Public Class Main2010
     End Sub
 
     ''' <summary>
-    ''' No return value is ever set, so this always returns False and the key is never reported as
-    ''' handled.
+    ''' The key is passed on to the base processing, and its result is returned.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
         ' keyData carries modifier bits, for example Shift adds 65536, so only unmodified F1 (112)
@@ -380,6 +379,7 @@ Partial Public Class Main2010
 
             End Select
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
 
