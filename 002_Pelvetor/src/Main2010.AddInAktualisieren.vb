@@ -45,7 +45,7 @@ Partial Public Class Main2010
         Try
             ' If the key is missing, OpenSubKey returns Nothing, SetValue throws, and the empty
             ' Catch leaves the registry unchanged.
-            Dim path = Registry.CurrentUser.OpenSubKey("Software\Pelvetor\OutlookAddIn", True)
+            Using path = Registry.CurrentUser.OpenSubKey("Software\Pelvetor\OutlookAddIn", True)
 
             'legt die neue variable an
             If nPgmPath.EndsWith(".exe") Then
@@ -53,6 +53,7 @@ Partial Public Class Main2010
             Else
                 path.SetValue("PathDB", Trim(nPgmPath))
             End If
+            End Using
 
         Catch ex As Exception
 
@@ -75,8 +76,9 @@ Partial Public Class Main2010
 
         If gPathAddIn = "" Then
             Try
-                Dim path = Registry.CurrentUser.OpenSubKey("Software\Pelvetor\OutlookAddIn", False)
+                Using path = Registry.CurrentUser.OpenSubKey("Software\Pelvetor\OutlookAddIn", False)
                 gPathAddIn = path.GetValue("PathPGM").ToString
+                End Using
             Catch ex As Exception
                 ' With no path available, the default folder is set and no version comparison is
                 ' made.
@@ -106,7 +108,7 @@ Partial Public Class Main2010
                    & vbTab & "Lokal:" & vbTab & fiLocal.LastWriteTime.ToString("G") & vbCrLf _
                    & vbTab & "Server:" & vbTab & fiServer.LastWriteTime.ToString("G") & vbCrLf & vbCrLf _
                    & "Das Programm wird auf den lokalen Rechner übertragen." & vbCrLf _
-                   & "Dazu muss Outlook beendet werden.", MsgBoxStyle.Question, "Programmupdate")
+                   & "Dazu muss Outlook beendet werden.", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, "Programmupdate")
                 If rC = vbCancel Then
                     Exit Sub
                 End If
