@@ -154,7 +154,9 @@ Public Class MainTH
 
         ' DpiX is the horizontal resolution of this form's screen, for example 96 at 100 % scaling
         ' and 144 at 150 %.
-        syKonstanten.gDPI = CType(Me.CreateGraphics().DpiX, Integer)
+        Using mGraphics As Graphics = Me.CreateGraphics()
+            syKonstanten.gDPI = CType(mGraphics.DpiX, Integer)
+        End Using
 
         Try
             Dim mHeight As Integer = GetSetting("Pelvetor", "MainTH", "Size.Height", 800)
@@ -193,7 +195,11 @@ Public Class MainTH
         Try
             ' A copy of the file is made into a new Bitmap. BringToFront keeps the logo above the
             ' still-hidden tab control during startup.
-            If FileExists(syKonstanten.gPath & "\PelvetorStartLogoTH.jpg") Then Backgroundpicture.Image = New Bitmap(Image.FromFile(syKonstanten.gPath & "\PelvetorStartLogoTH.jpg"))
+            If FileExists(syKonstanten.gPath & "\PelvetorStartLogoTH.jpg") Then
+                Using mLogo As Image = Image.FromFile(syKonstanten.gPath & "\PelvetorStartLogoTH.jpg")
+                    Backgroundpicture.Image = New Bitmap(mLogo)
+                End Using
+            End If
             Backgroundpicture.BringToFront()
 
             Dim i As Integer = 0
@@ -338,16 +344,19 @@ Public Class MainTH
                 Dim mDbM As New dbConnectionM
 
                 mDbM.Connect(gDBM, 1)
-                ' Returning here leaves the form open with only the background picture, since the
-                ' tab control is still hidden.
-                If gCnnM.State <> ConnectionState.Open Then
-                    MessageBox.Show("Datenbank »PelvetorMain.mdb« konnte nicht geöffnet werden" & Chr(13) & Chr(10) & Chr(13) & Chr(10) &
+                ' Cancel shuts the program down, since the tab control is still hidden and only the
+                ' background picture would remain.
+                Do While gCnnM.State <> ConnectionState.Open
+                    If MessageBox.Show("Datenbank »PelvetorMain.mdb« konnte nicht geöffnet werden" & Chr(13) & Chr(10) & Chr(13) & Chr(10) &
                       "ConnectionString:" & gCnnM.ConnectionString.Replace("Password=YOUR_DB_PASSWORD", ""),
                       "Datenbankfehler",
                        MessageBoxButtons.RetryCancel,
-                       MessageBoxIcon.Warning)
-                    Return
-                End If
+                       MessageBoxIcon.Warning) <> DialogResult.Retry Then
+                        mExit_Click(False)
+                        Return
+                    End If
+                    mDbM.Connect(gDBM, 1)
+                Loop
             End If
             Trace.WriteLine("Directories erstellen")
 
@@ -701,6 +710,7 @@ Public Class MainTH
                     End Try
 
                     mExit_Click(True)
+                    syKonstanten.gCmdRC = "exit"
                     Return
 
                 ElseIf frmSignOn.ErgLayoutReset > "0000" Then
@@ -1194,6 +1204,8 @@ Public Class MainTH
 
         Catch ex As Exception
 
+        Finally
+            If regKey IsNot Nothing Then regKey.Close()
         End Try
 
         'GET gPathAddIn -> wird in MUST zuerst auf UserDir-Path geändert !
@@ -1226,6 +1238,8 @@ Public Class MainTH
                 ' skipped for this start.
                 syKonstanten.gPathAddIn = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) & "\Pelvetor\"
                 Exit Sub
+            Finally
+                If regKey IsNot Nothing Then regKey.Close()
             End Try
         End If
 
