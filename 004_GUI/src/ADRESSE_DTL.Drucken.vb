@@ -30,14 +30,14 @@ Partial Public Class ADRESSE_DTL
             ' decoded equals sign. Example: "a=3Db" becomes "a=b".
             sTemp = Replace(sTemp, "=" & Hex(&H3D), Chr(&HFF) & Chr(&HFE))
         End If
-        For i = 32 To 10 Step -1
+        For i = 32 To 16 Step -1
             If InStr(1, sTemp, "=" & Hex(i)) <> 0 Then
                 sTemp = Replace(sTemp, "=" & Hex(i), Chr(i))
             End If
         Next
 
         ' Codes below 16 need a leading zero, because Hex(9) is only "9".
-        For i = 9 To 0 Step -1
+        For i = 15 To 0 Step -1
             If InStr(1, sTemp, "=" & "0" & Hex(i)) <> 0 Then
                 sTemp = Replace(sTemp, "=" & "0" & Hex(i), Chr(i))
             End If
@@ -154,6 +154,10 @@ Partial Public Class ADRESSE_DTL
         System.Windows.Forms.SendKeys.Send("%({PRTSC})")
         System.Windows.Forms.SendKeys.Flush()
         Dim img As Bitmap = Clipboard.GetImage()
+        If img Is Nothing Then
+            MsgBox("Keine Bildschirmkopie in der Zwischenablage", 48, "Bildschirmkopie")
+            Exit Sub
+        End If
         ' Takes 685x440 pixels from (30,130), covering x 30..714 and y 130..569. The window must
         ' be at least 715x570 pixels and the clipboard must hold an image.
         Dim croppedimg As Bitmap = img.Clone(New System.Drawing.Rectangle(New Point(30, 130), New Size(685, 440)), Imaging.PixelFormat.Undefined)
@@ -176,6 +180,7 @@ Partial Public Class ADRESSE_DTL
         End Try
 
 
+        Try
         Thread.Sleep(300)
         WordDoc = WordApp.Documents.Open(WordDokTemp)
         Dim benutz As New GBO.BENUTZER
@@ -183,16 +188,16 @@ Partial Public Class ADRESSE_DTL
         benutz = benutz.Read_BENUTZER(gWinUser, False)
         Word_Textmarke("Benutzer", benutz.USRname)
         Word_Textmarke("Datum", Now.ToShortDateString)
-        ' Anrede, Titel and Land need a selected item, or DisplayText fails.
-        Word_Textmarke("Anrede", txtADanrede.SelectedItem.DisplayText)
-        Word_Textmarke("Titel", txtADtitel.SelectedItem.DisplayText)
+        ' Anrede, Titel and Land stay empty when no item is selected.
+        Word_Textmarke("Anrede", If(txtADanrede.SelectedItem Is Nothing, "", txtADanrede.SelectedItem.DisplayText))
+        Word_Textmarke("Titel", If(txtADtitel.SelectedItem Is Nothing, "", txtADtitel.SelectedItem.DisplayText))
         Word_Textmarke("Vorname", txtADvnf2.Text)
         Word_Textmarke("Familienname", txtADznf1.Text)
         Word_Textmarke("Beruf", txtADberuf.Text)
         Word_Textmarke("Bemerkungen", txtADbemerkung.Text)
         Word_Textmarke("Strasse", txtADstrasse.Text)
         Word_Textmarke("Plz", txtADplz.Text)
-        Word_Textmarke("Land", txtADland.SelectedItem.DisplayText)
+        Word_Textmarke("Land", If(txtADland.SelectedItem Is Nothing, "", txtADland.SelectedItem.DisplayText))
         Word_Textmarke("Ort", txtADort.Text)
         If Len(txtADstrobjekt.Text) = 0 Then Word_Textmarke("Anschrift", txtADstrasse.Text & Chr(10) & txtADplz.Text & " " & txtADort.Text) ' Vbcrlf ineffektiv,chr(10) brachte Erfolg
         If Len(txtADstrobjekt.Text) = 0 Then Word_Textmarke("Anschrift1z", txtADstrasse.Text & ", " & txtADplz.Text & " " & txtADort.Text) ' Vbcrlf ineffektiv,chr(10) brachte Erfolg
@@ -229,6 +234,13 @@ Partial Public Class ADRESSE_DTL
         WordDoc.Close()
         WordDoc = Nothing
         Call Word_Cleanup()
+        Catch exWord As Exception
+            If WordDoc IsNot Nothing Then WordDoc.Close(False)
+            WordDoc = Nothing
+            Call Word_Cleanup()
+            MsgBox(exWord.ToString, 16, "Microsoft Word")
+            Exit Sub
+        End Try
         Call P_OpenFile(WordDokTemp, "VIEW")
 
         Exit Sub
