@@ -58,11 +58,9 @@ Partial Public Class ADRESSE_DTL
     End Sub
     Private Sub cmdDokLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDokLink.Click
         Dim sDir As String
-        ' When no folder is stored yet, one is picked first. Cancelling leaves SelectedPath empty
-        ' and nothing is opened.
+        ' When no folder is stored yet, one is picked first. Cancelling the dialog opens nothing.
         If Trim(txtADdoklink.Value) = "" Then
-            FolderBrowser.ShowDialog()
-            If FolderBrowser.SelectedPath <> "" Then
+            If FolderBrowser.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso FolderBrowser.SelectedPath <> "" Then
                 ' The path is stored in lower case and as a UNC path, so the link is the same on
                 ' every machine that maps the share differently.
                 sDir = FolderBrowser.SelectedPath.ToString.ToLower
@@ -88,7 +86,7 @@ Partial Public Class ADRESSE_DTL
     End Sub
 
     ''' <summary>
-    ''' The return value stays False, so F4 and every other key still get their normal handling
+    ''' The base handling is always called, so F4 and every other key still get their normal handling
     ''' after the lookup has opened.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
@@ -99,6 +97,7 @@ Partial Public Class ADRESSE_DTL
             If txtADbankbic.Focused Then txtADbankbic_EditorButtonClick("", Nothing)
             If txtADzustaendig.Focused Then txtADzustaendig_EditorButtonClick("", Nothing)
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub txtADort_EditorButtonClick(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtADort.EditorButtonClick
