@@ -329,11 +329,11 @@ Partial Public Class ADRESSE_DTL
 	End Sub
 
 	Private Sub ZusatzFelder_InitializeLayout(sender As Object, e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles ZusatzFelder.InitializeLayout
-		ZusatzFelder.DisplayLayout.Appearance = gAppTabClient
+		ZusatzFelder.DisplayLayout.Appearance = CType(gAppTabClient.Clone(), Infragistics.Win.Appearance)
 		ZusatzFelder.DisplayLayout.Appearance.BorderColor = Color.Black
 	End Sub
 	Private Sub ZusatzFelder_InitializeRow(sender As Object, e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles ZusatzFelder.InitializeRow
-		e.Row.Cells("Feldname").Appearance = gAppTabClient
+		e.Row.Cells("Feldname").Appearance = CType(gAppTabClient.Clone(), Infragistics.Win.Appearance)
 		e.Row.Cells("Feldname").Appearance.BackGradientStyle = Infragistics.Win.GradientStyle.Elliptical
 		e.Row.Cells("Feldwert").Appearance.TextVAlign = Infragistics.Win.VAlign.Middle
 		e.Row.RowSpacingAfter = 8
@@ -347,7 +347,7 @@ Partial Public Class ADRESSE_DTL
 	''' The add row gets the same look as data rows in InitializeRow.
 	''' </summary>
 	Private Sub ZusatzFelder_InitializeTemplateAddRow(sender As Object, e As Infragistics.Win.UltraWinGrid.InitializeTemplateAddRowEventArgs) Handles ZusatzFelder.InitializeTemplateAddRow
-		e.TemplateAddRow.Cells("Feldname").Appearance = gAppTabClient
+		e.TemplateAddRow.Cells("Feldname").Appearance = CType(gAppTabClient.Clone(), Infragistics.Win.Appearance)
 		e.TemplateAddRow.Cells("Feldname").Appearance.BackGradientStyle = Infragistics.Win.GradientStyle.Elliptical
 		e.TemplateAddRow.Cells("Feldwert").Appearance.TextVAlign = Infragistics.Win.VAlign.Middle
 		e.TemplateAddRow.RowSpacingAfter = 8
