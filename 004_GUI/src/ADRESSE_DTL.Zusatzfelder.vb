@@ -74,6 +74,7 @@ Partial Public Class ADRESSE_DTL
         Dim xFLDREF As New FLDREF
 
         xFLDREF = xFLDREF.Read_FLDREF(ZusatzFelder.ActiveRow.Cells("Feldname").Value)
+        If xFLDREF Is Nothing Then xFLDREF = New FLDREF
 
         ' An empty value deletes the stored entry and removes the row from dtF at the grid row's
         ' list position, so dtF must keep the grid's list order.
@@ -284,6 +285,7 @@ Partial Public Class ADRESSE_DTL
         ' Retry reopens the file dialog; Cancel leaves the method with no change to the stored
         ' photo.
         Do
+            OpenFileDialog.FileName = ""
             OpenFileDialog.ShowDialog()
 
             ' An empty file name means the dialog was cancelled. The flow then goes to Skip, which
@@ -292,7 +294,9 @@ Partial Public Class ADRESSE_DTL
 
             Try
                 Using aaa As New IO.FileStream(OpenFileDialog.FileName, IO.FileMode.Open, IO.FileAccess.Read)
-                    Fotobox.Image = System.Drawing.Bitmap.FromStream(aaa)
+                    Using img As System.Drawing.Image = System.Drawing.Image.FromStream(aaa)
+                        Fotobox.Image = New System.Drawing.Bitmap(img)
+                    End Using
                 End Using
             Catch exp As Exception
                 If MsgBox("Die ausgewählte Datei besitzt kein unterstütztes Bildformat", vbRetryCancel, "Bild auswählen") = vbRetry Then Continue Do Else Exit Sub
@@ -305,6 +309,7 @@ Partial Public Class ADRESSE_DTL
             xSS = xSS.Read_MIVILOR(txtADfoto.Value)
             If xSS IsNot Nothing Then xSS.Delete_MIVILOR(xSS)
             txtADfoto.Value = 0
+            If xSS Is Nothing Then xSS = New GBO.MIVILOR
         End If
 
         xSS.STstoreid = A_BO.GetNewRecordID("ST")
