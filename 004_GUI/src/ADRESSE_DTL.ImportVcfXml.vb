@@ -105,7 +105,7 @@ Partial Public Class ADRESSE_DTL
         ' With Resume Next, a failing statement is skipped. For example, an N or ADR line with too
         ' few parts leaves the affected fields at their previous values.
         On Error Resume Next
-        Dim fs As New FileStream(nFile, System.IO.FileMode.OpenOrCreate, System.IO.FileAccess.ReadWrite)
+        Dim fs As New FileStream(nFile, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
         Dim sr As New StreamReader(fs)
         Dim nStr As String
         Dim nArr() As String
