@@ -131,6 +131,7 @@ Partial Public Class AR_DTL
         Dim nFile As String
 
         cAR = cAR.Read_AR(txtARKarechnungsnr.Value)
+        If cAR Is Nothing Then Exit Sub
 
         If txtARKstoreid2.Value <> 0 Then
             syKonstanten.rC = MessageBox.Show("Bestehenden Anhang löschen?", "Ausgangsrechnung bearbeiten", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
