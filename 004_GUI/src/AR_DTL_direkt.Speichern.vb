@@ -243,14 +243,15 @@ ErrorHandler:
     End Sub
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
-        ' The pick list opens for whichever field has focus. The function returns False in every
-        ' case, so F4 still goes on to normal key handling.
+        ' The pick list opens for whichever field has focus. Every key is then passed on to base
+        ' processing, so F4 still goes on to normal key handling.
         If keyData = Keys.F4 Then
             If txtARKadnr.Focused Then txtARKadnr_EditorButtonClick("", Nothing)
             If txtARKadnr2.Focused Then txtARKadnr2_EditorButtonClick("", Nothing)
             If txtARKbenutzerfuer.Focused Then txtARKbenutzerfuer_EditorButtonClick("", Nothing)
             If txtARKprojektnr.Focused Then txtARKprojektnr_EditorButtonClick("", Nothing)
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     '========================================================================
     Private Sub txtARKprojektnr_EditorButtonClick(sender As Object, e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtARKprojektnr.EditorButtonClick
