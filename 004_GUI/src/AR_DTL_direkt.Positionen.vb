@@ -126,6 +126,7 @@ Partial Public Class AR_DTL_direkt
         If Len(FehlerText) > 0 Then
             FehlerText = "Folgende Fehler sind aufgetreten:" & vbCrLf & vbCrLf & FehlerText
             MsgBox(FehlerText, MsgBoxStyle.OkOnly, ParentForm.Text)
+            e.Cancel = True
         Else
             If xxxERbaulos.SelectedItem Is Nothing Then
                 xxxERgewerknr.DataSource = GBO.A_BO.LadeGewerke(txtARKprojektnr.Text, vbNullString, xxxERgewgruppe.SelectedItem.DataValue)
