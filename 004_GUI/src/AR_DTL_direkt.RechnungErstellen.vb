@@ -179,7 +179,11 @@ Partial Public Class AR_DTL_direkt
 
                     ' A filing number of 0 means no document was created, and the method stops
                     ' here.
-                    If grnum.aaGfnummer = 0 Then Exit Sub
+                    If grnum.aaGfnummer = 0 Then
+                        Me.Cursor = Cursors.Default
+                        Call Word_Cleanup()
+                        Exit Sub
+                    End If
                     Dokumenta = grnum.aaDocument
                     txtARKstoreid.Value = grnum.aaStoreid
                     txtARKgfnummer.Value = grnum.aaGfnummer
