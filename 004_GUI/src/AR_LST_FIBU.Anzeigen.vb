@@ -194,6 +194,7 @@ Partial Public Class AR_LST_FIBU
             Cursor = Cursors.Default
 
         Catch ex As Exception
+            Cursor = Cursors.Default
             MsgBox(ex.ToString, MsgBoxStyle.Critical, "Fehler in AR_LST_FIBU_show")
         End Try
     End Sub
@@ -292,14 +293,15 @@ ErrorHandler:
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler in ToolBar")
     End Sub
     ''' <summary>
-    ''' F4 opens the picker for whichever filter field has focus. The function never sets a result,
-    ''' so it returns False and the key is still processed normally.
+    ''' F4 opens the picker for whichever filter field has focus. The key is then passed to the
+    ''' base implementation, so it is still processed normally.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.F4 Then
             If txtUSER.Focused = True Then Call txtUSER_EditorButtonClick("", Nothing)
             If txtPROJEKTNR.Focused = True Then Call Txtprojektnr_EditorButtonClick("", Nothing)
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     Private Sub txtUSER_EditorButtonClick(sender As Object, e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtUSER.EditorButtonClick
         gMousePosX = Control.MousePosition.X
