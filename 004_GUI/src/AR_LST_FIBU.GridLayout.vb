@@ -362,6 +362,7 @@ Partial Public Class AR_LST_FIBU
                                 ' stops the whole run here; rows earlier in this run are already
                                 ' saved as booked.
                                 If IsFileInUse(mFILE) Then
+                                    Me.Cursor = Cursors.Default
                                     MsgBox("Fehler: Die Datei ist bereits geöffnet", MsgBoxStyle.Critical, "Rechnungen freigeben")
                                     Exit Function
                                 End If
@@ -373,6 +374,7 @@ Partial Public Class AR_LST_FIBU
                                         Thread.Sleep(100)
                                     End If
                                 Catch ex As Exception
+                                    Me.Cursor = Cursors.Default
                                     MsgBox("Word kann nicht gestartet werden", MsgBoxStyle.Critical, "Rechnungen freigeben")
                                     Exit Function
                                 End Try
@@ -387,10 +389,10 @@ Partial Public Class AR_LST_FIBU
                                 ' A ".docx" name does not end with ".doc", so only one of these
                                 ' two renames applies.
                                 If tSTORE.STfilename.ToLower.EndsWith(".doc") Then
-                                    tSTORE.STfilename = tSTORE.STfilename.Replace(".doc", ".pdf")
+                                    tSTORE.STfilename = tSTORE.STfilename.Substring(0, tSTORE.STfilename.Length - 4) & ".pdf"
                                 End If
                                 If tSTORE.STfilename.ToLower.EndsWith(".docx") Then
-                                    tSTORE.STfilename = tSTORE.STfilename.Replace(".docx", ".pdf")
+                                    tSTORE.STfilename = tSTORE.STfilename.Substring(0, tSTORE.STfilename.Length - 5) & ".pdf"
                                 End If
 
                                 ' Format 17 writes a PDF, and False keeps it from opening after
@@ -446,6 +448,14 @@ Partial Public Class AR_LST_FIBU
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            WordDoc = Nothing
+            If Not WordApp Is Nothing Then
+                Try
+                    WordApp.Quit(False)
+                Catch
+                End Try
+                WordApp = Nothing
+            End If
             MsgBox("Fehler aufgetreten" & vbCrLf & ex.ToString, MsgBoxStyle.Critical, "Rechnungen freigeben")
             Return True
         End Try
