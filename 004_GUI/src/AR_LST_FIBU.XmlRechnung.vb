@@ -181,6 +181,8 @@ Partial Public Class AR_LST_FIBU
 
                     Dim myProjekt As New GBO.PROJEKT
                     myProjekt = myProjekt.Read_PROJEKT(myAR.ARKprojektnr)
+                    myADempfaenger = New GBO.ADRESSE
+                    myADempfaenger = myADempfaenger.Read_ADRESSE(myProjekt.PJadbauherr, False)
                     Dim myKVertrag As New GBO.KVERTRAG
                     myKVertrag = myKVertrag.Read_KVERTRAG(myAR.ARKvertragsnr)
                     ' A missing contract is replaced by an empty one, so the KVKthiban read below
@@ -521,6 +523,8 @@ Partial Public Class AR_LST_FIBU
 
                     ' Reset so the next row's address type starts from False.
                     isGruppe = False
+                    anzmwst = -1.0#
+                    ARgw = 0
                 End If
             Next
 
