@@ -197,16 +197,17 @@ Partial Public Class AR_LST_FIBU
                     If xAR.ARKbelegnummer = "" Then fn = CleanFileName(xAR._ADsube & "_" & UltraGrid1.Rows(i - 1).Cells("Belegart").Text & "_" & xAR.ARKdatum.ToShortDateString)
 
                     ' In die Storeablage auch ablegen
+                    Dim nFirst As Integer = xST.Count
                     If xGF IsNot Nothing Then
                             ' xST collects the documents of all ticked rows into one attachment
                             ' list.
                             xST = A_BO.GFdok2Mail(xGF.GFAstoreid, nFormat, xST, True, fn)
                     End If
 
-                    If xST.Count > 0 Then
-                        If xST(0).STfilename.ToString.ToLower.EndsWith("pdf") = True Then
+                    If xST.Count > nFirst Then
+                        If xST(nFirst).STfilename.ToString.ToLower.EndsWith("pdf") = True Then
                             ' A failed embedding ends the whole batch; nothing is mailed.
-                            If A_BO.AR2zugferd(xAR, xST(0).STfilename) = False Then Exit Sub
+                            If A_BO.AR2zugferd(xAR, xST(nFirst).STfilename) = False Then Exit Sub
                         End If
                     End If
 
