@@ -243,6 +243,7 @@ Partial Public Class AR_NEW
 Fehler:
         ' Any runtime error in the handler ends here, including an empty selection in one of the
         ' combos. The screen stays open because the dispose above is skipped.
+        Cursor = Cursors.Default
         MsgBox(CType(Err.Number, String) + " " + Err.Description, MsgBoxStyle.Critical, "Fehler In AR_cmdOK_Click")
 
     End Sub
@@ -253,8 +254,8 @@ Fehler:
     End Sub
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
-        ' F4 opens the lookup for whichever of the two fields has the focus. The function returns
-        ' False, so the key is not marked as handled.
+        ' F4 opens the lookup for whichever of the two fields has the focus. The key is then
+        ' passed on to the base processing, so it is not marked as handled here.
         If keyData = Keys.F4 Then
             If txtARKprojektnr.Focused Then
                 txtARKprojektnr_EditorButtonClick("", Nothing)
@@ -263,6 +264,7 @@ Fehler:
                 xxxFUERbenutzer_EditorButtonClick("", Nothing)
             End If
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub txtARKprojektnr_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtARKprojektnr.EditorButtonClick
