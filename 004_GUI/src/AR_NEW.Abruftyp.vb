@@ -111,7 +111,7 @@ Partial Public Class AR_NEW
         Case "ZAb" 'Zahlungsanforderung brutto
           txtXXXabrufart.SelectedIndex = 0 ' Selectindex=0
           If Not SammelFlag Then
-            If Len(recKVK.KVKbesonderes) > 0 Then txtXXXbeilagen.Text = recKVK.KVKbesonderes & vbCrLf & txtXXXbeilagen.Text
+            If Len(recKVK.KVKbesonderes) > 0 AndAlso Not txtXXXbeilagen.Text.StartsWith(recKVK.KVKbesonderes) Then txtXXXbeilagen.Text = recKVK.KVKbesonderes & vbCrLf & txtXXXbeilagen.Text
           End If
         Case "ZA" 'Zahlungsanforderung netto
           txtXXXabrufart.SelectedIndex = 0 ' Selectindex=0
