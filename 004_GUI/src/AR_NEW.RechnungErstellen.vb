@@ -202,7 +202,7 @@ Partial Public Class AR_NEW
                             Exit Function
                         End If
                         ' The advance is marked as used only after its line has been stored.
-                        GBO.A_BO.Anzahlung_Check(cVERTRAG.KVKvertragsnr, "Write")
+                        If FlagProforma = False Then GBO.A_BO.Anzahlung_Check(cVERTRAG.KVKvertragsnr, "Write")
                     End If
                     ' This pass must apply exactly the same filters as the summing loop above.
                     ' Otherwise the invoice lines no longer add up to the header totals, so change
