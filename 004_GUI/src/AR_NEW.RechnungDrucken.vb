@@ -79,6 +79,8 @@ Restart:
                     ' A business case number of 0 means linking failed. The function stops before
                     ' anything is filled or printed.
                     If xGF.aaGfnummer = 0 Then
+                        Me.Cursor = Cursors.Default
+                        Word_Cleanup()
                         Return False
                     End If
                     ' The store id is written back before Word is filled, so any later call for
@@ -88,6 +90,8 @@ Restart:
                     xAR.ARKgfnummer = xGF.aaGfnummer
                     xAR.ARKgfnrpos = xGF.aaGfnrpos
                     If Not xAR.Update_AR(xAR) Then
+                        Me.Cursor = Cursors.Default
+                        Word_Cleanup()
                         Return False
                     End If
                     Dokument = xGF.aaZusatzDokument
@@ -99,6 +103,8 @@ Restart:
                     ' Abruftyp, so the additional document gets its own business case.
                     xGF = New GBO.GFALL_verlinken(Dokument, xAR.ARKprojektnr, xAR.ARKadnr, xAR.ARKadnr2, xAR.ARKarechnungsnr, aGfnrpos)
                     If xGF.aaGfnummer = 0 Then
+                        Me.Cursor = Cursors.Default
+                        Word_Cleanup()
                         Return False
                     End If
                 End If
