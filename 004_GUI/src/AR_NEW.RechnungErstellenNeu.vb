@@ -337,7 +337,7 @@ Partial Public Class AR_NEW
                         Dim xstringnummer As String
                         Dim xref As Long
                         xref = InStr(txtARKbelegnummer.Text, "-", Microsoft.VisualBasic.CompareMethod.Binary)
-                        If xref < 0 Then
+                        If xref = 0 Then
                             xref = InStr(txtARKbelegnummer.Text, "/", Microsoft.VisualBasic.CompareMethod.Binary)
                         End If
                         If xref > 0 Then
@@ -347,7 +347,7 @@ Partial Public Class AR_NEW
                             ' becomes "1000". Text that is not numeric, or more than 9 digits,
                             ' throws, and the Catch leaves the box unchanged.
                             x1new = xstringnummer + 1
-                            txtARKbelegnummer.Text = txtARKbelegnummer.Text.Substring(0, xref - 1) + "-" + Format(x1new, "000000000".Substring(0, Len(xstringnummer)))
+                            txtARKbelegnummer.Text = txtARKbelegnummer.Text.Substring(0, xref) + Format(x1new, "000000000".Substring(0, Len(xstringnummer)))
                         Else
                             xstringnummer = txtARKbelegnummer.Text
                             x1new = xstringnummer + 1
@@ -522,7 +522,7 @@ Partial Public Class AR_NEW
                 If rKP Is Nothing Then
                     rKP = New KVERTRAG_POS
                     rKP.KVPvertragsnr = nARKvertragsnr
-                    rKP.KVPposnr = 1000
+                    rKP.KVPposnr = 100
                     rKP.KVPpositionsart = "V"
                     rKP.KVPzahlung = Programmoptionen.PARVK5.z2
                     rKP.KVPtext = A_BO.LadeCodebezeichnung("POSITIONSART", "9", "A")
@@ -879,7 +879,7 @@ Partial Public Class AR_NEW
 
                     '####################################################
                     ' Zuweisen der Mm-Positionsnummer
-                    If Abruftyp = "MP" Or (Abrufart.StartsWith("ZA") And rKP.KVPpositionsart = "M") Then
+                    If Abruftyp = "MP" Or (Abruftyp.StartsWith("ZA") And rKP.KVPpositionsart = "M") Then
                         gemerkt_mmxls = rKP.KVPmmxls
                     End If
 
@@ -1074,7 +1074,7 @@ Partial Public Class AR_NEW
 
             ' Billed own funds = agreed minus rest. Example: 50,000 with 12,000 left stores
             ' 38,000.
-            If blInternalEigenmittel Then
+            If blInternalEigenmittel And FlagProforma = False Then
                 rKV.KVKTHeigenmittelRE = rKV.KVKTHeigenmittel - eigenmittel_rest
                 rKV.Update_KVERTRAG_THfelder(rKV)
             End If
