@@ -61,8 +61,8 @@ Partial Public Class AR_NEW
 
             ' Both flags come only from a contract number of 0. Later code picks the collective
             ' layout and the contracts tab from them.
-            If lARKvertragsnr = 0 Then SammelFlag = True
-            If lARKvertragsnr = 0 Then SammelFlagNeu = True
+            SammelFlag = (lARKvertragsnr = 0)
+            SammelFlagNeu = (lARKvertragsnr = 0)
 
             xxxFUERbenutzer.Text = VELLENIA.syKonstanten.gWinUser
             recKVK = recKVK.Read_KVERTRAG(lARKvertragsnr)
