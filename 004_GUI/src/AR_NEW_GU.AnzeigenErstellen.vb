@@ -105,6 +105,7 @@ Partial Public Class AR_NEW_GU
 
         Me.UltraGrid1.DataSource = dT
         Me.UltraGrid1.ActiveRow = Nothing
+        TxtXXXabruftyp_ValueChanged(Me.TxtXXXabruftyp, EventArgs.Empty)
         Me.UltraGrid1.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.Default
 
         'mit Werten FÜLLEN
@@ -112,7 +113,11 @@ Partial Public Class AR_NEW_GU
         Dim sDefaultPrinter As String
         TxtDrucker.DataSource = VELLENIA.syFunktionen.GetPrinters(sDefaultPrinter)
         ' The user's stored printer takes precedence over the default.
-        TxtDrucker.Text = GBO.A_BO.gUSR.USRdrucker
+        If Len(GBO.A_BO.gUSR.USRdrucker) > 0 Then
+            TxtDrucker.Text = GBO.A_BO.gUSR.USRdrucker
+        Else
+            TxtDrucker.Text = sDefaultPrinter
+        End If
         TxtCopies.Value = GBO.Programmoptionen.PARSTD.z1
 
         Exit Sub
@@ -211,6 +216,7 @@ Err_Handler:
         Me.Parent.Dispose()
         Exit Sub
 Err_Handler:
+        Me.Cursor = Windows.Forms.Cursors.Default
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler in AR_cmdOK_Click")
     End Sub
 
