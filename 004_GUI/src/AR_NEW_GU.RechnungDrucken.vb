@@ -37,7 +37,7 @@ Partial Public Class AR_NEW_GU
         SteuerProz = CDbl(C.CTPnum1)
 
         'Vorhandene TR Teilrechnungen ermitteln
-        rARl.Load_AR_Liste("", "WHERE ARKvertragsnr =" & aRR.ARKvertragsnr & " AND ARKrechart = 'G' AND ARKstatus <> '4' AND ARKarechnungsnr <> " & nRechnungsnr & " ORDER BY ARKarechnungsnr")
+        rARl.Load_AR_Liste("", "WHERE ARKvertragsnr =" & aRR.ARKvertragsnr & " AND ARKrechart = 'G' AND ARKstatus <> '4' AND ARKarechnungsnr < " & nRechnungsnr & " ORDER BY ARKarechnungsnr")
 
         Try
         Catch ex As Exception
@@ -446,7 +446,7 @@ Partial Public Class AR_NEW_GU
 
                                 ' Int(x) = x tests for a whole-number percentage, which is then
                                 ' printed without decimals.
-                                Dim ustr As String = IIf(Int(rKVK.KVKrabatt) = rKVK.KVKrabatt, "#0", "#0,0")
+                                Dim ustr As String = IIf(Int(rKVK.KVKrabatt) = rKVK.KVKrabatt, "#0", "#0.0")
 
                                 With ro.Font ' Fülle die verschiedenen properties für den text
                                     .Bold = False
@@ -492,7 +492,7 @@ Partial Public Class AR_NEW_GU
                                 ro.MoveRight(12)
                             End If
 
-                            Dim ustr1 As String = IIf(Int(aRR.ARKmwstproz) = aRR.ARKmwstproz, "#0", "#0,0")
+                            Dim ustr1 As String = IIf(Int(aRR.ARKmwstproz) = aRR.ARKmwstproz, "#0", "#0.0")
 
                             With ro.Font ' Fülle die verschiedenen properties für den text
                                 .Bold = False
@@ -1026,6 +1026,7 @@ Partial Public Class AR_NEW_GU
 
         ' Reached on success of either branch.
         Call Word_Cleanup()
+        Rechnung_drucken = True
 
     End Function
 #End Region
