@@ -108,6 +108,8 @@ Partial Public Class AR_NEW_IT
                             ' An aaGfnummer of 0 means no case file entry was created, so there is
                             ' no document to fill.
                             If gz.aaGfnummer = 0 Then
+                                Me.Cursor = Cursors.Default
+                                Word_Cleanup()
                                 Return False
                             Else
                                 ' The store id and case file numbers are written back to the
@@ -117,6 +119,8 @@ Partial Public Class AR_NEW_IT
                                 rAR.ARKgfnummer = gz.aaGfnummer
                                 rAR.ARKgfnrpos = gz.aaGfnrpos
                                 If Not rAR.Update_AR(rAR) Then
+                                    Me.Cursor = Cursors.Default
+                                    Word_Cleanup()
                                     Return False
                                 End If
                             End If
@@ -130,6 +134,8 @@ Partial Public Class AR_NEW_IT
                             ' invoice's tax type.
                             gz = New GBO.GFALL_verlinken(ha, rAR.ARKprojektnr, rAR.ARKadnr, rAR.ARKadnr2, rAR.ARKarechnungsnr, 0)
                             If gz.aaGfnummer = 0 Then
+                                Me.Cursor = Cursors.Default
+                                Word_Cleanup()
                                 Return False
                             End If
 
@@ -576,8 +582,8 @@ Partial Public Class AR_NEW_IT
                                 ' With no decimals in the format, 72.50 m² becomes 72.01 and
                                 ' prints as "72". Fields formatted with ".00" show the
                                 ' subtraction, so 80.00 prints as "79.51".
-                                If rT.TOPwohnflaeche > 0 Then Word_Textmarke("TOP" & i & "verkaufsfläche", Format(CDbl(rT.TOPwohnflaeche) - 0.49, "###,##0.00"))
-                                If rT.TOPwohnflaeche > 0 Then Word_Textmarke("TOP" & i & "wohnfläche", Format(CDbl(rT.TOPwohnflaeche) - 0.49, "###,##0.00"))
+                                If rT.TOPwohnflaeche > 0 Then Word_Textmarke("TOP" & i & "verkaufsfläche", Format(CDbl(rT.TOPwohnflaeche) - 0.49, "###,##0"))
+                                If rT.TOPwohnflaeche > 0 Then Word_Textmarke("TOP" & i & "wohnfläche", Format(CDbl(rT.TOPwohnflaeche) - 0.49, "###,##0"))
                                 If rT.TOPnutzflaeche > 0 Then Word_Textmarke("TOP" & i & "fläche", Format(CDbl(rT.TOPnutzflaeche) - 0.49, "###,##0"))
 
                                 '-----------------------------------------------------------------------------------------------------------------------
@@ -595,8 +601,8 @@ Partial Public Class AR_NEW_IT
                                     bGartenText = True
                                 End If
                             Else
-                                Word_Textmarke("TOP" & i & "verkaufsfläche", Format(CDbl(rT.TOPwohnflaeche) - 0.49, "###,##0.00"))
-                                Word_Textmarke("TOP" & i & "wohnfläche", Format(CDbl(rT.TOPwohnflaeche) - 0.49, "###,##0.00"))
+                                Word_Textmarke("TOP" & i & "verkaufsfläche", Format(CDbl(rT.TOPwohnflaeche) - 0.49, "###,##0"))
+                                Word_Textmarke("TOP" & i & "wohnfläche", Format(CDbl(rT.TOPwohnflaeche) - 0.49, "###,##0"))
                                 Word_Textmarke("TOP" & i & "fläche", Format(CDbl(rT.TOPnutzflaeche) - 0.49, "###,##0"))
 
 
@@ -671,11 +677,13 @@ Partial Public Class AR_NEW_IT
                                 Next
 
                             Catch ex As Exception
-                                ' An error here only shows a message. Filling, printing and saving
-                                ' continue with the positions typed so far.
+                                ' An error here shows a message, cleans up Word and returns False.
                                 MsgBox("Fehler bei Verarbeitung der Textmarke »ITPositionen«" & vbNewLine & vbNewLine _
                                         & ex.ToString,
                                         MsgBoxStyle.Information, "Microsoft Word")
+                                Me.Cursor = Cursors.Default
+                                Word_Cleanup()
+                                Return False
                             End Try
 
                         End If
@@ -686,6 +694,7 @@ Partial Public Class AR_NEW_IT
                     ' across both loops, so the stored rows follow the printed order.
                     If Abruftyp = "SRV" Then
                         If WordDoc.Bookmarks.Exists("ITpositionen") Then
+                            Dim lAzok As New System.Collections.Generic.List(Of GBO.AR)
                             Try
                                 '   stehende Version
                                 WordApp.ActiveDocument.Range.Bookmarks.Item("ITpositionen").Select()
@@ -763,14 +772,14 @@ Partial Public Class AR_NEW_IT
                                                            & " and  ARKadnr = " & rAR.ARKadnr _
                                                            & " and  ARKrechart = 'A'" _
                                                            & " and  ARKstatus <> '4'" _
-                                                           & " and  (ARKmwstproz = " & rAR.ARKmwstproz & " or ARKmwstproz = 0)" _
+                                                           & " and  (ARKmwstproz = " & Str(rAR.ARKmwstproz) & " or ARKmwstproz = 0)" _
                                                            & " and  ARKazok = '*' " _
                                                            & " ORDER BY ARKarechnungsnr")
                                     Else
                                         rARL.Load_AR_Liste("", "WHERE ARKvertragsnr = " & rAR.ARKvertragsnr _
                                                            & " and  ARKrechart = 'A'" _
                                                            & " and  ARKstatus <> '4'" _
-                                                           & " and  (ARKmwstproz = " & rAR.ARKmwstproz & " or ARKmwstproz = 0)" _
+                                                           & " and  (ARKmwstproz = " & Str(rAR.ARKmwstproz) & " or ARKmwstproz = 0)" _
                                                            & " and  ARKazok = '*' " _
                                                            & " ORDER BY ARKarechnungsnr")
                                     End If
@@ -810,6 +819,7 @@ Partial Public Class AR_NEW_IT
                                             If RechnungsSplit <> 1 Then
                                                 rY.ARKazok = "J"
                                                 rY.Update_AR_azok(rY)
+                                                lAzok.Add(rY)
                                             End If
 
 
@@ -840,6 +850,13 @@ Partial Public Class AR_NEW_IT
                                 MsgBox("Fehler bei Verarbeitung der Textmarke »ITPositionen«" & vbNewLine & vbNewLine _
                                         & ex.ToString,
                                         MsgBoxStyle.Information, "Microsoft Word")
+                                For Each rZ As GBO.AR In lAzok
+                                    rZ.ARKazok = "*"
+                                    rZ.Update_AR_azok(rZ)
+                                Next
+                                Me.Cursor = Cursors.Default
+                                Word_Cleanup()
+                                Return False
                             End Try
                         End If
                         ' The land cost share is printed only when positive. The wording depends
