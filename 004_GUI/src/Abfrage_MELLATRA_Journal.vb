@@ -70,9 +70,9 @@ Public Class Abfrage_MELLATRA_Journal
 
             If lDatbis > #1/1/1900# Then
                 If gDBsql = "S" Then
-                    s1 = "'" & lDatbis.ToShortDateString & "'"
+                    s1 = "'" & DateAdd(DateInterval.Day, 1, lDatbis).ToShortDateString & "'"
                 Else
-                    s1 = lDatbis.ToString("#MM/dd/yyyy#",
+                    s1 = DateAdd(DateInterval.Day, 1, lDatbis).ToString("#MM/dd/yyyy#",
                                                      DateTimeFormatInfo.InvariantInfo)
                 End If
             Else
@@ -84,9 +84,8 @@ Public Class Abfrage_MELLATRA_Journal
                 End If
             End If
 
-            ' With s1 emptied here, the "LOGtime <=" clause below is skipped, so only the start
-            ' date limits the query and the end date computed above has no effect.
-            s1 = ""
+            ' s1 holds the day after the end date, computed above, and limits the query through the
+            ' "LOGtime <=" clause below, so the end date itself is included.
 
             ' SelectedItem must not be Nothing. Index 0 is set before the first load, and the list
             ' is limited to its items.
@@ -131,6 +130,8 @@ Public Class Abfrage_MELLATRA_Journal
             Me.Cursor = Cursors.Default
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Critical, "Fehler in Logdatei_anzeigen_show")
+        Finally
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
 
