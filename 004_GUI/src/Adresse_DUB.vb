@@ -200,7 +200,7 @@ Err_:
             Dim myTOP_STATUS As New GBO.TOP_STATUS
             myTOP_STATUS = myTOP_STATUSListe.Get_TOP_STATUS(z)
             If myTOP_STATUS.TSTvkstatus = "4" Then
-                xSQLrun("TOP_STATUS", String.Format("DELETE FROM TOP_STATUS WHERE TSTadnr = {0} AND TSTeinheitennr = '{1}'", xAD.ADadnr, Replace(myTOP_STATUS.TSTeinheitennr, "'", "''")))
+                If Not xSQLrun("TOP_STATUS", String.Format("DELETE FROM TOP_STATUS WHERE TSTadnr = {0} AND TSTeinheitennr = '{1}'", xAD.ADadnr, Replace(myTOP_STATUS.TSTeinheitennr, "'", "''"))) Then Exit Sub
             End If
             myTOP_STATUS.TSTadnr = xAD.ADadnr
             myTOP_STATUS.TSTvkstatusEH = "0"
