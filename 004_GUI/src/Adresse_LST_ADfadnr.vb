@@ -176,7 +176,11 @@ Err_:   MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler
                 Toolbar.Toolbars("Toolbar").Visible = True
 
             Case "Zuordnen"
-                Adresse_zuordnen()
+                If gSec <> "2" Then
+                    MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung ADRESSE")
+                Else
+                    Adresse_zuordnen()
+                End If
 
             Case "eMail"
                 If UltraGrid1.ActiveRow Is Nothing Then
@@ -370,6 +374,10 @@ Err_:   MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler
         ' "T:" keys are the phone buttons built in Toolbar_BeforeToolDropdown. The Tag holds the
         ' number to dial.
         If (e.Tool.Key.StartsWith("T:")) Then
+            If UltraGrid1.ActiveRow Is Nothing Then
+                MsgBox("Kein Datensatz ausgewählt", MsgBoxStyle.Critical, "Fehler in ToolBar")
+                Exit Sub
+            End If
             Dim mADRESSE As New GBO.ADRESSE
             mADRESSE = mADRESSEListe.Get_ADRESSE(UltraGrid1.ActiveRow.ListIndex + 1)
             Dim TapiCall As New TAPI_Call(mADRESSE.ADsube, e.Tool.SharedProps.Tag)
@@ -620,7 +628,7 @@ Err_:   MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler
             mADRESSE = mADRESSEListe.Get_ADRESSE(laadnr)
             laadnr = mADRESSE.ADadnr
         Else
-            If Len(lADfadnr) = 0 Then
+            If lADfadnr = 0 Then
                 MsgBox("Zuerst muß eine Adresse ausgewählt werden", MsgBoxStyle.Critical, "Ansprechpartner erstellen")
                 Exit Sub
             End If
@@ -760,7 +768,7 @@ Err_:   MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler
             ' are passed as they stand.
             Dim mDragDrop As New GFALL_DragDrop(e, nListIndex, 0, 0, 0)
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Geschäftsfall erstellen")
         End Try
     End Sub
 
