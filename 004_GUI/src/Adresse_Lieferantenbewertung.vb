@@ -109,10 +109,16 @@ L0:
     Private Sub Ultragrid1_AfterRowUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.RowEventArgs) Handles UltraGrid1.AfterRowUpdate
         Dim nALB As New GBO.AD_LB
         Dim bIsNew As Boolean
+        Dim dAlt As Date
         With e.Row
-            ' The stored record is found by address number and date. If no stored rating has this
-            ' date, the row is inserted as a new record instead of updating one.
-            nALB = nALB.Read_AD_LB(lADadnr, CDate(CheckDBNull(.Cells("Datum").Value, enumObjectType.DateType)))
+            ' A loaded row maps to its lALB item by list index. A row added in the grid is looked
+            ' up by address number and date, and is inserted if no stored rating has this date.
+            If .ListIndex >= 0 And .ListIndex < lALB.Count_AD_LB Then
+                nALB = lALB.Get_AD_LB(.ListIndex + 1)
+                dAlt = nALB.ALBdatum
+            Else
+                nALB = nALB.Read_AD_LB(lADadnr, CDate(CheckDBNull(.Cells("Datum").Value, enumObjectType.DateType)))
+            End If
             If nALB Is Nothing Then
                 nALB = New GBO.AD_LB
                 nALB.ALBadnr = lADadnr
@@ -130,8 +136,14 @@ L0:
             nALB.ALBreklamation = CheckDBNull(.Cells("Reklamation").Value, enumObjectType.IntType)
             nALB.ALBrechnung = CheckDBNull(.Cells("Rechnung").Value, enumObjectType.IntType)
             nALB.ALBgesamt = CheckDBNull(.Cells("Gesamt").Value, enumObjectType.IntType)
+            ' The date is part of the key: a changed date stores the rating under the new date
+            ' and then removes it under the old one.
+            If bIsNew = False And dAlt <> Nothing And dAlt <> nALB.ALBdatum Then
+                If nALB.Insert_AD_LB(nALB) Then nALB.Delete_AD_LB(New GBO.AD_LB With {.ALBadnr = nALB.ALBadnr, .ALBdatum = dAlt})
+            Else
             If bIsNew Then nALB.Insert_AD_LB(nALB)
             If bIsNew = False Then nALB.Update_AD_LB(nALB)
+            End If
             ' Reloading rebuilds lALB and the grid together, which keeps row indexes aligned with
             ' lALB.
             Adresse_Lieferantenbewertung_show(lADadnr)
@@ -177,6 +189,7 @@ L0:
 
     Private Sub UltraGrid1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles UltraGrid1.KeyDown
         If UltraGrid1.ActiveRow Is Nothing Then Exit Sub
+        If Not UltraGrid1.ActiveCell Is Nothing AndAlso UltraGrid1.ActiveCell.IsInEditMode Then Exit Sub
         If e.KeyCode = Keys.Delete Then
             Delete_record()
             Exit Sub
@@ -262,6 +275,7 @@ L0:
                 GoTo Speichern
             End Try
 
+            Try
             Excel_Textmarke("_Lieferant", xAdrAddr.ADznf1 & " " & xAdrAddr.ADvnf2)
             ' Column names "_Jahr1" to "_JahrN" follow the load order of lALB. A rating whose name
             ' is not defined in the template is skipped, because Excel_Textmarke returns False.
@@ -290,6 +304,9 @@ L0:
                     End If
                 End With
             Next
+            Catch ex As Exception
+                MsgBox("Fehler beim Füllen von Datei " & sDocument & "!" & vbNewLine & ex.ToString, MsgBoxStyle.Critical, "Dokument erstellen")
+            End Try
 
 Speichern:
             Try

@@ -146,6 +146,7 @@ namespace Infragistics.Win.UltraWinGrid
         public string ToolTipText { get; set; }
         public object Tag { get; set; }
         public bool IsActiveCell => Row.Grid.ActiveCell == this;
+        public bool IsInEditMode => Row.Grid.IsEditing(this);
         /// <summary>The cell's accessible object: its Name is the column's caption, its Value the shown text.</summary>
         public System.Windows.Forms.AccessibleObject AccessibilityObject => new CellAccessibleObject(this);
         public bool Selected { get => Row.Selected; set => Row.Selected = value; }
