@@ -296,8 +296,7 @@ ERR_CMD_Kopf:
    End Sub
 
    ''' <summary>
-   ''' No return value is assigned, so the function returns False and F4 is never reported as
-   ''' handled.
+   ''' F4 is never reported as handled. Every key is then passed on to the base implementation.
    ''' </summary>
    Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
       If keyData = Keys.F4 Then
@@ -307,6 +306,7 @@ ERR_CMD_Kopf:
          If txtProjektnr2.Focused Then txtProjektnr2_EditorButtonClick("", Nothing)
          If xZustaendig.Focused Then xZustaendig_EditorButtonClick("", Nothing)
       End If
+      Return MyBase.ProcessCmdKey(msg, keyData)
    End Function
 
    '>>>>>>>>>>>>>>>>>> Subs zum Projekte suchen >>>>>>>>>>>>>>>>
@@ -429,6 +429,9 @@ ERR_CMD_Kopf:
       xDatumNeu.Value = Nothing
 
       txtProjektnr.Value = Nothing
+      txtProjektnr2.Value = Nothing
+      txtPJname.Text = Nothing
+      txtPJname2.Text = Nothing
       TxtXXXvkstatus.Text = Nothing
       txtXXXerda.Value = Nothing
 
@@ -464,6 +467,7 @@ ERR_CMD_Kopf:
       Next
 
       MsgBox("HINWEIS: " & iCount & " Adressen wurden gelöscht.")
+      cmdSearch_Click(sender, e)
 
    End Sub
 End Class
