@@ -209,17 +209,18 @@ Partial Public Class Adresse_SUCHEN
                         If dtF.Rows(z - 1)("contains") = True Then gSQLwhere = "WHERE ADFnr = " & lFeldNr & " AND ADFwert like '%" & xSQLvon & "%'"
                         If xSQLtyp = "C" Then
                             gSQLwhere = "WHERE ADFnr = " & lFeldNr & " AND ADFwert = '" & xSQLvon & "'"
-                            If dtF.Rows(0)("contains") = True Then
+                            If dtF.Rows(z - 1)("contains") = True Then
                                 'Codes berücksichtigen
                                 BezugArt = True
-                                gSQLwhere = "WHERE ADFnr = " & lFeldNr & " AND (ADFwert like '%" & xSQLvon & "%' OR CTPtxt1 like '%" & xSQLvon & "%')"
+                                gSQLwhere = "WHERE FLDREF.FLDcodeart = CODE_POS.CTPcodename and ADFnr = " & lFeldNr & " AND (ADFwert like '%" & xSQLvon & "%' OR CTPtxt1 like '%" & xSQLvon & "%')"
                             End If
                         End If
 
                         ' Restricts the check to the address currently being examined.
                         gSQLwhere &= " AND ADFadnr = " & lAdresse
 
-                        amF.Load_AD_FLD_ListeSuch("", gSQLwhere, "", False)
+                        amF.Load_AD_FLD_ListeSuch("", gSQLwhere, "", BezugArt)
+                        BezugArt = False
 
 
                         If amF.Count_AD_FLD Then
