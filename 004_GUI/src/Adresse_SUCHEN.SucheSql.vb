@@ -35,7 +35,7 @@ Partial Public Class Adresse_SUCHEN
             If Len(Trim(anfText)) > 0 Then
 
                 'Suche nach einen oder zwei Suchbegriffen???
-                Dim strSpl As String() = anfText.Split(" "c)
+                Dim strSpl As String() = anfText.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
 
                 'Suche nach einen Suchbegriff
                 If strSpl.Length = 1 Then
@@ -155,10 +155,14 @@ Partial Public Class Adresse_SUCHEN
 
             gSQLwhere = ""
             If Len(Trim(xPlzV.Text)) > 0 Or Len(Trim(xPlzB.Text)) > 0 Then
-                ' Both bounds go in as soon as either is filled; an empty bound is compared as ''.
+                ' The lower bound goes in as soon as either is filled; an empty one is compared as ''.
+                ' The upper bound goes in only when it is filled.
                 ' This is a text comparison, so '80000' to '89999' covers five-digit codes
                 ' starting with 8.
-                gSQLwhere = "WHERE ADRESSE.ADplz >= '" & Replace(xPlzV.Text, "'", "''") & "' and ADRESSE.ADplz <= '" & Replace(xPlzB.Text, "'", "''") & "'"
+                gSQLwhere = "WHERE ADRESSE.ADplz >= '" & Replace(xPlzV.Text, "'", "''") & "'"
+                If Len(Trim(xPlzB.Text)) > 0 Then
+                    gSQLwhere = gSQLwhere & " and ADRESSE.ADplz <= '" & Replace(xPlzB.Text, "'", "''") & "'"
+                End If
             End If
 
             strSQL = ""
