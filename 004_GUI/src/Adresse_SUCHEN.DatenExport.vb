@@ -18,11 +18,13 @@ Partial Public Class Adresse_SUCHEN
         S = 1
 
 
+        Dim gridRows() As UltraGridRow = Ultragrid1.Rows.GetAllNonGroupByRows()
+        T = gridRows.Length
         Do While S <= T
-            ' Grid row S-1 is paired with table row S-1, so Ultragrid1 must list the rows of dT in
-            ' the same order and number.
-            If Not (Ultragrid1.Rows(S - 1).IsFilteredOut) Then
-                dT2.ImportRow(dT.Rows(S - 1))
+            ' Each grid data row imports the table row it is bound to, so sorting and grouping
+            ' in Ultragrid1 do not change which rows are taken.
+            If Not (gridRows(S - 1).IsFilteredOut) Then
+                dT2.ImportRow(CType(gridRows(S - 1).ListObject, DataRowView).Row)
             End If
             S = S + 1
         Loop

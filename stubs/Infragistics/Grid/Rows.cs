@@ -232,6 +232,7 @@ namespace Infragistics.Win.UltraWinGrid
         public int VisibleRowCount { get { int n = 0; foreach (var r in List) if (!r.IsFilteredOut && !r.Hidden) n++; return n; } }
         public UltraGridRow GetRowWithListIndex(int listIndex) { foreach (var r in List) if (r.ListIndex == listIndex) return r; return null; }
         public UltraGridRow[] GetFilteredInNonGroupByRows() => List.FindAll(r => !r.IsFilteredOut).ToArray();
+        public UltraGridRow[] GetAllNonGroupByRows() => List.ToArray();
         public UltraGridRow[] All => List.ToArray();
         public void Refresh(RefreshRow action)
         {
