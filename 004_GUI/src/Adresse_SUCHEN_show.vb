@@ -40,7 +40,7 @@ Public Class Adresse_SUCHEN_show
             syKonstanten.gMousePosX = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Size.Width - xfrmADrSuc.Width
         End If
         If syKonstanten.gMousePosX <> 0 Or syKonstanten.gMousePosY <> 0 Then
-            xfrmADrSuc.StartPosition = FormStartPosition.CenterScreen
+            xfrmADrSuc.StartPosition = FormStartPosition.Manual
             xfrmADrSuc.Top = syKonstanten.gMousePosY
             xfrmADrSuc.Left = syKonstanten.gMousePosX
         End If
