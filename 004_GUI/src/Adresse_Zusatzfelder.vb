@@ -193,6 +193,7 @@ Public Class Adresse_Zusatzfelder
         ' The field type is read before branching because the insert and update paths format the
         ' value by that type.
         oFLDREF = oFLDREF.Read_FLDREF(ZusatzFelder.ActiveRow.Cells("Feldname").Value)
+        If oFLDREF Is Nothing Then oFLDREF = New GBO.FLDREF
 
         ' Clearing the value deletes the stored entry and removes the row from the table.
         If VELLENIA.syFunktionen.CheckDBNull(ZusatzFelder.ActiveRow.Cells("Feldwert").Value, VELLENIA.syKonstanten.enumObjectType.Zeichen) = "" Then 'delete
