@@ -30,6 +30,7 @@ Partial Public Class Ar_LST_ARKarechnungsnr
             ' Re-reads the invoice by its number so the detail form gets the stored record, not
             ' the list entry loaded with the grid.
             xAR = xAR.Read_AR(rc)
+            If xAR Is Nothing Then Exit Sub
             Dim d_args As New AR_Args(xAR)
 
             ' Aufruf GUI-Detailfenster
@@ -377,6 +378,11 @@ Partial Public Class Ar_LST_ARKarechnungsnr
     ''' </summary>
     Private Sub Send_Document(ByVal nFormat As String)
         ' Dokumente als Mail versenden
+
+        If UltraGrid1.ActiveRow Is Nothing Then
+            MsgBox("Kein Datensatz ausgewählt", MsgBoxStyle.Critical, "Rechnung senden")
+            Exit Sub
+        End If
 
         Dim newGFAL As New GBO.GFALL
         Dim Empfänger As New ArrayList
