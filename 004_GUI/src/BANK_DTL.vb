@@ -25,6 +25,14 @@ Public Class BANK_DTL
             ' This returns before the record is read, so no bank data reaches the fields. Values
             ' other than "0" and "1" leave everything editable.
             Case "0" ' Zugriff verboten
+                TxtBLZblz.Enabled = False
+                TxtBLZBIC.Enabled = False
+                TxtBLZname1.Enabled = False
+                TxtBLZname2.Enabled = False
+                TxtBLZland.Enabled = False
+                TxtBLZplz.Enabled = False
+                TxtBLZort.Enabled = False
+                cmdOK.Visible = False
                 Exit Sub
 
             Case "1" ' Nur Anzeigen
@@ -186,6 +194,7 @@ Err_BANK_cmdOK_Click:
             mADDRESSE.ADsprache = "0"
 
             mBANKname1 = Me.TxtBLZname1.Text
+            mBANKname2 = Me.TxtBLZname2.Text
             If Len(mBANKname1) > 50 Then
                 If InStr(35, mBANKname1, " ") > 1 Then
                     mName1 = mBANKname1.Substring(0, InStr(35, mBANKname1, " ") - 1)
@@ -214,9 +223,8 @@ Err_BANK_cmdOK_Click:
             If Len(mADDRESSE.ADznf1) > 50 Then mADDRESSE.ADznf1 = mADDRESSE.ADznf1.Substring(0, 50)
             If Len(mADDRESSE.ADvnf2) > 50 Then mADDRESSE.ADvnf2 = mADDRESSE.ADvnf2.Substring(0, 50)
 
-            ' The country is copied from the combo's shown text (CodeText), while saving stores
-            ' SelectedItem.DataValue (Code).
-            mADDRESSE.ADland = Me.TxtBLZland.Text
+            ' The country is copied from SelectedItem.DataValue (Code), as saving stores it.
+            If Me.TxtBLZland.SelectedItem IsNot Nothing Then mADDRESSE.ADland = CStr(Me.TxtBLZland.SelectedItem.DataValue)
             mADDRESSE.ADplz = Me.TxtBLZplz.Text
             mADDRESSE.ADort = Me.TxtBLZort.Text
             mADDRESSE.ADzuskennz = "P"
@@ -277,5 +285,6 @@ Err_BANK_cmdOK_Click:
             If Me.TxtBLZplz.Focused Then Call txtBLZplz_EditorButtonClick("", Nothing)
             If Me.TxtBLZort.Focused Then Call txtBLZort_EditorButtonClick("", Nothing)
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 End Class
