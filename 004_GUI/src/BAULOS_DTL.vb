@@ -33,6 +33,7 @@ Public Class BAULOS_DTL
         ' button. Any other value gets full access.
         Select Case gSec
             Case "0"
+                cmdOK.Visible = False
                 Exit Sub
             Case "1" 'Gast
                 txtBLprojektnr.Enabled = False
