@@ -564,12 +564,11 @@ Partial Class BENUTZER_DTL
                     If System.IO.File.Exists(gUserApplPath & "\Pelvetor OutlookAddin.config") Then
                         Doc.Load(gUserApplPath & "\Pelvetor OutlookAddin.config")
                     Else
-                        Doc.Load(gUserApplPath & "\Pelvetor OutlookAddin.config")
                         Dim xw As New System.Xml.XmlTextWriter(gUserApplPath & "\Pelvetor OutlookAddin.config", System.Text.Encoding.UTF8)
                         xw.Formatting = Xml.Formatting.Indented
                         xw.WriteStartDocument(True)
                         xw.WriteStartElement("Config")
-                        xw.WriteElementString("OutgoingMail", Doc.SelectSingleNode("/Config/OutgoingMail").InnerText)
+                        xw.WriteElementString("OutgoingMail", "False")
                         xw.WriteElementString("PelvetorContactsOnly", "True")
                         xw.WriteElementString("CheckReceivedByProp", "True")
                         xw.WriteElementString("DoneBox", "")
@@ -579,6 +578,7 @@ Partial Class BENUTZER_DTL
                         xw.WriteEndElement()
                         xw.WriteEndDocument()
                         xw.Close()
+                        Doc.Load(gUserApplPath & "\Pelvetor OutlookAddin.config")
                     End If
                     Try
                         If Doc.SelectSingleNode("/Config/OutgoingMail").InnerText = "True" Then
