@@ -216,11 +216,6 @@ Partial Public Class BENUTZER_DTL
                 B.USRdokklasse = Nothing
             End If
 
-            ' In project-security mode "2", this user's project assignments are cleared here. For
-            ' an active user they are generated again after saving; for an inactive user they stay
-            ' deleted.
-            If syKonstanten.gProjektSicherheit = "2" Then PROJEKT_USR.Del_PROJEKT_USR(B.USRbenutzer)
-
             ' The area rows are rebuilt each time: every row for this user is deleted, then one
             ' row is inserted per checked item. x joins the same values with "|", so checked items
             ' "A" and "C" give "A|C". If no area is checked, x is "0" and the loop writes no rows.
@@ -293,7 +288,7 @@ Partial Public Class BENUTZER_DTL
             ' The name cannot be empty here, because validation requires it.
             If B.USRkurzz = "" Then
                 B.USRkurzz = B.USRname.Substring(0, 1)
-                If B.USRname.IndexOf(" ") > 0 Then
+                If B.USRname.IndexOf(" ") > 0 And B.USRname.IndexOf(" ") < B.USRname.Length - 1 Then
                     B.USRkurzz += B.USRname.Substring(B.USRname.IndexOf(" ") + 1, 1)
                 End If
             End If
@@ -310,6 +305,11 @@ Partial Public Class BENUTZER_DTL
                     Exit Sub
                 End If
             End If
+
+            ' In project-security mode "2", this user's project assignments are cleared here. For
+            ' an active user they are generated again after saving; for an inactive user they stay
+            ' deleted.
+            If syKonstanten.gProjektSicherheit = "2" Then PROJEKT_USR.Del_PROJEKT_USR(B.USRbenutzer)
 
             K = New BENUTZER_OPT
             ' The options row is created if it is missing, so the update at the end always has a
@@ -359,6 +359,7 @@ Partial Public Class BENUTZER_DTL
                 ' The config file is rewritten in full on every personal save. An element whose
                 ' selection is neither "J" nor "N" is left out of the file.
                 Dim wrt As New XmlTextWriter(gUserApplPath & "\" & "Pelvetor OutlookAddin.config", System.Text.Encoding.UTF8)
+                Try
                 wrt.Formatting = Xml.Formatting.Indented
 
                 wrt.WriteStartDocument(True)
@@ -388,7 +389,9 @@ Partial Public Class BENUTZER_DTL
 
                 wrt.WriteEndElement()
                 wrt.WriteEndDocument()
-                wrt.Close()
+                Finally
+                    wrt.Close()
+                End Try
 
             End If
 
