@@ -22,7 +22,7 @@ Partial Public Class BENUTZER_DTL
             If txtCFGout3button.Focused Then txtCFGout3button_EditorButtonClick("", Nothing)
             Return True
         End If
-        Return False
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 #End Region
 
@@ -38,9 +38,9 @@ Partial Public Class BENUTZER_DTL
         OpenFileDialog.InitialDirectory = activeSignaturesPath
         OpenFileDialog.DefaultExt = "htm"
 
-        OpenFileDialog.ShowDialog()
+        Dim ergebnis As DialogResult = OpenFileDialog.ShowDialog()
 
-        If OpenFileDialog.FileName <> "" Then
+        If ergebnis = DialogResult.OK AndAlso OpenFileDialog.FileName <> "" Then
             Dim file As IO.FileInfo = New IO.FileInfo(OpenFileDialog.FileName)
             TxtUSRmailsig.Text = file.FullName
         End If
@@ -51,8 +51,8 @@ Partial Public Class BENUTZER_DTL
         ' including the signature pick.
         OpenFileDialog.Filter = "Bilddateien (*.jpg,*.png,*.bmp)|*.jpg;*.png;*.bmp|Alle Dateien (*.*)|*.*"
 
-        OpenFileDialog.ShowDialog()
-        If OpenFileDialog.FileName <> "" Then
+        Dim ergebnis As DialogResult = OpenFileDialog.ShowDialog()
+        If ergebnis = DialogResult.OK AndAlso OpenFileDialog.FileName <> "" Then
             Dim file As IO.FileInfo = New IO.FileInfo(OpenFileDialog.FileName)
             txtUSRunterschrift.Text = file.FullName
         End If
