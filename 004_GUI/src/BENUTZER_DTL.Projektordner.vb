@@ -183,9 +183,17 @@ Partial Public Class BENUTZER_DTL
                     Exit Sub
                 End If
                 Dim oUSF As New BENUTZER_FLR
-                ' Get_BENUTZER_FLR counts from 1, as the loading loop shows, while the grid's
-                ' ListIndex counts from 0, hence the +1.
-                oUSF = lUSF.Get_BENUTZER_FLR(Me.ProjektFolder.ActiveRow.ListIndex + 1)
+                ' The grid can be sorted and skips unresolved links, so the entry is found by
+                ' project number and folder ID rather than by row position.
+                oUSF = Nothing
+                Dim lI As Long
+                For lI = 1 To lUSF.Count_BENUTZER_FLR
+                    If Convert.ToString(lUSF.Get_BENUTZER_FLR(lI).USFprojektnr) = Convert.ToString(Me.ProjektFolder.ActiveRow.Cells("Projekt").Value) _
+                       AndAlso Convert.ToString(lUSF.Get_BENUTZER_FLR(lI).USFfolder) = Convert.ToString(Me.ProjektFolder.ActiveRow.Cells("FolderId").Value) Then
+                        oUSF = lUSF.Get_BENUTZER_FLR(lI)
+                        Exit For
+                    End If
+                Next
                 If IsNothing(oUSF) Then
                     MsgBox("Kein Datensatz ausgewählt", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Löschen")
                 Else
