@@ -54,6 +54,15 @@ Public Class Baulos_LST_BLprojektnr
         yBezug = True
         yFertigdat = True
 
+        xBaubeginn = Nothing
+        xRohbau = Nothing
+        xDach = Nothing
+        xInstall = Nothing
+        xFenster = Nothing
+        xFliesen = Nothing
+        xBezug = Nothing
+        xFertigdat = Nothing
+
         Dim i As Integer
         Dim dR As DataRow
 
