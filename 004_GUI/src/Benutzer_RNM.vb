@@ -79,14 +79,14 @@ err:
         ' A Nothing value also compares equal to "" here.
         If txtNEUbenutzer.Value = "" Then
             ' Only the first error found moves the focus.
-            If Len(nMsg) = 0 Then txtUSRbenutzer.Focus()
+            If Len(nMsg) = 0 Then txtNEUbenutzer.Focus()
             nMsg = nMsg & "- Benutzer NEU ist erforderlich" & vbCrLf
         End If
 
         ' Only the BENUTZER table is checked for an existing entry with the new name.
         nBER = nBER.Read_BENUTZER(txtNEUbenutzer.Value, False)
         If Not nBER Is Nothing Then
-            If Len(nMsg) = 0 Then txtUSRbenutzer.Focus()
+            If Len(nMsg) = 0 Then txtNEUbenutzer.Focus()
             nMsg = nMsg & "- Benutzer NEU bereits vorhanden" & vbCrLf
         End If
 
@@ -150,6 +150,7 @@ err:
                 GBO.A_BO.Delete_ALL("PROJEKT_USR", String.Format("WHERE PJUbenutzer = '{0}'", Replace(CStr(txtUSRbenutzer.Value & ""), "'", "''")))
                 Me.Cursor = Cursors.Default
                 MsgBox("Benutzer " & txtUSRbenutzer.Value & " wurde in " & txtNEUbenutzer.Value & " geändert", MsgBoxStyle.Information, "Benutzer umschreiben")
+                VELLENIA.syKonstanten.gCmdRC = "ok"
                 GoTo Fertig
             End If
             '---------------------------------------------------------------------------------------------------------
@@ -192,10 +193,12 @@ Abbruch:
             Benutzer_umschreiben("MAENGEL", "MNGweiterv", True)
             Benutzer_umschreiben("MAENGEL", "MNGabnahme_von", True)
             Benutzer_umschreiben("MAENGEL", "MNGvszust", True)
+            Me.Cursor = Cursors.Default
+            MsgBox("Benutzer " & txtUSRbenutzer.Value & " konnte nicht in " & txtNEUbenutzer.Value & " geändert werden", MsgBoxStyle.Critical, "Benutzer umschreiben")
+            VELLENIA.syKonstanten.gCmdRC = "exit"
 Fertig:
             Me.Cursor = Cursors.Default
-            ' "ok" is also reported after a rollback, because Abbruch falls through to Fertig.
-            VELLENIA.syKonstanten.gCmdRC = "ok"
+            ' "ok" is reported only by the successful path; a rollback reports "exit".
             ' Disposing the parent closes the hosting container together with this control.
             Me.Parent.Dispose()
 
@@ -235,10 +238,14 @@ Fertig:
             cmdn.Parameters.AddWithValue("@neu", nAlt)
             cmdn.Parameters.AddWithValue("@alt", nNeu)
         End If
-        If VELLENIA.syFunktionen.OleCommand(cmdn, nTable) = False Then
-            Return False
-        End If
+        Try
+            If VELLENIA.syFunktionen.OleCommand(cmdn, nTable) = False Then
+                Return False
+            End If
 
-        Return True
+            Return True
+        Finally
+            cmdn.Dispose()
+        End Try
     End Function
 End Class
