@@ -35,6 +35,8 @@ L0:
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         Dim sMsg As String
 
+        If Me.xxxBenutzer.SelectedItem Is Nothing Then sMsg = "Es wurde kein Benutzer ausgewählt."
+
         If Len(sMsg) > 0 Then
             sMsg = "Folgende Fehler sind aufgetreten:" & vbNewLine & vbNewLine & sMsg
             MsgBox(sMsg, MsgBoxStyle.OkOnly, Me.ParentForm.Text)
