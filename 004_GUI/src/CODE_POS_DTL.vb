@@ -324,8 +324,12 @@ L2:
             ' If the insert or update fails, the panel stays open and gCmdRC is not set.
             If Not rec.Insert_CODE_POS(rec) Then Exit Sub
         Else
-            ' The change time shown at load is sent along with the update.
-            rec.CTPaeda = txtCTPaeda.Text
+            ' The change time read at load is sent along with the update.
+            If Len(txtCTPaeda.Text) > 0 Then
+                rec.CTPaeda = txtCTPaeda.Text
+            Else
+                rec.CTPaeda = mRec.CTPaeda
+            End If
             If Not rec.Update_CODE_POS(rec) Then Exit Sub
         End If
 
