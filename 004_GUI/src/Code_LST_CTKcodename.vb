@@ -92,13 +92,13 @@ L0:
         On Error GoTo L19
         Select Case e.Tool.Key
             Case "Neu"
-                If gSec = "1" Then
+                If gSec = "0" OrElse gSec = "1" OrElse gSec = "" Then
                     MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung CODE")
                     Exit Sub
                 End If
                 Update_Record("NEW")
             Case "Ändern"
-                If gSec = "1" Then
+                If gSec = "0" OrElse gSec = "1" OrElse gSec = "" Then
                     MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung CODE")
                     Exit Sub
                 End If
