@@ -294,6 +294,8 @@ L0:
         Else
             Me.lblDatum.Visible = True
             Me.txtDatum.Visible = True
+            Me.lblMNGarchiviertNEU.Visible = (Programmoptionen.PARMNG.x5 <> "N")
+            Me.txtMNGarchiviertNEU.Visible = (Programmoptionen.PARMNG.x5 <> "N")
 
         End If
         ' This runs last and overrides the earlier visibility. The deadline shows only when
