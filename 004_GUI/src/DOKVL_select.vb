@@ -344,8 +344,8 @@ L0:
             If txtListe.SelectedItem.DataValue = "*S*" Then
                 txtListe.SelectedIndex = 0
             End If
-            chkPortal.Visible = True
-            lblChkPortal.Visible = True
+            chkPortal.Visible = (gPgmIP <> 0)
+            lblChkPortal.Visible = (gPgmIP <> 0)
             txtPrint.Enabled = True
             txtDrucker.Enabled = True
             TxtCopies.Enabled = True
