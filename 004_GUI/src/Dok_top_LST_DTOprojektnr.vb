@@ -404,7 +404,13 @@ L18:    'error-handling
         ' Delete and Enter act on the active row only. The guard above ignores both keys when
         ' there is none.
         If e.KeyCode = Keys.Delete Then Delete_record()
-        If e.KeyCode = Keys.Enter Then Update_Record("UPD")
+        If e.KeyCode = Keys.Enter Then
+            If gSec <> "2" Then
+                MsgBox("Keine Berechtigung für diese Funktion", , "Berechtigung DOK_TOP")
+                Exit Sub
+            End If
+            Update_Record("UPD")
+        End If
 
     End Sub
     Private Sub Dok_top_LST_DTOprojektnr_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter
@@ -416,6 +422,11 @@ L18:    'error-handling
 
     Private Sub Dok_top_LST_DTOprojektnr_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
         Dim strFiles() As String = Nothing
+
+        If gSec <> "2" Then
+            MsgBox("Keine Berechtigung für diese Funktion", , "Berechtigung DOK_TOP")
+            Exit Sub
+        End If
 
         ' Drops need a unit first, because every new document is filed under lDTOprojektnr and
         ' lDTOeinheitennr.
@@ -439,7 +450,7 @@ L18:    'error-handling
                     ' Example: "C:\docs\Plan.v2.pdf" gives "Plan.v2.pdf" here and "Plan.v2" on the
                     ' next line. Only the text after the last dot is dropped.
                     Dim shortname As String = Mid(file, file.LastIndexOf("\") + 2)
-                    shortname = Mid(shortname, 1, shortname.LastIndexOf("."))
+                    If shortname.LastIndexOf(".") >= 0 Then shortname = Mid(shortname, 1, shortname.LastIndexOf("."))
                     Dim lmivilor As New Mivilor_DTL_show("TO", prj, prj, eiz, shortname, lastoreid, "", 0, file, 0)
                     If VELLENIA.syKonstanten.gCmdRC = "ok" Then
                         ' The list is reloaded after each saved file, not once at the end.
