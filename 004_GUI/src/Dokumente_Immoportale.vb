@@ -6,6 +6,7 @@ Imports VELLENIA.syKonstanten
 Imports VELLENIA.syFunktionen
 Imports GBO.A_BO
 Imports System.IO
+Imports System.Linq
 Imports Infragistics.Win.UltraWinToolbars
 Imports Infragistics.Win.UltraWinListView
 Imports Infragistics.Win
@@ -199,6 +200,7 @@ Public Class Dokumente_Immoportale
 
                     Me.Item2drag = itemSelected
                     listView.DoDragDrop(Me.Item2drag, DragDropEffects.Move)
+                    Me.OnDragEnd(listView, True)
                 End If
             End If
         End If
@@ -343,7 +345,7 @@ Public Class Dokumente_Immoportale
             ' 6 is the value MsgBox returns for Yes.
             rC = MsgBox("Markierte Dokumente löschen?", MsgBoxStyle.YesNo, "Löschen bestätigen")
             If rC = 6 Then
-                For Each lListViewItem As UltraListViewItem In Me.ListView1.SelectedItems
+                For Each lListViewItem As UltraListViewItem In Me.ListView1.SelectedItems.Cast(Of UltraListViewItem)().ToList()
                     Dim buf As New WWW_ANHANG
                     buf = lListViewItem.Tag
                     buf.Delete_WWW_ANHANG(buf)
@@ -433,6 +435,7 @@ Public Class Dokumente_Immoportale
 
             ' Wahl des Dateityps
             If Len(nFile) = 0 Then
+                Me.Item2dropFile = Nothing
                 Dim odi As New OpenFileDialog
                 odi.Filter = "Alle|*.pdf;*.jpg;*.jpeg;*.png|PDF|*.pdf|JPG|*.jpg;*.jpeg|PNG|*.png"
                 odi.Multiselect = True
@@ -531,20 +534,20 @@ Public Class Dokumente_Immoportale
     ''' </summary>
     Private Shared Function GetThumbnail(ByVal nFile As String, ByVal nFiletype As String)
         Try
-            Dim Image As Image
             Using fs As FileStream = New FileStream(nFile, FileMode.Open, FileAccess.Read)
-                Image = Drawing.Image.FromStream(fs)
+                Using Image As Image = Drawing.Image.FromStream(fs)
+                    Dim lWidth As Integer = Image.Width
+                    Dim lHeigth As Integer = Image.Height
+                    Dim lScale As Double
+                    If lWidth > lHeigth Then
+                        lScale = 100 / lWidth
+                    Else
+                        lScale = 100 / lHeigth
+                    End If
+                    ' Option Strict Off lets the Double sizes convert to Integer implicitly.
+                    Return Image.GetThumbnailImage(lWidth * lScale, lHeigth * lScale, Nothing, System.IntPtr.Zero)
+                End Using
             End Using
-            Dim lWidth As Integer = Image.Width
-            Dim lHeigth As Integer = Image.Height
-            Dim lScale As Double
-            If lWidth > lHeigth Then
-                lScale = 100 / lWidth
-            Else
-                lScale = 100 / lHeigth
-            End If
-            ' Option Strict Off lets the Double sizes convert to Integer implicitly.
-            Return Image.GetThumbnailImage(lWidth * lScale, lHeigth * lScale, Nothing, System.IntPtr.Zero)
         Catch ex As Exception
             Select Case nFiletype.ToUpper
                 Case "PDF"
