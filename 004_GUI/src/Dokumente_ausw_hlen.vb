@@ -145,7 +145,7 @@ Public Class Dokumente_auswählen
     Private Sub UltraGrid1_DoubleClickRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs) Handles UltraGrid1.DoubleClickRow
         Dim sFileName As String
 
-        sFileName = UltraGrid1.ActiveRow.Cells("Dateiname").Value
+        sFileName = If(IsDBNull(UltraGrid1.ActiveRow.Cells("Dateiname").Value), Nothing, UltraGrid1.ActiveRow.Cells("Dateiname").Value.ToString())
         ' A missing file name means the store entry has no file.
         If sFileName Is Nothing Then
             MsgBox("Dokumenteintrag in Tabelle MIVILOR nicht vorhanden !", MsgBoxStyle.OkOnly, "Schwerer Dateifehler !")
@@ -205,10 +205,10 @@ Public Class Dokumente_auswählen
         For i = 1 To UltraGrid1.Rows.Count
             If UltraGrid1.Rows(i - 1).Cells("Ausw").Value = True Then
                 Dim xSTore As New GBO.MIVILOR
-                ' Grid row i - 1 is matched to list entry i, because the list is 1-based, so this
-                ' relies on the rows keeping the order in which they were filled. The extra row
+                ' Grid row i - 1 is matched to list entry ListIndex + 1, because the list is 1-based,
+                ' so the order in which the rows were filled decides the entry. The extra row
                 ' for nStoreid lies past the end of the list, and that row is reread by its Id.
-                xSTore = mSTliste.Get_MIVILOR(i)
+                xSTore = mSTliste.Get_MIVILOR(UltraGrid1.Rows(i - 1).ListIndex + 1)
                 If xSTore Is Nothing Then
                     xSTore = New GBO.MIVILOR
                     xSTore = xSTore.Read_MIVILOR(UltraGrid1.Rows(i - 1).Cells("Id").Value)
