@@ -119,7 +119,7 @@ Err_:
             ' On a failed insert or update the panel stays open and gCmdRC is left unset.
             If Not mEINBEHALTE.Insert_EINBEHALTE(mEINBEHALTE) Then Exit Sub
         Else
-            mEINBEHALTE.EAKaeda = TxtEAKaeda.Text
+            mEINBEHALTE.EAKaeda = Now
             If Not mEINBEHALTE.Update_EINBEHALTE(mEINBEHALTE) Then Exit Sub
         End If
 
