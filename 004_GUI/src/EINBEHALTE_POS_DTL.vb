@@ -94,11 +94,11 @@ Public Class EINBEHALTE_POS_DTL
             TxtEAPeanr.Enabled = False
             TxtEAPeanr.Appearance = gAppDisabled
             TxtEAPeanr.Text = mRec.EAPeanr
-            TxtEAPbezeichnung.Text = mRec.EAPbezeichnung
             TxtEAPabzugsart.DataSource = LadeCodetabelle_ABZUGSART("")
             ' Setting the type raises TxtEAPabzugsart_ValueChanged, which loads the basis lists.
             ' It must therefore come before the basis texts are set below.
             TxtEAPabzugsart.Text = mRec.EAPabzugsart
+            TxtEAPbezeichnung.Text = mRec.EAPbezeichnung
             TxtEAPprozent.Value = mRec.EAPprozent
             TxtEAPbetrag.Value = mRec.EAPbetrag
             txtEAPtage.Value = mRec.EAPtage
@@ -207,7 +207,7 @@ ERR_EINBEHALTE_POS_DTL_show_Click:
                 If Not mPos.Insert_EINBEHALTE_POS(mPos) Then Exit Sub
             Else
                 ' The change date shown at load time is passed back with the update.
-                mPos.EAPaeda = TxtEAPaeda.Text
+                If Len(TxtEAPaeda.Text) > 0 Then mPos.EAPaeda = TxtEAPaeda.Text
                 If Not mPos.Update_EINBEHALTE_POS(mPos) Then Exit Sub
             End If
 
@@ -288,6 +288,10 @@ ERR_cmdOK_Click:
         TxtEAPberbassr.Visible = True
         LblEAPbetrag.Visible = False
         TxtEAPbetrag.Visible = False
+        LblEAPprozent.Visible = True
+        TxtEAPprozent.Visible = True
+        LblEAPbezugsgroesse.Visible = True
+        TxtEAPbezugsgroesse.Visible = True
 
         Select Case TxtEAPabzugsart.Value
             Case "R" 'Rabatt
