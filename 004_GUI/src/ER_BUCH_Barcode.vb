@@ -168,8 +168,9 @@ Public Class ER_BUCH_Barcode
     End Sub
 
     Private Sub cmdPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
+        Dim PrintDoc As bpac.Document = Nothing
         Try
-            Dim PrintDoc As bpac.Document = CreateObject("bpac.Document", "")
+            PrintDoc = CreateObject("bpac.Document", "")
             Me.Cursor = Cursors.WaitCursor
 
             ' If the template cannot be opened, nothing is printed or booked, and the dialog still
@@ -200,7 +201,12 @@ Public Class ER_BUCH_Barcode
                     If Not ERBUCH Is Nothing Then
                         ' OK skips this number without printing or booking it and goes on with the
                         ' next one. Cancel leaves the whole print run at once.
-                        If MsgBox("Barcode " & Format(txtLastnr.Value, "000-0000") & " existiert bereits", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, "Barcode drucken") = MsgBoxResult.Cancel Then Exit Sub
+                        If MsgBox("Barcode " & Format(txtLastnr.Value, "000-0000") & " existiert bereits", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, "Barcode drucken") = MsgBoxResult.Cancel Then
+                            PrintDoc.EndPrint()
+                            PrintDoc.Close()
+                            Me.Cursor = Cursors.Default
+                            Exit Sub
+                        End If
                     Else
 
                         '' Print Stuff and Insert
@@ -260,6 +266,14 @@ Public Class ER_BUCH_Barcode
             Me.Cursor = Cursors.Default
             cmdExit_Click(Nothing, Nothing)
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            If PrintDoc IsNot Nothing Then
+                Try
+                    PrintDoc.EndPrint()
+                    PrintDoc.Close()
+                Catch
+                End Try
+            End If
             MsgBox(ex.ToString, MsgBoxStyle.Critical, "Barcode drucken")
         End Try
     End Sub
