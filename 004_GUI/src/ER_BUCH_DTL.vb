@@ -113,8 +113,8 @@ Public Class ER_BUCH_DTL
         Me.txtERBposnr.Appearance = gAppDisabled
         Me.txtXXXerechnungsnr.Enabled = False
         Me.txtXXXerechnungsnr.Appearance = gAppDisabled
-        ' Only statuses "1" and "3" keep supplier, mandant and notes editable.
-        If mRec.ERBstatus <> "1" And mRec.ERBstatus <> "3" Then
+        ' Only statuses "1" and "8" keep supplier, mandant and notes editable.
+        If mRec.ERBstatus <> "1" And mRec.ERBstatus <> "8" Then
             'nämlich: <> frei zur Zuordnung
             'nämlich: <> Fehler auszumerzen
             Me.txtERBadnr.Enabled = False
@@ -497,6 +497,7 @@ err_ER_BUCH_DTL_show:
 
         End If
 
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub txtERBadnr_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtERBadnr.EditorButtonClick
@@ -537,6 +538,7 @@ err_ER_BUCH_DTL_show:
 
             ' The file is opened in place, and SaveChanges below writes into the same PDF.
             Dim mPDF As New Vintasoft.Imaging.Pdf.PdfDocument(xFileERB, IO.FileMode.Open, New Vintasoft.Imaging.Pdf.PdfFormat("1.6", True, True))
+            Try
             Dim mPage As Vintasoft.Imaging.Pdf.Tree.PdfPage = mPDF.Pages(0)
             Dim mBrush As New Vintasoft.Imaging.Pdf.Drawing.PdfBrush(Color.Red)
             Dim mFont As New Vintasoft.Imaging.Drawing.Gdi.GdiFont("Helvetica", 8, True)
@@ -580,7 +582,9 @@ err_ER_BUCH_DTL_show:
 
             mPDF.SaveChanges()
 
-            mPDF.Dispose()
+            Finally
+                mPDF.Dispose()
+            End Try
 
         End If
 
