@@ -164,6 +164,8 @@ Partial Public Class Er_DTL
             ' up in the field.
             txtERliefSE.DataSource = NewLiefListe.Unternehmer_einlesen(txtERprojektnr.Value)
         End If
+        NewLiefListe.Dispose()
+        NewForm.Dispose()
     End Sub
 #End Region
 
