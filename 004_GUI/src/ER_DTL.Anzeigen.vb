@@ -936,7 +936,7 @@ Partial Public Class Er_DTL
                 cmdERdoc.ContextMenu = Nothing
             End If
 
-            cmdOK.Visible = True
+            cmdOK.Visible = (gSec <> "1")
             cmdOKSE.Visible = False
 
         Catch ex As Exception
