@@ -578,6 +578,13 @@ NEU_ERposnr:
                 meldung &= "- Lieferant fehlt" & vbCrLf
             End If
 
+            If xxxEReavorlagennr.SelectedItem Is Nothing Then
+                If Len(meldung) = 0 Then
+                    xxxEReavorlagennr.Focus()
+                End If
+                meldung &= "- EA-Vorlage ungültig" & vbCrLf
+            End If
+
             ' The cost item lookup runs only when every selection is valid, because it uses
             ' SelectedItem of both trade lists. The construction lot is optional and passed as
             ' Nothing when none is chosen.
