@@ -163,8 +163,9 @@ Err_:
             msg = msg & "- Einbehalt-/Abzugsart ungültig" & vbNewLine
         End If
         ' Only types "A" and "R" may have a negative percentage.
-        If TxtEREproz.Value < 0 And TxtEREabzugsart.SelectedItem.DataValue <> "A" _
-            And TxtEREabzugsart.SelectedItem.DataValue <> "R" Then
+        If TxtEREproz.Value < 0 AndAlso TxtEREabzugsart.SelectedItem IsNot Nothing _
+            AndAlso TxtEREabzugsart.SelectedItem.DataValue <> "A" _
+            AndAlso TxtEREabzugsart.SelectedItem.DataValue <> "R" Then
             If Len(msg) = 0 Then TxtEREproz.Focus()
             msg = msg & "- ein negativer Prozentsatz ist nur bei Abzug oder Rabatt möglich" & vbNewLine
         End If
@@ -183,11 +184,11 @@ Err_:
         rec.EREposnr = TxtEREposnr.Value
         rec.EREeavorlagenr = TxtEREeavorlagenr.Value
 
-        ' A zero number is replaced by one from WVERTRAG_EA_GetPosnr.
+        ' A zero number is replaced by the next number for this contract and position.
         If TxtEREeanr.Value > 0 Then
             rec.EREeanr = TxtEREeanr.Value
         Else
-            rec.EREeanr = GBO.A_BO.WVERTRAG_EA_GetPosnr(rec.EREeanr)
+            rec.EREeanr = GBO.A_BO.ER_EINBEHALTE_POS_GetPosnr(rec.EREwvnr, rec.EREposnr)
         End If
 
         rec.EREbezeichnung = TxtEREbezeichnung.Value
@@ -205,8 +206,8 @@ Err_:
             If Not rec.Insert_ER_EINBEHALTE(rec) Then Exit Sub
         Else
             ' The change date is taken from the label text. If the stored date was at or before
-            ' 1900, the label still shows its designer default.
-            rec.EREaeda = TxtEREaeda.Text
+            ' 1900, the label still shows its designer default and the stored date is kept.
+            If IsDate(TxtEREaeda.Text) Then rec.EREaeda = TxtEREaeda.Text
             If Not rec.Update_ER_EINBEHALTE(rec) Then Exit Sub
         End If
 
