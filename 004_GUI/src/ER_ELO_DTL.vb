@@ -46,7 +46,7 @@ Public Class ER_ELO_DTL
                 Select Case mRec.ELOstatus
                     Case "0"
                         Me.Parent.Text = " Neue Rechnung "
-                        cmdÜbernahme.Visible = True
+                        If gSec <> "1" Then cmdÜbernahme.Visible = True
 
                     Case "1"
                         ' Status 1, 2 and 9 override the user's rights with "1", which makes the
