@@ -22,8 +22,8 @@ Public Class ER_LIEF_LST
     Dim uProjektnr As Long
 
     ''' <summary>
-    ''' F4 in either editor opens the same lookup as its ".." button. The return value is always
-    ''' False, so the key is not marked as handled.
+    ''' F4 in either editor opens the same lookup as its ".." button. Every key, F4 included, is
+    ''' then passed on to the base implementation.
     ''' </summary>
     Protected Overloads Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
         Select Case keyData
@@ -36,6 +36,7 @@ Public Class ER_LIEF_LST
                     xxxADNR_EditorButtonClick("", Nothing)
                 End If
         End Select
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub xxxPJNR_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles xxxPJNR.EditorButtonClick
@@ -74,7 +75,7 @@ Public Class ER_LIEF_LST
                     e.Cancel = True
                 Else
                     Dim SB As New GBO.ER_LIEF
-                    SB.ERLprojektnr = Unternehmer.ActiveRow.Cells("PJNR").Value
+                    SB.ERLprojektnr = VELLENIA.syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("PJNR").Value, VELLENIA.syKonstanten.enumObjectType.I4Type)
                     SB.ERLadnr = Unternehmer.ActiveRow.Cells("ADNR").Value
 
                     SB.Insert_ER_LIEF(SB)
@@ -99,9 +100,15 @@ Public Class ER_LIEF_LST
                         SB.ERLadnr = VELLENIA.syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.I4Type)
                         SB.Delete_ER_LIEF(SB)
                         'und mit neuen Wert einfügen
-                        SB.ERLprojektnr = Unternehmer.ActiveRow.Cells("PJNR").Value
+                        SB.ERLprojektnr = VELLENIA.syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("PJNR").Value, VELLENIA.syKonstanten.enumObjectType.I4Type)
                         SB.ERLadnr = Unternehmer.ActiveRow.Cells("ADNR").Value
-                        SB.Insert_ER_LIEF(SB)
+                        If Not SB.Insert_ER_LIEF(SB) Then
+                            'alten Eintrag wiederherstellen
+                            SB.ERLprojektnr = VELLENIA.syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("PJNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.I4Type)
+                            SB.ERLadnr = VELLENIA.syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.I4Type)
+                            SB.Insert_ER_LIEF(SB)
+                            e.Cancel = True
+                        End If
                     End If
 
                 End If
@@ -109,6 +116,7 @@ Public Class ER_LIEF_LST
             End If
 
         Catch ex As Exception
+            e.Cancel = True
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation, "Fehler in Unternehmer_BeforeRowUpdate")
         End Try
     End Sub
@@ -117,8 +125,8 @@ Public Class ER_LIEF_LST
         'Lieferant löschen
         If Unternehmer.ActiveRow IsNot Nothing Then
             Dim SB As New GBO.ER_LIEF
-            SB.ERLprojektnr = Unternehmer.ActiveRow.Cells("PJNR").Value
-            SB.ERLadnr = Unternehmer.ActiveRow.Cells("ADNR").Value
+            SB.ERLprojektnr = VELLENIA.syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("PJNR").Value, VELLENIA.syKonstanten.enumObjectType.I4Type)
+            SB.ERLadnr = VELLENIA.syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.I4Type)
             SB.Delete_ER_LIEF(SB)
             'Tabelle und Anzeige neu einlesen
             Try
