@@ -213,14 +213,15 @@ Partial Public Class Er_LST_FIBU
     End Sub
 
     ''' <summary>
-    ''' F4 opens the lookup of whichever field has focus. The function returns the default False, so
-    ''' every key is reported as not handled.
+    ''' F4 opens the lookup of whichever field has focus. Every key is then passed on to the base
+    ''' processing.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.F4 Then
             If txtPROJEKTNR.Focused Then Txtprojektnr_EditorButtonClick("", Nothing)
             If txtUSER.Focused Then txtUSER_EditorButtonClick("", Nothing)
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub Txtprojektnr_EditorButtonClick(sender As Object, e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtPROJEKTNR.EditorButtonClick
