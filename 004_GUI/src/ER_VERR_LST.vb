@@ -377,12 +377,12 @@ Public Class ER_VERR_LST
     Private Sub Ultragrid1_BeforeRowUpdate(sender As Object, e As CancelableRowEventArgs) Handles UltraGrid1.BeforeRowUpdate
         Try
 
-            If CheckDBNull(UltraGrid1.ActiveRow.Cells("Id").Value, enumObjectType.IntType) = 0 Then
+            If CheckDBNull(e.Row.Cells("Id").Value, enumObjectType.IntType) = 0 Then
                 If nControl = "1" Then
 
                     ' In mode 1 a new entry must point to a target contract or to a defect.
-                    If CheckDBNull(UltraGrid1.ActiveRow.Cells("Wvnr2").Value, enumObjectType.IntType) = 0 _
-                    And CheckDBNull(UltraGrid1.ActiveRow.Cells("Mangelid").Value, enumObjectType.IntType) = 0 Then
+                    If CheckDBNull(e.Row.Cells("Wvnr2").Value, enumObjectType.IntType) = 0 _
+                    And CheckDBNull(e.Row.Cells("Mangelid").Value, enumObjectType.IntType) = 0 Then
                         MsgBox("Zuordnung Werkvertrag und/oder Mangel ist erforderlich", MsgBoxStyle.OkOnly, "Weiterverrechnung eingeben")
                         e.Cancel = True
                         Exit Sub
@@ -402,9 +402,9 @@ Public Class ER_VERR_LST
                 End If
                 ' Mode 1 runs the same final-invoice check against the contract entered in the
                 ' row.
-                If CheckDBNull(UltraGrid1.ActiveRow.Cells("Wvnr2").Value, enumObjectType.IntType) > 0 And nControl = "1" Then
+                If CheckDBNull(e.Row.Cells("Wvnr2").Value, enumObjectType.IntType) > 0 And nControl = "1" Then
                     Dim rERListe = New GBO.ERListe()
-                    rERListe.Load_ER_Liste("", "WHERE ERwvnr = " & CheckDBNull(UltraGrid1.ActiveRow.Cells("Wvnr2").Value, enumObjectType.IntType) & " AND ERrechnungsart='SR'", False)
+                    rERListe.Load_ER_Liste("", "WHERE ERwvnr = " & CheckDBNull(e.Row.Cells("Wvnr2").Value, enumObjectType.IntType) & " AND ERrechnungsart='SR'", False)
                     If rERListe.Count_ER > 0 Then
                         MsgBox("Schlussrechnung ist bereits erfasst - Neueingabe nicht möglich", MsgBoxStyle.OkOnly, "Weiterverrechnung eingeben")
                         e.Cancel = True
@@ -420,49 +420,53 @@ Public Class ER_VERR_LST
                         .ERWposnr = nPOSNR
                     End If
                     .ERWprojektnr = nProjektnr
-                    .ERWwvnr2 = CheckDBNull(UltraGrid1.ActiveRow.Cells("Wvnr2").Value, enumObjectType.IntType)
+                    .ERWwvnr2 = CheckDBNull(e.Row.Cells("Wvnr2").Value, enumObjectType.IntType)
                     ' In mode 2 the screen's contract always wins over the cell value.
                     If nControl = "2" Then
                         .ERWwvnr2 = nWVNR2
                     End If
-                    .ERWmangelid = CheckDBNull(UltraGrid1.ActiveRow.Cells("Mangelid").Value, enumObjectType.IntType)
-                    .ERWbezeichnung = CheckDBNull(UltraGrid1.ActiveRow.Cells("Bezeichnung").Value, enumObjectType.StrType)
-                    .ERWnetto = CheckDBNull(UltraGrid1.ActiveRow.Cells("Netto").Value, enumObjectType.DcmType)
-                    .ERWbrutto = CheckDBNull(UltraGrid1.ActiveRow.Cells("Brutto").Value, enumObjectType.DcmType)
-                    .ERWart = CheckDBNull(UltraGrid1.ActiveRow.Cells("Art").Value, enumObjectType.StrType)
+                    .ERWmangelid = CheckDBNull(e.Row.Cells("Mangelid").Value, enumObjectType.IntType)
+                    .ERWbezeichnung = CheckDBNull(e.Row.Cells("Bezeichnung").Value, enumObjectType.StrType)
+                    .ERWnetto = CheckDBNull(e.Row.Cells("Netto").Value, enumObjectType.DcmType)
+                    .ERWbrutto = CheckDBNull(e.Row.Cells("Brutto").Value, enumObjectType.DcmType)
+                    .ERWart = CheckDBNull(e.Row.Cells("Art").Value, enumObjectType.StrType)
                     ' Billed state is stored as the string "0" or "1".
                     .ERWabgerechnet = "0"
-                    If CheckDBNull(UltraGrid1.ActiveRow.Cells("abgerechnet").Value, enumObjectType.BooleanType) = True Then .ERWabgerechnet = "1"
-                    .ERWaeda = CheckDBNull(UltraGrid1.ActiveRow.Cells("abgerechnet am").Value, enumObjectType.DtmType)
-                    .ERWaeuser = CheckDBNull(UltraGrid1.ActiveRow.Cells("abgerechnet von").Value, enumObjectType.StrType)
-                    .Insert_ER_VERR(rER_VERR)
+                    If CheckDBNull(e.Row.Cells("abgerechnet").Value, enumObjectType.BooleanType) = True Then .ERWabgerechnet = "1"
+                    .ERWaeda = CheckDBNull(e.Row.Cells("abgerechnet am").Value, enumObjectType.DtmType)
+                    .ERWaeuser = CheckDBNull(e.Row.Cells("abgerechnet von").Value, enumObjectType.StrType)
+                    If Not .Insert_ER_VERR(rER_VERR) Then
+                        e.Cancel = True
+                        Exit Sub
+                    End If
                     ' Writing the new Id back makes the next commit of this row an update instead
                     ' of a second insert.
-                    UltraGrid1.ActiveRow.Cells("Id").Value = .ERWid
+                    e.Row.Cells("Id").Value = .ERWid
                 End With
             Else
                 ' Updates leave contract, position and project of the entry unchanged; only the
                 ' editable fields are copied.
                 Dim gER_VERR = New GBO.ER_VERR
-                gER_VERR = gER_VERR.Read_ER_VERR(CheckDBNull(UltraGrid1.ActiveRow.Cells("Id").Value, enumObjectType.IntType))
+                gER_VERR = gER_VERR.Read_ER_VERR(CheckDBNull(e.Row.Cells("Id").Value, enumObjectType.IntType))
                 With gER_VERR
-                    .ERWwvnr2 = CheckDBNull(UltraGrid1.ActiveRow.Cells("Wvnr2").Value, enumObjectType.IntType)
-                    .ERWmangelid = CheckDBNull(UltraGrid1.ActiveRow.Cells("Mangelid").Value, enumObjectType.IntType)
-                    .ERWbezeichnung = CheckDBNull(UltraGrid1.ActiveRow.Cells("Bezeichnung").Value, enumObjectType.StrType)
-                    .ERWnetto = CheckDBNull(UltraGrid1.ActiveRow.Cells("Netto").Value, enumObjectType.DcmType)
-                    .ERWbrutto = CheckDBNull(UltraGrid1.ActiveRow.Cells("Brutto").Value, enumObjectType.DcmType)
-                    .ERWart = CheckDBNull(UltraGrid1.ActiveRow.Cells("Art").Value, enumObjectType.StrType)
+                    .ERWwvnr2 = CheckDBNull(e.Row.Cells("Wvnr2").Value, enumObjectType.IntType)
+                    .ERWmangelid = CheckDBNull(e.Row.Cells("Mangelid").Value, enumObjectType.IntType)
+                    .ERWbezeichnung = CheckDBNull(e.Row.Cells("Bezeichnung").Value, enumObjectType.StrType)
+                    .ERWnetto = CheckDBNull(e.Row.Cells("Netto").Value, enumObjectType.DcmType)
+                    .ERWbrutto = CheckDBNull(e.Row.Cells("Brutto").Value, enumObjectType.DcmType)
+                    .ERWart = CheckDBNull(e.Row.Cells("Art").Value, enumObjectType.StrType)
                     .ERWabgerechnet = "0"
-                    If CheckDBNull(UltraGrid1.ActiveRow.Cells("abgerechnet").Value, enumObjectType.BooleanType) = True Then .ERWabgerechnet = "1"
-                    .ERWaeda = CheckDBNull(UltraGrid1.ActiveRow.Cells("abgerechnet am").Value, enumObjectType.DtmType)
-                    .ERWaeuser = CheckDBNull(UltraGrid1.ActiveRow.Cells("abgerechnet von").Value, enumObjectType.StrType)
-                    .Update_ER_VERR(gER_VERR)
+                    If CheckDBNull(e.Row.Cells("abgerechnet").Value, enumObjectType.BooleanType) = True Then .ERWabgerechnet = "1"
+                    .ERWaeda = CheckDBNull(e.Row.Cells("abgerechnet am").Value, enumObjectType.DtmType)
+                    .ERWaeuser = CheckDBNull(e.Row.Cells("abgerechnet von").Value, enumObjectType.StrType)
+                    If Not .Update_ER_VERR(gER_VERR) Then e.Cancel = True
                 End With
 
             End If
 
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation, "Fehler in Ultragrid1_BeforeRowUpdate")
+            e.Cancel = True
         End Try
     End Sub
     Private Sub UltraGrid1_DoubleClickCell(sender As Object, e As Infragistics.Win.UltraWinGrid.DoubleClickCellEventArgs) Handles UltraGrid1.DoubleClickCell
@@ -536,6 +540,7 @@ Public Class ER_VERR_LST
             If xxxPJNR.Focused Then xxxPJNR_EditorButtonClick("", Nothing)
             If xxxWVNR2.Focused Then xxxWVNR2_EditorButtonClick("", Nothing)
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
 
     End Function
 
