@@ -133,7 +133,7 @@
         Me.txtModus.LimitToList = True
         Me.txtModus.Location = New System.Drawing.Point(176, 137)
         Me.txtModus.MaxDropDownItems = 20
-        Me.txtModus.MaxLength = 3
+        Me.txtModus.MaxLength = 0
         Me.txtModus.Name = "txtModus"
         Me.txtModus.Size = New System.Drawing.Size(95, 20)
         Me.txtModus.TabIndex = 89
