@@ -201,8 +201,8 @@ L0:
 
     End Sub
     ''' <summary>
-    ''' F4 in the project field opens the project selection. The function sets no result, so it
-    ''' returns False and the key is still processed as usual.
+    ''' F4 in the project field opens the project selection. The key is then passed on to the base
+    ''' processing, so it is still processed as usual.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, _
                                          ByVal keyData As Keys) As Boolean
@@ -213,6 +213,8 @@ L0:
                 xxxERprojektnr_EditorButtonClick("", Nothing)
             End If
         End If
+
+        Return MyBase.ProcessCmdKey(msg, keyData)
 
     End Function
     Private Sub xxxERprojektnr_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles xxxERprojektnr.EditorButtonClick
