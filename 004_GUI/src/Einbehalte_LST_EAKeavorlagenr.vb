@@ -71,7 +71,7 @@ Public Class Einbehalte_LST_EAKeavorlagenr
         ' With no active row, Enter, Delete and Ändern need an explicit selection first.
         UltraGrid1.ActiveRow = Nothing
         ' The designer disables filtering; it is enabled only once data is bound.
-        UltraGrid1.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.Default
+        UltraGrid1.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.True
 
         Exit Sub
 L0:
