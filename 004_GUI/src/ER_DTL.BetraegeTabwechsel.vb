@@ -38,7 +38,7 @@ Partial Public Class Er_DTL
             Else
                 txtERust2.Value = 0
             End If
-            If txtERrechnungsart.SelectedItem.DataValue = "GS" And txtERbrutto2.Value > 0 Then
+            If txtERrechnungsart.SelectedItem IsNot Nothing AndAlso txtERrechnungsart.SelectedItem.DataValue = "GS" And txtERbrutto2.Value > 0 Then
                 ' Credit notes ("GS") keep a negative gross. Writing the value raises this event
                 ' again, but the now negative gross is not flipped a second time.
                 txtERbrutto2.Value = txtERbrutto2.Value * (-1)
