@@ -933,7 +933,7 @@ Partial Public Class Er_DTL
                 TL_EB = txtERskontobetrag.Value
             End If
 
-            TL_EB = TL
+            If txtERskontobetrag.Value = 0 Then TL_EB = TL
             EB2 = Runden(MathRound(EB1 * ErRelativ / 100, 2))
             EB3 = EB1 + EB2
             x = dT.NewRow
@@ -1324,7 +1324,7 @@ Partial Public Class Er_DTL
                 EB1 = Runden(MathRound(txtERskontobetrag.Value * txtERskonto1.Value / -100, 2))
                 TL_EB = txtERskontobetrag.Value
             End If
-            TL_EB = TL_Brutto
+            If txtERskontobetrag.Value = 0 Then TL_EB = TL_Brutto
             EB2 = Runden(MathRound(EB1 * ErRelativ / 100, 2))
             EB3 = EB1 + EB2
             x = dT.NewRow
@@ -1823,9 +1823,9 @@ Partial Public Class Er_DTL
                 y("Mwst") = Format(EB2, "##,###,##0.00")
                 y("Brutto") = Format(EB3, "##,###,##0.00")
                 sT.Rows.Add(y)
-                ZB_Netto = EB1
-                ZB_Ust = EB2
-                ZB_Brutto = EB3
+                ZB_Netto = ZB_Netto + EB1
+                ZB_Ust = ZB_Ust + EB2
+                ZB_Brutto = ZB_Brutto + EB3
             Next i
         End If
 
@@ -1912,7 +1912,7 @@ Partial Public Class Er_DTL
                     End If
                     If EIN.EREberbas = "7" Then
                         EB1 = Runden(MathRound(TLred * CDbl(EIN.EREproz) / -100, 2))
-                        TL_EB = TL_Brutto
+                        TL_EB = TLred
                     End If
                 Else
                     If EIN.EREbetrag > 0 Then
