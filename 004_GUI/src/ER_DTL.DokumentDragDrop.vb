@@ -78,9 +78,9 @@ Partial Public Class Er_DTL
                     ' source left behind.
                     MemoryStream.Position = 0
                     MemoryStream.Read(bytes_, 0, CType(MemoryStream.Length, Int32))
-                    Dim outstream As New FileStream(TempOutputFile, FileMode.Create)
-                    outstream.Write(bytes_, 0, bytes_.Length)
-                    outstream.Close()
+                    Using outstream As New FileStream(TempOutputFile, FileMode.Create)
+                        outstream.Write(bytes_, 0, bytes_.Length)
+                    End Using
 
                     Dim FI As New System.IO.FileInfo(TempOutputFile)
                     If FI.Exists Then
@@ -158,7 +158,7 @@ Partial Public Class Er_DTL
                         cmdExit.Enabled = False
                         Exit Do
                     End If
-                    Exit Do
+                    Return False
                 Else
 
                     'wenn das Dokument bereits dem selben File entspricht, dann ist alles okay
@@ -317,11 +317,15 @@ Partial Public Class Er_DTL
             MsgBox("Kein Lieferant ausgewählt", MsgBoxStyle.Critical, "Lieferantenkonditionen speichern")
             Exit Sub
         End If
+        If xxxEReavorlagennr.SelectedItem Is Nothing Then
+            MsgBox("Keine Zahlungsvorlage ausgewählt", MsgBoxStyle.Critical, "Lieferantenkonditionen speichern")
+            Exit Sub
+        End If
         Dim saveERLIEF As New GBO.ER_LIEF
         With saveERLIEF
             .ERLprojektnr = -1
             .ERLadnr = xxxERadnr.Value
-            ' A payment template must be selected, because SelectedItem is read without a check.
+            ' A payment template must be selected; SelectedItem is checked before this point.
             .ERLeavorlagenr = xxxEReavorlagennr.SelectedItem.DataValue
             .ERLnettotage = xxxERzahlziel.Value
             .ERLprfrist = xxxERprfrist.Value
