@@ -67,8 +67,8 @@ Partial Public Class Er_DTL
                 If nZelle = "Netto" Or nZelle = "Mwst" Or nZelle = "Brutto" Then WordApp.Selection.Borders(-1).LineStyle = 1
             Case "U2"
                 If nZelle = "Netto" Or nZelle = "Mwst" Or nZelle = "Brutto" Then
-                    WordApp.Selection.Borders(-1).LineStyle = 7
-                    WordApp.Selection.Borders(-3).LineStyle = 7
+                    If nFormat <> "U" And nFormat <> "UL" And nFormat <> "U2" And nFormat <> "UO" Then WordApp.Selection.Borders(-1).LineStyle = 1
+                    If nFormat <> "U" And nFormat <> "UL" And nFormat <> "U2" Then WordApp.Selection.Borders(-3).LineStyle = 1
                 End If
             Case "UO"
                 If nZelle = "Netto" Or nZelle = "Mwst" Or nZelle = "Brutto" Then
@@ -126,8 +126,8 @@ Partial Public Class Er_DTL
             If x IsNot Nothing Then
                 txtERadnr.Value = x.WVadnr
                 txtSUBE1.Text = ADRESSE.GetF_ADsube(CLng(txtERadnr.Value), False)
+                MsgBox("Unternehmer aus Werkvertrag übernommen", MsgBoxStyle.OkOnly, "Lieferant ändern")
             End If
-            MsgBox("Unternehmer aus Werkvertrag übernommen", MsgBoxStyle.OkOnly, "Lieferant ändern")
         Else
             ' The mouse position is stored before the picker is created.
             syKonstanten.gMousePosX = MousePosition.X
