@@ -53,7 +53,7 @@ Partial Public Class Er_DTL
         txtERrechnungsart.DataSource = GBO.A_BO.LadeCodetabelle_RECHNUNGSART("ER")
         txtERrechnungsart.Text = "ER"
 
-        txtERbaulosSE.DataSource = GBO.A_BO.LadeBaulose(Me.txtERprojektnr.Value)
+        txtERbaulosSE.DataSource = GBO.A_BO.LadeBaulose(Me.txtERprojektnrSE.Value)
         txtERbaulosSE.Text = lERbaulos
         txtERgewgruppeSE.DataSource = GBO.A_BO.LadeCodetabelle("GEWGRUPPE", rPJ.PJland3)
         txtERgewgruppeSE.Text = lERgewgruppe
@@ -70,7 +70,7 @@ Partial Public Class Er_DTL
         txtERgewerknrSE.Text = lERgewerknr
 
         Dim rListER As New ER_LIEF_LST
-        txtERliefSE.DataSource = rListER.Unternehmer_einlesen(Me.txtERprojektnr.Value)
+        txtERliefSE.DataSource = rListER.Unternehmer_einlesen(Me.txtERprojektnrSE.Value)
 
         txtERerechnungsnrSE.Text = ""
         ' Now.Date drops the time of day, so the invoice date starts at today's midnight.
