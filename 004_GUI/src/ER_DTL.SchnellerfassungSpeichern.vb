@@ -293,6 +293,20 @@ Partial Public Class Er_DTL
     ''' This does the same as cmdGEWshow but reads the quick-capture fields.
     ''' </summary>
     Private Sub cmdGEWshowSE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGEWshowSE.Click
+        Dim Text As String
+        If txtERgewgruppeSE.SelectedItem Is Nothing Then
+            If Len(Text) = 0 Then txtERgewgruppeSE.Focus()
+            Text = Text + "- Gewerkgruppe muss ausgewählt werden" & vbCrLf
+        End If
+        If txtERgewerknrSE.SelectedItem Is Nothing Then
+            If Len(Text) = 0 Then txtERgewerknrSE.Focus()
+            Text = Text + "- Gewerk muss ausgewählt werden" & vbCrLf
+        End If
+        If Len(Text) > 0 Then
+            Text = "Folgende Fehler sind aufgetreten:" & vbCrLf & vbCrLf + Text
+            MsgBox(Text, vbOKOnly, Me.ParentForm.Text)
+            Exit Sub
+        End If
         Dim Gewerk As New GBO.GEWERKE
         Gewerk = Gewerk.Read_GEWERKE(txtERprojektnrSE.Value, txtERbaulosSE.SelectedItem?.Datavalue, txtERgewgruppeSE.SelectedItem.Datavalue, txtERgewerknrSE.SelectedItem.Datavalue)
         Dim GEWERKE_DTLargs As New GEWERKE_Args(Gewerk)
