@@ -74,8 +74,8 @@ Partial Public Class Er_DTL
     End Sub
 
     ''' <summary>
-    ''' F4 opens the lookup of whichever field has focus. The function returns no value, so it
-    ''' yields False and F4 continues through normal key processing.
+    ''' F4 opens the lookup of whichever field has focus. Every key, F4 included, then continues
+    ''' through normal key processing in the base class.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
         If keyData = Keys.F4 Then
@@ -88,6 +88,7 @@ Partial Public Class Er_DTL
             If txtERfbUser2.Focused Then txtERfbUser2_EditorButtonClick("", Nothing)
             If txtERfreivon.Focused Then txtERfreivon_EditorButtonClick("", Nothing)
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     ''' <summary>
@@ -356,6 +357,7 @@ Partial Public Class Er_DTL
         If Len(ErrMeldung) > 0 Then
             ErrMeldung = "Folgende Fehler sind aufgetreten:" & vbCrLf & vbCrLf & ErrMeldung
             MsgBox(ErrMeldung, MsgBoxStyle.OkOnly, ParentForm.Text)
+            e.Cancel = True
         Else
             ' With no lot selected, Nothing is passed so the trades are not limited to a lot.
             ' Otherwise the lot's text is used.
@@ -385,7 +387,8 @@ Partial Public Class Er_DTL
 
     ''' <summary>
     ''' After the group combo is left, a typed group is resolved to its item, and the trades are
-    ''' reloaded for the resolved or already selected group. This expects txtERprojektnr to hold a
+    ''' reloaded for the resolved group, or for an already selected group once a project number is
+    ''' entered. This expects txtERprojektnr to hold a
     ''' number, since it is converted with CLng.
     ''' </summary>
     Private Sub xxxERgewgruppe_AfterExitEditMode(sender As Object, e As System.EventArgs) Handles xxxERgewgruppe.AfterExitEditMode
@@ -402,7 +405,7 @@ Partial Public Class Er_DTL
             Else
                 xxxERgewgruppe.SelectedItem = Nothing
             End If
-        Else
+        ElseIf Len(txtERprojektnr.Text) > 0 Then
             If xxxERbaulos.SelectedItem Is Nothing Then
                 xxxERgewerknr.DataSource = GBO.A_BO.LadeGewerke(CLng(txtERprojektnr.Text), Nothing, xxxERgewgruppe.SelectedItem.DataValue)
             Else
