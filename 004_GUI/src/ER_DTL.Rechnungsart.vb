@@ -268,7 +268,7 @@ Partial Public Class Er_DTL
                 Else
                     txtERust.Value = 0
                 End If
-                If txtERrechnungsart.SelectedItem.DataValue = "GS" And txtERbrutto.Value > 0 Then
+                If Not txtERrechnungsart.SelectedItem Is Nothing AndAlso txtERrechnungsart.SelectedItem.DataValue = "GS" And txtERbrutto.Value > 0 Then
                     txtERbrutto.Value = txtERbrutto.Value * -1
                     ' For negative credit notes gross lies below net, e.g. net -1000 and gross
                     ' -1190 give VAT -190.
