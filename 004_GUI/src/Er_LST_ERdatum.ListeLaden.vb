@@ -366,6 +366,7 @@ Partial Public Class Er_LST_ERdatum
             Me.Cursor = Cursors.Default
             ' Ressourcen freigeben
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             MsgBox(ex.ToString, MsgBoxStyle.Critical, "Fehler in ER_LST_ERdatum_show")
         End Try
     End Sub
