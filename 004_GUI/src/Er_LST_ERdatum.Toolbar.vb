@@ -104,9 +104,8 @@ Partial Public Class Er_LST_ERdatum
                 SaveFileDialog1.FileName = gUserApplPath & "\temp\Eingangsrechnungen.xlsx"
                 If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     If (SaveFileDialog1.FileName = Nothing) Then Exit Sub
-                    ' EndsWith compares case-sensitively, so a name ending in ".XLSX" still gets
-                    ' ".xlsx" appended.
-                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx") Then SaveFileDialog1.FileName = [String].Concat(Trim(SaveFileDialog1.FileName), ".xlsx")
+                    ' EndsWith ignores case here, so a name ending in ".XLSX" is kept as chosen.
+                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx", System.StringComparison.OrdinalIgnoreCase) Then SaveFileDialog1.FileName = [String].Concat(Trim(SaveFileDialog1.FileName), ".xlsx")
                     UltraGridExcelExporter1.Export(Me.UltraGrid1, SaveFileDialog1.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)
                     ' The file is opened only if the export actually produced it.
                     If Not FileExists(SaveFileDialog1.FileName) Then Exit Sub
