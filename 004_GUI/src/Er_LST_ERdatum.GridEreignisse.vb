@@ -234,8 +234,8 @@ Partial Public Class Er_LST_ERdatum
     End Sub
 
     ''' <summary>
-    ''' F4 opens the project selection only while the project field has focus. The function returns
-    ''' False on every path, so each key, F4 included, is still processed normally.
+    ''' F4 opens the project selection only while the project field has focus. Every key, F4
+    ''' included, is then passed on to the base processing, so each key is still processed normally.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.F4 Then
@@ -243,6 +243,7 @@ Partial Public Class Er_LST_ERdatum
                 Txtprojektnr_EditorButtonClick("", Nothing)
             End If
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub Txtprojektnr_EditorButtonClick(sender As Object, e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtPROJEKTNR.EditorButtonClick
