@@ -204,6 +204,7 @@ Public Class Er_LST_ERwvnr
             Me.Cursor = Cursors.Default
 
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             MsgBox(ex.ToString, MsgBoxStyle.Critical, "Fehler in ER_LST_ERwvnr_show")
         End Try
 
