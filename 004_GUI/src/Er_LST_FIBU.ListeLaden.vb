@@ -239,11 +239,11 @@ Partial Public Class Er_LST_FIBU
                     dKurs = GetWährungskurs(tER.ERwcode, lWCD, tER.EReindat)
                     NR("WCD") = lWCD
                     NR("Netto") = MathRound(tER.ERnetto / dKurs, 2)
-                    NR("USt") = MathRound(tER.ERust / dKurs, 2)
-                    NR("Brutto") = MathRound(tER.ERbrutto / dKurs, 2)
+                    NR("USt") = MathRound((tER.ERust + tER.ERnavs) / dKurs, 2)
+                    NR("Brutto") = MathRound((tER.ERbrutto + tER.ERnavs) / dKurs, 2)
                     NR("Netto geprüft") = MathRound(tER.ERnetto2 / dKurs, 2)
-                    NR("USt geprüft") = MathRound(tER.ERust2 / dKurs, 2)
-                    NR("Brutto geprüft") = MathRound(tER.ERbrutto2 / dKurs, 2)
+                    NR("USt geprüft") = MathRound((tER.ERust2 + tER.ERnavs) / dKurs, 2)
+                    NR("Brutto geprüft") = MathRound((tER.ERbrutto2 + tER.ERnavs) / dKurs, 2)
                     If tER.ERrechnungsart <> "HR" Then
                         NR("Wert Netto") = MathRound(tER.ERnetto4 / dKurs, 2)
                         NR("Wert Brutto") = MathRound(tER.ERbrutto4 / dKurs, 2)
@@ -328,11 +328,13 @@ Partial Public Class Er_LST_FIBU
             ' with a supplier entered.
             If txtLIEF.Value <> Nothing Then
                 'Automatische Filterung auf Lieferant
+                UltraGrid1.DisplayLayout.Bands(0).ColumnFilters("Unternehmer").ClearFilterConditions()
                 UltraGrid1.DisplayLayout.Bands(0).ColumnFilters("Unternehmer").FilterConditions.Add(FilterComparisionOperator.Contains, txtLIEF.Value)
 
             End If
             Me.Cursor = System.Windows.Forms.Cursors.Default
         Catch ex As Exception
+            Me.Cursor = System.Windows.Forms.Cursors.Default
             MsgBox(ex.ToString, MsgBoxStyle.Critical, "Fehler in Er_LST_FIBU_show")
         End Try
 
