@@ -201,6 +201,7 @@ Partial Public Class Er_LST_FIBU
                                         End If
                                     Catch ex As Exception
                                         MsgBox("Word kann nicht gestartet werden", MsgBoxStyle.Critical, "Zahlungsfreigabe drucken")
+                                        mERstoreid -= 1
                                         ' Exit Function still runs Finally, so Word is cleaned up
                                         ' and the result message shows the rows done so far.
                                         Exit Function
@@ -270,8 +271,8 @@ Partial Public Class Er_LST_FIBU
                                             ' ".docx" needs its own test because "x.docx" does not
                                             ' end with ".doc". Example: "R12.docx" becomes
                                             ' "R12.pdf".
-                                            If xstore.STfilename.ToLower.EndsWith(".doc") Then xstore.STfilename = xstore.STfilename.Replace(".doc", ".pdf")
-                                            If xstore.STfilename.ToLower.EndsWith(".docx") Then xstore.STfilename = xstore.STfilename.Replace(".docx", ".pdf")
+                                            If xstore.STfilename.ToLower.EndsWith(".doc") Then xstore.STfilename = xstore.STfilename.Substring(0, xstore.STfilename.Length - 4) & ".pdf"
+                                            If xstore.STfilename.ToLower.EndsWith(".docx") Then xstore.STfilename = xstore.STfilename.Substring(0, xstore.STfilename.Length - 5) & ".pdf"
 
                                             ' Order matters: save the stamped document, export it
                                             ' as PDF, close it, point the store record at the PDF,
@@ -322,7 +323,7 @@ Partial Public Class Er_LST_FIBU
             Me.Cursor = Cursors.Default
             MsgBox("Fehler aufgetreten" & vbCrLf & ex.ToString, MsgBoxStyle.Critical, "Rechnungen verarbeiten")
             ' Assumes the row being processed failed; later selected rows are not processed.
-            mERstoreid -= 1
+            If mERstoreid > 0 Then mERstoreid -= 1
         Finally
             Me.Cursor = Cursors.Default
             If lStatus <> "Z" Then Call Word_Cleanup()
