@@ -152,18 +152,18 @@ Partial Public Class Er_LST_FIBU
                             nSTS = nSTS.Read_MIVILOR(nERS.ERstoreid)
                             ' ToLower makes the file type check case-insensitive.
                             If nSTS.STfiletype.ToLower = "pdf" Then
-                                Dim nPDF As New Vintasoft.Imaging.Pdf.PdfDocument(VELLENIA.syKonstanten.gFilePath & nSTS.STfilename, True)
-                                nPDFp.Pages.AddRange(nPDF.Pages.ToArray())
-                                nPDF.Dispose()
+                                Using nPDF As New Vintasoft.Imaging.Pdf.PdfDocument(VELLENIA.syKonstanten.gFilePath & nSTS.STfilename, True)
+                                    nPDFp.Pages.AddRange(nPDF.Pages.ToArray())
+                                End Using
                                 nPDFp.SaveChanges()
                             Else 'Kein PDF Dokument
                                 ' Every non-PDF approval document is converted to the same temp
                                 ' file. It is opened and disposed before the next row overwrites
                                 ' it.
                                 GBO.A_BO.Doc2PdfSave(VELLENIA.syKonstanten.gFilePath & nSTS.STfilename, VELLENIA.syKonstanten.gTempPath & "\FIBprintZF.pdf")
-                                Dim nPDF As New Vintasoft.Imaging.Pdf.PdfDocument(VELLENIA.syKonstanten.gTempPath & "\FIBprintZF.pdf", True)
-                                nPDFp.Pages.AddRange(nPDF.Pages.ToArray())
-                                nPDF.Dispose()
+                                Using nPDF As New Vintasoft.Imaging.Pdf.PdfDocument(VELLENIA.syKonstanten.gTempPath & "\FIBprintZF.pdf", True)
+                                    nPDFp.Pages.AddRange(nPDF.Pages.ToArray())
+                                End Using
                                 nPDFp.SaveChanges()
                             End If
                             ' Counts documents, not invoices; one invoice can add two.
@@ -174,15 +174,15 @@ Partial Public Class Er_LST_FIBU
                         If nERS.ERstoreid2 > 0 Then
                             nSTS = nSTS.Read_MIVILOR(nERS.ERstoreid2)
                             If nSTS.STfiletype.ToLower = "pdf" Then
-                                Dim nPDF As New Vintasoft.Imaging.Pdf.PdfDocument(VELLENIA.syKonstanten.gFilePath & nSTS.STfilename, True)
-                                nPDFp.Pages.AddRange(nPDF.Pages.ToArray())
-                                nPDF.Dispose()
+                                Using nPDF As New Vintasoft.Imaging.Pdf.PdfDocument(VELLENIA.syKonstanten.gFilePath & nSTS.STfilename, True)
+                                    nPDFp.Pages.AddRange(nPDF.Pages.ToArray())
+                                End Using
                                 nPDFp.SaveChanges()
                             Else 'Kein PDF Dokument
                                 GBO.A_BO.Doc2PdfSave(VELLENIA.syKonstanten.gFilePath & nSTS.STfilename, VELLENIA.syKonstanten.gTempPath & "\FIBprintER.pdf")
-                                Dim nPDF As New Vintasoft.Imaging.Pdf.PdfDocument(VELLENIA.syKonstanten.gTempPath & "\FIBprintER.pdf", True)
-                                nPDFp.Pages.AddRange(nPDF.Pages.ToArray())
-                                nPDF.Dispose()
+                                Using nPDF As New Vintasoft.Imaging.Pdf.PdfDocument(VELLENIA.syKonstanten.gTempPath & "\FIBprintER.pdf", True)
+                                    nPDFp.Pages.AddRange(nPDF.Pages.ToArray())
+                                End Using
                                 nPDFp.SaveChanges()
                             End If
                             nAnzahl = nAnzahl + 1
@@ -205,6 +205,10 @@ Partial Public Class Er_LST_FIBU
             Return True
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            Try
+                nPDFp.Dispose()
+            Catch
+            End Try
             MsgBox("Fehler aufgetreten" & vbCrLf & ex.ToString, vbCritical, "Drucken")
             Return False
         End Try
