@@ -165,7 +165,9 @@ L0:
                     For lCount = 1 To E2.Count_EINBEHALTE_POS
                         Dim st As New GBO.EINBEHALTE_POS
                         st = E2.Get_EINBEHALTE_POS(lCount)
-                        If (eR1.ERrechnungsart = "ER" Or eR1.ERrechnungsart = "RR") And (st.EAPbezugsgroesse = "2" Or st.EAPbezugsgroesse = "4") Then
+                        If (eR1.ERrechnungsart = "TR" And (st.EAPbezugsgroesse = "1" Or st.EAPbezugsgroesse >= "3")) Or
+                            (eR1.ERrechnungsart = "SR" And (st.EAPbezugsgroesse = "2" Or st.EAPbezugsgroesse = "1A" Or st.EAPbezugsgroesse >= "3")) Or
+                            ((eR1.ERrechnungsart = "ER" Or eR1.ERrechnungsart = "RR") And (st.EAPbezugsgroesse = "2" Or st.EAPbezugsgroesse = "4")) Then
                             E1.EREwvnr = lEREwvnr
                             E1.EREposnr = lEREposnr
                             E1.EREeavorlagenr = eR1.EReavorlagennr
