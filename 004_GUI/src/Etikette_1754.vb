@@ -12,7 +12,7 @@ Public Class Etikette_1754
     Public Sub Etikette_1754_show(ByVal nEtikette As String, ByVal nText As String)
         RegKey = Registry.CurrentUser.OpenSubKey("Software\Pelvetor", True)
         If RegKey Is Nothing Then
-            Registry.CurrentUser.CreateSubKey("Software\Pelvetor")
+            Registry.CurrentUser.CreateSubKey("Software\Pelvetor").Close()
             RegKey = Registry.CurrentUser.OpenSubKey("Software\Pelvetor", True)
         End If
         Try
@@ -21,6 +21,7 @@ Public Class Etikette_1754
             LastStandort = RegKey.GetValue("LastStandort").ToString
         Catch
         End Try
+        If RegKey IsNot Nothing Then RegKey.Close()
 
         Me.txtStandort.DataSource = LadeCodetabelle("ER_BARCODE", "A")
         If Len(LastStandort) > 0 Then
@@ -37,7 +38,9 @@ Public Class Etikette_1754
 
     Private Sub txtStandort_ValueChanged(sender As Object, e As EventArgs) Handles txtStandort.ValueChanged
         ' lPrinter follows the combo selection and is what cmdOK sends to.
-        lPrinter = A_BO.LadeCodebezeichnung_3("ER_BARCODE", Me.txtStandort.SelectedItem.DataValue, "A")
+        If Me.txtStandort.SelectedItem IsNot Nothing Then
+            lPrinter = A_BO.LadeCodebezeichnung_3("ER_BARCODE", Me.txtStandort.SelectedItem.DataValue, "A")
+        End If
     End Sub
 
     Private Sub cmdOK_Click(sender As Object, e As EventArgs) Handles cmdOK.Click
@@ -65,13 +68,17 @@ Public Class Etikette_1754
                 End Try
 
 
-                obpac.StartPrint("", bpac.PrintOptionConstants.bpoDefault)
-                obpac.PrintOut(1, bpac.PrintOptionConstants.bpoDefault)
-                obpac.EndPrint()
-                obpac.Close()
+                Try
+                    obpac.StartPrint("", bpac.PrintOptionConstants.bpoDefault)
+                    obpac.PrintOut(1, bpac.PrintOptionConstants.bpoDefault)
+                    obpac.EndPrint()
+                Finally
+                    obpac.Close()
+                End Try
             End If
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             MsgBox(ex.ToString, MsgBoxStyle.Critical, "Etikette drucken")
         End Try
     End Sub
