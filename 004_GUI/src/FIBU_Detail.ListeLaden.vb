@@ -322,6 +322,7 @@ Partial Public Class FIBU_Detail
         Catch ex As Exception
             ' Any error during loading is shown in a message box instead of being raised to the
             ' caller.
+            Me.Cursor = Cursors.Default
             MsgBox(ex.ToString, MsgBoxStyle.Critical, "Fehler in FIBU_Detail_show")
         End Try
     End Sub
