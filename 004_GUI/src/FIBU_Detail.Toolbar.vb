@@ -20,7 +20,7 @@ Partial Public Class FIBU_Detail
     Private Sub Toolbar_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles Toolbar.ToolClick
 
         ' Any runtime error in any branch jumps to the handler below, shows its number and text,
-        ' and leaves the sub with no refresh.
+        ' and leaves the sub; when a status change was running, the cursor is reset and the list reloaded first.
         On Error GoTo ERR_Toolbar_ToolClick
 
         Select Case e.Tool.Key
@@ -415,6 +415,12 @@ Partial Public Class FIBU_Detail
 
 ERR_Toolbar_ToolClick:
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler in ToolBar")
+        If Me.Cursor Is Cursors.WaitCursor Then Resume REFRESH_Toolbar_ToolClick
+        Exit Sub
+
+REFRESH_Toolbar_ToolClick:
+        Me.Cursor = Cursors.Default
+        FIBU_Detail_show(lFIBprojektnr, lStatus)
 
     End Sub
 
