@@ -214,6 +214,7 @@ Partial Public Class FIBU_Detail
                 ' active.
                 If e.Cell.Row.Cells("KZEA").Value = "ER" Then x = x.Read_MIVILOR(mFIBUListe.Get_FIBU(UltraGrid1.ActiveRow.ListIndex + 1)._ERstoreid)
                 If e.Cell.Row.Cells("KZEA").Value = "AR" Then x = x.Read_MIVILOR(mFIBUListe.Get_FIBU(UltraGrid1.ActiveRow.ListIndex + 1)._ARKstoreid2)
+                If e.Cell.Row.Cells("KZEA").Value <> "ER" And e.Cell.Row.Cells("KZEA").Value <> "AR" Then x = Nothing
 
                 If Not x Is Nothing Then
                     Dim filename As String
@@ -300,14 +301,13 @@ Partial Public Class FIBU_Detail
 
 #Region "Project"
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
-        ' The function never sets a return value, so it returns False and F4 still goes on to
-        ' normal key handling after the picker opens.
+        ' Every key, F4 included after the picker opens, is passed on to the base key handling.
         If (keyData = Keys.F4) Then
             If txtPROJEKTNR.Focused Then
                 Txtprojektnr_EditorButtonClick("", Nothing)
             End If
         End If
-
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     Private Sub Txtprojektnr_EditorButtonClick(sender As Object, e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtPROJEKTNR.EditorButtonClick
         gMousePosX = MousePosition.X
