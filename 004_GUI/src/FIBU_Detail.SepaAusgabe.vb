@@ -43,6 +43,7 @@ Partial Public Class FIBU_Detail
 
         Try
 
+            UltraGrid1.UpdateData()
             nRowCount = UltraGrid1.Rows.Count
             For xRow = 1 To nRowCount
                 nRow = UltraGrid1.Rows(xRow - 1)
@@ -86,6 +87,7 @@ Partial Public Class FIBU_Detail
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SEPA-XML erstellen")
+            Return False
         End Try
 
         Try
@@ -127,6 +129,7 @@ Partial Public Class FIBU_Detail
                     End If
                 Loop
             Next
+            nCount = xList.Count
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Critical, "Schnittstelle ausgeben")
             Return False
@@ -283,8 +286,21 @@ Partial Public Class FIBU_Detail
                     writer.WriteEndElement()
                     writer.WriteEndElement() 'CdtTrfTxInf
 
-                    ' Each invoice is updated as soon as its transaction is written, before the
-                    ' file is closed.
+                Next
+                ' Closes the last PmtInf, then CstmrCdtTrfInitn and Document.
+                writer.WriteEndElement() 'PmtInf
+                writer.WriteEndElement()
+                writer.WriteEndElement()
+
+                writer.WriteEndDocument()
+
+                writer.Flush()
+                writer.Close()
+                writer = Nothing
+
+                ' Each invoice is updated only after the file has been written and closed.
+                For xRow = 1 To nRowCount
+                    xFibu = xList.GetByIndex(xRow - 1)
                     If xFibu.FIBkzEA = "E" Then
                         'Eingansrechnung als bezahlt merken
                         Dim xER As New ER
@@ -300,17 +316,7 @@ Partial Public Class FIBU_Detail
                         xER.ERebDatum = Now.Date
                         xER.Update_ER_EB(xER)
                     End If
-
                 Next
-                ' Closes the last PmtInf, then CstmrCdtTrfInitn and Document.
-                writer.WriteEndElement() 'PmtInf
-                writer.WriteEndElement()
-                writer.WriteEndElement()
-
-                writer.WriteEndDocument()
-
-                writer.Flush()
-                writer.Close()
 
                 MsgBox(nCount & " Überweisungen mit einer Gesamtsumme von " & Format(nSumme, "###,###,##0.00") & " übergeben.", MsgBoxStyle.Information, "Schnittstelle ausgeben")
 
@@ -318,6 +324,10 @@ Partial Public Class FIBU_Detail
 
             End If
         Catch ex As Exception
+            If writer IsNot Nothing Then
+                Try : writer.Close() : Catch : End Try
+                Try : System.IO.File.Delete(SaveFileDialog1.FileName) : Catch : End Try
+            End If
             MsgBox(ex.ToString, MsgBoxStyle.Critical, "Schnittstelle ausgeben")
             Return False
         End Try
@@ -429,6 +439,7 @@ NextRecord:
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            Try : resultDocument.Dispose() : Catch : End Try
             MsgBox("Fehler aufgetreten" & vbNewLine & ex.ToString, MsgBoxStyle.Critical, "Drucken")
             Return False
         End Try
