@@ -69,9 +69,10 @@ Public Class FIBU_Stapel
             Dim objFIBU As New FIBU
             objFIBU = objFIBUListe.Get_FIBU(i)
 
-            ' The code table entry is looked up once, from the first entry's company. Every later
-            ' entry reuses it, including the CTPtxt5 check below.
-            If i = 1 Then objCodePos = GBO.A_BO.CODE_POS_GetObjectByText("MANDANT", objFIBU._PJmandant)
+            ' The code table entry is looked up for each entry's own company, and the CTPtxt5
+            ' check below uses it. A later entry without a company keeps the previous entry; it is
+            ' reported as missing its company below and not transferred.
+            If i = 1 Or objFIBU._PJmandant <> "" Then objCodePos = GBO.A_BO.CODE_POS_GetObjectByText("MANDANT", objFIBU._PJmandant)
             If objCodePos Is Nothing Then
                 xProgress = String.Format("   > Mandant {0} in Codetabelle MANDANT fehlt", objFIBU._PJmandant)
                 BW.ReportProgress(iProgress, xProgress)
@@ -121,6 +122,7 @@ Public Class FIBU_Stapel
                             If objFIBU.FIBkzEA = "B" Then xStatus = Buchen_ER_bmd(objFIBU)
                         Else
                         End If
+                        If xStatus Is Nothing Then xStatus = ""
 
                         BW.ReportProgress(iProgress, xStatus)
                         ' Only the catch blocks of Buchen_AR_bmd and Buchen_ER_bmd return a status
@@ -253,6 +255,10 @@ EndLabel:
 
             Dim objER As New GBO.ER : objER = objER.Read_ER(nFIB._ERwvnr, nFIB._ERposnr)
             If objER IsNot Nothing Then ER2zugferd(objER, rInfo)
+            If objER Is Nothing And gCustOpt40 = "2" Then
+                xProgress = "   > Eingangsrechnung nicht gefunden"
+                GoTo EndLabel
+            End If
 
             Dim objgewerke As New GBO.GEWERKE
             Dim Adresse As New ADRESSE
@@ -500,7 +506,8 @@ EndLabel:
             xProgress = xcount & " Rechnungen an BMD übergeben"
         Catch ex As Exception
             ' This status starts with "   > ", so it never cancels a batch.
-            xProgress = "   > Fehler bei der Übergabe an BMD aufgetreten"
+            PelvetorLog(ex.ToString, "FIBU")
+            xProgress = "   > Fehler bei der Übergabe an BMD aufgetreten: " & ex.Message
         Finally
             WordApp.Quit() : WordApp = Nothing : GC.Collect()
         End Try
@@ -590,7 +597,10 @@ EndLabel:
                     GoTo EndLabel
                 Else
                     objSST2 = objSST2.Read_MIVILOR(nStoreId2)
-                    If objSST2 Is Nothing Then GoTo EndLabel
+                    If objSST2 Is Nothing Then
+                        xProgress = "   > Dokument fehlt"
+                        GoTo EndLabel
+                    End If
 
                     If Not objSST2.STfilename.ToLower.EndsWith(".pdf") Then
                         xProgress = " > Für Originalrechnungen bzw. Anhänge ist nur PDF unterstützt"
@@ -644,7 +654,8 @@ EndLabel:
                 ' Pages are copied from the source documents into a new PDF 1.6 file. Merging
                 ' happens only when PARSY4.x6 is not "GS".
                 Dim pdocCommon As New Vintasoft.Imaging.Pdf.PdfDocument(nOutfile, IO.FileMode.Create, New Vintasoft.Imaging.Pdf.PdfFormat("1.6", True, True))
-                Dim doc As Vintasoft.Imaging.Pdf.PdfDocument
+                Dim doc As Vintasoft.Imaging.Pdf.PdfDocument = Nothing
+                Try
 
                 'Ausgangsrechnung
                 If nBelegart = "AR" Then
@@ -680,6 +691,10 @@ EndLabel:
 
                 pdocCommon.SaveChanges()
                 pdocCommon.Dispose()
+                Finally
+                    If doc IsNot Nothing Then doc.Dispose()
+                    pdocCommon.Dispose()
+                End Try
             End If
 
             If PARSY4.x6 = "GS" Then
