@@ -127,8 +127,9 @@ L0:
             Dim CONNtemplate As New VELLENIA.dbConnectionTemplate
             CONNtemplate.Connect(VELLENIA.syKonstanten.gDBtemplate)
             If VELLENIA.syKonstanten.gCnnTemplate.State <> System.Data.ConnectionState.Open Then
-                MessageBox.Show("Datenbank " & VELLENIA.syKonstanten.gDBtemplate & " kann nicht geöffnet werden" & vbNewLine & vbNewLine & "ConnectionString:" & VELLENIA.syKonstanten.gCnnTemplate.ConnectionString, _
+                MessageBox.Show("Datenbank " & VELLENIA.syKonstanten.gDBtemplate & " kann nicht geöffnet werden" & vbNewLine & vbNewLine & "ConnectionString:" & System.Text.RegularExpressions.Regex.Replace(VELLENIA.syKonstanten.gCnnTemplate.ConnectionString, "Password=[^;]*", "", System.Text.RegularExpressions.RegexOptions.IgnoreCase), _
                                 "FIRMA SignOn", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                CONNmdb.DisConnect()
                 Exit Sub
             End If
             Dim DB_Version, Template_Version As New GBO.PGMUPDATE
@@ -140,7 +141,7 @@ L0:
                 If MsgBox("Es muss ein Datenbank-Update durchgeführt werden !" & vbNewLine & vbNewLine & _
                           "Bitte Programm Pelvetor Update ausführen" & vbNewLine & vbNewLine & _
                           "Soll das Update-Programm jetzt ausgeführt werden?", _
-                          MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "Pelvetor") = MsgBoxResult.No Then Exit Sub
+                          MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "Pelvetor") = MsgBoxResult.No Then CONNmdb.DisConnect() : CONNtemplate.DisConnect() : Exit Sub
                 ' An Access database ("A") has to be reopened exclusively before the update can
                 ' run. The loop retries while the user picks Retry and leaves the panel on Cancel.
                 If oFirma.FIRsql = "A" Then
