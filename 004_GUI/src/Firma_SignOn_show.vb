@@ -26,9 +26,10 @@ Public Class Firma_SignOn_show
         '-----------------------
         Hkey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Pelvetor", True)
         If Hkey Is Nothing Then
-            Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Pelvetor")
+            Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Pelvetor").Close()
             '
             Hkey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Pelvetor", True)
+            Hkey.SetValue("LastFirma", "1")
             ' The passed xUser is only stored when the key is first created; after that the stored
             ' LastUser replaces it.
             If Len(xUser) > 0 Then
@@ -44,7 +45,7 @@ Public Class Firma_SignOn_show
         '
         hkeyFi = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Pelvetor", True)
         If hkeyFi Is Nothing Then
-            Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Pelvetor")
+            Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Pelvetor").Close()
             '
             hkeyFi = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Pelvetor", True)
             hkeyFi.SetValue("LastFirma", "1")
@@ -98,6 +99,8 @@ Public Class Firma_SignOn_show
             Catch ex As Exception
             End Try
         End If
+        ' Hkey and hkeyFi stay open: under Mono closing one key drops every open key of this path
+        ' in the process (Flush above writes the values).
         '
         ErgUser = MySignOn.ErgUser
         ErgFirma = MySignOn.ErgFirma
