@@ -125,7 +125,7 @@ L0:     MsgBox(CStr(Err.Number) & " " & Err.Description, MsgBoxStyle.Critical, "
             End If
         Else
             ' Existing definitions may be renamed or re-sorted, but their type stays fixed.
-            If UltraGrid1.ActiveRow.Cells("Feldtyp").Value <> UltraGrid1.ActiveRow.Cells("Feldtyp").OriginalValue Then
+            If syFunktionen.CheckDBNull(UltraGrid1.ActiveRow.Cells("Feldtyp").Value, syKonstanten.enumObjectType.VTString) <> syFunktionen.CheckDBNull(UltraGrid1.ActiveRow.Cells("Feldtyp").OriginalValue, syKonstanten.enumObjectType.VTString) Then
                 MsgBox("Feldtyp kann nicht geändert werden.", MsgBoxStyle.OkOnly, "Adresse - Zusatzfelder")
                 e.Cancel = True
             Else
