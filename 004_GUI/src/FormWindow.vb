@@ -61,7 +61,7 @@ Public Class FormWindow
         Try
             Debug.WriteLine("Formwindow Cmd Exit")
             gCmdRC = "exit"
-            Me.Dispose()
+            Me.Close()
         Catch ex As Exception
             Throw ex
         End Try
@@ -283,9 +283,13 @@ Public Class FormWindow
                             WinFb.ShowDialog()
                             WinFb.Dispose()
                         End If
+                    Case Else
+                        Return MyBase.ProcessCmdKey(msg, keyData)
                 End Select
+                Return True
             End If
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     ''' <summary>
     ''' Geometry is saved only for windows with a key. A minimized window is skipped so that its
