@@ -59,7 +59,7 @@ Partial Public Class GEWERKE_DTL
         End If
         If Len(txtGEWgewerknr.Text) = 0 Then
             If Len(mMsg) = 0 Then
-                txtGEWprojektnr.Focus()
+                txtGEWgewerknr.Focus()
             End If
             mMsg = mMsg & "- Gewerknr fehlt" & vbCrLf
         End If
