@@ -30,6 +30,7 @@ Partial Public Class GEWERKE_DTL
         Me.txtGEWnt_ust.Value = 0
 
         Dim lrecs, i As Long
+        Dim sPJwcd = VELLENIA.syKonstanten.gPJwcd
         Dim rWVListe As New GBO.WVERTRAGListe
         Dim rERListe As New GBO.ERListe
         rWVListe.Load_WVERTRAG_Liste("", "WHERE WVprojektnr = " & Me.txtGEWprojektnr.Value & "AND   WVbaulos = '" & Replace(uBaulos & "", "'", "''") & "'" & "AND   WVgewgruppe = '" & Replace(Me.txtGEWgewgruppe.SelectedItem.DataValue & "", "'", "''") & "'" & "AND   WVgewerknr = '" & Replace(Me.txtGEWgewerknr.Value & "", "'", "''") & "'")
@@ -43,9 +44,8 @@ Partial Public Class GEWERKE_DTL
             rWV.WVre_brutto = 0
             rWV.WVza_netto = 0
             rWV.WVza_brutto = 0
-            ' Runden reads this global, so every later rounding in this method, including the
-            ' invoices without a contract and the figures rounded before this loop on a second
-            ' run, follows the currency of the most recently loaded contract.
+            ' Runden reads this global, so the roundings in this contract's invoice loop follow
+            ' the contract currency. The project currency is set back after that loop.
             VELLENIA.syKonstanten.gPJwcd = rWV.WVwcode
 
             rERListe.Load_ER_Liste("", "WHERE ERwvnr = " & rWV.WVwvnr, False)
@@ -83,6 +83,7 @@ Partial Public Class GEWERKE_DTL
                     End If
                 End If
             Next
+            VELLENIA.syKonstanten.gPJwcd = sPJwcd
             ' Exits on the first failed save. Contracts already processed stay saved, the panel
             ' keeps partial totals, and the invoice and BMD steps are skipped.
             If Not rWV.Update_WVERTRAG(rWV, "W") Then
@@ -221,7 +222,7 @@ Partial Public Class GEWERKE_DTL
 
         Try
             ' For BMD projects the accounting figures are added to vs, vp, re and pr, but not to
-            ' za. Any exception here is caught and ignored, so totals keep the invoice-loop
+            ' za. Any exception here is caught and reported, and totals keep the invoice-loop
             ' values, possibly with part of these additions applied.
             If rPJ.PJvbkbmd = "BMD" Then
                 Dim rGEW As New GBO.GEWERKE
@@ -243,7 +244,7 @@ Partial Public Class GEWERKE_DTL
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gewerk neu berechnen")
         End Try
 
     End Sub
