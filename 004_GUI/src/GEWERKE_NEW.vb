@@ -152,7 +152,7 @@ Error_GEWERKE_NEW:
                         Exit Sub
                     End If
 
-                    If TxtGEWgwvorlage.SelectedItem.DataValue = "*" Then
+                    If TxtGEWgwvorlage.SelectedItem.DataValue <> "§" Then
                         VELLENIA.syKonstanten.rcMsg = MessageBox.Show("Es ist bereits ein Gewerkplan vorhanden" & vbNewLine & vbNewLine _
                                                                   & "Gewerkplan löschen und neu erstellen ?", "Löschen bestätigen", _
                                 MessageBoxButtons.OKCancel, _
@@ -376,6 +376,9 @@ Error_GEWERKE_NEW_cmdOK_Click:
         VELLENIA.syKonstanten.gSQLlimit = ""
         ' Only rows with GEWart '2' are recalculated; other kinds keep their values.
         VELLENIA.syKonstanten.gSQLwhere = "WHERE GEWprojektnr = " & TxtGEWprojektnr.Value & " AND GEWart='2'"
+        If Not uBaulos Is Nothing Then
+            VELLENIA.syKonstanten.gSQLwhere = VELLENIA.syKonstanten.gSQLwhere & " AND GEWbaulos = '" & Replace(uBaulos, "'", "''") & "'"
+        End If
         rGEWList.Load_GEWERKE_Liste(VELLENIA.syKonstanten.gSQLlimit, VELLENIA.syKonstanten.gSQLwhere)
 
         For i = 1 To rGEWList.Count_GEWERKE
