@@ -72,6 +72,7 @@ outError: On Error GoTo errorH
 
         Dim mErrorMsg As String
         Dim mRec As New GBO.GEWERK_VORLAGE
+        Dim mKopfAngelegt As Boolean = False
 
         ' Every check runs before anything is reported, so the user sees all errors at once. Focus
         ' goes to the field of the first error.
@@ -110,6 +111,8 @@ outError: On Error GoTo errorH
             Exit Sub
         End If
 
+        mKopfAngelegt = True
+
         ' alle Positonen löschen
 
         GBO.A_BO.Delete_ALL("GEWERK_VORLAGE_POS", "GWPgwvorlage ='" & Replace(txtNEUgwvorlage.Text, "'", "''") & "'")
@@ -130,6 +133,7 @@ outError: On Error GoTo errorH
             mGEWERK_VORLAGE_POS = mGEWERK_VORLAGE_POSListe.Get_GEWERK_VORLAGE_POS(i)
             mGEWERK_VORLAGE_POS.GWPgwvorlage = txtNEUgwvorlage.Text
             If mGEWERK_VORLAGE_POS.Insert_GEWERK_VORLAGE_POS(mGEWERK_VORLAGE_POS) = False Then
+                Call GEWERK_VORLAGE_CPY_undo(txtNEUgwvorlage.Text)
                 Exit Sub
             End If
         Next
@@ -140,7 +144,13 @@ outError: On Error GoTo errorH
         Exit Sub
 errorH:
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler in GEWERK_VORLAGE_cmdOK_Click")
+        If mKopfAngelegt Then Call GEWERK_VORLAGE_CPY_undo(txtNEUgwvorlage.Text)
 
+    End Sub
+
+    Private Sub GEWERK_VORLAGE_CPY_undo(ByVal pVorlage As String)
+        GBO.A_BO.Delete_ALL("GEWERK_VORLAGE_POS", "GWPgwvorlage ='" & Replace(pVorlage, "'", "''") & "'")
+        GBO.A_BO.Delete_ALL("GEWERK_VORLAGE", "GWKgwvorlage ='" & Replace(pVorlage, "'", "''") & "'")
     End Sub
 
     Private Sub cmdExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExit.Click
