@@ -18,6 +18,17 @@ Public Class GEWERK_VORLAGE_DTL
         Select Case gSec
             ' Returns before any record is loaded, so the fields keep their designer defaults.
             Case "0" ' kein Zugriff
+                TxtGWKgwvorlage.Enabled = False
+                TxtGWKgwvorlage.Appearance = gAppDisabled
+                txtGWKland.Enabled = False
+                txtGWKland.Appearance = gAppDisabled
+                TxtGWKbezeichnung.Enabled = False
+                TxtGWKbezeichnung.Appearance = gAppDisabled
+                TxtGWKbemerkung.Enabled = False
+                TxtGWKbemerkung.Appearance = gAppDisabled
+                TxtGWKloek.Enabled = False
+                TxtGWKloek.Appearance = gAppDisabled
+                cmdOK.Visible = False
                 Exit Sub
             Case "1" ' nur lesen
                 TxtGWKgwvorlage.Enabled = False
