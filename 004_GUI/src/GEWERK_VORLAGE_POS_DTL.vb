@@ -198,7 +198,7 @@ L2:
             End If
         End If
 
-        If Me.Tag = "NEU" Then
+        If Me.Tag = "NEU" AndAlso Not TxtGWPgewgruppe.SelectedItem Is Nothing Then
             Dim chkREC As New GBO.GEWERK_VORLAGE_POS
             ' Data lines are checked for duplicates by template, group and number; headings and
             ' totals also include TxtGWPgewgruppeU.
