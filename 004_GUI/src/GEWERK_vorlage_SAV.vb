@@ -85,14 +85,14 @@ Err_GEWERKE_show:
         If Len(txtNEUgwvorlage.Text) = 0 Then
             ' Messages are collected so all problems show in one box; focus is set only for the
             ' first one.
-            If Len(vStrErrMsg) = 0 Then TxtGWKgwvorlage.Focus()
+            If Len(vStrErrMsg) = 0 Then txtNEUgwvorlage.Focus()
             vStrErrMsg &= "- Vorlage NEU ist erforderlich" & vbCrLf
         End If
         '------------------------------------------------------------------------
         rGWK = rGWK.Read_GEWERK_VORLAGE(txtNEUgwvorlage.Text)
         ' A record found under the new code means the code is already taken.
         If Not rGWK Is Nothing Then
-            If Len(vStrErrMsg) = 0 Then TxtGWKgwvorlage.Focus()
+            If Len(vStrErrMsg) = 0 Then txtNEUgwvorlage.Focus()
             vStrErrMsg &= "- Vorlage NEU bereits vorhanden" & vbCrLf
         End If
         If Len(vStrErrMsg) > 0 Then
@@ -139,6 +139,8 @@ Err_GEWERKE_show:
             rGWP.GWPart = GEWERKE.GEWart
 
             If rGWP.Insert_GEWERK_VORLAGE_POS(rGWP) = False Then
+                GBO.A_BO.Delete_ALL("GEWERK_VORLAGE_POS", "GWPgwvorlage ='" & Replace(txtNEUgwvorlage.Text, "'", "''") & "'")
+                GBO.A_BO.Delete_ALL("GEWERK_VORLAGE", "GWKgwvorlage ='" & Replace(txtNEUgwvorlage.Text, "'", "''") & "'")
                 Exit Sub
             End If
         Next
