@@ -105,8 +105,9 @@ Err_GEWHST_DTL_show:
         If Not txtGWHgewgruppe2.SelectedItem Is Nothing And txtGWHgewerknr2.SelectedItem Is Nothing Then
             If Len(fehler) = 0 Then txtGWHgewerknr2.Focus()         ' *** ersten Fehler fokusieren
             fehler = fehler & "- Gewerkposition ist ungültig" & vbCrLf
+        ElseIf Not txtGWHgewgruppe2.SelectedItem Is Nothing Then
             Dim rGEW As New GBO.GEWERKE
-            rGEW = rGEW.Read_GEWERKE(mRec.GWHprojektnr, mRec.GWHbaulos, mRec.GWHgewgruppe2, mRec.GWHgewerknr2)
+            rGEW = rGEW.Read_GEWERKE(mRec.GWHprojektnr, mRec.GWHbaulos, txtGWHgewgruppe2.SelectedItem.DataValue, txtGWHgewerknr2.SelectedItem.DataValue)
             If rGEW Is Nothing Then
                 If Len(fehler) = 0 Then txtGWHgewgruppe2.Focus()       ' *** ersten Fehler fokusieren
                 fehler = fehler & "- Gewerkposition ist ungültig" & vbCrLf
@@ -145,6 +146,11 @@ Err_GEWHST_DTL_show:
             rD = rD.Read_GEWHST(mRec.GWHid)
             rD.Delete_GEWHST(rD)
             rc = mRec.Insert_GEWHST(mRec)
+            ' If the insert fails, the stored row is written back and the panel stays open.
+            If Not rc Then
+                rD.Insert_GEWHST(rD)
+                Exit Sub
+            End If
         End If
 
         ' gCmdRC tells the caller the outcome, and disposing the parent closes the host.
