@@ -163,6 +163,10 @@ Err_:
 
     Private Sub UltraGrid1_DoubleClickRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs) Handles UltraGrid1.DoubleClickRow
 
+        If gSec <> "2" Then
+            MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung")
+            Exit Sub
+        End If
         Update_Record("UPD")
     End Sub
 
