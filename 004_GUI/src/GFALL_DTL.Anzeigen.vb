@@ -119,17 +119,17 @@ Partial Public Class GFALL_DTL
         txtGFkategorie.Text = mRec.GFkategorie
       End If
 
-      If mRec.GFgfvorlagenr = 0 Then
-        TxtGFgfvorlagenr.SelectedIndex = 0
-      Else
-        TxtGFgfvorlagenr.Text = mRec.GFgfvorlagenr
-      End If
-
       If mRec.GFstatus <> "PGM" Then
         ' Non-"PGM" new cases may only pick "PROG" templates. "PGM" cases get the full list.
         TxtGFgfvorlagenr.DataSource = A_BO.LadeGeschäftsfälle("PROG", txtGFkategorie.Text)
       Else
         TxtGFgfvorlagenr.DataSource = A_BO.LadeGeschäftsfälle("ALLE", txtGFkategorie.Text)
+      End If
+
+      If mRec.GFgfvorlagenr = 0 Then
+        If TxtGFgfvorlagenr.Items.Count > 0 Then TxtGFgfvorlagenr.SelectedIndex = 0
+      Else
+        TxtGFgfvorlagenr.Text = mRec.GFgfvorlagenr
       End If
       txtGFklasse.DataSource = A_BO.LadeCodetabelle("GFALLKLASSE", "A")
       txtGFklasse.Text = "0"
