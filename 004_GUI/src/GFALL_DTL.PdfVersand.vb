@@ -145,14 +145,15 @@ Partial Public Class GFALL_DTL
                 ' other value no main document is added and only the stored documents are
                 ' attached.
                 If gUSRpdf = "pd2" Then
+                    Dim PDFC As Object = Nothing
 
                     Try
                         If xSTORE.STfilename.EndsWith(".doc") Or xSTORE.STfilename.EndsWith(".docx") Or xSTORE.STfilename.EndsWith(".msg") Then ' nicht für rem. verschickte Mails
-                            Dim PDFC As Object
 
                             Try
                                 PDFC = CreateObject("PDFcreator.JobQueue")
                             Catch ex As Exception
+                                Cursor = Cursors.Default
                                 MsgBox(
                                    "Fehler beim Laden von PDFCreator 2.x - wurde der Druckertreiber installiert?",
                                    MsgBoxStyle.Critical Or MsgBoxStyle.OkCancel,
@@ -177,6 +178,7 @@ Partial Public Class GFALL_DTL
                             If Not Doc2Pdf(gFilePath & xSTORE.STfilename, "PDFCreator") Then
                                 PDFC.ReleaseCom()
                                 xWSH.SetDefaultPrinter(lDefaultPrinter)
+                                Cursor = Cursors.Default
                                 Exit Sub
                             End If
 
@@ -187,6 +189,7 @@ Partial Public Class GFALL_DTL
                                    MsgBoxStyle.OkOnly)
                                 PDFC.ReleaseCom()
                                 xWSH.SetDefaultPrinter(lDefaultPrinter)
+                                Cursor = Cursors.Default
                                 Exit Sub
 
                             End If
@@ -201,15 +204,22 @@ Partial Public Class GFALL_DTL
                                    MsgBoxStyle.OkOnly)
                                 PDFC.ReleaseCom()
                                 xWSH.SetDefaultPrinter(lDefaultPrinter)
+                                Cursor = Cursors.Default
                                 Exit Sub
                             End If
+                            PDFC.ReleaseCom()
+                            PDFC = Nothing
                         Else
                             PDFfile = xFilePath(gFilePath & xSTORE.STfilename)
                         End If
                     Catch ex As Exception
+                        MsgBox(ex.ToString, MsgBoxStyle.Exclamation, "PDF-Versand")
+                        xWSH.SetDefaultPrinter(lDefaultPrinter)
+                        Cursor = Cursors.Default
+                        If PDFC IsNot Nothing Then PDFC.ReleaseCom()
+                        Exit Sub
                     End Try
-                    ' Runs after both success and a caught exception, so the default printer is
-                    ' restored either way.
+                    ' Runs after a successful conversion, so the default printer is restored.
                     xWSH.SetDefaultPrinter(lDefaultPrinter)
 
                     Dim xSTOR As New GBO.MIVILOR
@@ -255,6 +265,8 @@ Partial Public Class GFALL_DTL
 
                         ' Shows progress while converting in Windows as printer
                         PDFC.cOption("UseAutosave") = 1 ' = True
+                        xp = xSTORE.STfilename.LastIndexOf(".") + 1
+                        xlen = xSTORE.STfilename.Substring(xp).Length
                         PDFC.cOption("AutosaveFilename") = xSTORE.STfilename.Substring(xSTORE.STfilename.LastIndexOf("\") + 1, CInt(xSTORE.STfilename.Length - xSTORE.STfilename.LastIndexOf("\") - xlen - 1))
                         PDFC.cOption("UseAutosaveDirectory") = 1 ' = True
                         PDFC.cOption("AutosaveDirectory") = gUserApplPath & "\temp"
@@ -283,6 +295,7 @@ Partial Public Class GFALL_DTL
                             '
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(PDFC)
                             PDFdone = True
+                            PDFC = Nothing
                             GC.Collect()
                             xWSH.SetDefaultPrinter(lDefaultPrinter)
                             Cursor = Cursors.Default
@@ -551,6 +564,7 @@ ex:         '///////////////////////////////////////////////////////////////
                     ' the object is destroyed.
                     '
                     System.Runtime.InteropServices.Marshal.ReleaseComObject(PDFC)
+                    PDFC = Nothing
                     GC.Collect()
                 Catch ex As Exception
                 End Try
