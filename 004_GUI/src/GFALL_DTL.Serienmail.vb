@@ -20,9 +20,9 @@ Partial Public Class GFALL_DTL : Inherits System.Windows.Forms.UserControl
         nFile = xFilePath(nFile)
 
 
-        ' EndsWith is case-sensitive, so ".DOC" or ".MSG" files are not converted, yet the
-        ' function still returns True.
-        If nFile.EndsWith(".doc") Or nFile.EndsWith(".docx") Then
+        ' The extension is compared without regard to case, so ".DOC" or ".MSG" files are
+        ' converted as well.
+        If nFile.EndsWith(".doc", StringComparison.OrdinalIgnoreCase) Or nFile.EndsWith(".docx", StringComparison.OrdinalIgnoreCase) Then
 
 
             Try
@@ -46,25 +46,31 @@ Partial Public Class GFALL_DTL : Inherits System.Windows.Forms.UserControl
             End Try
             Thread.Sleep(250)
 
-            WordDoc = WordApp.Documents.Open(nFile)
-            WordApp.ActivePrinter = PDFprinter
-            ' Range 0 prints the whole document to the printer set just above.
-            WordDoc.PrintOut(, , 0)
-            WordDoc.Close(False)
             WordDoc = Nothing
-            WordApp.Quit()
-            WordApp = Nothing
+            Try
+                WordDoc = WordApp.Documents.Open(nFile)
+                WordApp.ActivePrinter = PDFprinter
+                ' Range 0 prints the whole document to the printer set just above.
+                WordDoc.PrintOut(, , 0)
+            Finally
+                If WordDoc IsNot Nothing Then WordDoc.Close(False)
+                WordDoc = Nothing
+                WordApp.Quit()
+                WordApp = Nothing
+            End Try
 
 
         End If
 
-        If nFile.EndsWith(".msg") Then
+        If nFile.EndsWith(".msg", StringComparison.OrdinalIgnoreCase) Then
 
             Try
                 ' Only attaches to an already running Outlook; no instance is started here.
                 OL = GetObject(, "Outlook.Application")
             Catch ex As Exception
-
+                MsgBox("Outlook kann nicht verbunden werden", MsgBoxStyle.Critical, "PDF-Konvertierung")
+                Doc2Pdf = False
+                Exit Function
             End Try
 
             Dim MAPI As Object = OL.GetNamespace("MAPI")
@@ -169,7 +175,7 @@ Retry_Outlook:
             For rR = 1 To VTL.Rows.Count
                 ' The regex is a second, separate check, so an address accepted in the first pass
                 ' can still be skipped here.
-                If Not Regex.IsMatch(VTL.Rows(rR - 1)("eMail"), regExPattern) Then
+                If Not Regex.IsMatch(Convert.ToString(VTL.Rows(rR - 1)("eMail")), regExPattern) Then
                     bad = bad + 1
                     FehlerListe = FehlerListe & "-  " & VTL.Rows(rR - 1)("Suchbegriff") & " (" & VTL.Rows(rR - 1)("eMail") & ")     " & vbCrLf
                 Else
@@ -218,7 +224,7 @@ Retry_Outlook:
 
             APPRed = Nothing
             newR = Nothing
-            If MailOk > 1 Then
+            If MailOk >= 1 Then
                 MsgBox(MailOk & " Emails wurden versendet.", MsgBoxStyle.Information, "Mailversand Ergebnis")
             End If
         Catch ex As Exception
