@@ -143,6 +143,7 @@ Partial Public Class GFALL_DTL
         nFORM.Width = 384
         nFORM.Text = "   Codetabelle verwalten - " & nCode
         nFORM.ShowDialog()
+        nFORM.Dispose()
         ' The code table is refreshed before it is reloaded below, so edits from the dialog show
         ' up in the list.
         A_BO.RefreshCodetabelle(nCode)
