@@ -336,6 +336,7 @@ L2:
             If mG.Update_GFALL(mG) Then
                 xClose = False
                 GFALL_durchführen(TxtGFgfnummer.Value)
+                If Not gOK Then Exit Sub
 
                 ' The deletion block after this If runs only when gEXIT is True after
                 ' GFALL_durchführen. Otherwise the panel closes with "ok" and the lead is kept.
