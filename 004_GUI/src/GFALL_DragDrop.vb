@@ -100,6 +100,10 @@ Public Class GFALL_DragDrop
                 For i = 0 To Files.Length - 1
 
                     Dim sTmpName As String = Path.GetFileName(Files(i))
+                    If i > 0 Then
+                        Directory.CreateDirectory(VELLENIA.syKonstanten.gUserApplPath & "\temp\" & i)
+                        sTmpName = i & "\" & sTmpName
+                    End If
 
                     ' Outlook supplies names and contents but no paths, so each item is first
                     ' written to the user's temp folder. File.Create overwrites an earlier file of
@@ -166,7 +170,7 @@ Public Class GFALL_DragDrop
 
             ' For other files msg stays an empty reader, so msg.Verteiler.Count is still safe to
             ' read further down.
-            If nFiles(0).EndsWith(".msg") Then
+            If nFiles(0).ToLower.EndsWith(".msg") Then
                 msg = New OutlookMSGreader(nFiles(0))
                 ' An IOflag of "Empty" means the message could not be read, and the file is then
                 ' treated as an ordinary document.
@@ -357,7 +361,7 @@ Public Class GFALL_DragDrop
                 Mivilor.STrevision = 0
                 Mivilor.STdatum = Now
                 Mivilor.STfilesize = 0
-                Mivilor.STfilename = VELLENIA.syFunktionen.CreateFileName(0, GFALL.GFgfnummer, lstoreid, "GF", Mivilor.STtitel) & fifresh.Extension
+                Mivilor.STfilename = VELLENIA.syFunktionen.CreateFileName(0, GFALL.GFgfnummer, Mivilor.STstoreid, "GF", Mivilor.STtitel) & fifresh.Extension
                 Mivilor.STfiletype = fifresh.Extension.Substring(1, Len(fifresh.Extension) - 1)
                 FileCopy(nFiles(lcx), VELLENIA.syKonstanten.gFilePath & Mivilor.STfilename)
 
