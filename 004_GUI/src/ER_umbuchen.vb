@@ -267,14 +267,14 @@ L0:
     End Sub
 
     ''' <summary>
-    ''' Clearing the group clears the trade; otherwise trades are reloaded for project, group and
-    ''' the lot if one is chosen.
+    ''' Clearing the group clears the trade; otherwise, once a project number is entered, trades are
+    ''' reloaded for project, group and the lot if one is chosen.
     ''' </summary>
     Private Sub xxxERgewgruppe_AfterExitEditMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles xxxERgewgruppe.AfterExitEditMode
 
         If xxxERgewgruppe.SelectedItem Is Nothing Then
             xxxERgewerknr.SelectedItem = Nothing
-        Else
+        ElseIf Len(xxxERprojektnr.Text) > 0 Then
             If xxxERbaulos.SelectedItem Is Nothing Then
                 xxxERgewerknr.DataSource = A_BO.LadeGewerke(CLng(xxxERprojektnr.Text), Nothing, xxxERgewgruppe.SelectedItem.DataValue)
             Else
@@ -286,7 +286,7 @@ L0:
 
     ''' <summary>
     ''' The trade list is rebuilt before each drop-down so it matches the current project, lot and
-    ''' group; with either of the first two missing, it is left as it is.
+    ''' group; with either of the first two missing, it is left as it is and does not open.
     ''' </summary>
     Private Sub xxxERgewerknr_BeforeDropDown(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles xxxERgewerknr.BeforeDropDown
 
@@ -302,6 +302,7 @@ L0:
         If Len(sMsg) > 0 Then
             sMsg = "Folgende Fehler sind aufgetreten:" & vbNewLine & vbNewLine & sMsg
             MsgBox(sMsg, , Me.ParentForm.Text)
+            e.Cancel = True
             Exit Sub
         Else
             If xxxERbaulos.SelectedItem Is Nothing Then
