@@ -87,7 +87,8 @@ Partial Public Class Er_DTL
                     For i As Long = 1 To recEAP.Count_EINBEHALTE_POS
                         Dim recItem As New EINBEHALTE_POS
                         recItem = recEAP.Get_EINBEHALTE_POS(i)
-                        If (txtERrechnungsart.SelectedItem.DataValue = "ER" Or txtERrechnungsart.SelectedItem.DataValue = "RR" Or txtERrechnungsart.SelectedItem.DataValue = "GS" Or txtERrechnungsart.SelectedItem.DataValue = "SR") And (recItem.EAPbezugsgroesse = "2" Or recItem.EAPbezugsgroesse = "4") Then
+                        If (txtERrechnungsart.SelectedItem.DataValue = "TR" And (recItem.EAPbezugsgroesse = "1" Or recItem.EAPbezugsgroesse >= "3")) Or
+                           ((txtERrechnungsart.SelectedItem.DataValue = "ER" Or txtERrechnungsart.SelectedItem.DataValue = "RR" Or txtERrechnungsart.SelectedItem.DataValue = "GS" Or txtERrechnungsart.SelectedItem.DataValue = "SR") And (recItem.EAPbezugsgroesse = "2" Or recItem.EAPbezugsgroesse = "4")) Then
                             rec.EREwvnr = txtERwvnr.Value
                             rec.EREposnr = txtERposnr.Value
                             rec.EREeavorlagenr = txtEReavorlagennr.Value
