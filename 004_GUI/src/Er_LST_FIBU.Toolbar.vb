@@ -48,9 +48,9 @@ Partial Public Class Er_LST_FIBU
                     If SaveFileDialog1.FileName = Nothing Then
                         Exit Sub
                     End If
-                    ' EndsWith is case-sensitive, so a name ending in ".XLSX" gets a second
-                    ' extension. Trim is only applied when the extension is appended.
-                    If SaveFileDialog1.FileName.EndsWith(".xlsx") = False Then
+                    ' EndsWith ignores case here, so a name ending in ".XLSX" is kept as chosen.
+                    ' Trim is only applied when the extension is appended.
+                    If SaveFileDialog1.FileName.EndsWith(".xlsx", System.StringComparison.OrdinalIgnoreCase) = False Then
                         SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
                     End If
                     UltraGridExcelExporter1.Export(Me.UltraGrid1, SaveFileDialog1.FileName, WorkbookFormat.Excel2007)
