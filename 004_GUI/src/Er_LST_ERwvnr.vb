@@ -329,7 +329,7 @@ Public Class Er_LST_ERwvnr
                     If SaveFileDialog1.FileName = vbNullString Then
                         Exit Sub
                     Else
-                        If SaveFileDialog1.FileName.EndsWith(".xlsx") = False Then
+                        If SaveFileDialog1.FileName.EndsWith(".xlsx", System.StringComparison.OrdinalIgnoreCase) = False Then
                             SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
                         End If
 
