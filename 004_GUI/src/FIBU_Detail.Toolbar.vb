@@ -102,7 +102,7 @@ Partial Public Class FIBU_Detail
                     If SaveFileDialog1.FileName = vbNullString Then Exit Sub
                     ' The exporter writes the Excel 2007 format, so the name is given the matching
                     ' .xlsx ending when it lacks it.
-                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx") Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
+                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx", System.StringComparison.OrdinalIgnoreCase) Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
 
                     UltraGridExcelExporter1.Export(UltraGrid1, SaveFileDialog1.FileName, WorkbookFormat.Excel2007)
 
