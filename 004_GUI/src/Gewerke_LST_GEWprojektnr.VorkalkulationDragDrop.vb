@@ -80,9 +80,9 @@ Partial Public Class Gewerke_LST_GEWprojektnr
                 content.Read(fileBytes, 0, CType(content.Length, Integer))
 
                 ' FileMode.Create overwrites an earlier temp file with the same name.
-                Dim targetStream As FileStream = New FileStream(path, FileMode.Create)
-                targetStream.Write(fileBytes, 0, fileBytes.Length)
-                targetStream.Close()
+                Using targetStream As FileStream = New FileStream(path, FileMode.Create)
+                    targetStream.Write(fileBytes, 0, fileBytes.Length)
+                End Using
 
                 'wenn eine temp. Datei existiert
                 Dim fInfo As FileInfo = New FileInfo(path)
@@ -123,10 +123,10 @@ Partial Public Class Gewerke_LST_GEWprojektnr
                     If A_BO.Datei_laden(lGEWprojektnr, "PJ", lID, "", lDRZ, nFile) Then
                         rPJ.PJvorkalk = lID
                         rPJ.Update_PROJEKT_vorkalk(rPJ)
+                        Exit Do
                     End If
-                    ' Returns True further down even when Datei_laden fails. In that case
-                    ' PJvorkalk stays 0.
-                    Exit Do
+                    ' A failed load returns False, so PJvorkalk stays 0 and the temp file is kept.
+                    Return False
                 Else
                     'Frage, wenn es bereits ein Dokument gibt
                     VELLENIA.syKonstanten.rC = MessageBox.Show("Bestehendes Dokument löschen ?", "Vorkalkulation bearbeiten", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
