@@ -460,9 +460,9 @@ Partial Public Class WVERTRAG_BG_DTL
                 fContent.Position = 0
                 fContent.Read(array, 0, CInt(fContent.Length))
                 ' Use FileStream object to write file to disk
-                Dim fs As New System.IO.FileStream(FileNameFullPath, System.IO.FileMode.Create)
-                fs.Write(array, 0, array.Length)
-                fs.Close()
+                Using fs As New System.IO.FileStream(FileNameFullPath, System.IO.FileMode.Create)
+                    fs.Write(array, 0, array.Length)
+                End Using
 
                 ' nachsehen ob die Datei erstellt wurde
                 Dim fi As System.IO.FileInfo = New System.IO.FileInfo(FileNameFullPath)
@@ -522,6 +522,8 @@ Partial Public Class WVERTRAG_BG_DTL
 
                         txtWVBstoreid.Value = lErg
                         cmdExit.Enabled = False
+                    Else
+                        Return False
                     End If
 
                 Else
@@ -565,8 +567,7 @@ Partial Public Class WVERTRAG_BG_DTL
                 End If
                 Exit Do
             Loop
-            ' True only means the loop ended without cancellation. A failed Datei_laden also
-            ' returns True.
+            ' True means the dropped file was stored; a failed Datei_laden returns False above.
             Return True
 
         Catch ex As Exception
