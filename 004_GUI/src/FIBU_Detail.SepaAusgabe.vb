@@ -440,6 +440,7 @@ NextRecord:
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             Try : resultDocument.Dispose() : Catch : End Try
+            Try : X1.Dispose() : Catch : End Try
             MsgBox("Fehler aufgetreten" & vbNewLine & ex.ToString, MsgBoxStyle.Critical, "Drucken")
             Return False
         End Try
