@@ -357,6 +357,7 @@ Partial Public Class Er_LST_ERdatum
             End If
 
             'Unternehmer wählen. 10.07.2019
+            If txtLIEF.Value <> Nothing Then UltraGrid1.DisplayLayout.Bands(0).ColumnFilters("Unternehmer").ClearFilterConditions()
             If txtLIEF.Value <> Nothing Then UltraGrid1.DisplayLayout.Bands(0).ColumnFilters("Unternehmer").FilterConditions.Add(Infragistics.Win.UltraWinGrid.FilterComparisionOperator.Contains, txtLIEF.Value)
 
             ' This only ever checks the box to match an existing paid-date filter. It never
