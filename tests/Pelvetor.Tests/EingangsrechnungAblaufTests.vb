@@ -32,6 +32,8 @@ Public Class EingangsrechnungAblaufTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Sql("DELETE FROM MIVILOR WHERE STstoreid IN (SELECT ERstoreid FROM ER WHERE ERprojektnr = ?)", PJ)
+        Sql("DELETE FROM ER_EINBEHALTE WHERE EREwvnr = 0 AND EREposnr = ?", PJ)
+        Sql("DELETE FROM EINBEHALTE_POS WHERE EAPeavorlagenr = ?", "V" & PJ)
         Sql("DELETE FROM GFALL_AKT WHERE GFAgfnummer IN (SELECT GFgfnummer FROM GFALL WHERE GFprojektnr = ?)", PJ)
         Sql("DELETE FROM GFALL WHERE GFprojektnr = ?", PJ)
         Sql("DELETE FROM GFALL_VORLAGE WHERE GVLprojektnr = ?", PJ)
@@ -151,6 +153,96 @@ Public Class EingangsrechnungAblaufTests
         Assert.Contains("<IBAN>AT483200000012345864</IBAN>", sepa)
         Assert.Contains(">1150.00</InstdAmt>", sepa)
         Assert.Equal("1", New GBO.ER().Read_ER(0, PJ).ERebStatus)
+    End Sub
+
+    <Fact>
+    Public Sub ElectronicBanking_Ausgabe_ZweiRechnungenAnDenselbenEmpfänger_DateiZähltBeideÜberweisungen()
+        ' zwei freigegebene Rechnungen desselben Unternehmers, bezahlt vom selben Projektkonto
+        Sql("UPDATE PROJEKT SET PJbankbic = 'BKAUATWW', PJbankiban = 'AT611904300234573201' WHERE PJprojektnr = ?", PJ)
+        Sql("INSERT INTO ADRESSE (ADadnr, ADsube, ADbankbic, ADbankiban) VALUES (?, 'Installateur Lechner', 'RZOOAT2L', 'AT483200000012345864')", PJ)
+        Dim rER2 As New GBO.ER With {.ERwvnr = 0, .ERposnr = PJ + 1, .ERprojektnr = PJ, .ERrechnungsart = "ER", .ERerechnungsnr = "R-4712",
+                                     .ERdatum = Today, .ERbrutto = 600D, .ERfbUser2 = "pelvetor", .ERfbUser = "pelvetor"}
+        Assert.True(rER2.Insert_ER(rER2))
+        Sql("UPDATE ER SET ERadnr = ?, ERstoreid = 1, ERzahlbetrag = 500, ERfaellig = ?, ERdatbezahlt = ? WHERE ERprojektnr = ?", PJ, Today, Today, PJ)
+        For Each posnr As Long In {PJ, PJ + 1}
+            Dim rER As GBO.ER = New GBO.ER().Read_ER(0, posnr)
+            rER.ERfbStatus = "2"
+            Assert.True(rER.Update_ER_FB(rER, False))
+        Next
+        GBO.Programmoptionen.PARELB.x1 = mOrdner
+        Dim mFenster As New List(Of String)
+        Dim gesehen As New HashSet(Of String)
+        Using t As New Timer With {.Interval = 200}, lst As New GUI.Er_LST_ELBA, frm As New Form
+            AddHandler t.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms
+                                       If f.Modal AndAlso Maske.Wieder(f, gesehen, mFenster) Then Exit For
+                                       If f.Modal Then
+                                           mFenster.Add(f.Text)
+                                           If f.AcceptButton IsNot Nothing Then f.BeginInvoke(New MethodInvoker(AddressOf f.AcceptButton.PerformClick)) Else f.Close()
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+            frm.Controls.Add(lst)
+            frm.Show()
+            lst.Er_LST_ELBA_show(PJ, "O", Nothing, Today.AddDays(14))
+            t.Start()
+            Dim m = CType(Feld(lst, "Toolbar"), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
+            m.GetType().GetMethod("RaiseToolClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(m, {m.Tools("Ausgabe")})
+            t.Stop()
+        End Using
+        Dim datei As String = Directory.GetFiles(mOrdner, "sepa_BKAUATWW_*.xml").Concat(Directory.GetFiles(Path.GetTempPath(), "*sepa_BKAUATWW_*.xml")).Single()
+        Dim sepa As String = File.ReadAllText(datei)
+        File.Delete(datei)
+        ' die Kopfzeile zählt jede geschriebene Überweisung
+        Assert.Equal(2, sepa.Split({"<CdtTrfTxInf>"}, StringSplitOptions.None).Length - 1)
+        Assert.Contains("<NbOfTxs>2</NbOfTxs>", sepa)
+    End Sub
+
+    <Fact>
+    Public Sub Einbehalte_AktualisierenBeiTeilrechnungOhneWerkvertrag_ÜbernimmtDieVorlage()
+        ' Teilrechnung ohne Werkvertrag; ihre Vorlage hat einen Einbehalt für Teilrechnungen und einen für alle Rechnungen
+        Sql("UPDATE ER SET ERrechnungsart = 'TR', EReavorlagennr = ? WHERE ERprojektnr = ?", "V" & PJ, PJ)
+        Sql("INSERT INTO EINBEHALTE_POS (EAPeavorlagenr, EAPeanr, EAPabzugsart, EAPbezeichnung, EAPbezugsgroesse, EAPberbastr, EAPprozent) VALUES (?, 1, 'H', 'Haftrücklass', '1', '1', 5)", "V" & PJ)
+        Sql("INSERT INTO EINBEHALTE_POS (EAPeavorlagenr, EAPeanr, EAPabzugsart, EAPbezeichnung, EAPbezugsgroesse, EAPberbastr, EAPprozent) VALUES (?, 2, 'S', 'Skonto', '4', '3', 3)", "V" & PJ)
+        Dim mMeldungen As List(Of String)
+        Using lst As New GUI.Er_einbehalte_LST_EREwvnr, frm = Maske.Fenster(lst)
+            lst.Er_einbehalte_LST_EREwvnr_show(0, PJ, "2")
+            Dim m = CType(Feld(lst, "Toolbar"), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
+            mMeldungen = Maske.Meldungen(Sub() m.GetType().GetMethod("RaiseToolClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(m, {m.Tools("Aktualisieren")}))
+        End Using
+        Assert.Single(mMeldungen)
+        Assert.StartsWith("Einbehalte/Abzüge", mMeldungen(0))
+        Assert.Equal(2L, CLng(Maske.Wert("SELECT COUNT(*) FROM ER_EINBEHALTE WHERE EREwvnr = 0 AND EREposnr = ?", PJ)))
+    End Sub
+
+    <Fact>
+    Public Sub Freigabe_WordBelegMitGroßerEndungImPdfModus_BelegBleibtAlsPdfErhalten()
+        ' geprüft, mit einem Freigabebeleg, dessen Endung groß geschrieben ist; freigegeben wird als PDF
+        File.WriteAllText(gFilePath & "ZF996201.DOCX", "Freigabe [[FreigabeF]]")
+        Sql("INSERT INTO MIVILOR (STstoreid, STtitel, STfilename, STfiletype) VALUES (?, 'Freigabe', 'ZF996201.DOCX', 'DOCX')", PJ)
+        Sql("UPDATE ER SET ERstoreid = ?, ERgfnummer = 1, ERfbStatus = '1' WHERE ERprojektnr = ?", PJ, PJ)
+        Dim alt As String = GBO.Programmoptionen.PARKM3.x4
+        GBO.Programmoptionen.PARKM3.x4 = "F"
+        Dim mMeldungen As New List(Of String)
+        Try
+            Using t As New Meldungen(mMeldungen), lst As New GUI.Er_LST_FIBU, frm As New Form
+                frm.Controls.Add(lst)
+                frm.Show()
+                lst.Er_LST_FIBU_show(PJ, "pelvetor", "F")
+                Dim grid = CType(Feld(lst, "UltraGrid1"), Infragistics.Win.UltraWinGrid.UltraGrid)
+                Assert.Equal(1, grid.Rows.Count)
+                grid.Rows(0).Cells("Auswahl").Value = True
+                Dim m = CType(Feld(lst, "Toolbar"), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
+                m.GetType().GetMethod("RaiseToolClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(m, {m.Tools("Kontrolliert-OK")})
+            End Using
+        Finally
+            GBO.Programmoptionen.PARKM3.x4 = alt
+        End Try
+        Assert.Equal({"Rechnungen freigeben"}, mMeldungen)
+        Dim rST As GBO.MIVILOR = New GBO.MIVILOR().Read_MIVILOR(PJ)
+        Assert.Equal("ZF996201.pdf", rST.STfilename)
+        Assert.True(File.Exists(gFilePath & rST.STfilename))
     End Sub
 
     <Fact>
