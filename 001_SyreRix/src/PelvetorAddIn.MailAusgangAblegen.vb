@@ -655,9 +655,9 @@ NormalMail:
         'Mail was not original from Pelvetor, some custom could be necessary
         Trace.WriteLine("Manuell? nur Pelvetor-Kontakte = " & CHKPelvetorContactsOnly)
         ' With CHKPelvetorContactsOnly off, every unlinked mail goes straight to the question.
-        ' MailOutEmpfaenger then stays False, so the sender branch is taken when the rows are
-        ' written.
+        ' MailOutEmpfaenger is then set, so the recipients are written as the rows.
         If Not CHKPelvetorContactsOnly Then
+            MailOutEmpfaenger = True
             GoTo CHK_VTL_OK
         End If
 
@@ -963,10 +963,15 @@ TRY2:
 
                             If Not ivt.Insert_GFALL_VTL_nocheck(ivt) Then
                                 PrintLog("MailOut", "-Error bei Insert_GFALL_VTL (insert weitere)")
+                                Geschäftsfall_löschen(io.GFgfnummer, 0)
                                 GoTo weiter
                             End If
 
                             Kopieverteiler_schreiben(ivt)
+                        End If
+
+                        If iEmp = 1 Then
+                            sSubj = ivt.GFVsort
                         End If
                     Next
                 End If
