@@ -186,9 +186,11 @@ Partial Public NotInheritable Class PelvetorAddIn
                 PrintLog("MailIn", "Name   : " & xGFALL_VTL.GFVsort)
 
                 ' The first distribution row is always the address chosen in the dialog. If this
-                ' insert fails, the code exits without deleting the case.
+                ' insert fails, the case is deleted.
                 If Not xGFALL_VTL.Insert_GFALL_VTL_nocheck(xGFALL_VTL) Then
                     PrintLog("MailIn", "-Error bei Insert_GFALL_VTL (insert 1.Record)")
+                    A_BO.Geschäftsfall_löschen(xGFALL.GFgfnummer, 0)
+                    bRC = True
                     GoTo Pelvetor_store_exit
                 End If
 
@@ -204,7 +206,8 @@ Partial Public NotInheritable Class PelvetorAddIn
 
             Try
                 ' Recipients are added as extra rows only when there are two or more. A
-                ' single-recipient mail gets only the chosen address.
+                ' single-recipient mail gets only the chosen address. For outgoing mail a recipient
+                ' whose address is the chosen one is skipped, since it is already written.
                 If emailMail.Recipients.Count > 1 Then
                     PrintLog("MailIn", "Anzahl Empfänger = " & CStr(emailMail.Recipients.Count))
                     For nRecvPrint As Integer = 1 To emailMail.Recipients.Count
@@ -254,7 +257,7 @@ Partial Public NotInheritable Class PelvetorAddIn
 
                         ' Recipients with no matching address get no row and are skipped without a
                         ' message.
-                        If xGFALL_VTL.GFVadnr <> 0 Then
+                        If xGFALL_VTL.GFVadnr <> 0 And Not (CHKmailOut And xGFALL_VTL.GFVadnr = mailChoice.ErgADadnr) Then
                             xGFALL_VTL.GFVsort = ADRESSE.GetF_ADsube(xGFALL_VTL.GFVadnr, False)
                             xGFALL_VTL.GFVzuskennz = "P"
                             xGFALL_VTL.GFVkopie = 0
@@ -262,6 +265,8 @@ Partial Public NotInheritable Class PelvetorAddIn
 
                             If Not xGFALL_VTL.Insert_GFALL_VTL_nocheck(xGFALL_VTL) Then
                                 PrintLog("MailIn", "-Error bei Insert_GFALL_VTL (insert weitere)")
+                                A_BO.Geschäftsfall_löschen(xGFALL.GFgfnummer, 0)
+                                bRC = True
                                 GoTo Pelvetor_store_exit
                             End If
 
