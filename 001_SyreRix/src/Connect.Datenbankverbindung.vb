@@ -56,6 +56,7 @@ Partial Public Class Connect
             If billinginf.Length <> 2 Then
                 Exit Sub
             End If
+            If Not IsNumeric(billinginf(0)) OrElse Not IsNumeric(billinginf(1)) Then Exit Sub
             billinginfL = CLng(billinginf(0))
             billinginfA = CLng(billinginf(1))
 
@@ -108,6 +109,7 @@ ExitSub:
             If billinginfT.Length <> 2 Then
                 Exit Sub
             End If
+            If Not IsNumeric(billinginfT(0)) OrElse Not IsNumeric(billinginfT(1)) Then Exit Sub
             billinginfTL = CLng(billinginfT(0))
             billinginfTA = CLng(billinginfT(1))
 
