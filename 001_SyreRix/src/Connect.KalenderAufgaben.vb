@@ -279,8 +279,13 @@ Exit_Sub:
         If sep Is Nothing Then Exit Sub
         If sep.Length <> 2 Then Exit Sub
 
-        tgid = sep(0)
-        wvid = sep(1)
+        Try
+            tgid = sep(0)
+            wvid = sep(1)
+        Catch ex As Exception
+            System.Diagnostics.Trace.WriteLine(ex.ToString)
+            Exit Sub
+        End Try
         If wvid = 0 Then Exit Sub
 
         PrintLog("-------", "--------------------------------------------------------")
