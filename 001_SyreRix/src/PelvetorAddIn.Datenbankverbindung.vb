@@ -88,6 +88,7 @@ Erledigung_Termin:
             If aParam Is Nothing Then Exit Sub
             If aParam.Length <> 2 Then Exit Sub
 
+            If Not IsNumeric(aParam(0)) OrElse Not IsNumeric(aParam(1)) Then Exit Sub
             lPelvetorFirma = aParam(0)
             lPelvetorWVID = aParam(1)
             If lPelvetorWVID = 0 Then Exit Sub
