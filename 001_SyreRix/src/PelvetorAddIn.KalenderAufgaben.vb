@@ -267,8 +267,14 @@ EndOfChange:
         ' Tasks use the same two-field form, with the follow-up number in place of the case
         ' number.
         If PelvetorRef.Length <> 2 Then Exit Sub 'nicht aus Pelvetor
-        Dim Mdb As Long = PelvetorRef(0)
-        Dim Wnr As Long = PelvetorRef(1)
+        Dim Mdb As Long, Wnr As Long
+        Try
+            Mdb = PelvetorRef(0)
+            Wnr = PelvetorRef(1)
+        Catch ex As Exception
+            Trace.WriteLine(ex.ToString)
+            Exit Sub 'nicht aus Pelvetor
+        End Try
         If Wnr = 0 Then Exit Sub 'nur geänderte bearbeiten
 
         'START - TaskItem
