@@ -268,6 +268,10 @@ ExitSubT:
 
             Dim FIR As New FIRMA
             FIR = FIR.Read_FIRMA(gFirma)
+            If FIR Is Nothing Then
+                PrintLog("MailOut", "* Firma " & gFirma & " nicht gefunden.")
+                Return False
+            End If
             gDokPath = FIR.FIRdir_dokvl
             gFilePath = FIR.FIRdir_dokabl
 
