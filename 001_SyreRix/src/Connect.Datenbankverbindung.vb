@@ -332,6 +332,7 @@ ExitSubT:
         End Try
 
         Dim regKeyP As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Pelvetor\OutlookAddIn", False)
+        If regKeyP IsNot Nothing Then regKeyP.Close()
 
         If PathDB = "" Then
             MsgBox("FEHLER: Pelvetor-Programmverzeichnis nicht festgelegt." & vbCrLf & "AddIn wurde deaktiviert.", MsgBoxStyle.Exclamation, "SwitchPelvetorDB")
@@ -368,7 +369,7 @@ ExitSubT:
         If gWinUser = "" Then gWinUser = System.Environment.UserName
         Dim regKeyU As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Pelvetor", True)
         If regKeyU Is Nothing Then
-            Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Pelvetor")
+            Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Pelvetor").Close()
             regKeyU = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Pelvetor", True)
             regKeyU.SetValue("LastUser", gWinUser)
         End If
@@ -379,6 +380,7 @@ ExitSubT:
             gWinUser = sStr
         Catch ex As Exception
         End Try
+        If regKeyU IsNot Nothing Then regKeyU.Close()
 
         ' gFirma must be set before Read_FIRMA, because the record of this firm supplies the
         ' document paths and the database location.
