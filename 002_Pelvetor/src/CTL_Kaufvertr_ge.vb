@@ -106,6 +106,7 @@ Public Class CTL_Kaufverträge
         If Not Tabdata Or LastProjektnr <> mProjektnr Then
             Kvertrag_LST_KVKvertragsnr1.Kvertrag_LST_KVKvertragsnr_show(mProjektnr)
             Kvertrag_LST_KVKvertragsnr1.InitLayout()
+            xVertragsnr = 0
             Ar_LST_ARKvertragsnr1.Ar_LST_ARKvertragsnr_show(0, "K")
             Zahlung_LST_ZLGvertragsnr1.Zahlung_LST_ZLGvertragsnr_show(0)
             Gfall_vtl_LST_GFVadnr7.Gfall_vtl_LST_GFVadnr_show("H", 0, 0, #1/1/1900#, "", "", 0)
