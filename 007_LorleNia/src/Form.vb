@@ -20,11 +20,14 @@ Public Class Form
             Dim dbc As VELLENIA.dbConnectionM = New VELLENIA.dbConnectionM
             dbc.Connect(VELLENIA.syKonstanten.gDBM, 1)
 
-            ' Returning here skips loading the companies, so the combo and list stay empty.
-            If gCnnM.State <> ConnectionState.Open Then
-                MessageBox.Show("Datenbank »PelvetorMain.mdb« konnte nicht geöffnet werden" & vbCrLf & vbCrLf & "ConnectionString:" & gCnnM.ConnectionString, "Datenbankfehler", MessageBoxButtons.RetryCancel, MessageBoxIcon.Warning)
-                Exit Sub
-            End If
+            ' Retry connects again; Cancel returns here and skips loading the companies, so the
+            ' combo and list stay empty.
+            Do While gCnnM.State <> ConnectionState.Open
+                If MessageBox.Show("Datenbank »PelvetorMain.mdb« konnte nicht geöffnet werden" & vbCrLf & vbCrLf & "ConnectionString:" & gCnnM.ConnectionString, "Datenbankfehler", MessageBoxButtons.RetryCancel, MessageBoxIcon.Warning) <> DialogResult.Retry Then
+                    Exit Sub
+                End If
+                dbc.Connect(VELLENIA.syKonstanten.gDBM, 1)
+            Loop
         Else
             If Not VELLENIA.syFunktionen.FileExists(gPath & "\PelvetorMain.xml") Then
                 MessageBox.Show("XML-Datei »PelvetorMain.xml« konnte nicht geöffnet werden", "Datenbankfehler", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning)
