@@ -1269,7 +1269,7 @@ Public Class MainTH
                     vbTab & "Server:" & vbTab & mFileinfo_update.LastWriteTime.ToString("G") & vbNewLine & vbNewLine &
                     "Das Programm wird auf den lokalen Rechner übertragen." & vbNewLine &
                     "Dazu muss Outlook beendet werden.",
-                    MsgBoxStyle.Question,
+                    MsgBoxStyle.OkCancel Or MsgBoxStyle.Question,
                     "Programmupdate")
 
                 If syKonstanten.rC = MsgBoxResult.Cancel Then Exit Sub
