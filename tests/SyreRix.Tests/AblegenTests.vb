@@ -36,6 +36,29 @@ Public Class AblegenTests
     End Sub
 
     <Fact>
+    Public Sub Ablegen_GesendeteMailAnZweiEmpfänger_ErsterEmpfängerNurEinmalImVerteiler()
+        Using u As New AddInUmgebung
+            ' Eine gesendete Mail an den Kunden und an eine zweite Adresse
+            Dim m As Ol.MailItem = CType(u.Outlook.CreateItem(Ol.OlItemType.olMailItem), Ol.MailItem)
+            m.Subject = "SyreRixTest Zwei Empfänger"
+            m.Body = "Anbei die Unterlagen."
+            m.Recipients.Add("kunde@syrerix.test")
+            m.Recipients.Add("buero@syrerix.test")
+            m.Save()
+            u.Markieren(m)
+            u.Antworten("AdresseSEL") = Sub(f) AddInUmgebung.Klicken(f, "cmdSelect")
+            u.Antworten("cmdOK") = Sub(f) AddInUmgebung.Klicken(f, "cmdOK")
+
+            u.Ablegen()
+
+            Assert.Equal("", String.Join(vbLf, u.Meldungen))
+            Dim gf As Long = CLng(u.Wert("SELECT GFgfnummer FROM GFALL WHERE GFbezeichnung = ?", "SyreRixTest Zwei Empfänger"))
+            Assert.Equal("eMail Out", u.Wert("SELECT GFvbez FROM GFALL WHERE GFgfnummer = ?", gf))
+            Assert.Equal(1L, Anzahl(u, "SELECT COUNT(*) FROM GFALL_VTL WHERE GFVgfnummer = ? AND GFVadnr = ?", gf, AddInUmgebung.Kunde))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Ablegen_NeuerKontakt_WirdAdresse()
         Using u As New AddInUmgebung
             ' Ein neuer Kontakt im Kontaktordner von Outlook

@@ -44,6 +44,25 @@ Public Class VstoTests
         Assert.Equal(AddInUmgebung.Kunde, CLng(u.Wert("SELECT GFVadnr FROM GFALL_VTL WHERE GFVgfnummer = ?", gf)))
         Assert.Equal(AddInUmgebung.Projekt, CLng(u.Wert("SELECT EMLprojektnr FROM EMLLOG WHERE EMLgfnummer = ?", gf)))
     End Sub
+
+    <Fact>
+    Public Sub Projektordner_GesendeteMailAnZweiEmpfänger_ErsterEmpfängerNurEinmalImVerteiler()
+        ' Eine gesendete Mail an den Kunden und an eine zweite Adresse, in den Projektordner gelegt
+        Dim m As Ol.MailItem = CType(u.Outlook.CreateItem(Ol.OlItemType.olMailItem), Ol.MailItem)
+        m.Subject = "SyreRixTest Zwei Empfänger im Projekt"
+        m.Body = "Anbei die Unterlagen."
+        m.Recipients.Add("kunde@syrerix.test")
+        m.Recipients.Add("buero@syrerix.test")
+        m.Save()
+
+        m.Move(u.Projektordner)
+
+        Const zählen As String = "SELECT COUNT(*) FROM GFALL WHERE GFbezeichnung = ? AND GFprojektnr = ?"
+        Assert.True(u.Warten(Function() CLng(u.Wert(zählen, "SyreRixTest Zwei Empfänger im Projekt", AddInUmgebung.Projekt)) = 1))
+        Assert.Equal("", String.Join(vbLf, u.Meldungen))
+        Dim gf As Long = CLng(u.Wert("SELECT GFgfnummer FROM GFALL WHERE GFbezeichnung = ?", "SyreRixTest Zwei Empfänger im Projekt"))
+        Assert.Equal(1L, CLng(u.Wert("SELECT COUNT(*) FROM GFALL_VTL WHERE GFVgfnummer = ? AND GFVadnr = ?", gf, AddInUmgebung.Kunde)))
+    End Sub
 End Class
 
 Public Class VstoUmgebung
