@@ -210,7 +210,7 @@ Erledigung_Aufgabe:
         ' existing key without the value keeps the fallback above.
         regFirma = Registry.CurrentUser.OpenSubKey("Software\Pelvetor", True)
         If regFirma Is Nothing Then
-            Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Pelvetor")
+            Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Pelvetor").Close()
             regFirma = Registry.CurrentUser.OpenSubKey("Software\Pelvetor", True)
             regFirma.SetValue("LastFirma", "1")
         End If
@@ -220,11 +220,12 @@ Erledigung_Aufgabe:
         Catch ex As Exception
 
         End Try
+        If regFirma IsNot Nothing Then regFirma.Close()
 
         '///User aus Registry lesen oder in Registry schreiben
         regUser = Registry.CurrentUser.OpenSubKey("Software\Pelvetor", True)
         If regUser Is Nothing Then
-            Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Pelvetor")
+            Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Pelvetor").Close()
             regUser = Registry.CurrentUser.OpenSubKey("Software\Pelvetor", True)
             regUser.SetValue("LastUser", syKonstanten.gWinUser)
         End If
@@ -236,6 +237,7 @@ Erledigung_Aufgabe:
         Catch ex As Exception
 
         End Try
+        If regUser IsNot Nothing Then regUser.Close()
 
         Dim myFirma As New GBO.FIRMA
         myFirma = myFirma.Read_FIRMA(syKonstanten.gFirma)
