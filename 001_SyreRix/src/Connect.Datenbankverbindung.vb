@@ -235,7 +235,7 @@ ExitSubT:
             Dim regKeyF As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Pelvetor", True)
             ' A missing Pelvetor key is created with LastFirma = 1.
             If regKeyF Is Nothing Then
-                Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Pelvetor")
+                Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Pelvetor").Close()
                 regKeyF = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Pelvetor", True)
                 regKeyF.SetValue("LastFirma", "1")
             End If
@@ -247,12 +247,13 @@ ExitSubT:
                 gFirma = CLng(sFR)
             Catch ex As Exception
             End Try
+            If regKeyF IsNot Nothing Then regKeyF.Close()
             'LAST FIRM
 
             'LAST USER
             Dim regKeyU As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Pelvetor", True)
             If regKeyU Is Nothing Then
-                Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Pelvetor")
+                Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Pelvetor").Close()
                 regKeyU = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Pelvetor", True)
                 regKeyU.SetValue("LastUser", gWinUser)
             End If
@@ -264,6 +265,7 @@ ExitSubT:
                 gWinUser = sStr
             Catch ex As Exception
             End Try
+            If regKeyU IsNot Nothing Then regKeyU.Close()
             'LAST USER
 
             Dim FIR As New FIRMA
