@@ -460,18 +460,18 @@ Public Class MainTH
             '-----------------------------------------------------------------------
             '   Berechtigung für Wordinterop setzen Office2016
             Try
-                Dim regKey As RegistryKey
                 ' Both keys are written for the current user, for Word 15.0 and 16.0. CreateSubKey
                 ' creates a key even when that Word version is absent.
-                regKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Office\15.0\Word\Options")
-                regKey.SetValue("SQLSecurityCheck", 0)
+                Using regKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Office\15.0\Word\Options")
+                    regKey.SetValue("SQLSecurityCheck", 0)
+                End Using
             Catch
             End Try
 
             Try
-                Dim regKey As RegistryKey
-                regKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Office\16.0\Word\Options")
-                regKey.SetValue("SQLSecurityCheck", 0)
+                Using regKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Office\16.0\Word\Options")
+                    regKey.SetValue("SQLSecurityCheck", 0)
+                End Using
             Catch
             End Try
 
