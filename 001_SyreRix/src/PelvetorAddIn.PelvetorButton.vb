@@ -266,7 +266,11 @@ Ende:
 
         Do While ItemDelete.Count > 0
             xx = ItemDelete.Dequeue()
-            xx.Delete()
+            Try
+                xx.Delete()
+            Catch ex As Exception
+                PrintLog("MailIn", "-Except:Delete - " & ex.ToString)
+            End Try
         Loop
 
         If Move2FolderId <> "" Then
