@@ -146,7 +146,11 @@ Partial Public Class Connect
         ' reached through Selection.Item(i) stay in place while the loop runs.
         While ItemDelete.Count > 0
             Dim objDelete = ItemDelete.Dequeue
-            objDelete.Delete()
+            Try
+                objDelete.Delete()
+            Catch ex As Exception
+                PrintLog("MailIn", "-Except:Delete - " & ex.ToString)
+            End Try
         End While
 
         ' Moves happen only when a target folder ID is set. A failed move is logged and the
