@@ -282,6 +282,14 @@ Partial Public Class Connect
                     mailRW = app2.GetMessageFromMsgFile(myFilename)
                     mailRW.Fields("http://schemas.microsoft.com/mapi/proptag/0x0E1F000B") = True
                     mailRW.Save()
+                    Try
+                        System.Runtime.InteropServices.Marshal.ReleaseComObject(mailRW)
+                    Catch ex1 As Exception
+                    End Try
+                    Try
+                        System.Runtime.InteropServices.Marshal.ReleaseComObject(app2)
+                    Catch ex1 As Exception
+                    End Try
 
                 Catch ex As Exception
                     MsgBox(ex.ToString(),
@@ -962,6 +970,14 @@ Frage4Pelvetor:
             mailR = app.GetMessageFromMsgFile(myFilename)
             mailR.Fields("http://schemas.microsoft.com/mapi/proptag/0x0E1F000B") = True
             mailR.Save()
+            Try
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(mailR)
+            Catch ex1 As Exception
+            End Try
+            Try
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(app)
+            Catch ex1 As Exception
+            End Try
         Catch ex As Exception
             MsgBox(ex.ToString(),
                    MsgBoxStyle.Exclamation,
