@@ -32,6 +32,23 @@ Public Class VstoTests
     End Sub
 
     <Fact>
+    Public Sub Menüband_Ablegen_KontaktMitAnredeFirma_WirdFirmenadresse()
+        Dim kontakte As Ol.MAPIFolder = u.Outlook.GetNamespace("MAPI").GetDefaultFolder(Ol.OlDefaultFolders.olFolderContacts)
+        Dim k As Ol.ContactItem = CType(kontakte.Items.Add(), Ol.ContactItem)
+        k.Title = "Firma"
+        k.LastName = "SyreRixTest Bau GmbH"
+        k.Email1Address = "bau@syrerix.test"
+        k.Save()
+        u.Markieren(k)
+        u.Antworten("cmdOK") = Sub(f) AddInUmgebung.Klicken(f, "cmdOK")
+
+        u.Ablegen()
+
+        Assert.Equal("", String.Join(vbLf, u.Meldungen))
+        Assert.Equal("F", u.Wert("SELECT ADadtype FROM ADRESSE WHERE ADznf1 = ?", "SyreRixTest Bau GmbH"))
+    End Sub
+
+    <Fact>
     Public Sub Projektordner_HineingelegteMail_WirdGeschäftsfallDesProjekts()
         Dim m As Ol.MailItem = u.Eingang("kunde@syrerix.test", "SyreRixTest Mail zum Projekt")
 
