@@ -559,7 +559,7 @@ FGD_ALT:
                     eiz = lDTOeinheitennr
                     Dim lastoreid As Long = GBO.A_BO.GetNewRecordID("ST")
                     Dim shortname As String = Mid(xFilename, xFilename.LastIndexOf("\") + 2)
-                    shortname = Mid(shortname, 1, shortname.LastIndexOf("."))
+                    If shortname.LastIndexOf(".") >= 0 Then shortname = Mid(shortname, 1, shortname.LastIndexOf("."))
                     Dim lmivilor As New Mivilor_DTL_show("TO", prj, prj, eiz, shortname, lastoreid, "", 0, xFilename, 0)
                     If VELLENIA.syKonstanten.gCmdRC = "ok" Then
                         Dok_top_LST_DTOprojektnr_show(lDTOprojektnr, lDTOeinheitennr)
