@@ -356,13 +356,15 @@ Err_:
 
     Private Sub TxtWVEabzugsart_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtWVEabzugsart.ValueChanged
 
-        ' Days, amount and percentage width are reset first, so switching types does not keep
+        ' Days, amount, percentage and its width are reset first, so switching types does not keep
         ' fields left over from the previous type.
         lblWVEtage.Visible = False
         txtWVEtage.Visible = False
         txtWVEtageTR.Visible = False
         LblWVEbetrag.Visible = True
         TxtWVEbetrag.Visible = True
+        LblWVEprozent.Visible = True
+        TxtWVEprozent.Visible = True
         TxtWVEprozent.Size = New System.Drawing.Size(43, 20)
         TxtWVEprozent.MaskInput = "-nn.nn"
 
