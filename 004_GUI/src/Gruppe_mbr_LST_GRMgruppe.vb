@@ -324,6 +324,10 @@ L0:
         ' Phone tools built in BeforeToolDropdown have keys starting with "T:" and match no Case
         ' above. Their Tag holds the number to dial.
         If e.Tool.Key.StartsWith("T:") Then
+            If UltraGrid1.ActiveRow Is Nothing Then
+                MsgBox("Kein Datensatz ausgewählt", MsgBoxStyle.Critical, "Fehler in ToolBar")
+                Exit Sub
+            End If
             Dim lMR As New GBO.GRUPPE_MBR
             lMR = mGRUPPE_MBRListe.Get_GRUPPE_MBR(UltraGrid1.ActiveRow.ListIndex + 1)
             Dim EE As New TAPI_Call(lMR._ADsube, CStr(e.Tool.SharedProps.Tag))
