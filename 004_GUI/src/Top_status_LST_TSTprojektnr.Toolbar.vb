@@ -272,6 +272,10 @@ Partial Public Class Top_status_LST_TSTprojektnr
                 ' Toolbar_BeforeToolDropdown. Their Tag holds the number and their key the kind of
                 ' number.
                 If e.Tool.Key.StartsWith("T:") Then
+                    If UltraGrid1.ActiveRow Is Nothing Then
+                        MsgBox("Kein Datensatz ausgewählt", 16, "Fehler in ToolBar")
+                        Exit Sub
+                    End If
                     Dim mTOP_STATUS As New TOP_STATUS
                     mTOP_STATUS = mTOP_STATUSListe.Get_TOP_STATUS(UltraGrid1.ActiveRow.ListIndex + 1)
                     Dim TAPIC As New TAPI_Call(mTOP_STATUS._ADsube, e.Tool.SharedProps.Tag)
