@@ -42,7 +42,7 @@ Partial Public Class Gewerke_LST_GEWprojektnr
             rGewerknr = mGEWERKE.GEWgewerknr
 
         Else
-            If Len(lGEWprojektnr) = 0 Then
+            If lGEWprojektnr = 0 Then
                 MsgBox("Zuerst muß ein Projekt ausgewählt werden", MsgBoxStyle.Critical, "Gewerkposition erstellen")
                 Exit Sub
             End If
