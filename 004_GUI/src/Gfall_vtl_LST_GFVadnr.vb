@@ -1079,7 +1079,7 @@ errlabel:
                 Gfall_vtl_LST_GFVadnr_show(lParm, lGFVadnr, lProjektnr, lGFdatum, lBemerkung, lEinheitennr)
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Neuer Geschäftsfall")
         End Try
     End Sub
 
