@@ -564,6 +564,7 @@ nxt:
             If TxtXXXProjektnr.Focused = True Then Call TxtXXXProjektnr_EditorButtonClick("", Nothing)
             If txtUSRcontactFolder.Focused = True Then Call txtUSRcontactFolder_EditorButtonClick("", Nothing)
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub TxtXXXProjektnr_EditorButtonClick(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles TxtXXXProjektnr.EditorButtonClick
