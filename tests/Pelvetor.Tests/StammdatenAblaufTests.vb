@@ -13,6 +13,7 @@ Public Class StammdatenAblaufTests
     Implements IDisposable
 
     Private Const AD As Long = 996301
+    Private Const AD2 As Long = 996302
 
     Public Sub New()
         Call New dbConnection().Connect("D:\Daten\Firma1\Pelvetor.mdb", "A")
@@ -26,6 +27,7 @@ Public Class StammdatenAblaufTests
         Sql("DELETE FROM CODE WHERE CTKcodename = 'I15TEST'")
         Sql("DELETE FROM GRUPPE_MBR WHERE GRMgruppe = 'I15'")
         Sql("DELETE FROM ADRESSE WHERE ADadnr = ?", AD)
+        Sql("DELETE FROM ADRESSE WHERE ADadnr = ?", AD2)
         Sql("DELETE FROM PGMLOG WHERE LOGentry = 'Log-In  |  I15'")
     End Sub
 
@@ -116,5 +118,45 @@ Public Class StammdatenAblaufTests
             suche.Close()
         End Using
         Assert.Empty(mMeldungen)
+    End Sub
+
+    <Fact>
+    Public Sub Adresssuche_DreiBegriffeMitDoppeltemLeerzeichen_FindetDieAdresse()
+        Sql("INSERT INTO ADRESSE (ADadnr, ADsube, ADort) VALUES (?, 'I15 Suchtest', 'Graz')", AD)
+        Dim mMeldungen As New List(Of String)
+        Using t As New Meldungen(mMeldungen)
+            Dim aufruf As New GUI.Adresse_SUCHEN_show("FT")
+            Dim suche As Form = Application.OpenForms.Cast(Of Form).Last(Function(f) f.Text = "  Adressen suchen")
+            Dim maske As Control = suche.Controls.OfType(Of GUI.Adresse_SUCHEN).Single()
+            Feld(Of Control)(maske, "xAnfang").Text = "I15  Suchtest Graz"
+            Feld(Of Button)(maske, "cmdSearch").PerformClick()
+            Dim grid = Feld(Of UltraGrid)(maske, "Ultragrid1")
+            Assert.Equal({"I15 Suchtest"}, grid.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("Suchbegriff").Value)))
+            suche.Close()
+        End Using
+        Assert.Empty(mMeldungen)
+    End Sub
+
+    <Fact>
+    Public Sub Adresssuche_SortiertUndGefiltert_ExportNimmtDieGezeigteAdresse()
+        Sql("INSERT INTO ADRESSE (ADadnr, ADsube, ADort) VALUES (?, 'I15 Export A', 'Graz')", AD)
+        Sql("INSERT INTO ADRESSE (ADadnr, ADsube, ADort) VALUES (?, 'I15 Export B', 'Graz')", AD2)
+        Dim mMeldungen As New List(Of String)
+        Using t As New Meldungen(mMeldungen)
+            Dim aufruf As New GUI.Adresse_SUCHEN_show("FT")
+            Dim suche As Form = Application.OpenForms.Cast(Of Form).Last(Function(f) f.Text = "  Adressen suchen")
+            Dim suchmaske As Control = suche.Controls.OfType(Of GUI.Adresse_SUCHEN).Single()
+            Feld(Of Control)(suchmaske, "xAnfang").Text = "I15 Export"
+            Feld(Of Button)(suchmaske, "cmdSearch").PerformClick()
+            Dim grid = Feld(Of UltraGrid)(suchmaske, "Ultragrid1")
+            ' absteigend sortiert und nur B gezeigt: B steht oben, A darunter ausgefiltert
+            grid.DisplayLayout.Bands(0).SortedColumns.Add(grid.DisplayLayout.Bands(0).Columns("Suchbegriff"), True)
+            grid.DisplayLayout.Bands(0).ColumnFilters("Suchbegriff").FilterConditions.Add(FilterComparisionOperator.Equals, "I15 Export B")
+            ' der Speichern-Dialog wird geschlossen; exportiert wird die Liste in UltraGrid2
+            Maske.Werkzeug(suchmaske, "Export Details")
+            Dim export = Feld(Of UltraGrid)(suchmaske, "UltraGrid2")
+            Assert.Equal({"I15 Export B"}, export.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("Suchbegriff").Value)))
+            suche.Close()
+        End Using
     End Sub
 End Class
