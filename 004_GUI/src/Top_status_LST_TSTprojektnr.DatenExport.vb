@@ -65,14 +65,13 @@ Partial Public Class Top_status_LST_TSTprojektnr
         dT2.Columns.Add("G-Termin", GetType(String))
 
         Dim UGrid = UltraGrid1.Rows.Count
-        ' i runs from 1, while grid rows are indexed from 0. UltraGrid1's rows must be in the same
-        ' order as mTOP_STATUSListe, which Get_TOP_STATUS reads from index 1 for the matching grid
-        ' row.
+        ' i runs from 1, while grid rows are indexed from 0. Each shown row reads its own entry of
+        ' mTOP_STATUSListe by ListIndex, so a sorted grid exports the right units.
         For i = 1 To UGrid Step 1
             ' Rows hidden by a grid filter are skipped, so the export matches what the user sees.
             If UltraGrid1.Rows(i - 1).IsFilteredOut = False Then
                 Dim mTOP As New GBO.TOP_STATUS
-                mTOP = mTOP_STATUSListe.Get_TOP_STATUS(i)
+                mTOP = mTOP_STATUSListe.Get_TOP_STATUS(UltraGrid1.Rows(i - 1).ListIndex + 1)
                 Dim mDR As DataRow = dT2.NewRow
 
                 mDR("Einheit") = mTOP.TSTeinheitennr
