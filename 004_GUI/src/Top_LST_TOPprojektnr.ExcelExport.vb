@@ -80,13 +80,13 @@ Partial Public Class Top_LST_TOPprojektnr
             Next
         End If
 
-        ' Grid rows are zero-based, hence i - 1, while Get_TOPS receives i itself. The list and
-        ' the grid must therefore stay in the same order, or a row gets another unit's data.
+        ' Grid rows are zero-based, hence i - 1. Each shown row reads its own entry of mTOPListe
+        ' by ListIndex, so a sorted grid exports the right units.
         For i = 1 To UltraGrid1.Rows.Count
             'falls angezeigt
             If Not UltraGrid1.Rows(i - 1).IsFilteredOut Then
                 Dim mTOPS As New GBO.TOPS
-                mTOPS = mTOPListe.Get_TOPS(i)
+                mTOPS = mTOPListe.Get_TOPS(UltraGrid1.Rows(i - 1).ListIndex + 1)
 
                 Dim aRow As DataRow = dT2.NewRow
                 aRow.Item("Projekt") = mTOPS.TOPprojektnr
