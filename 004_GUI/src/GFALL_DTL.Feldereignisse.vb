@@ -332,7 +332,7 @@ Partial Public Class GFALL_DTL
 
             ' After the list is reloaded, the value is cleared and the first template is selected.
             Me.TxtGFgfvorlagenr.Value = ""
-            Me.TxtGFgfvorlagenr.SelectedIndex = 0
+            If Me.TxtGFgfvorlagenr.Items.Count > 0 Then Me.TxtGFgfvorlagenr.SelectedIndex = 0
         End If
 
     End Sub
