@@ -6,7 +6,8 @@ Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
 ''' Übergabestand der FIBU-Einträge: die Stapelübergabe (FIBU_Stapel) eines Mandanten, dessen
-''' Codetabelle MANDANT keinen Weg "PDF" nennt, und die FIBU-Liste (FIBU_Detail) mit ihrem Feld STATUS.
+''' Codetabelle MANDANT keinen Weg "PDF" nennt, ein Beleg des ER-Buchs ohne Dokument auf dem Weg "PDF"
+''' und die FIBU-Liste (FIBU_Detail) mit ihrem Feld STATUS.
 ''' </summary>
 <Collection("Datenbank")>
 Public Class FibuStatusTests
@@ -27,6 +28,7 @@ Public Class FibuStatusTests
     Public Sub Dispose() Implements IDisposable.Dispose
         Maske.Ausführen("DELETE FROM CODE_POS WHERE CTPcodename = 'MANDANT' AND CTPindex = 'F31'")
         Maske.Ausführen("DELETE FROM FIBU WHERE FIBprojektnr = ?", NR)
+        Maske.Ausführen("DELETE FROM ER_BUCH WHERE ERBid = ?", NR)
         Maske.Ausführen("DELETE FROM AR WHERE ARKprojektnr = ?", NR)
         Maske.Ausführen("DELETE FROM PROJEKT WHERE PJprojektnr = ?", NR)
     End Sub
@@ -78,5 +80,44 @@ Public Class FibuStatusTests
             Assert.Equal({"AR-F31-2"}, belege())
         End Using
         Assert.Empty(mMeldungen)
+    End Sub
+
+    <Fact>
+    Public Sub Stapelübergabe_ERBuchOhneDokument_BleibtBereit()
+        ' Weg "PDF"; ein Beleg des ER-Buchs, zu dem kein Dokument abgelegt ist
+        Maske.Ausführen("UPDATE CODE_POS SET CTPtxt5 = 'PDF' WHERE CTPcodename = 'MANDANT' AND CTPindex = 'F31'")
+        Maske.Ausführen("INSERT INTO ER_BUCH (ERBid, ERBmandant, ERBbarcode, ERBdatum, ERBstoreid) VALUES (?, 'F31M', 1234567, ?, 0)", NR, Today)
+        Maske.Ausführen("INSERT INTO FIBU (FIBkzEA, FIBgebucht, FIBprojektnr, FIBvertragsnr) VALUES ('B', '1', ?, ?)", NR, NR)
+        Dim mMeldungen As New List(Of String)
+        Dim zeilen As String()
+        Dim vorher = Threading.SynchronizationContext.Current
+        Dim x4 As String = GBO.Programmoptionen.PARFB2.x4
+        GBO.Programmoptionen.PARFB2.x4 = IO.Path.Combine(Maske.Ordner, "FIBU") & "\"
+        Try
+            Using t As New Meldungen(mMeldungen), stapel As New GUI.FIBU_Stapel
+                stapel.Show()
+                Application.DoEvents()
+                WindowsFormsSynchronizationContext.AutoInstall = False
+                Threading.SynchronizationContext.SetSynchronizationContext(New Fensterkontext(stapel))
+                Dim firma = CType(Maske.Feld(stapel, "xxxFirma"), UltraWinEditors.UltraComboEditor)
+                ' die drei Einträge des Mandanten haben denselben Wert, daher über die Stelle
+                firma.SelectedIndex = firma.Items.Cast(Of ValueListItem).ToList.FindIndex(Function(i) i.DisplayText = "F31M Eingangsrechnungen [ER-Buch]")
+                Maske.Klicken(stapel, "cmdOK")
+                Dim bw = CType(stapel.GetType().GetProperty("BW", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(stapel), ComponentModel.BackgroundWorker)
+                Dim ende As Date = Now.AddSeconds(20)
+                Do While bw.IsBusy AndAlso Now < ende
+                    Application.DoEvents()
+                Loop
+                Application.DoEvents()
+                zeilen = CType(Maske.Feld(stapel, "ListBox"), ListBox).Items.Cast(Of Object).Select(Function(z) CStr(z)).ToArray
+            End Using
+        Finally
+            Threading.SynchronizationContext.SetSynchronizationContext(vorher)
+            WindowsFormsSynchronizationContext.AutoInstall = True
+            GBO.Programmoptionen.PARFB2.x4 = x4
+        End Try
+        Assert.Empty(mMeldungen)
+        Assert.Contains("   > Fehler bei PDF-Konvertierung", zeilen)
+        Assert.Equal("1", Maske.Wert("SELECT FIBgebucht FROM FIBU WHERE FIBkzEA = 'B' AND FIBvertragsnr = ?", NR))
     End Sub
 End Class

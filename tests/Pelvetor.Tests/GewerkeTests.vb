@@ -3,11 +3,16 @@ Imports Xunit
 Imports Infragistics.Win.UltraWinGrid
 Imports VELLENIA.syKonstanten
 
-''' <summary>Fertigstellung im Gewerk (GEWERKE_DTL): im Raster geänderte und neue Zeilen landen in GEWFST.</summary>
+''' <summary>
+''' Fertigstellung im Gewerk (GEWERKE_DTL): im Raster geänderte und neue Zeilen landen in GEWFST.
+''' Gewerkplan erstellen (GEWERKE_NEW): ein vorhandener Plan wird erst nach Rückfrage ersetzt, und
+''' das Neuberechnen eines Bauloses lässt die anderen Baulose stehen.
+''' </summary>
 <Collection("Datenbank")>
 Public Class GewerkeTests
     Implements IDisposable
     Private Const PJ As Long = 995302
+    Private Const PJ2 As Long = 995303
     Public Sub New()
         Call New VELLENIA.dbConnection().Connect("D:\Daten\Firma1\Pelvetor.mdb", "A")
         gWinUser = "pelvetor"
@@ -20,6 +25,61 @@ Public Class GewerkeTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         VELLENIA.syFunktionen.OleCommand(New OleDbCommand("DELETE FROM GEWFST WHERE GFSprojektnr = " & PJ, gCnn), "TEST")
+        Maske.Ausführen("DELETE FROM GEWERKE WHERE GEWprojektnr = ?", PJ2)
+        Maske.Ausführen("DELETE FROM BAULOS WHERE BLprojektnr = ?", PJ2)
+        Maske.Ausführen("DELETE FROM PROJEKT WHERE PJprojektnr = ?", PJ2)
+        Maske.Ausführen("DELETE FROM GEWERK_VORLAGE WHERE GWKgwvorlage = 'T995'")
+    End Sub
+
+    ' ein Projekt mit den Baulosen A und B und in jedem eine Gewerkzeile "BK%" (10 % der Baukosten,
+    ' kalkuliert 111); dann die Maske "Gewerkplan erstellen" mit Baulos A und der Vorlage nVorlage
+    Private Shared Function Gewerkplan(ByVal nVorlage As String) As GUI.GEWERKE_NEW
+        Maske.Ausführen("INSERT INTO PROJEKT (PJprojektnr, PJname) VALUES (?, 'Gewerkplan')", PJ2)
+        For Each b As String In {"A", "B"}
+            Maske.Ausführen("INSERT INTO BAULOS (BLprojektnr, BLbaulos) VALUES (?, ?)", PJ2, b)
+            Maske.Ausführen("INSERT INTO GEWERKE (GEWprojektnr, GEWbaulos, GEWgewgruppe, GEWgewerknr, GEWart, GEWberechnung, GEWwert, GEWustproz, GEWka_netto) VALUES (?, ?, 'G1', 'G01', '2', 'BK%', 10, 20, 111)", PJ2, b)
+        Next
+        Dim neu As New GUI.GEWERKE_NEW
+        Maske.Fenster(neu)
+        neu.GEWERKE_NEW_show("", Nothing, PJ2)
+        For Each f As String() In {New String() {"txtGEWbaulos", "A"}, New String() {"TxtGEWgwvorlage", nVorlage}}
+            Dim c = CType(Maske.Feld(neu, f(0)), Infragistics.Win.UltraWinEditors.UltraComboEditor)
+            c.SelectedItem = c.Items.Cast(Of Infragistics.Win.ValueListItem).First(Function(i) CStr(i.DataValue) = f(1))
+        Next
+        Application.DoEvents()
+        Return neu
+    End Function
+
+    Private Shared Function Kalkuliert(ByVal nBaulos As String) As Decimal
+        Return CDec(Maske.Wert("SELECT GEWka_netto FROM GEWERKE WHERE GEWprojektnr = ? AND GEWbaulos = ?", PJ2, nBaulos))
+    End Function
+
+    <Fact>
+    Public Sub Gewerkplan_VorlageBeiVorhandenemPlan_FragtVorDemLöschen()
+        Maske.Ausführen("INSERT INTO GEWERK_VORLAGE (GWKgwvorlage, GWKbezeichnung, GWKland) VALUES ('T995', 'Vorlage', '')")
+        Dim neu = Gewerkplan("T995")
+        Dim gefragt As Boolean
+        ' die Rückfrage wird mit "Abbrechen" beantwortet
+        Dim abbrechen = Function(f As Form)
+                            If f.Text <> "Löschen bestätigen" Then Return False
+                            gefragt = True
+                            f.BeginInvoke(New MethodInvoker(AddressOf f.CancelButton.PerformClick))
+                            Return True
+                        End Function
+        Maske.Keine(Maske.Meldungen(Sub() Maske.Klicken(neu, "cmdOK"), abbrechen))
+        If neu.ParentForm IsNot Nothing Then neu.ParentForm.Dispose()
+        Assert.True(gefragt)
+        Assert.Equal(111D, Kalkuliert("A"))
+    End Sub
+
+    <Fact>
+    Public Sub Gewerkplan_NeuBerechnenEinesBauloses_LässtAndereBauloseStehen()
+        Dim neu = Gewerkplan("*")
+        Maske.Tippen(neu, "txtBK", 5000D)
+        Maske.Meldungen(Sub() Maske.Klicken(neu, "cmdOK"))
+        If neu.ParentForm IsNot Nothing Then neu.ParentForm.Dispose()
+        Assert.Equal(500D, Kalkuliert("A"))
+        Assert.Equal(111D, Kalkuliert("B"))
     End Sub
 
     ' tippt in die Zelle (Zeile, Spalte) und geht wie mit der Tastatur weiter
