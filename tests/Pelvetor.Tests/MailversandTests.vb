@@ -9,6 +9,7 @@ Imports VELLENIA.syKonstanten
 ''' zeigt die Mail in Outlook; der Benutzer schreibt sie fertig und sendet sie (der Outlook-Ersatz legt
 ''' sie als .msg unter "Gesendete Elemente" ab): aus der Vorlage, an "'Name' (Adresse)", mit Anlage,
 ''' beim Senden abgelegt als Geschäftsfall mit Empfänger und Kopieempfänger.
+''' Serienmail eines Geschäftsfalls (GFALL_DTL): ein Empfänger ohne E-Mail-Adresse hält die anderen nicht auf.
 ''' </summary>
 <Collection("Datenbank")>
 Public Class MailversandTests
@@ -112,5 +113,30 @@ Public Class MailversandTests
         Maske.Keine(m)
         Dim zeile As DataRow = dt.Rows.Cast(Of DataRow).Single(Function(r) CLng(r("Vorlage")) = PJ)
         Assert.Equal({"WPS", "Wohnpark Am See"}, {zeile("Projektcode"), zeile("Projektbezeichnung")})
+    End Sub
+
+    <Fact>
+    Public Sub Serienmail_EmpfängerOhneAdresse_DieAnderenBekommenIhreMail()
+        ' die Vorlage der Serienmail, wie sie in Outlook gespeichert wurde
+        Dim ol As Object = CreateObject("Outlook.Application")
+        Dim vorlage As Object = ol.CreateItem(0)
+        vorlage.Subject = "Einladung"
+        vorlage.HTMLBody = "<html><body><p>#Anrede#</p><p>Wir laden Sie ein.</p></body></html>"
+        vorlage.SaveAs(Path.Combine(mOrdner, "einladung.msg"))
+        ' die Empfänger, wie GFALL_durchführen sie aufbereitet: der erste ohne E-Mail-Adresse
+        Dim vtl As New DataTable
+        vtl.Columns.Add("Adnr", GetType(Long))
+        vtl.Columns.Add("Suchbegriff", GetType(String))
+        vtl.Columns.Add("eMail", GetType(String))
+        vtl.Columns.Add("Briefanrede", GetType(String))
+        vtl.Rows.Add(PJ + 1, "Hausverwaltung Berger", Nothing, "Sehr geehrte Damen und Herren,")
+        vtl.Rows.Add(PJ, "Lechner Installationen", "lechner@example.com", "Sehr geehrter Herr Lechner,")
+        Dim gf As New GUI.GFALL_DTL
+        Dim m = Maske.Meldungen(Sub() GetType(GUI.GFALL_DTL).GetMethod("Serienmail", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(gf, {vtl, Path.Combine(mOrdner, "einladung.msg")}))
+        Assert.DoesNotContain(m, Function(x) x.StartsWith("eMail erstellen"))
+        Using msg As New MsgReader.Outlook.Storage.Message(Directory.GetFiles(Path.Combine(mOrdner, "outlook", "Gesendete Elemente"), "*.msg").Single())
+            Assert.Contains("lechner@example.com", msg.GetEmailRecipients(MsgReader.Outlook.RecipientType.To, False, False))
+            Assert.Contains("Sehr geehrter Herr Lechner,", msg.BodyHtml)
+        End Using
     End Sub
 End Class
