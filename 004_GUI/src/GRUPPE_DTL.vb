@@ -248,13 +248,14 @@ Err_cmdOK_Click:
     End Sub
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
-        ' F4 in the project field opens the same selection as the ".." button. The function always
-        ' returns False, so the key is never marked handled.
+        ' F4 in the project field opens the same selection as the ".." button. Every key, F4
+        ' included, is then passed on to the base processing.
         If keyData = Keys.F4 Then
             If TxtGRPProjektnr.Focused Then
                 TxtGRPProjektnr_EditorButtonClick("", Nothing)
             End If
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub TxtGRPProjektnr_EditorButtonClick(sender As Object, e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles TxtGRPProjektnr.EditorButtonClick
