@@ -113,8 +113,8 @@ Partial Public Class GFALL_DTL
 
 
     ''' <summary>
-    ''' F4 opens the picker of whichever lookup field has focus. No return value is assigned, so the
-    ''' function returns False and the key is still passed on.
+    ''' F4 opens the picker of whichever lookup field has focus. The key is then passed on to the
+    ''' base processing.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
@@ -145,6 +145,7 @@ Partial Public Class GFALL_DTL
 
         End If
 
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
 
