@@ -478,8 +478,8 @@ Err_cmdOK_Click:
 
 
     ''' <summary>
-    ''' F4 opens the unit picker only while the unit field has focus. The function returns False on
-    ''' every path, so keys are still handled normally.
+    ''' F4 opens the unit picker only while the unit field has focus. Every key is then passed on to
+    ''' the base processing, so keys are still handled normally.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.F4 Then
@@ -487,6 +487,7 @@ Err_cmdOK_Click:
                 Me.txtMVTeinheitennr_EditorButtonClick("", Nothing)
             End If
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub txtMVTeinheitennr_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtMVTeinheitennr.EditorButtonClick
