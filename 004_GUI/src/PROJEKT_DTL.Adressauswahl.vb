@@ -105,8 +105,7 @@ Partial Class PROJEKT_DTL
     ''' <summary>
     ''' Routes F4 to the lookup of whichever field has focus, so the keyboard opens the same
     ''' selection as the field's editor button. Only one field can hold focus, so at most one lookup
-    ''' opens per key press. The function returns False by default, so F4 is never reported as
-    ''' handled.
+    ''' opens per key press. Every key, F4 included, is then passed on to the base processing.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
@@ -150,6 +149,7 @@ Partial Class PROJEKT_DTL
         End If
 
 
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     '------------------------------ SEL
     Private Sub txtPJort_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtPJort.EditorButtonClick
