@@ -146,7 +146,7 @@ Partial Public Class MAENGEL_DTL
   End Sub
 
   ''' <summary>
-  ''' No value is returned, so the function yields False for every key and F4 is still passed on.
+  ''' Every key, F4 included, is passed on to the base processing.
   ''' </summary>
   Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
     ' F4 opens the picker of whichever field has focus, as if its button were clicked.
@@ -163,6 +163,7 @@ Partial Public Class MAENGEL_DTL
       If txtMNGadnrWV.Focused = True Then txtMNGadnrWV_EditorButtonClick("", Nothing)
 
     End If
+    Return MyBase.ProcessCmdKey(msg, keyData)
   End Function
 
 #End Region
