@@ -341,6 +341,7 @@ Partial Public Class Wvertrag_LST_WVprojektnr
             End If
 
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub txtPROJEKTNR_EditorButtonClick(sender As Object, e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtPROJEKTNR.EditorButtonClick
