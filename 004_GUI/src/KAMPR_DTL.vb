@@ -431,6 +431,7 @@ Err_Renamed:
             If txtKPRuser.Focused Then txtKPRuser_EditorButtonClick(txtKPRuser, Nothing)
             If txtKPRprojektnr.Focused Then txtKPRprojektnr_EditorButtonClick("", Nothing)
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     '######################################### AD-Verknüpfung Beginn ###############################################
