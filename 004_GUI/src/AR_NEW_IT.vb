@@ -475,8 +475,8 @@ Err_AR_cmdOK_Click:
        ByVal keyData As System.Windows.Forms.Keys) _
                As Boolean
 
-        ' F4 opens the search for the focused field. Returning False leaves the key unhandled, so
-        ' it still reaches the control.
+        ' F4 opens the search for the focused field. The key is then passed on to the base
+        ' processing, so unless a shortcut takes it, it still reaches the control.
         If keyData = Keys.F4 Then
             If TxtARKprojektnr.Focused Then txtARKprojektnr_EditorButtonClick("", Nothing)
 
@@ -484,7 +484,7 @@ Err_AR_cmdOK_Click:
 
         End If
 
-        Return False
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
 
