@@ -541,6 +541,7 @@ FEHLER:
             Exit Function
         End If
 
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     Private Sub TxtGVAvorlagedok_EditorButtonClick(sender As Object, e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtGVAvorlagedok.EditorButtonClick
         ' Folder types store a UNC path; choosing gFilePath itself stores an empty text.
