@@ -461,6 +461,7 @@ Errorhandler:
             If txtKVKadnr.Focused = True Then txtKVKadnr_EditorButtonClick("", Nothing)
         End If
 
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub txtKVKadnr_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtKVKadnr.EditorButtonClick
