@@ -273,8 +273,7 @@ Partial Public Class Top_status_LST_TSTprojektnr
     End Sub
 
     ''' <summary>
-    ''' No return value is set, so the function returns False and every key, F4 included, continues
-    ''' to normal processing.
+    ''' Every key, F4 included, is passed on to the base processing.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.F4 Then
@@ -283,6 +282,7 @@ Partial Public Class Top_status_LST_TSTprojektnr
                 txtEINHEITENNR_EditorButtonClick1("", Nothing)
             End If
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     '---------------
