@@ -44,6 +44,7 @@ Partial Public Class MIVILOR_DTL
 				Call TxtSTfileorig_EditorButtonClick("", Nothing)
 			End If
 		End If
+		Return MyBase.ProcessCmdKey(msg, keyData)
 	End Function
 
 
