@@ -20,8 +20,8 @@ Partial Public Class TOP_DTL_MK
     End Sub
 
     ''' <summary>
-    ''' F4 opens the lookup of the focused field. The function returns False, so no key is marked
-    ''' handled.
+    ''' F4 opens the lookup of the focused field. Every key is then passed on to the base
+    ''' processing.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
@@ -35,6 +35,7 @@ Partial Public Class TOP_DTL_MK
             End If
         End If
 
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub txtTOPvkadnr_EditorButtonClick(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtTOPvkadnr.EditorButtonClick
