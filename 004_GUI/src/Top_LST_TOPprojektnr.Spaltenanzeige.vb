@@ -211,6 +211,7 @@ Partial Public Class Top_LST_TOPprojektnr
                     txtPROJEKTNR_EditorButtonClick("", Nothing)
                 End If
         End Select
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub txtPROJEKTNR_EditorButtonClick(sender As Object, e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtPROJEKTNR.EditorButtonClick
