@@ -134,7 +134,6 @@ Partial Public Class Mvertrag_DTL
         ' event arguments, so "" and Nothing are enough.
         If keyData = Keys.F4 Then
             If txtMVKadnr.Focused Then
-                ' This function has no Return, so it yields False.
                 txtMVKadnr_EditorButtonClick("", Nothing)
             End If
             If txtMVKadnr2.Focused Then
@@ -155,6 +154,7 @@ Partial Public Class Mvertrag_DTL
                 txtMVKbankbic_EditorButtonClick("", Nothing)
             End If
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub txtMVKadnr_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtMVKadnr.EditorButtonClick
