@@ -405,8 +405,8 @@ L2:     MsgBox(CStr(Err.Number) & " " & Err.Description, MsgBoxStyle.Critical, "
     End Sub
 
     ''' <summary>
-    ''' F4 opens the lookup of whichever of the three fields has focus. The function returns False,
-    ''' so the key is not reported as handled.
+    ''' F4 opens the lookup of whichever of the three fields has focus. The key is then passed on
+    ''' to the base processing.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
@@ -421,6 +421,7 @@ L2:     MsgBox(CStr(Err.Number) & " " & Err.Description, MsgBoxStyle.Critical, "
                 TxtWVBadnrbankP_EditorButtonClick("", Nothing)
             End If
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub TxtWVBwvnr_EditorButtonClick(sender As Object, e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles TxtWVBwvnr.EditorButtonClick
