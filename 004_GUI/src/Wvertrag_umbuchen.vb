@@ -162,6 +162,7 @@ L0:
                 xxxWVprojektnr_EditorButtonClick("", Nothing)
             End If
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub xxxWVprojektnr_EditorButtonClick(sender As Object, e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles xxxWVprojektnr.EditorButtonClick
