@@ -87,6 +87,7 @@ Partial Public Class KVERTRAG_NEW
             If txtKVBadnrbankP.Focused Then txtKVBadnrbankP_EditorButtonClick("", Nothing)
 
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     ''' <summary>
