@@ -244,6 +244,7 @@ L0:
             If TxtKVBadnrbank.Focused Then TxtKVBadnrbank_EditorButtonClick("", Nothing)
             If TxtKVBadnrbankP.Focused Then TxtKVBadnrbankP_EditorButtonClick("", Nothing)
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub TxtKVBvertragsnr_EditorButtonClick(sender As Object, e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles TxtKVBvertragsnr.EditorButtonClick
