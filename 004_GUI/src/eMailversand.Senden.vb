@@ -276,14 +276,15 @@ Partial Public Class eMailversand
     End Sub
 
     ''' <summary>
-    ''' F4 opens the picker of whichever field has focus. The function returns False, so the key is
-    ''' never reported as handled.
+    ''' F4 opens the picker of whichever field has focus. The key is then passed on to the base
+    ''' processing.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, keyData As System.Windows.Forms.Keys) As Boolean
         If (keyData = Keys.F4) Then
             If txtProjektnr.Focused Then txtProjektnr_EditorButtonClick("", Nothing)
             If txtEinheitennr.Focused Then txtEinheitennr_EditorButtonClick("", Nothing)
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub txtProjektnr_EditorButtonClick(sender As Object, e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtProjektnr.EditorButtonClick
