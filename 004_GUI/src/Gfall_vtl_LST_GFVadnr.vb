@@ -647,6 +647,7 @@ errlabel:
             If Txtprojektnr.Focused Then Txtprojektnr_EditorButtonClick("", Nothing)
             If txtEINHEITENNR.Focused Then txtEINHEITENNR_EditorButtonClick("", Nothing)
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub txtBEZ_KeyDown(sender As Object, e As KeyEventArgs) Handles txtBEZ.KeyDown
