@@ -461,8 +461,8 @@ PROJEKT_AD_cmdOK_Click_Error:
   End Sub
 
   ''' <summary>
-  ''' F4 opens the picker of the focused field. The function always returns False, so the key is
-  ''' still handled normally.
+  ''' F4 opens the picker of the focused field. The key is then passed on to the base processing,
+  ''' so it is still handled normally.
   ''' </summary>
   Protected Overrides Function ProcessCmdKey( _
                                              ByRef msg As System.Windows.Forms.Message, _
@@ -483,6 +483,7 @@ PROJEKT_AD_cmdOK_Click_Error:
         txtPJAwvnr_EditorButtonClick("", Nothing)
       End If
     End If
+    Return MyBase.ProcessCmdKey(msg, keyData)
   End Function
 
   Private Sub txtPJAprojektnr_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtPJAprojektnr.EditorButtonClick
