@@ -430,8 +430,7 @@ Public Class eMailversand_Verteiler
         MyBase.Parent.Dispose()
     End Sub
     ''' <summary>
-    ''' F4 opens the lookup of the focused field. The function has no Return, so it yields False and
-    ''' the key is still processed further.
+    ''' F4 opens the lookup of the focused field. The key is then passed on to the base processing.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
@@ -447,6 +446,7 @@ Public Class eMailversand_Verteiler
             End If
         End If
 
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 #End Region
 
