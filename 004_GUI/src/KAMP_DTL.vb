@@ -70,10 +70,10 @@ Err_cmdOK_Click:
     End Sub
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
-        ' The function never sets a return value, so it returns False and every key, F4 included,
-        ' is still handled normally.
+        ' Every key, F4 included, is passed on to the base processing.
         If keyData = System.Windows.Forms.Keys.F4 Then _
                  If txtKPprojektnr.Focused Then txtKPprojektnr_EditorButtonClick("", Nothing)
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub txtKPprojektnr_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtKPprojektnr.EditorButtonClick
