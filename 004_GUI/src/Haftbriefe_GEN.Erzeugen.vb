@@ -326,8 +326,8 @@ Err_cmdOK_Click:
 
 #Region "Formhandling"
     ''' <summary>
-    ''' F4 opens the lookup for whichever selection field has focus. The function returns False, so
-    ''' the key is not marked as handled.
+    ''' F4 opens the lookup for whichever selection field has focus. The key is then passed on to
+    ''' the base processing.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         'Hilfe
@@ -345,6 +345,7 @@ Err_cmdOK_Click:
                 Me.txtSELadnrbank2_EditorButtonClick("", Nothing)
             End If
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 #End Region
 
