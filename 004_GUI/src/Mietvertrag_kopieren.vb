@@ -191,14 +191,15 @@ Error_Handler:
 
 
     ''' <summary>
-    ''' F4 opens the tenant selection for whichever tenant field has focus. The function returns
-    ''' False, so the key is still processed normally.
+    ''' F4 opens the tenant selection for whichever tenant field has focus. The key is then passed
+    ''' on to the base processing.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.F4 Then
             If txtMVKadnr.Focused Then txtMVKadnr_EditorButtonClick("", Nothing)
             If txtMVKadnr2.Focused Then txtMVKadnr2_EditorButtonClick("", Nothing)
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub txtMVKadnr_EditorButtonClick(sender As Object, e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtMVKadnr.EditorButtonClick
