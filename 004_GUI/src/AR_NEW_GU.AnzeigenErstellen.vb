@@ -231,6 +231,7 @@ Err_Handler:
             If Me.TxtARKprojektnr.Focused = True Then Call txtARKprojektnr_EditorButtonClick("", Nothing)
             If Me.xxxFUERbenutzer.Focused = True Then Call xxxFUERbenutzer_EditorButtonClick("", Nothing)
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub txtARKprojektnr_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles TxtARKprojektnr.EditorButtonClick
