@@ -157,6 +157,7 @@ Partial Public Class WVERTRAG_DTL
                 Call txtWVBadnrbankP_EditorButtonClick("", Nothing)
             End If
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub txtWVprojektnr_EditorButtonClick(sender As Object, e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtWVprojektnr.EditorButtonClick
