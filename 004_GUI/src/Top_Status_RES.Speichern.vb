@@ -310,8 +310,8 @@ Partial Public Class TOP_STATUS_RES
     End Sub
 
     ''' <summary>
-    ''' F4 opens the contact picker for whichever contact field has focus. The function returns no
-    ''' value, so it always returns False.
+    ''' F4 opens the contact picker for whichever contact field has focus. The key is then passed
+    ''' on to the base processing.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
@@ -320,6 +320,7 @@ Partial Public Class TOP_STATUS_RES
             If txtTSTadnr2.Focused Then txtTSTadnr2_EditorButtonClick(txtTSTadnr2, Nothing)
         End If
 
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub txtTSTadnr_EditorButtonClick(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtTSTadnr.EditorButtonClick
