@@ -254,12 +254,13 @@ l0:
     End Sub
     '##############################################################################################################################
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
-        ' F4 opens the address search for whichever address field has focus. The function never
-        ' sets a return value, so it returns False and the key is still passed on.
+        ' F4 opens the address search for whichever address field has focus. The key is then
+        ' passed on to the base processing.
         If keyData = Keys.F4 Then
             If txtTOPvkadnr.Focused Then Call txtTOPvkadnr_EditorButtonClick("", Nothing)
             If txtTOPvkadnr2.Focused Then Call txtTOPvkadnr2_EditorButtonClick("", Nothing)
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     '##############################################################################################################################
     Private Sub txtTOPvkadnr_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtTOPvkadnr.EditorButtonClick
