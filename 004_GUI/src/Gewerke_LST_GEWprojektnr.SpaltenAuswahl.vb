@@ -390,6 +390,7 @@ Partial Public Class Gewerke_LST_GEWprojektnr
         If keyData = Keys.F4 Then
             If txtPROJEKTNR.Focused Then txtPROJEKTNR_EditorButtonClick("", Nothing)
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub txtPROJEKTNR_EditorButtonClick(sender As Object, e As EditorButtonEventArgs) Handles txtPROJEKTNR.EditorButtonClick
