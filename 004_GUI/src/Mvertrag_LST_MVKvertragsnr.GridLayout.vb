@@ -307,12 +307,12 @@ Partial Public Class Mvertrag_LST_MVKvertragsnr
 		Select Case keyData
 			Case Keys.F4
 				If txtPROJEKTNR.Focused Then
-					' The function returns False, so F4 still goes on to normal key processing
-					' after the picker opens.
+					' F4 still goes on to the base key processing after the picker opens.
 					txtPROJEKTNR_EditorButtonClick("", Nothing)
 				End If
 		End Select
 
+		Return MyBase.ProcessCmdKey(msg, keyData)
 	End Function
 
 	Private Sub txtPROJEKTNR_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtPROJEKTNR.EditorButtonClick
