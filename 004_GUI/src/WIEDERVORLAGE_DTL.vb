@@ -558,14 +558,15 @@ Error_:
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
 
-        ' F4 opens the picker of whichever lookup field has focus. The function always returns
-        ' False, so the key is still processed normally.
+        ' F4 opens the picker of whichever lookup field has focus. The key is then passed on to
+        ' the base processing.
         If keyData = Keys.F4 Then
             If TxtTMNbenutzer.Focused Then Call TxtTMNbenutzer_EditorButtonClick("", Nothing)
             If TxtTMNprojektnr.Focused Then Call TxtTMNprojektnr_EditorButtonClick("", Nothing)
             If txtTMNadnr.Focused Then Call txtTMNadnr_EditorButtonClick("", Nothing)
         End If
 
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub TxtTMNbenutzer_EditorButtonClick(sender As Object, e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles TxtTMNbenutzer.EditorButtonClick
