@@ -314,6 +314,7 @@ Partial Public Class MAENGEL_DTLa
             If txtMNGfu2.Focused Then txtMNGfu2_EditorButtonClick("", Nothing)
             If TxtMNGadnrWV.Focused Then txtMNGadnrWV_EditorButtonClick("", Nothing)
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 #End Region
 
