@@ -530,8 +530,8 @@ Public Class ER_ELO_DTL
     End Sub
 
     ''' <summary>
-    ''' F4 in the supplier field opens supplier selection. The function returns False, so every key
-    ''' still goes on to normal processing.
+    ''' F4 in the supplier field opens supplier selection. Every key then goes on to the base
+    ''' processing.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
 
@@ -541,6 +541,7 @@ Public Class ER_ELO_DTL
             End If
         End If
 
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub txtELOprojektnr_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtELOprojektnr.EditorButtonClick
