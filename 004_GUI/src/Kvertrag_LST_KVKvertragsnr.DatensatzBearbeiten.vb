@@ -45,6 +45,7 @@ Partial Public Class Kvertrag_LST_KVKvertragsnr
                 Call txtPROJEKTNR_EditorButtonClick("", Nothing)
             End If
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub txtPROJEKTNR_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtPROJEKTNR.EditorButtonClick
