@@ -182,8 +182,7 @@ Partial Public Class KVERTRAG_DTL
 
     ''' <summary>
     ''' F4 opens the lookup of whichever field has focus. The handlers ignore their arguments. The
-    ''' function returns no value, so it yields False and the key is still handled normally
-    ''' afterwards.
+    ''' key is then passed on to the base processing.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
         If keyData = Keys.F4 Then
@@ -196,6 +195,7 @@ Partial Public Class KVERTRAG_DTL
             If TxtKVBadnrbank.Focused Then Call txtKVBadnrbank_EditorButtonClick("", Nothing)
             If TxtKVBadnrbankP.Focused Then Call TxtKVBadnrbankP_EditorButtonClick("", Nothing)
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub txtKVKadnr_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles TxtKVKadnr.EditorButtonClick
