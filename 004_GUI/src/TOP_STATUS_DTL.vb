@@ -705,6 +705,7 @@ Public Class TOP_STATUS_DTL
             If txtTSTeinheitennr3.Focused = True Then TxtTSTeinheitennr3_EditorButtonClick("", Nothing)
             If txtTSTadnr.Focused = True Then txtTSTadnr_EditorButtonClick("", Nothing)
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub txtTSTprojektnr_EditorButtonClick(sender As Object, e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles txtTSTprojektnr.EditorButtonClick
