@@ -348,8 +348,7 @@ ErrorHandler:
     End Sub
 
     ''' <summary>
-    ''' The function has no Return, so it always returns False. F4 opens the lookup for the focused
-    ''' field and still reaches the control as usual.
+    ''' F4 opens the lookup for the focused field. The key is then passed on to the base processing.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As System.Windows.Forms.Keys) As Boolean
         If keyData = Keys.F4 Then
@@ -362,6 +361,7 @@ ErrorHandler:
 
         End If
 
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     ''' <summary>
