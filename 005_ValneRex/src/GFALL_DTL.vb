@@ -271,6 +271,7 @@ Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Mes
         If txtGFmangelId.Focused = True Then txtGFmangelId_EditorButtonClick("", Nothing)
         If txtGFmvertragsnr.Focused = True Then TxtGFmvertragsnr_EditorButtonClick("", Nothing)
     End If
+    Return MyBase.ProcessCmdKey(msg, keyData)
 End Function
 
 Private Sub TxtXXXbenutzer_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs)
