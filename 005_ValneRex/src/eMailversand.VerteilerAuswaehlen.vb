@@ -15,6 +15,7 @@ Partial Public Class eMailversand
             If txtEinheitennr.Focused = True Then txtEinheitennr_EditorButtonClick("", Nothing)
         End If
 
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
 
