@@ -8,8 +8,8 @@ Partial Public Class MAENGEL_DTL
 
     ''' <summary>
     ''' F4 opens the lookup dialog of whichever lookup field has focus. The handlers are called
-    ''' directly with a dummy sender and Nothing for e, which they do not read. The function returns
-    ''' False in every case, so no key is reported as handled here.
+    ''' directly with a dummy sender and Nothing for e, which they do not read. The key is then
+    ''' passed on to the base processing.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, _
                   ByVal keyData As Keys) As Boolean
@@ -35,6 +35,7 @@ Partial Public Class MAENGEL_DTL
             End If
         End If
 
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub txtMNGprojektnr_EditorButtonClick(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles TxtMNGprojektnr.EditorButtonClick
