@@ -314,7 +314,7 @@ Partial Public Class WVERTRAG_DTL
 
     ''' <summary>
     ''' The trade list is rebuilt on every drop-down because it depends on project, optional lot and
-    ''' trade group. Without project and group the list keeps its old content.
+    ''' trade group. Without project and group the list does not drop down.
     ''' </summary>
     Private Sub txtWVgewerknr_BeforeDropDown(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtWVgewerknr.BeforeDropDown
 
@@ -330,6 +330,7 @@ Partial Public Class WVERTRAG_DTL
         If Len(strData) > 0 Then
             strData = "Folgende Fehler sind aufgetreten:" & vbCrLf & vbCrLf & strData
             MsgBox(strData, MsgBoxStyle.OkOnly, Me.ParentForm.Text)
+            e.Cancel = True
             Exit Sub
         End If
 
