@@ -247,6 +247,7 @@ L0:
         If Len(sErrMessage) > 0 Then
             sErrMessage = "Folgende Fehler sind aufgetreten:" & vbCrLf & vbCrLf & sErrMessage
             MsgBox(sErrMessage, MsgBoxStyle.OkOnly, Me.ParentForm.Text)
+            e.Cancel = True
             Exit Sub
         End If
 
