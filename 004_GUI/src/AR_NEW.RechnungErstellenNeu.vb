@@ -492,7 +492,7 @@ Partial Public Class AR_NEW
                 End If
 
                 'Anzahlung als verrechnet speichern
-                A_BO.Anzahlung_Check(rKV.KVKvertragsnr, "Write")
+                If FlagProforma = False Then A_BO.Anzahlung_Check(rKV.KVKvertragsnr, "Write")
 
             End If
 
