@@ -70,7 +70,10 @@ Partial Public Class AR_NEW_GU
                 ' An aaGfnummer of 0 means no filing entry was created. The function then exits
                 ' before the invoice record is changed.
                 Dim aaBB As New GBO.GFALL_verlinken(TxtXXXabruftyp.SelectedItem.DataValue, aRR.ARKprojektnr, aRR.ARKadnr, aRR.ARKadnr2, aRR.ARKarechnungsnr, nHWID)
-                If aaBB.aaGfnummer = 0 Then Exit Function
+                If aaBB.aaGfnummer = 0 Then
+                    Call Word_Cleanup()
+                    Exit Function
+                End If
 
                 ' Once Update_AR stores these ids, ARKstoreid is no longer 0, so every later call
                 ' for this invoice takes the reprint branch and reprints the stored file instead
@@ -80,6 +83,7 @@ Partial Public Class AR_NEW_GU
                 aRR.ARKgfnrpos = aaBB.aaGfnrpos
                 ' If the record cannot be updated, nothing is opened or printed.
                 If Not aRR.Update_AR(aRR) Then
+                    Call Word_Cleanup()
                     Exit Function
                 Else
 
