@@ -35,8 +35,8 @@ Partial Public Class AR_NEW_IT
             Tag = "NEU"
 
             ' Contract number 0 marks a collective invoice.
-            If lARKvertragsnr = 0 Then SammelFlag = True
-            If lARKvertragsnr = 0 Then SammelFlagNeu = True
+            SammelFlag = (lARKvertragsnr = 0)
+            SammelFlagNeu = (lARKvertragsnr = 0)
 
             xxxFUERbenutzer.Text = syKonstanten.gWinUser
 
