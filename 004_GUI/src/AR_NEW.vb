@@ -227,6 +227,7 @@ Partial Public Class AR_NEW
             txtDrucker.DataSource = GetPrinters(sDrucker)
             ' The user's own printer is preselected from the list just loaded.
             txtDrucker.Text = A_BO.gUSR.USRdrucker
+            If Len(A_BO.gUSR.USRdrucker) = 0 Then txtDrucker.Text = sDrucker
             txtCopies.Value = PARSTD.z1
             xxxProforma.Value = "N"
             txtXXXabruftyp.SelectedIndex = 0
