@@ -144,6 +144,7 @@ Partial Public Class AR_NEW_IT
 
             TxtDrucker.DataSource = syFunktionen.GetPrinters(strProvider)
             TxtDrucker.Text = A_BO.gUSR.USRdrucker
+            If Len(A_BO.gUSR.USRdrucker) = 0 Then TxtDrucker.Text = strProvider
             TxtCopies.Value = Programmoptionen.PARSTD.z1
             xxxProforma.Value = "N"
 
