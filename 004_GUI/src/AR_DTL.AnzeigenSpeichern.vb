@@ -180,6 +180,7 @@ Partial Public Class AR_DTL
         Dim s As String
         TxtDrucker.DataSource = VELLENIA.syFunktionen.GetPrinters(s)
         TxtDrucker.Text = GBO.A_BO.gUSR.USRdrucker
+        If Len(GBO.A_BO.gUSR.USRdrucker) = 0 Then TxtDrucker.Text = s
         TxtCopies.Value = GBO.Programmoptionen.PARSTD.z1
         '
         If txtARKstatus.Value = "4" Then
