@@ -1024,7 +1024,7 @@ Partial Public Class Mvertrag_IDX_GEN
                         ' reduced value itself, so 72.60 shows as 72.11.
                         If Not Programmoptionen.PARSY6.x6 = "N" Then
                             If vTOP_einzel.TOPwohnflaeche > 0 Then
-                                Word_Textmarke("TOP" & i & "wohnfläche", Format(Convert.ToDouble(vTOP_einzel.TOPwohnflaeche) - 0.49, "###,##0.00"))
+                                Word_Textmarke("TOP" & i & "wohnfläche", Format(Convert.ToDouble(vTOP_einzel.TOPwohnflaeche) - 0.49, "###,##0"))
                             End If
                             If vTOP_einzel.TOPnutzflaeche > 0 Then
                                 Word_Textmarke("TOP" & i & "fläche", Format(Convert.ToDouble(vTOP_einzel.TOPnutzflaeche) - 0.49, "###,##0"))
@@ -1053,7 +1053,7 @@ Partial Public Class Mvertrag_IDX_GEN
                                 vTopGartenBezeichnung = True
                             End If
                         Else
-                            Word_Textmarke("TOP" & i & "wohnfläche", Format(Convert.ToDouble(vTOP_einzel.TOPwohnflaeche) - 0.49, "###,##0.00"))
+                            Word_Textmarke("TOP" & i & "wohnfläche", Format(Convert.ToDouble(vTOP_einzel.TOPwohnflaeche) - 0.49, "###,##0"))
                             Word_Textmarke("TOP" & i & "fläche", Format(Convert.ToDouble(vTOP_einzel.TOPnutzflaeche) - 0.49, "###,##0"))
                             Word_Textmarke("TOP" & i & "garten", Format(Convert.ToDouble(vTOP_einzel.TOPgarten) - 0.49, "###,##0"))
                             Word_Textmarke("TOP" & i & "terrasse", Format(Convert.ToDouble(vTOP_einzel.TOPterasse) - 0.49, "###,##0"))
