@@ -1086,7 +1086,7 @@ Partial Public Class Mvertrag_DTL
                             End If
                         Else
                             If Programmoptionen.PARSY6.x6 <> "N" Then
-                                If rT.TOPwohnflaeche > 0 Then Word_Textmarke("TOP" & aa & "wohnfläche", Format(rT.TOPwohnflaeche - 0.49, "###,##0.00"))
+                                If rT.TOPwohnflaeche > 0 Then Word_Textmarke("TOP" & aa & "wohnfläche", Format(rT.TOPwohnflaeche - 0.49, "###,##0"))
                                 If rT.TOPnutzflaeche > 0 Then Word_Textmarke("TOP" & aa & "fläche", Format(rT.TOPnutzflaeche - 0.49, "###,##0"))
                                 If rT.TOPgarten > 0 Then Word_Textmarke("TOP" & aa & "garten", Format(rT.TOPgarten - 0.49, "###,##0"))
                                 If rT.TOPterasse > 0 Then Word_Textmarke("TOP" & aa & "terrasse", Format(rT.TOPterasse - 0.49, "###,##0"))
@@ -1099,7 +1099,7 @@ Partial Public Class Mvertrag_DTL
                                     gartenfl = True
                                 End If
                             Else
-                                Word_Textmarke("TOP" & aa & "wohnfläche", Format(rT.TOPwohnflaeche - 0.49, "###,##0.00"))
+                                Word_Textmarke("TOP" & aa & "wohnfläche", Format(rT.TOPwohnflaeche - 0.49, "###,##0"))
                                 Word_Textmarke("TOP" & aa & "fläche", Format(rT.TOPnutzflaeche - 0.49, "###,##0"))
                                 Word_Textmarke("TOP" & aa & "garten", Format(rT.TOPgarten - 0.49, "###,##0"))
                                 Word_Textmarke("TOP" & aa & "terrasse", Format(rT.TOPterasse - 0.49, "###,##0"))
