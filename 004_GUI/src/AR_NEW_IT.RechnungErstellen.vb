@@ -300,20 +300,20 @@ Partial Public Class AR_NEW_IT
                     Offene_Anzahlungen.Load_AR_Liste("", "WHERE ARKvertragsnr = " & R_kvk.KVKvertragsnr & _
                                                           " and  ARKadnr = " & R_kvk.KVKadnr & _
                                                           " and  ARKrechart = 'A' and  ARKstatus <> '4'" & _
-                                                          " and  (ARKmwstproz = " & ar.ARKmwstproz & " or ARKmwstproz =0) and  ARKazok = '*' " & _
+                                                          " and  (ARKmwstproz = " & Str(ar.ARKmwstproz) & " or ARKmwstproz =0) and  ARKazok = '*' " & _
                                                           " ORDER BY ARKarechnungsnr")
                 Else
                     ' an Käufer 2
                     Offene_Anzahlungen.Load_AR_Liste("", "WHERE ARKvertragsnr = " & R_kvk.KVKvertragsnr & _
                                                           " and  ARKadnr = " & R_kvk.KVKadnr2 & _
                                                           " and  ARKrechart = 'A' and  ARKstatus <> '4'" & _
-                                                          " and  (ARKmwstproz = " & ar.ARKmwstproz & " or ARKmwstproz =0) and  ARKazok = '*' " & _
+                                                          " and  (ARKmwstproz = " & Str(ar.ARKmwstproz) & " or ARKmwstproz =0) and  ARKazok = '*' " & _
                                                           " ORDER BY ARKarechnungsnr")
                 End If
             Else
                 Offene_Anzahlungen.Load_AR_Liste("", "WHERE ARKvertragsnr = " & R_kvk.KVKvertragsnr & _
                                                   " and  ARKrechart = 'A' and  ARKstatus <> '4'" & _
-                                                  " and  (ARKmwstproz = " & ar.ARKmwstproz & " or ARKmwstproz =0) and  ARKazok = '*' " & _
+                                                  " and  (ARKmwstproz = " & Str(ar.ARKmwstproz) & " or ARKmwstproz =0) and  ARKazok = '*' " & _
                                                   " ORDER BY ARKarechnungsnr")
 
             End If
