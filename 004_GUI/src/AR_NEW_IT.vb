@@ -377,7 +377,7 @@ Partial Public Class AR_NEW_IT
                                             " ARKadnr = " & rKVK.KVKadnr2 & " and " & _
                                             " ARKrechart = 'A' and " & _
                                             " ARKstatus <> '4' and " & _
-                                            " ARKmwstproz = " & txtARKmwstproz2.Value & " and " & _
+                                            " ARKmwstproz = " & Str(txtARKmwstproz2.Value) & " and " & _
                                             " ARKazok = '*' " & _
                                             " ORDER BY ARKarechnungsnr")
                     If mAR_Liste.Count_AR > 0 Then
