@@ -10,6 +10,7 @@ Partial Public Class PROJEKT_DTL
         End If
 
 LoadFile:
+        OpenFileDialog.FileName = ""
         OpenFileDialog.ShowDialog()
 
         ' An empty name means no file was chosen, so offer to remove the current photo instead.
@@ -17,7 +18,9 @@ LoadFile:
 
         Try
             Using br As New IO.FileStream(OpenFileDialog.FileName, IO.FileMode.Open, IO.FileAccess.Read)
-                Me.Fotobox.Image = Bitmap.FromStream(br)
+                Using img As System.Drawing.Image = System.Drawing.Image.FromStream(br)
+                    Me.Fotobox.Image = New System.Drawing.Bitmap(img)
+                End Using
             End Using
         Catch ex As Exception
             ' Unreadable files and unsupported formats both land here; Retry reopens the dialog.
@@ -48,6 +51,7 @@ LoadFile:
             b = b.Read_MIVILOR(Me.txtPJfoto.Value)
             If Not b Is Nothing Then b.Delete_MIVILOR(b)
             Me.txtPJfoto.Value = 0
+            If b Is Nothing Then b = New GBO.MIVILOR
         End If
         b.STstoreid = GBO.A_BO.GetNewRecordID("ST")
         b.STfilename = VELLENIA.syFunktionen.CreateFileName(Me.txtPJprojektnr.Value, 0, b.STstoreid, "PB", "Foto")
