@@ -384,7 +384,9 @@ Partial Public Class ADRESSE_DTL
                 Try
                     Using fs As FileStream = New FileStream(VELLENIA.syFunktionen.xFilePath(VELLENIA.syKonstanten.gFilePath & GBO.MIVILOR.GetF_STfilename(Me.txtADfoto.Value)),
                                                         FileMode.Open, FileAccess.Read)
-                        Me.Fotobox.Image = Image.FromStream(fs)
+                        Using img As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
+                            Me.Fotobox.Image = New System.Drawing.Bitmap(img)
+                        End Using
                     End Using
                 Catch ex As Exception
                 End Try
