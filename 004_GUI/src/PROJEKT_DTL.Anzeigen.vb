@@ -1210,7 +1210,9 @@ Partial Public Class PROJEKT_DTL
             If txtPJfoto.Value <> 0 Then
                 Try
                     Using stream As New FileStream(VELLENIA.syFunktionen.xFilePath(gFilePath & MIVILOR.GetF_STfilename(CLng(txtPJfoto.Value))), FileMode.Open, FileAccess.Read)
-                        Fotobox.Image = System.Drawing.Image.FromStream(stream)
+                        Using img As System.Drawing.Image = System.Drawing.Image.FromStream(stream)
+                            Fotobox.Image = New System.Drawing.Bitmap(img)
+                        End Using
                     End Using
                 Catch ex As Exception
 
