@@ -219,7 +219,9 @@ Partial Public Class TAPI_Incoming
                         ' image it had.
                         Try
                             Using FileStream As System.IO.FileStream = New System.IO.FileStream(xFilePath(gFilePath & GBO.MIVILOR.GetF_STfilename(xA.ADfoto)), System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                                Fotobox.Image = System.Drawing.Image.FromStream(FileStream)
+                                Using img As System.Drawing.Image = System.Drawing.Image.FromStream(FileStream)
+                                    Fotobox.Image = New System.Drawing.Bitmap(img)
+                                End Using
                             End Using
                         Catch ex As Exception
                         End Try
@@ -634,7 +636,9 @@ Partial Public Class TAPI_Incoming
             xADRESSE = xADRESSE.Read_ADRESSE(xACI.ACIadnr, False)
 
             Using FileStream As System.IO.FileStream = New System.IO.FileStream(xFilePath(gFilePath & GBO.MIVILOR.GetF_STfilename(xADRESSE.ADfoto)), System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                Fotobox.Image = System.Drawing.Image.FromStream(FileStream)
+                Using img As System.Drawing.Image = System.Drawing.Image.FromStream(FileStream)
+                    Fotobox.Image = New System.Drawing.Bitmap(img)
+                End Using
             End Using
 
         Catch ex As Exception
