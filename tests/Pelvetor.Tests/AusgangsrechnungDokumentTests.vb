@@ -80,6 +80,50 @@ Public Class AusgangsrechnungDokumentTests
     End Sub
 
     <Fact>
+    Public Sub Freigabe_MitPdfUmwandlung_BehältDasDokumentBeiGroßerEndung()
+        Dim ar As New GBO.AR With {.ARKarechnungsnr = GBO.A_BO.GetNewRecordID("AR"), .ARKprojektnr = PJ, .ARKadnr = PJ, .ARKrekreis = "0", .ARKrechart = "X",
+                                   .ARKvertragsart = "R", .ARKdatum = Today, .ARKbenutzerfuer = gWinUser, .ARKuser = gWinUser, .ARKbereich = "0"}
+        Assert.True(ar.Insert_AR(ar))
+        Maske.Ausführen("INSERT INTO AR_TXT (ARTarechnungsnr, ARTarechnungspos, ARTbetrag, ARTmwst, ARTtext) VALUES (?, 1, 100, '20', 'Planungsleistung')", ar.ARKarechnungsnr)
+        Dim dtl As New GUI.AR_DTL_direkt
+        Maske.Keine(Maske.Meldungen(Sub()
+                                        Using frm = Maske.Fenster(dtl)
+                                            dtl.AR_DTL_direkt_show("", New GUI.AR_Args(ar.Read_AR(ar.ARKarechnungsnr)))
+                                            Maske.Tippen(dtl, "txtARKbelegnummer", "RE-26")
+                                            Maske.Klicken(dtl, "cmdAR")
+                                        End Using
+                                    End Sub))
+        ar = ar.Read_AR(ar.ARKarechnungsnr)
+        ' das Dokument liegt mit großgeschriebener Endung in der Ablage, wie es von Windows kommen kann
+        Dim st As GBO.MIVILOR = New GBO.MIVILOR().Read_MIVILOR(ar.ARKstoreid)
+        Dim gross As String = IO.Path.ChangeExtension(st.STfilename, IO.Path.GetExtension(st.STfilename).ToUpper)
+        IO.File.Move(gFilePath & st.STfilename, gFilePath & gross)
+        Maske.Ausführen("UPDATE MIVILOR SET STfilename = ? WHERE STstoreid = ?", gross, st.STstoreid)
+
+        Dim m1 As String = GBO.Programmoptionen.PARVK6.m1
+        GBO.Programmoptionen.PARVK6.m1 = "F"
+        Try
+            Using lst As New GUI.AR_LST_FIBU, frm = Maske.Fenster(lst)
+                lst.AR_LST_FIBU_show(PJ, "")
+                Dim grid = CType(Maske.Feld(lst, "UltraGrid1"), Infragistics.Win.UltraWinGrid.UltraGrid)
+                grid.Rows(0).Cells("Auswahl").Value = True
+                Dim t = CType(lst.GetType().GetProperty("Toolbar", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(lst), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
+                Maske.Meldungen(Sub() t.GetType().GetMethod("RaiseToolClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(t, {t.Tools("Kontrolliert-OK")}))
+            End Using
+        Finally
+            GBO.Programmoptionen.PARVK6.m1 = m1
+        End Try
+        ' die Ablage verweist auf das PDF, und das PDF liegt dort
+        st = st.Read_MIVILOR(st.STstoreid)
+        Try
+            Assert.Equal("pdf", st.STfiletype)
+            Assert.True(IO.File.Exists(gFilePath & st.STfilename), st.STfilename)
+        Finally
+            IO.File.Delete(gFilePath & st.STfilename)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Rechnungsdokument_GeschäftsfallBleibtNachÄndernUndAbbrechen()
         Dim ar As New GBO.AR With {.ARKarechnungsnr = GBO.A_BO.GetNewRecordID("AR"), .ARKprojektnr = PJ, .ARKadnr = PJ, .ARKrekreis = "0", .ARKrechart = "X",
                                    .ARKvertragsart = "R", .ARKdatum = Today, .ARKbenutzerfuer = gWinUser, .ARKuser = gWinUser, .ARKbereich = "0"}

@@ -104,6 +104,22 @@ Public Class StammdatenAblaufTests
     End Sub
 
     <Fact>
+    Public Sub Programmprotokoll_BisDatum_BegrenztDieEinträge()
+        GBO.A_BO.PelvetorLog("Log-In  |  I15", "")
+        Using lst As New GUI.Abfrage_MELLATRA_Journal, frm As New Form
+            frm.Controls.Add(lst)
+            frm.Show()
+            Dim grid = Feld(Of UltraGrid)(lst, "UltraGrid1")
+            ' bis gestern: der heutige Eintrag gehört nicht dazu
+            lst.Logdatei_anzeigen_show("LOG", Today.AddDays(-3), Today.AddDays(-1))
+            Assert.DoesNotContain("Log-In  |  I15", grid.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("Eintrag").Value)))
+            ' bis heute: der Tag des Bis-Datums gehört dazu
+            lst.Logdatei_anzeigen_show("LOG", Today.AddDays(-3), Today)
+            Assert.Contains("Log-In  |  I15", grid.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("Eintrag").Value)))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Adresssuche_AufrufPerTaste_FindetDieAdresse()
         Sql("INSERT INTO ADRESSE (ADadnr, ADsube, ADort) VALUES (?, 'I15 Suchtest', 'Graz')", AD)
         Dim mMeldungen As New List(Of String)
