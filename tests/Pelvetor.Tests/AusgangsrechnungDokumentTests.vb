@@ -202,6 +202,42 @@ Public Class AusgangsrechnungDokumentTests
     End Sub
 
     <Fact>
+    Public Sub Rechnungsabruf_Proforma_LässtDieVereinbarteAnzahlungOffen()
+        ' die Abrufarten Voll, Nachtrag und Beide; ein Vertrag mit Steuertyp "2" nimmt die dritte
+        Maske.Ausführen("INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPsort, CTPtxt1) VALUES ('ABRUFART', 'V', 'A', -3, 'Vollauftrag'), ('ABRUFART', 'N', 'A', -2, 'Nachtrag'), ('ABRUFART', 'B', 'A', -1, 'Beide')")
+        GBO.A_BO.InitCodetabelle("")
+        Try
+            Maske.Ausführen("INSERT INTO KVERTRAG (KVKvertragsnr, KVKprojektnr, KVKadnr, KVKvertragsart, KVKsteuertyp) VALUES (?, ?, ?, '1', '2')", PJ, PJ, PJ)
+            Maske.Ausführen("INSERT INTO KVERTRAG_POS (KVPvertragsnr, KVPposnr, KVPpositionsart, KVPzahlung, KVPnetto, KVPmwst, KVPbrutto, KVPanteilproz, KVParechnungsnr) VALUES (?, 10, 'V', '1', 10000, 2000, 12000, 100, 0)", PJ)
+            ' die vereinbarte Anzahlung ist schon verrechenbar (ARKazok "*")
+            Dim az As New GBO.AR With {.ARKarechnungsnr = GBO.A_BO.GetNewRecordID("AR"), .ARKprojektnr = PJ, .ARKadnr = PJ, .ARKvertragsnr = PJ, .ARKrekreis = "0", .ARKrechart = "A",
+                                       .ARKstatus = "1", .ARKazok = "*", .ARKnetto = 2000, .ARKbrutto = 2000, .ARKdatum = Today, .ARKuser = gWinUser, .ARKbereich = "0"}
+            Assert.True(az.Insert_AR(az))
+            Dim dtl As New GUI.AR_NEW
+            Maske.Meldungen(Sub()
+                                dtl.AR_NEW_show("", New GUI.AR_Args(New GBO.AR), PJ, PJ)
+                                Using frm = Maske.Fenster(dtl, "   Neuanlage")
+                                    Maske.Tippen(dtl, "txtXXXabruftyp", "Zahlungsaufforderung")
+                                    CType(Maske.Feld(dtl, "UltraGrid1"), Infragistics.Win.UltraWinGrid.UltraGrid).Rows(0).Cells("Ausw").Value = True
+                                    Maske.Tippen(dtl, "xxxProforma", "Ja")
+                                    Maske.Tippen(dtl, "txtCopies", -1)
+                                    Maske.Klicken(dtl, "cmdOK")
+                                End Using
+                            End Sub)
+            ' die Proforma-Rechnung ist mit dem Anzahlungsabzug angelegt, die Anzahlung bleibt für die echte Rechnung offen
+            Assert.Equal(1L, CLng(Maske.Wert("SELECT COUNT(*) FROM AR_POS JOIN AR ON ARKarechnungsnr = ARParechnungsnr WHERE ARKprojektnr = ? AND ARPtext = 'Anzahlung lt. Vereinbarung'", PJ)))
+            Assert.Equal("*", Maske.Wert("SELECT ARKazok FROM AR WHERE ARKarechnungsnr = ?", az.ARKarechnungsnr))
+        Finally
+            Dim ablage As GBO.MIVILOR = New GBO.MIVILOR().Read_MIVILOR(CLng(Maske.Wert("SELECT COALESCE(MAX(ARKstoreid), 0) FROM AR WHERE ARKprojektnr = ?", PJ)))
+            If ablage IsNot Nothing Then IO.File.Delete(gFilePath & ablage.STfilename)
+            Maske.Ausführen("DELETE FROM AR_POS WHERE ARParechnungsnr IN (SELECT ARKarechnungsnr FROM AR WHERE ARKprojektnr = ?)", PJ)
+            Maske.Ausführen("DELETE FROM KVERTRAG_POS WHERE KVPvertragsnr = ?", PJ)
+            Maske.Ausführen("DELETE FROM CODE_POS WHERE CTPcodename = 'ABRUFART' AND CTPindex IN ('V', 'N', 'B')")
+            GBO.A_BO.InitCodetabelle("")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Rechnungsabruf_Anzahlung_BekommtDieVorlageDesProjekts()
         ' die Vorlage, wie der Benutzer sie im Projekt unter Dokumentvorlagen als "Anzahlung" einträgt
         Maske.Ausführen("INSERT INTO DOKVL (DVLprojektnr, DVLlfdnr, DVLbereich, DVLbezeichnung, DVLfile) VALUES (?, 1, 'RE0', 'Anzahlung', 'Rechnung.docx')", PJ)
