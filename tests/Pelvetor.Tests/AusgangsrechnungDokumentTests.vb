@@ -124,6 +124,49 @@ Public Class AusgangsrechnungDokumentTests
     End Sub
 
     <Fact>
+    Public Sub XmlRechnung_ZweiProjekte_JedeDateiMitIhremBauherrn()
+        Const PJ2 As Long = PJ + 1
+        Dim xml As String = gTempPath & "\xml\"
+        Try
+            ' zwei italienische Projekte mit je ihrem Bauherrn, beide an Frau Lang
+            Maske.Ausführen("UPDATE CODE_POS SET CTPtxt6 = '10000.00 | SU' WHERE CTPcodename = 'MANDANT' AND CTPindex = ?", PJ)
+            Maske.Ausführen("INSERT INTO PROJEKT (PJprojektnr, PJname, PJkurzzeichen, PJrekreis, PJwcd, PJmandant) VALUES (?, 'Rechnungstest 2', 'RT2', '0', 'EUR', 'RT31')", PJ2)
+            Maske.Ausführen("INSERT INTO ADRESSE (ADadnr, ADznf1, ADsube, ADadtype, ADuid, ADfinummer) VALUES (?, 'Costruzioni Uno', 'Uno', 'F', 'IT00000046001', 'ABC1234'), (?, 'Costruzioni Due', 'Due', 'F', 'IT00000046002', 'ABC1234')", PJ + 10, PJ + 11)
+            Maske.Ausführen("UPDATE PROJEKT SET PJland = 'IT', PJadbauherr = ? WHERE PJprojektnr = ?", PJ + 10, PJ)
+            Maske.Ausführen("UPDATE PROJEKT SET PJland = 'IT', PJadbauherr = ? WHERE PJprojektnr = ?", PJ + 11, PJ2)
+            Maske.Ausführen("UPDATE ADRESSE SET ADsvnr = 'LNGMRA80A01H501U' WHERE ADadnr = ?", PJ)
+            For Each p As Long In {PJ, PJ2}
+                Dim ar As New GBO.AR With {.ARKarechnungsnr = GBO.A_BO.GetNewRecordID("AR"), .ARKprojektnr = p, .ARKadnr = PJ, .ARKrekreis = "0", .ARKrechart = "X", .ARKbelegnummer = "IT-" & p,
+                                           .ARKvertragsart = "R", .ARKdatum = Today, .ARKbenutzerfuer = gWinUser, .ARKuser = "I46XML", .ARKbereich = "0", .ARKbuchkz = "0", .ARKstatus = "0"}
+                Assert.True(ar.Insert_AR(ar))
+                Maske.Ausführen("INSERT INTO AR_TXT (ARTarechnungsnr, ARTarechnungspos, ARTbetrag, ARTmwst, ARTtext) VALUES (?, 1, 100, '20', 'Progettazione')", ar.ARKarechnungsnr)
+            Next
+            Using lst As New GUI.AR_LST_FIBU, frm = Maske.Fenster(lst)
+                lst.AR_LST_FIBU_show(0, "I46XML")
+                Dim grid = CType(Maske.Feld(lst, "UltraGrid1"), Infragistics.Win.UltraWinGrid.UltraGrid)
+                Assert.Equal(2, grid.Rows.Count)
+                grid.Rows(0).Cells("Auswahl").Value = True
+                grid.Rows(1).Cells("Auswahl").Value = True
+                Dim t = CType(lst.GetType().GetProperty("Toolbar", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(lst), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
+                Maske.Meldungen(Sub() t.GetType().GetMethod("RaiseToolClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(t, {t.Tools("XML-Rechnung")}))
+            End Using
+            ' jede Rechnung geht mit den Daten ihres Bauherrn hinaus
+            Assert.Single(IO.Directory.GetFiles(xml, "IT00000046001_*.xml"))
+            Assert.Single(IO.Directory.GetFiles(xml, "IT00000046002_*.xml"))
+        Finally
+            If IO.Directory.Exists(xml) Then
+                For Each f As String In IO.Directory.GetFiles(xml, "IT00000046*.xml")
+                    IO.File.Delete(f)
+                Next
+            End If
+            Maske.Ausführen("DELETE FROM AR_TXT WHERE ARTarechnungsnr IN (SELECT ARKarechnungsnr FROM AR WHERE ARKprojektnr = ?)", PJ2)
+            Maske.Ausführen("DELETE FROM AR WHERE ARKprojektnr = ?", PJ2)
+            Maske.Ausführen("DELETE FROM PROJEKT WHERE PJprojektnr = ?", PJ2)
+            Maske.Ausführen("DELETE FROM ADRESSE WHERE ADadnr IN (?, ?)", PJ + 10, PJ + 11)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Rechnungsdokument_GeschäftsfallBleibtNachÄndernUndAbbrechen()
         Dim ar As New GBO.AR With {.ARKarechnungsnr = GBO.A_BO.GetNewRecordID("AR"), .ARKprojektnr = PJ, .ARKadnr = PJ, .ARKrekreis = "0", .ARKrechart = "X",
                                    .ARKvertragsart = "R", .ARKdatum = Today, .ARKbenutzerfuer = gWinUser, .ARKuser = gWinUser, .ARKbereich = "0"}
