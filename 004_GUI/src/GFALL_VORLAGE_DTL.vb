@@ -179,6 +179,7 @@ FEHLER:
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         Dim rMSG As String
         Dim aTEXTTEIL As New GBO.GFALL_VORLAGE()
+        Dim bAktNeu As Boolean = False
 
         On Error GoTo FEHLER
 
@@ -237,11 +238,11 @@ FEHLER:
 
 
         If Me.Tag = "UPD" Then 'Datensatz existiert
-            ' No activity row existed for this template, so a fresh one is created and Tag becomes
-            ' "NEU". The row is then inserted below, although the master was updated above.
+            ' No activity row existed for this template, so a fresh one is created and marked for
+            ' insert. The row is then inserted below, although the master was updated above.
             If nRec Is Nothing Then
                 nRec = New GBO.GFALL_VORLAGE_AKT
-                Me.Tag = "NEU"
+                bAktNeu = True
             Else
                 nRec = nRec.Read_GFALL_VORLAGE_AKT(txtGVLgfvorlagenr.Value, 1)
             End If
@@ -265,8 +266,11 @@ FEHLER:
         nRec.GVAjournal = chkGVLjournal.Checked
         nRec.GVAloek = txtGVLloek.Value
 
-        If Me.Tag = "NEU" Then  'Insert
-            If nRec.Insert_GFALL_VORLAGE_AKT(nRec) = False Then Exit Sub
+        If Me.Tag = "NEU" Or bAktNeu Then  'Insert
+            If nRec.Insert_GFALL_VORLAGE_AKT(nRec) = False Then
+                If bAktNeu Then nRec = Nothing
+                Exit Sub
+            End If
         Else
 
             If nRec.Update_GFALL_VORLAGE_AKT(nRec) = False Then Exit Sub
@@ -329,6 +333,7 @@ FEHLER:
                 WordApp.Visible = True
             End If
 
+            Try
             WordDoc = WordApp.Documents.Open(gTempPath & "\" & Tempfile)
 
             'NEU 11.01.2005 hinzugefügt
@@ -373,7 +378,16 @@ FEHLER:
             WordDoc.Save()
             WordDoc.Close()
             WordDoc = Nothing
-            Word_Cleanup()
+            Finally
+                If WordDoc IsNot Nothing Then
+                    Try
+                        WordDoc.Close(False)
+                    Catch
+                    End Try
+                    WordDoc = Nothing
+                End If
+                Word_Cleanup()
+            End Try
 
             Dim Datei As String = gTempPath & "\" & Tempfile
             Dim rMSG As String = "VIEW"
@@ -466,8 +480,8 @@ FEHLER:
             If txtGVAart.Value = "E" Or txtGVAart.Value = "S" Or txtGVAart.Value = "EK" Or
                 txtGVAart.Value = "EV" Or txtGVAart.Value = "EE" Or txtGVAart.Value = "EM" Or
                 txtGVAart.Value = "ET" Or txtGVAart.Value = "EW" Then
-                cmdDocEdit.Visible = True
-                cmdDocTest.Visible = True
+                cmdDocEdit.Visible = (gSec <> "1")
+                cmdDocTest.Visible = (gSec <> "1")
             Else
                 cmdDocEdit.Visible = False
                 cmdDocTest.Visible = False
@@ -583,6 +597,10 @@ FEHLER:
                 dir = New FileInfo(OpenFileDialog.FileName)
                 ' The stored path is relative to gDokPath, so the selection must lie below it:
                 ' gDokPath & "\GF\Brief.docx" becomes "GF\Brief.docx".
+                If Not dir.FullName.StartsWith(gDokPath & Path.DirectorySeparatorChar, StringComparison.OrdinalIgnoreCase) Then
+                    MsgBox("Datei oder Verzeichnis ist ungültig", MsgBoxStyle.Critical, "Vorlage auswählen")
+                    Exit Sub
+                End If
                 txtGVAvorlagedok.Text = dir.FullName.Substring(gDokPath.Length + 1)
             Catch ex As Exception
                 ' When FileInfo rejects the path, DirectoryInfo is tried; if both fail, nothing is
@@ -605,7 +623,7 @@ FEHLER:
 FEHLER:
         FolderBrowser.SelectedPath = gFilePath
         FolderBrowser.Description = "Verzeichnis für Ablage der Dokumente auswählen" & vbCrLf & "(muss ein Unterverzeichnis von " & gFilePath.ToUpper & " sein)"
-        FolderBrowser.ShowDialog()
+        If FolderBrowser.ShowDialog() <> DialogResult.OK Then Exit Sub
         If FolderBrowser.SelectedPath = "" Then
             Exit Sub
         Else
