@@ -115,7 +115,7 @@ Public Class GRUPPE_DTL
 
         ' The main group as loaded is kept because the user may change it. The update must find
         ' the stored row by the old value.
-        SAVhgruppe = txtGRPhgruppe.Text
+        SAVhgruppe = txtGRPhgruppe.Value
 
         Exit Sub
 Err_DTL_Details:
