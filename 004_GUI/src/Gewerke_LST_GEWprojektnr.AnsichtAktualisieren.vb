@@ -255,6 +255,9 @@ Partial Public Class Gewerke_LST_GEWprojektnr
                 dT.Rows(y).Item("bezahlt USt") *= lKurs
                 dT.Rows(y).Item("bezahlt brutto") *= lKurs
 
+                dT.Rows(y).Item("PS-KS netto") *= lKurs
+                dT.Rows(y).Item("PS-KS USt") *= lKurs
+                dT.Rows(y).Item("PS-KS brutto") *= lKurs
                 dT.Rows(y).Item("KS-VS netto") *= lKurs
                 dT.Rows(y).Item("KS-VS USt") *= lKurs
                 dT.Rows(y).Item("KS-VS brutto") *= lKurs
