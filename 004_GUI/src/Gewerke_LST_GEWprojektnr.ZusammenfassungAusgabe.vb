@@ -224,6 +224,9 @@ Partial Public Class Gewerke_LST_GEWprojektnr
                     .Item("bezahlt netto") *= lKurs
                     .Item("bezahlt USt") *= lKurs
                     .Item("bezahlt brutto") *= lKurs
+                    .Item("PS-KS netto") *= lKurs
+                    .Item("PS-KS USt") *= lKurs
+                    .Item("PS-KS brutto") *= lKurs
                     .Item("KS-VS netto") *= lKurs
                     .Item("KS-VS USt") *= lKurs
                     .Item("KS-VS brutto") *= lKurs
