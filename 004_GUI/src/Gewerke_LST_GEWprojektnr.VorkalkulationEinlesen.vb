@@ -177,7 +177,7 @@ Partial Public Class Gewerke_LST_GEWprojektnr
                             ' is "3.4". A leading or trailing dot leaves one part empty and causes
                             ' a warning.
                             VORntm = VORpos.Split(".")(0)
-                            VORntd = VORpos.Substring(VORpos.IndexOf(".") + 1)
+                            VORntd = If(VORpos.Contains("."), VORpos.Substring(VORpos.IndexOf(".") + 1), "")
                             If VORntm = "" Or VORntd = "" Then
                                 AnzWarnung += 1
                                 ExcelSheet.cells(ZeilenNummer, 6).value = "Position ungültig - Format 'Gruppe.Position (Warnung)'"
@@ -255,7 +255,7 @@ Uebergehen:
                 ' Laden durchgeführt
                 ExcelSheet.cells(ZeilenNummer, 6).value = "Import Pelvetor am " & Now.ToShortDateString & " um " & Now.ToShortTimeString & " durchgeführt."
                 ' ZeilenNummer is the ENDE row when the loop left there, otherwise 501. The import
-                ' stamp and highlight land on that row, and the same number is reported as rows
+                ' stamp and highlight land on that row, and the rows before it are reported as
                 ' processed.
                 ExcelSheet.cells(ZeilenNummer, 1).Interior.ColorIndex = 6
                 ExcelSheet.cells(ZeilenNummer, 6).Interior.ColorIndex = 6
@@ -296,7 +296,7 @@ Uebergehen:
 
 
                 Me.Cursor = Cursors.Default
-                MsgBox("Import abgeschlossen" & vbCrLf & vbCrLf & ZeilenNummer & " Zeilen verarbeitet, " &
+                MsgBox("Import abgeschlossen" & vbCrLf & vbCrLf & (ZeilenNummer - 1) & " Zeilen verarbeitet, " &
                        "       " & vbCrLf & AnzOK & " Positionen OK, " & vbCrLf & AnzWarnung & " Positionen mit Warnungen, " & vbCrLf & AnzFehler & " Positionen mit Fehlern",
                        MsgBoxStyle.Information, "Werte aus Vorkalkulation importieren")
                 ' The list is reloaded so the imported amounts become visible.
