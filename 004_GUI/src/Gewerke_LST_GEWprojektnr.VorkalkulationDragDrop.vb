@@ -179,7 +179,7 @@ Partial Public Class Gewerke_LST_GEWprojektnr
         'Summenzeile initialisieren
         Zeile_init(rRows(rRows.Length - 1), rRows(rRows.Length - 1).Item("Index"))
 
-        Dim SZ As Long
+        Dim SZ As Long = rRows.Length - 1
         ' Starting at 1 skips the header. Only Art 2 detail rows are added, so the sum row itself
         ' is never added to itself.
         For i As Long = 1 To rRows.Length - 1
