@@ -68,6 +68,9 @@ Partial Public Class Gewerke_LST_GEWprojektnr
         If nAnfang <> 0 Then
             rPJ = New PROJEKT
             rPJ = rPJ.Read_PROJEKT(nAnfang)
+            If rPJ Is Nothing Then
+                rPJ = New PROJEKT
+            End If
 
             ' The global project currency is set first. lWCD falls back to it only when empty, so
             ' an earlier currency choice is kept.
@@ -213,6 +216,7 @@ Partial Public Class Gewerke_LST_GEWprojektnr
             gSec = A_BO.GetSecurity(syKonstanten.gWinUser, "GEWERKE")
 
             If gSec = "0" Then
+                Cursor = Cursors.Default
                 Exit Sub
             End If
 
@@ -547,6 +551,7 @@ Partial Public Class Gewerke_LST_GEWprojektnr
                         proz_Brutto = CDbl(rGew.GEWka_brutto)
                     End If
 
+                    Dim lImFilter As Boolean = False
                     'Kriterienfilter 10.09.2009
                     If (FilterAngebote = 0 Or (FilterAngebote = 1 And rGew.GEWangebot <> 0) Or (FilterAngebote = 2 And rGew.GEWangebot = 0)) _
                         And (FilterVergeben = 0 Or (FilterVergeben = 1 And rGew.GEWkzvergeben <> 0) Or (FilterVergeben = 2 And rGew.GEWkzvergeben = 0)) _
@@ -556,6 +561,7 @@ Partial Public Class Gewerke_LST_GEWprojektnr
                         ' (lBetrag) and project totals (lSumme). Filter value 0 means no
                         ' restriction, 1 flag set (non-zero), 2 flag not set. Filtered-out trades
                         ' still get their own row below.
+                        lImFilter = True
                         lBetrag01 = lBetrag01 + CDbl(rGew.GEWka_netto)
                         lSumme01 = lSumme01 + CDbl(rGew.GEWka_netto)
                         lBetrag02 = lBetrag02 + CDbl(rGew.GEWps_netto)
@@ -823,17 +829,21 @@ Partial Public Class Gewerke_LST_GEWprojektnr
                                     dR("KS-VS USt") = dR("Kostenschätzung USt") - dR("Vergabesumme USt")
                                     dR("KS-VS brutto") = dR("Kostenschätzung brutto") - dR("Vergabesumme brutto")
 
-                                    lBetrag12 = lBetrag12 + dR("Kostenschätzung netto") - dR("Vergabesumme netto")
-                                    lBetrag24 = lBetrag24 + dR("Kostenschätzung USt") - dR("Vergabesumme USt")
-                                    lBetrag36 = lBetrag36 + dR("Kostenschätzung brutto") - dR("Vergabesumme brutto")
+                                    If lImFilter Then
+                                        lBetrag12 = lBetrag12 + dR("Kostenschätzung netto") - dR("Vergabesumme netto")
+                                        lBetrag24 = lBetrag24 + dR("Kostenschätzung USt") - dR("Vergabesumme USt")
+                                        lBetrag36 = lBetrag36 + dR("Kostenschätzung brutto") - dR("Vergabesumme brutto")
+                                    End If
                                 Case "2"
                                     dR("KS-VS netto") = dR("Preis netto") - dR("Vergabesumme netto")
                                     dR("KS-VS USt") = dR("Preis USt") - dR("Vergabesumme USt")
                                     dR("KS-VS brutto") = dR("Preis brutto") - dR("Vergabesumme brutto")
 
-                                    lBetrag12 = lBetrag12 + dR("Preis netto") - dR("Vergabesumme netto")
-                                    lBetrag24 = lBetrag24 + dR("Preis USt") - dR("Vergabesumme USt")
-                                    lBetrag36 = lBetrag36 + dR("Preis brutto") - dR("Vergabesumme brutto")
+                                    If lImFilter Then
+                                        lBetrag12 = lBetrag12 + dR("Preis netto") - dR("Vergabesumme netto")
+                                        lBetrag24 = lBetrag24 + dR("Preis USt") - dR("Vergabesumme USt")
+                                        lBetrag36 = lBetrag36 + dR("Preis brutto") - dR("Vergabesumme brutto")
+                                    End If
                             End Select
                         End If
                         dR("Bemerkungen") = rGew.GEWbemerkung
@@ -2388,7 +2398,9 @@ Partial Public Class Gewerke_LST_GEWprojektnr
             ' boxSelektionen.
             If Not lFirst Then
                 Dim WorkingDpi As Long
-                WorkingDpi = Me.CreateGraphics().DpiX
+                Using g As Graphics = Me.CreateGraphics()
+                    WorkingDpi = g.DpiX
+                End Using
                 Debug.WriteLine("DPI-Auflösung: " + WorkingDpi.ToString)
 
                 Select Case Programmoptionen.PARKM7.x3
