@@ -140,12 +140,12 @@ Partial Public Class Gewerke_LST_GEWprojektnr
 
             Case "Einstellungen speichern"
                 Dim rGsp As New GBO.BENUTZER_GEW
+                If MsgBox("Indiv. Einstellungen für Projekt speichern?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Eistellungen speichern") = 7 Then
+                    Exit Sub
+                End If
                 rGsp = rGsp.Read_BENUTZER_GEW(lGEWprojektnr, gWinUser, False)
                 If rGsp IsNot Nothing Then
                     rGsp.Delete_BENUTZER_GEW(rGsp)
-                End If
-                If MsgBox("Indiv. Einstellungen für Projekt speichern?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Eistellungen speichern") = 7 Then
-                    Exit Sub
                 End If
                 rGsp = New GBO.BENUTZER_GEW
                 rGsp.USGprojektnr = lGEWprojektnr
