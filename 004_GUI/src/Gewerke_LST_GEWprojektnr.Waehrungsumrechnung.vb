@@ -10,17 +10,18 @@ Partial Public Class Gewerke_LST_GEWprojektnr
     Private Sub Toolbar_AfterToolCloseup(sender As Object, e As UltraWinToolbars.ToolDropdownEventArgs) Handles Toolbar.AfterToolCloseup
         If e.Tool.Key = "Umrechnen" Then
             Dim lTool As ComboBoxTool = CType(e.Tool.ToolbarsManager.Tools("Umrechnen"), ComboBoxTool)
+            Dim lAltWCD As String = lWCD
             lWCD = lTool.Text
             If VELLENIA.syKonstanten.gPJwcd <> lWCD Then
-                ' A rate is fetched only while it is still 1, so a later switch offers the
-                ' previously entered rate again instead of the current one.
-                If lKurs = 1 Then
+                ' A rate is fetched while it is still 1 or when the currency changes; otherwise
+                ' the previously entered rate is offered again.
+                If lKurs = 1 Or lAltWCD <> lWCD Then
                     lKurs = GBO.A_BO.GetWährungskurs(lWCD, VELLENIA.syKonstanten.gPJwcd, Now)
-                End If
-                ' For EUR shown in a CHF project the rate is inverted, e.g. 0.95 becomes about
-                ' 1.053.
-                If lWCD = "EUR" And VELLENIA.syKonstanten.gPJwcd = "CHF" Then
-                    lKurs = 1 / lKurs
+                    ' For EUR shown in a CHF project the rate is inverted, e.g. 0.95 becomes about
+                    ' 1.053.
+                    If lWCD = "EUR" And VELLENIA.syKonstanten.gPJwcd = "CHF" Then
+                        lKurs = 1 / lKurs
+                    End If
                 End If
 
                 Dim mForm As New GUI.FormWindow
