@@ -314,7 +314,7 @@ Partial Class Gewerke_LST_GEWprojektnr
                 .Columns("Vergabe netto").ExcludeFromColumnChooser = Infragistics.Win.UltraWinGrid.ExcludeFromColumnChooser.True
                 .Columns("Vergabe netto").Header.Caption = "Vergabe" & Chr(13) & Chr(10) & "netto"
                 .Columns("Vergabe netto").Header.Appearance.TextHAlign = Infragistics.Win.HAlign.Right
-                .Columns("Vergabe netto").Hidden = True
+                .Columns("Vergabe netto").Hidden = (GBO.Programmoptionen.PARKM7.x5 <> "J")
                 .Columns("Vergabe netto").CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
                 ' This pattern and the "##,###,##0.00" used above give the same output, because
                 ' extra # placeholders do not limit the integer digits. For example, 1234.5 shows
@@ -330,7 +330,7 @@ Partial Class Gewerke_LST_GEWprojektnr
                 .Columns("Vergabe USt").ExcludeFromColumnChooser = Infragistics.Win.UltraWinGrid.ExcludeFromColumnChooser.True
                 .Columns("Vergabe USt").Header.Caption = "Vergabe" & Chr(13) & Chr(10) & "USt"
                 .Columns("Vergabe USt").Header.Appearance.TextHAlign = Infragistics.Win.HAlign.Right
-                .Columns("Vergabe USt").Hidden = True
+                .Columns("Vergabe USt").Hidden = (GBO.Programmoptionen.PARKM7.x5 <> "J")
                 .Columns("Vergabe USt").CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
                 .Columns("Vergabe USt").Format = "###,###,##0.00"
                 .Columns("Vergabe USt").SortIndicator = Infragistics.Win.UltraWinGrid.SortIndicator.Disabled
@@ -342,7 +342,7 @@ Partial Class Gewerke_LST_GEWprojektnr
                 .Columns("Vergabe brutto").ExcludeFromColumnChooser = Infragistics.Win.UltraWinGrid.ExcludeFromColumnChooser.True
                 .Columns("Vergabe brutto").Header.Caption = "Vergabe" & Chr(13) & Chr(10) & "brutto"
                 .Columns("Vergabe brutto").Header.Appearance.TextHAlign = Infragistics.Win.HAlign.Right
-                .Columns("Vergabe brutto").Hidden = True
+                .Columns("Vergabe brutto").Hidden = (GBO.Programmoptionen.PARKM7.x5 <> "J")
                 .Columns("Vergabe brutto").CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
                 .Columns("Vergabe brutto").Format = "###,###,##0.00"
                 .Columns("Vergabe brutto").SortIndicator = Infragistics.Win.UltraWinGrid.SortIndicator.Disabled
@@ -355,7 +355,7 @@ Partial Class Gewerke_LST_GEWprojektnr
                 .Columns("Nachträge netto").ExcludeFromColumnChooser = Infragistics.Win.UltraWinGrid.ExcludeFromColumnChooser.True
                 .Columns("Nachträge netto").Header.Caption = "Nachträge" & Chr(13) & Chr(10) & "netto"
                 .Columns("Nachträge netto").Header.Appearance.TextHAlign = Infragistics.Win.HAlign.Right
-                .Columns("Nachträge netto").Hidden = True
+                .Columns("Nachträge netto").Hidden = (GBO.Programmoptionen.PARKM7.x5 <> "J")
                 .Columns("Nachträge netto").CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
                 .Columns("Nachträge netto").Format = "###,###,##0.00"
                 .Columns("Nachträge netto").SortIndicator = Infragistics.Win.UltraWinGrid.SortIndicator.Disabled
@@ -367,7 +367,7 @@ Partial Class Gewerke_LST_GEWprojektnr
                 .Columns("Nachträge USt").ExcludeFromColumnChooser = Infragistics.Win.UltraWinGrid.ExcludeFromColumnChooser.True
                 .Columns("Nachträge USt").Header.Caption = "Nachträge" & Chr(13) & Chr(10) & "USt"
                 .Columns("Nachträge USt").Header.Appearance.TextHAlign = Infragistics.Win.HAlign.Right
-                .Columns("Nachträge USt").Hidden = True
+                .Columns("Nachträge USt").Hidden = (GBO.Programmoptionen.PARKM7.x5 <> "J")
                 .Columns("Nachträge USt").CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
                 .Columns("Nachträge USt").Format = "###,###,##0.00"
                 .Columns("Nachträge USt").SortIndicator = Infragistics.Win.UltraWinGrid.SortIndicator.Disabled
@@ -379,7 +379,7 @@ Partial Class Gewerke_LST_GEWprojektnr
                 .Columns("Nachträge brutto").ExcludeFromColumnChooser = Infragistics.Win.UltraWinGrid.ExcludeFromColumnChooser.True
                 .Columns("Nachträge brutto").Header.Caption = "Nachträge" & Chr(13) & Chr(10) & "brutto"
                 .Columns("Nachträge brutto").Header.Appearance.TextHAlign = Infragistics.Win.HAlign.Right
-                .Columns("Nachträge brutto").Hidden = True
+                .Columns("Nachträge brutto").Hidden = (GBO.Programmoptionen.PARKM7.x5 <> "J")
                 .Columns("Nachträge brutto").CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
                 .Columns("Nachträge brutto").Format = "###,###,##0.00"
                 .Columns("Nachträge brutto").SortIndicator = Infragistics.Win.UltraWinGrid.SortIndicator.Disabled
