@@ -167,14 +167,14 @@ Public Class Gewerke_Vergleich
                     ' Per-unit figures stay DBNull when the total or the divisor is zero.
                     If rPR <> 0 Then
                         If gCustOpt21 <> "J" And rEinhSumme.xxFLges <> 0 Then dR.Item("pro m²") = rPR / rEinhSumme.xxFLges
-                        If gCustOpt21 = "J" And rPJ.PJbrugeschfl <> 0 Then dR.Item("pro m²") = rPR / rPJ.PJbrugeschfl
+                        If gCustOpt21 = "J" And xGEW._PJbrugeschfl <> 0 Then dR.Item("pro m²") = rPR / xGEW._PJbrugeschfl
                         If xGEW._PJkubatur <> 0 Then dR.Item("pro m³") = rPR / xGEW._PJkubatur
                         If rEinhSumme.xxTops <> 0 Then dR.Item("pro Einheit") = rPR / rEinhSumme.xxTops
                     End If
                     dR.Item("Gesamt netto") = rKS
                     If rKS <> 0 Then
                         If gCustOpt21 <> "J" And rEinhSumme.xxFLges <> 0 Then dR.Item("pro m² netto") = rKS / rEinhSumme.xxFLges
-                        If gCustOpt21 = "J" And rPJ.PJbrugeschfl <> 0 Then dR.Item("pro m² netto") = rKS / rPJ.PJbrugeschfl
+                        If gCustOpt21 = "J" And xGEW._PJbrugeschfl <> 0 Then dR.Item("pro m² netto") = rKS / xGEW._PJbrugeschfl
                         If xGEW._PJkubatur <> 0 Then dR.Item("pro m³ netto") = rKS / xGEW._PJkubatur
                         If rEinhSumme.xxTops <> 0 Then dR.Item("pro Einheit netto") = rKS / rEinhSumme.xxTops
                     End If
@@ -316,14 +316,14 @@ Public Class Gewerke_Vergleich
             dR.Item("Gesamt") = rPR
             If rPR <> 0 Then
                 If gCustOpt21 <> "J" And rEinhSumme.xxFLges <> 0 Then dR.Item("pro m²") = rPR / rEinhSumme.xxFLges
-                If gCustOpt21 = "J" And rPJ.PJbrugeschfl <> 0 Then dR.Item("pro m²") = rPR / rPJ.PJbrugeschfl
+                If gCustOpt21 = "J" And nGEWnr._PJbrugeschfl <> 0 Then dR.Item("pro m²") = rPR / nGEWnr._PJbrugeschfl
                 If nGEWnr._PJkubatur <> 0 Then dR.Item("pro m³") = rPR / nGEWnr._PJkubatur
                 If rEinhSumme.xxTops <> 0 Then dR.Item("pro Einheit") = rPR / rEinhSumme.xxTops
             End If
             dR.Item("Gesamt netto") = rKS
             If rKS <> 0 Then
                 If gCustOpt21 <> "J" And rEinhSumme.xxFLges <> 0 Then dR.Item("pro m² netto") = rKS / rEinhSumme.xxFLges
-                If gCustOpt21 = "J" And rPJ.PJbrugeschfl <> 0 Then dR.Item("pro m² netto") = rKS / rPJ.PJbrugeschfl
+                If gCustOpt21 = "J" And nGEWnr._PJbrugeschfl <> 0 Then dR.Item("pro m² netto") = rKS / nGEWnr._PJbrugeschfl
                 If nGEWnr._PJkubatur <> 0 Then dR.Item("pro m³ netto") = rKS / nGEWnr._PJkubatur
                 If rEinhSumme.xxTops <> 0 Then dR.Item("pro Einheit netto") = rKS / rEinhSumme.xxTops
             End If
@@ -550,6 +550,8 @@ ErrorHandler:
                     xtext = "Preis/Einheit (netto)"
                     lGEW.GEWka_netto = MathRound(lGEW.GEWwert * xEH, 2)
                     GEWupdated = 2
+                Case Else
+                    Exit Sub
             End Select
 
             If GEWupdated = 0 Then Exit Sub
