@@ -211,7 +211,12 @@ L0:
                 End If
 
             Case "Kopieren"
-                Call Copy_Record()
+                If gSec <> "2" Then
+                    MsgBox("Keine Berechtigung für diese Funktion", 0, "Berechtigung GFALL")
+                    Exit Sub
+                Else
+                    Call Copy_Record()
+                End If
 
             Case "Filter löschen"
                 UltraGrid1.DisplayLayout.Bands.Item(0).ColumnFilters.ClearAllFilters()
