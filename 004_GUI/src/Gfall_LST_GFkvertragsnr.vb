@@ -206,6 +206,10 @@ Err_Def:
                         VELLENIA.syFunktionen.P_OpenFile(SaveFileDialog1.FileName, "VIEW")
                     End If
                 Case "Kopieren"
+                    If gSec <> "2" Then
+                        MsgBox("Keine Berechtigung für diese Funktion", , "Berechtigung GFALL")
+                        Exit Sub
+                    End If
                     Call Copy_Record()
                 Case "Filter löschen"
                     UltraGrid1.DisplayLayout.Bands(0).ColumnFilters.ClearAllFilters()
@@ -700,16 +704,16 @@ Err_Def:
                 rGFALL = mGFALLListe.Get_GFALL(row.ListIndex + 1)
                 rGFALL = rGFALL.Read_GFALL(rGFALL.GFgfnummer)
 
+                ' This builds the export file name as contract_title_yyMMdd.filetype. Tabs and
+                ' line breaks are removed, runs of spaces are shortened, and characters
+                ' Windows forbids in file names are stripped. Example: for contract 1234, the
+                ' title "A/B  test" gives "1234_AB test_<yyMMdd>.pdf".
+                sDatei = rGFALL.GFbezeichnung.Replace(vbTab, "").Replace(vbCr, "").Replace(vbLf, "").Replace("   ", " ").Replace("  ", " ")
+                sDatei = System.Text.RegularExpressions.Regex.Replace(sDatei, "[\\/:*?""<>|]", String.Empty)
+
                 If rGFALL.GFAstoreid <> 0 Then
                     Dim rST As New GBO.MIVILOR
                     rST = rST.Read_MIVILOR(rGFALL.GFAstoreid)
-
-                    ' This builds the export file name as contract_title_yyMMdd.filetype. Tabs and
-                    ' line breaks are removed, runs of spaces are shortened, and characters
-                    ' Windows forbids in file names are stripped. Example: for contract 1234, the
-                    ' title "A/B  test" gives "1234_AB test_<yyMMdd>.pdf".
-                    sDatei = rGFALL.GFbezeichnung.Replace(vbTab, "").Replace(vbCr, "").Replace(vbLf, "").Replace("   ", " ").Replace("  ", " ")
-                    sDatei = System.Text.RegularExpressions.Regex.Replace(sDatei, "[\\/:*?""<>|]", String.Empty)
 
                     ' The same path must be recorded in zDOC and used as the copy target, because
                     ' the mail attachments are read from zDOC.
@@ -726,8 +730,8 @@ Err_Def:
                     rSTx = rSTL.Get_MIVILOR(lIand)
                     ' Attachments reuse the case title with a 1-based "[n]" suffix, so several
                     ' attachments of one case get distinct names.
-                    zDOC.Add(VELLENIA.syKonstanten.gTHdir & rGFALL.GFkvertragsnr & "_" & sDatei & "[" & lIand & "]_" & rGFALL.GFdatum.ToString("yyMMdd") & "." & rGFALL.GFfiletype)
-                    FileCopy(VELLENIA.syKonstanten.gFilePath & rSTx.STfilename, VELLENIA.syKonstanten.gTHdir & rGFALL.GFkvertragsnr & "_" & sDatei & "[" & lIand & "]_" & rGFALL.GFdatum.ToString("yyMMdd") & "." & rGFALL.GFfiletype)
+                    zDOC.Add(VELLENIA.syKonstanten.gTHdir & rGFALL.GFkvertragsnr & "_" & sDatei & "[" & lIand & "]_" & rGFALL.GFdatum.ToString("yyMMdd") & System.IO.Path.GetExtension(rSTx.STfilename))
+                    FileCopy(VELLENIA.syKonstanten.gFilePath & rSTx.STfilename, VELLENIA.syKonstanten.gTHdir & rGFALL.GFkvertragsnr & "_" & sDatei & "[" & lIand & "]_" & rGFALL.GFdatum.ToString("yyMMdd") & System.IO.Path.GetExtension(rSTx.STfilename))
                     lCount = lCount + 1
                 Next
             Next
