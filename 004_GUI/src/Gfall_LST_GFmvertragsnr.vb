@@ -238,6 +238,10 @@ Err_Control:
                 End If
 
             Case "Kopieren"
+                If gSec <> "2" Then
+                    MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung GFALL")
+                    Exit Sub
+                End If
                 Copy_Record()
 
             Case "Filter löschen"
