@@ -295,6 +295,10 @@ Handles UltraGrid1.AfterColPosChanged
 
     End Sub
     Private Sub New_Record(ByVal nModus As String)
+        If gSec <> "2" Then
+            MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung GFALL_VTL")
+            Exit Sub
+        End If
         Dim frmVerteiler_SEL As New FormWindow
         Mailverteiler = New eMailversand_Verteiler
         ' An empty flag makes each single-address selection reload the list at once.
@@ -316,6 +320,7 @@ Handles UltraGrid1.AfterColPosChanged
         frmVerteiler_SEL.Top = syKonstanten.gMousePosY
         frmVerteiler_SEL.Left = syKonstanten.gMousePosX
         frmVerteiler_SEL.ShowDialog()
+        frmVerteiler_SEL.Dispose()
         UltraGrid1.ActiveRow = Nothing
         UltraGrid1.Selected.Rows.Clear()
         Trace.WriteLine("Selected.Count=" & UltraGrid1.Selected.Rows.Count)
