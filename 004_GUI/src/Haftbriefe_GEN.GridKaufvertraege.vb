@@ -206,10 +206,10 @@ Partial Public Class Haftbriefe_GEN
         With UltraGrid1
             For xcx = 1 To .Rows.Count
                 .Rows(xcx - 1).Cells.Item("Ausw").Value = False
-                If CheckDBNull(.Rows(xcx - 1).Cells.Item("Übergabe").Value, enumObjectType.StrType) > #1/1/1901# Then
+                If Not IsDBNull(.Rows(xcx - 1).Cells.Item("Übergabe").Value) AndAlso .Rows(xcx - 1).Cells.Item("Übergabe").Value > #1/1/1901# Then
                     .Rows(xcx - 1).Cells.Item("Ausw").Value = True
                     If Not txtSELbaulos.SelectedItem Is Nothing Then
-                        If CheckDBNull(.Rows(xcx - 1).Cells.Item("Baulos").Value, enumObjectType.IntgType) <> txtSELbaulos.SelectedItem.DataValue Then
+                        If CheckDBNull(.Rows(xcx - 1).Cells.Item("Baulos").Value, enumObjectType.StrType) <> txtSELbaulos.SelectedItem.DataValue Then
                             .Rows(xcx - 1).Cells.Item("Ausw").Value = False
                         End If
                     End If
