@@ -208,8 +208,8 @@ Partial Public Class Immo_Portale_Export
                         Try
                             ' WWtext5 holds one flag character per option, position n belonging to
                             ' label xn. Substring throws if the text is shorter than a configured
-                            ' position. The empty Catch then silently drops the remaining options
-                            ' of this project.
+                            ' position. The Catch then closes an open Options element and silently
+                            ' drops the remaining options of this project.
                             If Not rWWY.x1 = "" And Len(rWWW.WWtext5) > 0 Then
 
                                 xw.WriteStartElement("Options")
@@ -266,6 +266,7 @@ Partial Public Class Immo_Portale_Export
 
                             End If
                         Catch
+                            If xw.WriteState = WriteState.Element Then xw.WriteEndElement()
                         End Try
 
 
@@ -344,6 +345,8 @@ Partial Public Class Immo_Portale_Export
                             If rWWW Is Nothing Then rWWW = New GBO.WWW
                             rBAULOS = New GBO.BAULOS
                             rBAULOS = rBAULOS.Read_BAULOS(rTOP.TOPprojektnr, rTOP.TOPbaulos)
+                            xHWBwert = CType(rPROJEKT.PJhwbwert, Double)
+                            xHWBklasse = rPROJEKT.PJhwbklasse
                             ' The Baulos overrides HWB only when it has a value above 0 or a class
                             ' other than a single blank. A missing Baulos becomes an empty object
                             ' so BLbemerkung can still be read further down.
@@ -487,6 +490,7 @@ Partial Public Class Immo_Portale_Export
                                     If Not rWWZ.x6 = "" Then xw.WriteElementString("TopOption6", rWWW.WWtext5.Substring(5, 1))
                                 End If
                             Catch
+                                If xw.WriteState = WriteState.Element Then xw.WriteEndElement()
                             End Try
                             xw.WriteElementString("Geschoss", GBO.A_BO.LadeCodebezeichnung("GESCHOSS", rTOP.TOPgeschoss, "A"))
                             xw.WriteElementString("GeschossCode", GBO.A_BO.LadeCodebezeichnung_3("GESCHOSS", rTOP.TOPgeschoss, "A"))
@@ -689,7 +693,7 @@ Partial Public Class Immo_Portale_Export
 
         End With
 
-        Task.Delay(300)
+        Task.Delay(300).Wait()
 
 
     End Sub
