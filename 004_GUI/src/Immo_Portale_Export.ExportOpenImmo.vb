@@ -533,7 +533,7 @@ Partial Public Class Immo_Portale_Export
                 '
                 writer.WriteStartElement("objektart")
                 Select Case rTOP.TOPeinheitenart
-                    Case "W"
+                    Case "W", "WA"
                         writer.WriteStartElement("wohnung")
                         writer.WriteAttributeString("wohnungtyp", xml_wohnungtyp(A_BO.LadeCodebezeichnung("GESCHOSS", rTOP.TOPgeschoss, "A"), rTOP.TOPterasse + rTOP.TOPloggia))
                         writer.WriteEndElement()
@@ -591,7 +591,7 @@ Partial Public Class Immo_Portale_Export
                         If rPJ.PJplz.StartsWith("8") Then bClean = "Steiermark"
                         If rPJ.PJplz.StartsWith("9") Then bClean = "Kärnten"
                         If rPJ.PJplz.StartsWith("6") Then bClean = "Tirol"
-                        If rPJ.PJplz.StartsWith("6") AndAlso rPJ.PJplz > "6700" Then bClean = "Vorarlberg"
+                        If rPJ.PJplz.StartsWith("6") AndAlso rPJ.PJplz >= "6700" Then bClean = "Vorarlberg"
                         If bClean <> "" Then : writer.WriteElementString("bundesland", bClean) : End If
                     End If
                     ' Coordinates are only sent when the longitude is above 0. InvariantCulture
@@ -675,7 +675,7 @@ Partial Public Class Immo_Portale_Export
                     writer.WriteStartElement("kaufpreis")
                     ' In VB, And binds tighter than Or. So the price is marked on request either
                     ' when WWvktop is "J" with a zero WWvktopz, or whenever WWvktop is "A".
-                    If rWWW_OBJ.WWvktop = "J" And rWWW_OBJ.WWvktopz = 0 Or rWWW_OBJ.WWvktop = "A" Then writer.WriteAttributeString("auf_anfrage", True)
+                    If rWWW_OBJ.WWvktop = "J" And rWWW_OBJ.WWvktopz = 0 Or rWWW_OBJ.WWvktop = "A" Then writer.WriteAttributeString("auf_anfrage", "true")
                     writer.WriteString(xml_kaufpreis(rWWW_OBJ.WWvktop, rTOP.TOPvkSOLbrutto + rTOP.TOPvkZUBbrutto, rTOP.TOPvkSOLnetto + rTOP.TOPvkZUBnetto, rWWW_OBJ.WWvktopz))
                     writer.WriteEndElement() ' KAUFPREIS
                     If rWWW.WWvktg > 0 Then
@@ -1024,18 +1024,21 @@ Partial Public Class Immo_Portale_Export
         ' The copy and the zip run even after an XML error. The upload is stopped only by the
         ' cancellation check further down. File.Copy does not overwrite, so an archive file with
         ' the same second-resolution name would throw here.
-        IO.File.Copy(TempdirUpload & sXML & ".xml", TempdirArchiv & sXML & ".xml")
+        Try
+            IO.File.Copy(TempdirUpload & sXML & ".xml", TempdirArchiv & sXML & ".xml")
 
-        BW.ReportProgress(xBW, "Daten werden in ZIP-Archiv gespeichert ... (" & Format(FTPsize / 1024 / 1024, "####,###.##") & " MB)")
-        ' The zip is created in Tempdir, outside the folder being zipped, so it cannot contain
-        ' itself. Tempdir was emptied at the start, so no older zip of the same name is in the
-        ' way.
-        System.IO.Compression.ZipFile.CreateFromDirectory(TempdirUpload, Tempdir & sXML & ".zip")
+            BW.ReportProgress(xBW, "Daten werden in ZIP-Archiv gespeichert ... (" & Format(FTPsize / 1024 / 1024, "####,###.##") & " MB)")
+            ' The zip is created in Tempdir, outside the folder being zipped, so it cannot contain
+            ' itself. Tempdir was emptied at the start, so no older zip of the same name is in the
+            ' way.
+            System.IO.Compression.ZipFile.CreateFromDirectory(TempdirUpload, Tempdir & sXML & ".zip")
 
-        ' FTP-Datei abschließen
-        FTP.WriteLine("put " & sXML & ".zip")
-        FTP.WriteLine("quit")
-        FTP.Close()
+            ' FTP-Datei abschließen
+            FTP.WriteLine("put " & sXML & ".zip")
+            FTP.WriteLine("quit")
+        Finally
+            FTP.Close()
+        End Try
 
         ' This check only stops the upload. The script file, archive copy and zip above have
         ' already been written.
@@ -1099,7 +1102,7 @@ Partial Public Class Immo_Portale_Export
         ' --------------------------------------------------------------------------------------------------------
         ' Warteschleife, damit das FTP, welches parallel weiterläuft, zu einem Ende kommt
         ' --------------------------------------------------------------------------------------------------------
-        Task.Delay(300)
+        Task.Delay(300).Wait()
 
 
     End Sub
