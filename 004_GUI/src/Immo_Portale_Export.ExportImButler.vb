@@ -95,6 +95,7 @@ Partial Public Class Immo_Portale_Export
                 Try : hWWWpass = hWWW.WWlink.Split("|")(1) : Catch : End Try
                 ' iERR is True only when the 7th character of WWtext5 is 'J'. It decides whether
                 ' project-wide pictures and documents are included in the lists below.
+                iERR = False
                 Try : iERR = IIf(hWWW.WWtext5.Substring(6, 1) = "J", True, False) : Catch : End Try
                 ' TOPmiete = -1 marks a rental unit. Every other value is exported as a sale.
                 iMiete = IIf(TOP.TOPmiete = -1, "MIETE", "KAUF")
@@ -126,13 +127,14 @@ Partial Public Class Immo_Portale_Export
 
                 ' ObjektArt/CATEGORY
                 Select Case TOP.TOPeinheitenart
-                    ' Unit types not listed here write neither a value nor a '#', so such a line
-                    ' has one field fewer.
+                    ' Unit types not listed here write an empty field, so the column count stays
+                    ' the same.
                     Case "W"
                         IDX.Write("APPT" & "#")
                     Case "EP", "AP", "AU", "CP" : IDX.Write("PARK" & "#")
                     Case "B" : IDX.Write("INDUS" & "#")
                     Case "G" : IDX.Write("INDUS" & "#")
+                    Case Else : IDX.Write("#")
                 End Select
 
                 ' WohnungsTyp/SUBCATEGORY
@@ -284,8 +286,8 @@ Partial Public Class Immo_Portale_Export
         ' files are left in Tempdir.
         If BW.CancellationPending = True Then Exit Sub
 
-        Dim dInfo As New DirectoryInfo(TempdirUpload)
-        For Each xInfo As FileInfo In dInfo.GetFiles(1)
+        Dim dInfo As New DirectoryInfo(Tempdir)
+        For Each xInfo As FileInfo In dInfo.GetFiles(xSTR & ".zip")
             FTPsize += xInfo.Length
         Next
         BW.ReportProgress(xBW, "Daten werden an " & Parms.Server.ToUpper & " übertragen ... (" & Format(FTPsize / 1024 / 1024, "####,###.##") & " MB)")
@@ -305,7 +307,7 @@ Partial Public Class Immo_Portale_Export
         Dim CMDabrufErr As String = CheckFTPlog(Tempdir & "Pelvetor_FTP.log")
 
         BW.ReportProgress(xBW, CMDabrufErr)
-        Task.Delay(300)
+        Task.Delay(300).Wait()
 
     End Sub
 
