@@ -251,7 +251,7 @@ Partial Public Class Immo_Portale_Export
 
         Try
 
-            Dim sr1 As New StreamReader(nLogfile)
+            Using sr1 As New StreamReader(nLogfile)
             Do
                 strLine = sr1.ReadLine
 
@@ -268,7 +268,7 @@ Partial Public Class Immo_Portale_Export
                         ' is not a digit are parsed. The codes are compared as strings, so "550 "
                         ' matches but "5501" does not. "500" is excluded here.
                         Dim nNumber = strLine.Substring(0, 3)
-                        Dim nFehler = strLine.Substring(3, 1)
+                        Dim nFehler = strLine.PadRight(4).Substring(3, 1)
                         If nNumber >= "000" And nNumber <= "999" And nNumber <> "500" And (nFehler < "0" Or nFehler > "9") Then
                             ' Order matters: a code above 400 sets the error flag, then 501–503
                             ' and 530 clear it again. A later matching line can therefore clear an
@@ -280,7 +280,7 @@ Partial Public Class Immo_Portale_Export
                     End If
                 End If
             Loop Until strLine Is Nothing
-            sr1.Close()
+            End Using
 
             If FTPstat = True Then Return "Fehler bei FTP-Upload"
             Return "FTP-Upload erfolgreich"
