@@ -119,6 +119,8 @@ Partial Public Class Immo_Portale_Export
                         Await is24Einheit.UnpublishAsync(publishChannel)
                     Catch ex As IS24Exception
                         BW.ReportProgress(xBW, "Fehler: " & ex.Messages.Message.First.MessageProperty)
+                        löschCnt += 1
+                        Continue While
                     End Try
                 End If
 
@@ -310,7 +312,7 @@ Partial Public Class Immo_Portale_Export
                             ' This runs after the "6" rule, so it overrides Tirol. It is a string
                             ' comparison: "6850" > "6700" gives Vorarlberg, while "6700" stays
                             ' Tirol.
-                            If oPROJEKT.PJplz > "6700" Then .Region = "Vorarlberg"
+                            If oPROJEKT.PJplz.StartsWith("6") AndAlso oPROJEKT.PJplz > "6700" Then .Region = "Vorarlberg"
                         End With
                 End Select
 
@@ -338,14 +340,14 @@ Partial Public Class Immo_Portale_Export
                                 If oTOP.TOPplz.StartsWith("8") Then .Region = "Steiermark"
                                 If oTOP.TOPplz.StartsWith("9") Then .Region = "Kärnten"
                                 If oTOP.TOPplz.StartsWith("6") Then .Region = "Tirol"
-                                If oTOP.TOPplz > "6700" Then .Region = "Vorarlberg"
+                                If oTOP.TOPplz.StartsWith("6") AndAlso oTOP.TOPplz > "6700" Then .Region = "Vorarlberg"
                             End With
                     End Select
                 End If
 
                 ' Unit types not named in the cases below get no listing. If such a unit also has
-                ' no portal listing, is24Einheit stays Nothing for the attachment, project and
-                ' publish steps.
+                ' no portal listing, is24Einheit stays Nothing and the attachment, project and
+                ' publish steps are skipped.
                 If Nutzungsart = "KAUF" Then
                     Select Case oTOP.TOPeinheitenart
                         Case "W", "FW", "E"
@@ -714,6 +716,7 @@ Partial Public Class Immo_Portale_Export
 
                     End Select
                 End If 'miete
+                If is24Einheit Is Nothing Then GoTo CANCELOUT
 
 
                 Try
@@ -930,10 +933,14 @@ Partial Public Class Immo_Portale_Export
                     ' The order is rewritten only when the portal returned attachment ids.
                     If PicList.AttachmentIdSpecified Then
                         Dim PicMax As Long = oAnhangListe.Count_WWW_ANHANG : k = 1
+                        Dim PicPos As Long = 0
                         While k <= PicMax
                             'Wenn bilder dazukommen oder fehlen kommt hier immer (0) als ID zurück >> Alte zuordnung nicht möglich >> s.o. Compare Image Titles only
                             'Punkt allerdings nur wegen kuriosen Vorgaben der Reihenfolge durch die Datenbank, dynamisch zuordnen wäre intelligenter
-                            PicList.AttachmentId(k - 1) = listAT.GetByIndex(listAT.IndexOfKey(oAnhangListe.Get_WWW_ANHANG(k).WAstoreid.ToString))
+                            If listAT.ContainsKey(oAnhangListe.Get_WWW_ANHANG(k).WAstoreid.ToString) Then
+                                PicList.AttachmentId(PicPos) = listAT.GetByIndex(listAT.IndexOfKey(oAnhangListe.Get_WWW_ANHANG(k).WAstoreid.ToString))
+                                PicPos += 1
+                            End If
                             k += 1
                         End While
                         Await is24Einheit.Attachments.AttachmentsOrder.UpdateAsync(PicList)
