@@ -373,6 +373,9 @@ Public Class Internet_Schnittstelle
             XMLwriter.WriteEndDocument()
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            swFTP.Close()
+            Cursor = System.Windows.Forms.Cursors.Default
+            Exit Sub
         Finally
             ' Closing here releases the XML file before the FTP run at 578 tries to send it.
             If XMLwriter IsNot Nothing Then
@@ -563,8 +566,9 @@ Public Class Internet_Schnittstelle
             MsgBox("Keine Log-Datei gefunden. Übertragung nicht erfolgt", MsgBoxStyle.Critical, "Internet-Schnittstelle")
             Exit Sub
         End If
+        Dim FTPLog As StreamReader = Nothing
         Try
-            Dim FTPLog As StreamReader = New StreamReader(gTempPath & "\www\Pelvetor_FTP.log")
+            FTPLog = New StreamReader(gTempPath & "\www\Pelvetor_FTP.log")
             Do
                 sSTR = FTPLog.ReadLine
                 If Not sSTR Is Nothing Then
@@ -572,7 +576,7 @@ Public Class Internet_Schnittstelle
                     If InStr(sSTR, "nicht gefunden") <> 0 Or InStr(sSTR, "not found") <> 0 Then FATAL_FAIL = True
                     If Len(sSTR) > 2 Then
                         L = sSTR.Substring(0, 3)
-                        Dim LL As String = sSTR.Substring(3, 1)
+                        Dim LL As String = Mid(sSTR, 4, 1)
                         If L >= "000" And L <= "999" Then        ' ist numerisch
                             If LL < "0" Or LL > "9" Then
                                 ' es folgt kein weiteres Zeichen
@@ -592,6 +596,8 @@ Public Class Internet_Schnittstelle
             End If
         Catch argEx As Exception
             MsgBox("Fehler beim Verarbeiten der Log-Datei" & Chr(13) & Chr(10) & argEx.ToString, MsgBoxStyle.Critical, "Internet-Schnittstelle")
+        Finally
+            If FTPLog IsNot Nothing Then FTPLog.Close()
         End Try
 
     End Sub
