@@ -46,10 +46,10 @@ Public Class KAMP_DTL
                 Exit Sub
             End If
         Else
-            tKAMP.KPaeda = CDate(TxtKPaeda.Text)
+            If IsDate(TxtKPaeda.Text) Then tKAMP.KPaeda = CDate(TxtKPaeda.Text)
             If tKAMP.Update_KAMP(tKAMP) = False Then
-                ' Stored even when the label is blank or still shows its designer text; CDate then
-                ' converts or fails, and a failure goes to the handler below.
+                ' Stored only when the label holds a date; otherwise the value read from the stored
+                ' record is kept.
                 Exit Sub
             End If
         End If
@@ -143,6 +143,7 @@ Err_cmdOK_Click:
 
         miFormWindow.Text = "   Codetabelle verwalten - " & mTableDesig
         miFormWindow.ShowDialog()
+        miFormWindow.Dispose()
         ' Reassigning DataSource drops the current selection, so the code read before the dialog
         ' is put back.
         GBO.A_BO.RefreshCodetabelle(mTableDesig)
