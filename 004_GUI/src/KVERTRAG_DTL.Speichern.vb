@@ -360,7 +360,7 @@ Partial Public Class KVERTRAG_DTL
             ' Buyer 3 gets no unit status rows, only a case participant entry flagged GFVkopie =
             ' -1.
             If xAdnr3 <> Me.txtKVKadnr3.Value Then
-                If xAdnr3 <> 0 Then
+                If xAdnr3 <> 0 And xAdnr3 <> Me.TxtKVKadnr.Value And xAdnr3 <> Me.TxtKVKadnr2.Value Then
                     GFALL_VTL.GFVgfnummer = KVERTRAG.KVKkvgfnummer
                     GFALL_VTL.GFVadnr = xAdnr3
                     GFALL_VTL.Delete_GFALL_VTL(GFALL_VTL)
