@@ -266,7 +266,7 @@ Partial Public Class KVERTRAG_DTL
 
         End Select
 
-        If SelCTSTammtabelle = "" Then Exit Sub
+        If SelCTSTammtabelle = "" Then FrmWin.Dispose() : frmC.Dispose() : Exit Sub
 
         frmC.Code_pos_LST_CTPcodename_show(SelCTSTammtabelle)
         frmC.Dock = DockStyle.Fill
@@ -283,6 +283,7 @@ Partial Public Class KVERTRAG_DTL
         FrmWin.Width = 384
         FrmWin.Text = "   Codetabelle verwalten - " & SelCTSTammtabelle
         FrmWin.ShowDialog()
+        FrmWin.Dispose()
 
         A_BO.RefreshCodetabelle(SelCTSTammtabelle)
 
