@@ -161,7 +161,7 @@ Partial Public Class KVERTRAG_NEW
 
             ' PARS
             KV.KVKprojektnr = CLng(txtprojektnr.Value)
-            KV.KVKbesonderes = Programmoptionen.PARVK5.m1
+            If Len(KV.KVKbesonderes) = 0 Then KV.KVKbesonderes = Programmoptionen.PARVK5.m1
             KV.KVKzinssatz = Programmoptionen.PARVK5.z1
 
 
@@ -908,7 +908,7 @@ Partial Public Class KVERTRAG_NEW
 
 
                 'TopStatus aktualisieren
-                A_BO.TOPS_UpdateVKstatus(TOPSTATUS.TSTprojektnr, TOPSTATUS.TSTeinheitennr)
+                A_BO.TOPS_UpdateVKstatus(TOPSTATUS.TSTprojektnr, colTops(i - 1).Cells("Einheit").Value)
 
                 ' einzelnen Top Status löschen
                 If TOP_STATUS.Check_TOP_STATUS(txtprojektnr.Text, "", txtKVKadnr.Text) = True Then
@@ -1056,6 +1056,8 @@ Partial Public Class KVERTRAG_NEW
             ' place.
             Me.Cursor = Cursors.Default
             MsgBox(ex.ToString, MsgBoxStyle.Critical, "Fehler in KVERTRAG_cmdOK_Click")
+        Finally
+            If Not Me.IsDisposed Then Me.Cursor = Cursors.Default
         End Try
 
     End Sub
