@@ -60,7 +60,7 @@ Partial Public Class KVERTRAG_POS_DTL
 
             ' Reached only with view-only rights. This test also counts 999999, so such a line
             ' additionally locks the payment date and hides OK.
-            If mRec.KVParechnungsnr <> 0 Then
+            If Not IsNothing(mRec) AndAlso mRec.KVParechnungsnr <> 0 Then
                 Me.TxtKVPzahlung.Enabled = False
                 Me.TxtKVPzahlung.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 Me.cmdOK.Visible = False
