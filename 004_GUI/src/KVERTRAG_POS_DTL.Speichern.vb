@@ -47,9 +47,10 @@ Partial Public Class KVERTRAG_POS_DTL
         End If
 
         ' The VAT flag always follows the percentage and overrides the user's choice: it is
-        ' checked only when the percentage is above zero.
+        ' checked only when the percentage is above zero, or for position -3 under FlagRGnetto
+        ' "x" when a VAT amount was taken from the code table.
         Me.ChkKVPmwstkz.Checked = False
-        If Me.TxtKVPmwstproz.Value > 0 Then
+        If Me.TxtKVPmwstproz.Value > 0 Or (FlagRGnetto = "x" And Me.TxtKVPposnr.Value = -3 And Me.TxtKVPmwst.Value <> 0) Then
             Me.ChkKVPmwstkz.Checked = True
         End If
         ' For an update, the stored record is loaded first, so its fields that are not on this
