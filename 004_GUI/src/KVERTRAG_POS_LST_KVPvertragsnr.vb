@@ -88,7 +88,7 @@ Public Class Kvertrag_pos_LST_KVPvertragsnr
         ' No row is preselected after binding, so Ändern and Löschen require an explicit choice.
         UltraGrid1.ActiveRow = Nothing
         ' Row filtering is enabled at runtime, replacing the designer value False.
-        UltraGrid1.DisplayLayout.Override.AllowRowFiltering = DefaultableBoolean.Default
+        UltraGrid1.DisplayLayout.Override.AllowRowFiltering = DefaultableBoolean.True
 
         Exit Sub
 L0:
@@ -217,6 +217,15 @@ L5:
         ' A sort request on THZ is used as a paid toggle for all positions. The list is reloaded
         ' and the sort is cancelled, so the grid order stays unchanged.
         If e.SortedColumns(0).Key = "THZ" Then
+            If gSec <> "2" Then
+                Call MsgBox("Keine Berechtigung für diese Funktion", vbOKOnly, "Berechtigung KVERTRAG_POS")
+                e.Cancel = True
+                Exit Sub
+            End If
+            If UltraGrid1.Rows.Count = 0 Then
+                e.Cancel = True
+                Exit Sub
+            End If
             Neu = UltraGrid1.Rows(0).Cells("THZ").Value
 
             For i As Long = 1 To mKVERTRAG_POSListe.Count_KVERTRAG_POS
