@@ -269,6 +269,7 @@ Partial Public Class KVERTRAG_SWK_DTL
                                     ' of 100 or more is read as a fixed net amount.
                                     If rPJ.PJkvkreg < 100 Then
                                         u.KSPanteilproz = rPJ.PJkvkreg
+                                        sngZahlplanErschein = txtKSKnetto.Value
                                         u.KSPnetto = Math.Round(sngZahlplanErschein * rPJ.PJkvkreg / 100, 2)
                                         If strErsatzMzwJ = "x" Then
                                             u.KSPnetto = Math.Round(txtKSKbrutto.Value * rPJ.PJkvkreg / 100, 2)
