@@ -73,6 +73,8 @@ Partial Public Class KVERTRAG_SWK_DTL
 					' A link number of 0 means no document was created, so the method stops before
 					' Word opens any file.
 					If gf.aaGfnummer = 0 Then
+						cmdExit.Enabled = True
+						Call Word_Cleanup()
 						Exit Sub
 					End If
 					
@@ -338,6 +340,8 @@ Partial Public Class KVERTRAG_SWK_DTL
 					If cTop.TOPsonstige > 0 Then
 						Call Word_Textmarke("TOPsonstige", Format(cTop.TOPsonstige, "###,##0.00"))
 					End If
+				Else
+					cTop = New GBO.TOPS
 				End If
 				
 				' TopListe8 selects layout "1", which has a cellar column. TopListe8a selects
@@ -366,6 +370,10 @@ Partial Public Class KVERTRAG_SWK_DTL
 							TOP = obj.kaTopsW.GetByIndex(c - 1)
 							
 							cTop = cTop.Read_TOPS(obj.kaProjektnr, TOP.KVTeinheitennr, "")
+							If cTop Is Nothing Then
+								cTop = New GBO.TOPS
+								Continue For
+							End If
 							' The first unit fills the row the selection already stands in. Each
 							' further unit first adds a row below it and moves to that row.
 							If c > 1 Then
@@ -376,7 +384,9 @@ Partial Public Class KVERTRAG_SWK_DTL
 							If cTop.TOPbaulos <> "" Then
 								Dim bl As New GBO.BAULOS
 								bl = bl.Read_BAULOS(cTop.TOPprojektnr, cTop.TOPbaulos)
-								WordApp.Selection.TypeText(bl.BLanschrift)
+								If Not (bl Is Nothing) Then
+									WordApp.Selection.TypeText(bl.BLanschrift)
+								End If
 							Else 
 								WordApp.Selection.TypeText("")
 							End If
@@ -432,6 +442,10 @@ Partial Public Class KVERTRAG_SWK_DTL
 								TOP = obj.kaTopsTG.GetByIndex(c - 1)
 								
 								cTop = cTop.Read_TOPS(obj.kaProjektnr, TOP.KVTeinheitennr, "")
+								If cTop Is Nothing Then
+									cTop = New GBO.TOPS
+									Continue For
+								End If
 								WordApp.Selection.InsertRowsBelow(1)
 								WordApp.Selection.MoveStart(10)
 								' In layout 1, parking rows fill only address and parification. In
@@ -440,7 +454,9 @@ Partial Public Class KVERTRAG_SWK_DTL
 									If cTop.TOPbaulos <> "" Then
 										Dim bl As New GBO.BAULOS
 										bl = bl.Read_BAULOS(cTop.TOPprojektnr, cTop.TOPbaulos)
-										WordApp.Selection.TypeText(bl.BLanschrift)
+										If Not (bl Is Nothing) Then
+											WordApp.Selection.TypeText(bl.BLanschrift)
+										End If
 									Else 
 										WordApp.Selection.TypeText("")
 									End If
