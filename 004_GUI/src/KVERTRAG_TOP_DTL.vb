@@ -219,8 +219,8 @@ Err_Handler:
             End If
 
         Else
-            ' The change date as displayed at load is passed back with the update.
-            rKVT.KVTaeda = Me.txtKVTaeda.Text
+            ' The change date as read at load is passed back with the update.
+            rKVT.KVTaeda = mRec.KVTaeda
             If Not rKVT.Update_KVERTRAG_TOP(rKVT) Then
                 Exit Sub
             End If
