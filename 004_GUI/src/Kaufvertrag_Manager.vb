@@ -37,9 +37,11 @@ Partial Public Class KVERTRAG_POS_DTL
                 ExcelSheet.Activate()
             Catch ex As Exception
                 Me.Cursor = Cursors.Default
+                Excel_Cleanup()
                 MsgBox("Fehler beim Laden von Datei " & Docablage & " !" & vbCrLf & ex.ToString(), MsgBoxStyle.Critical, "Dokument erstellen") : Exit Sub
             End Try
 
+            Try
             If nOption = "Write" Then
                 Dim aufbereitet As New Kaufvertrag_aufbereitet(TxtKVPvertragsnr.Value, "TH")
                 Excel_Textmarke("Projektnummer", CStr(rPJ.PJprojektnr))
@@ -58,6 +60,16 @@ Partial Public Class KVERTRAG_POS_DTL
                 Excel_Textmarke("Anschrift", aufbereitet.raAdresse)
                 Excel_Textmarke("Steuertyp", A_BO.LadeCodebezeichnung("STEUERTYP", aufbereitet.kaSteuertyp, "A"))
             End If
+            Catch ex As Exception
+                Try
+                    ExcelBook.Close(False)
+                Catch ex3 As Exception
+                End Try
+                ExcelBook = Nothing
+                ExcelSheet = Nothing
+                Excel_Cleanup()
+                Throw
+            End Try
             If nOption = "Read" Then
                 ' Tax type "2" reads net, gross, rate and VAT; every other type is treated as
                 ' gross only with zero VAT.
