@@ -368,6 +368,7 @@ Partial Public Class Kvertrag_LST_KVKvertragsnr
             If GBO.Programmoptionen.PARSY8.x4 = "IT" Then
                 UltraGrid1.DisplayLayout.Bands(0).Columns.Item("Bindung").ExcludeFromColumnChooser = Infragistics.Win.UltraWinGrid.ExcludeFromColumnChooser.Default
             End If
+            Me.UltraGrid1.DisplayLayout.Bands(0).ColumnFilters("Käufer").FilterConditions.Clear()
             If Me.txtSUBE.Value <> Nothing Then
                 Me.UltraGrid1.DisplayLayout.Bands(0).ColumnFilters("Käufer").FilterConditions.Add(Infragistics.Win.UltraWinGrid.FilterComparisionOperator.Contains, Me.txtSUBE.Value)
             End If
