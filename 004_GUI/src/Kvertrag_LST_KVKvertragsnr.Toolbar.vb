@@ -136,8 +136,8 @@ Partial Public Class Kvertrag_LST_KVKvertragsnr
                     If SaveFileDialog1.FileName = Nothing Then
                         Exit Sub
                     Else
-                        ' The check is case-sensitive, so "Liste.XLSX" becomes "Liste.XLSX.xlsx".
-                        If Not SaveFileDialog1.FileName.EndsWith(".xlsx") Then
+                        ' The check ignores case, so "Liste.XLSX" keeps its name.
+                        If Not SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) Then
                             SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
                         End If
                     End If
