@@ -36,6 +36,8 @@ Partial Public Class Kvertrag_LST_KVKvertragsnr
 
                 ' ListIndex is zero-based, and the list is addressed with ListIndex + 1.
                 Dim kv As GBO.KVERTRAG = mKVERTRAGListe.Get_KVERTRAG(row.ListIndex + 1)
+                ' Only projects 809 and 807 have a client for the Advokat files.
+                If kv.KVKprojektnr <> 809 And kv.KVKprojektnr <> 807 Then Continue For
 
                 Dim kaTem As New GBO.Kaufvertrag_aufbereitet(mKVERTRAGListe.Get_KVERTRAG(row.ListIndex + 1).KVKvertragsnr, "TH")
 
@@ -71,7 +73,7 @@ Partial Public Class Kvertrag_LST_KVKvertragsnr
                     If kaTem.kaFDListe <> "" Then memo &= ", Fahrradabstellplatz " & kaTem.kaFDListe
                     ' Lists that span several lines are joined with ", " so the memo field stays
                     ' on one line.
-                    If kaTem.kaTGListe <> "" Then memo &= ", Tiefgarageneinstellplatz " & kaTem.kaTG2Liste.Replace(vbCrLf, ", ")
+                    If kaTem.kaTG2Liste <> "" Then memo &= ", Tiefgarageneinstellplatz " & kaTem.kaTG2Liste.Replace(vbCrLf, ", ")
                 End If
                 If kv.KVKprojektnr = 807 Then
                     If kaTem.kaTG2Liste <> "" Then memo &= ", Tiefgarageneinstellplatz " & kaTem.kaTG2Liste.Replace(vbCrLf, ", ")
@@ -81,10 +83,10 @@ Partial Public Class Kvertrag_LST_KVKvertragsnr
                 ' For example, 1234.567 becomes 1234.57.
                 Dim ze As String = "'" & kv.KVKvertragsnr & "';'" & causa & "';'" & betreff & "';'" & memo & "';'" & Format(Now, "yyyyMMdd") & "';'" & kv.KVKbrutto.ToString("#########.##") & "';"
                 ze &= "'6';'50';'A';'IMMO';'LS';'Ja';'ds';'u';'Aktart: Immo (gelb)'"
-                ' The line is built with apostrophes and then every apostrophe becomes a double
-                ' quote. An apostrophe inside a name or address therefore also becomes a double
-                ' quote.
-                ze = ze.Replace("'", Chr(34))
+                ' The line is built with apostrophes and then every apostrophe that delimits a
+                ' field becomes a double quote. An apostrophe inside a name or address stays as
+                ' it is.
+                ze = Anfuehrungszeichen(ze)
 
                 ' The file is opened without append, so each selected contract overwrites
                 ' akten.imp and namen.imp; only the last contract's files remain on disk. Each
@@ -127,7 +129,7 @@ Partial Public Class Kvertrag_LST_KVKvertragsnr
                 ze += "'" & kaTem.kaAD1.ADemail & "';'" & IIf(kaTem.kaAD1.ADemail <> "", "email", "") & "';"
                 ' Both contract partners get the contract's IBAN and BIC.
                 ze += "'" & kv.KVKthiban & "';'" & kv.KVKthbic & "'"
-                file.WriteLine(ze.Replace("'", Chr(34)))
+                file.WriteLine(Anfuehrungszeichen(ze))
 
                 ' A second partner line is written only when a second surname exists.
                 If kaTem.kaFname2 <> "" Then
@@ -142,7 +144,7 @@ Partial Public Class Kvertrag_LST_KVKvertragsnr
                     ze += "'" & kaTem.kaAD2.ADtelp & "';'" & IIf(kaTem.kaAD2.ADtelp <> "", "Privat", "") & "';"
                     ze += "'" & kaTem.kaAD2.ADemail & "';'" & IIf(kaTem.kaAD2.ADemail <> "", "email", "") & "';"
                     ze += "'" & kv.KVKthiban & "';'" & kv.KVKthbic & "'"
-                    file.WriteLine(ze.Replace("'", Chr(34)))
+                    file.WriteLine(Anfuehrungszeichen(ze))
                 End If
 
                 file.Close()
@@ -219,6 +221,10 @@ Partial Public Class Kvertrag_LST_KVKvertragsnr
             MsgBox(ex.ToString, MsgBoxStyle.Information, "FEHLER - Datenexport für Advokat")
         End Try
     End Sub
+
+    Private Function Anfuehrungszeichen(ByVal zeile As String) As String
+        Return System.Text.RegularExpressions.Regex.Replace(zeile, "(?<=^|;)'|'(?=;|$)", Chr(34).ToString())
+    End Function
 
 #End Region
 
