@@ -150,10 +150,18 @@ L2:
                 rKVERTRAG_POS.KVPnetto = syFunktionen.MathRound(xxxSummeNetto.Value - dRabattNettoSumme, 2)
                 rKVERTRAG_POS.KVPmwst = CDec(syFunktionen.MathRound(rKVERTRAG_POS.KVPnetto * lMwstProz / 100, 2))
                 rKVERTRAG_POS.KVPbrutto = rKVERTRAG_POS.KVPnetto + rKVERTRAG_POS.KVPmwst
+                If rKVERTRAG_POS.KVPmwst <> 0 Then
+                    rKVERTRAG_POS.KVPmwstkz = 1
+                Else
+                    rKVERTRAG_POS.KVPmwstkz = 0
+                End If
             End If
 
             ' Stops at the first failed insert, and rows already inserted stay.
-            If rKVERTRAG_POS.Insert_KVERTRAG_POS(rKVERTRAG_POS) = False Then Exit Sub
+            If rKVERTRAG_POS.Insert_KVERTRAG_POS(rKVERTRAG_POS) = False Then
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
         Next
 
         ' gCmdRC carries the result out of the dialog; cancel sets "exit".
