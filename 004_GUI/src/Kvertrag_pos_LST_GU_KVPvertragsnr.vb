@@ -88,6 +88,10 @@ L0:
                 Toolbar.Visible = True
                 Toolbar.Toolbars("Toolbar").Visible = True
             Case "Positionen generieren"
+                If gSec <> "2" Then
+                    MsgBox("Keine Berechtigung für diese Funktion", , "Berechtigung KVERTRAG_POS")
+                    Exit Sub
+                End If
                 Dim mKVERTRAG_POS_ As GBO.KVERTRAG_POS = New GBO.KVERTRAG_POS
                 Dim argPos3 As KVERTRAG_POS_Args = New KVERTRAG_POS_Args(mKVERTRAG_POS_)
                 Dim fw As FormWindow = New FormWindow
