@@ -78,7 +78,7 @@ Public Class Kvertrag_swk_LST_KSKvertragsnr
         ' first.
         UltraGrid1.ActiveRow = Nothing
         ' Filtering is switched on here because the designer layout disables it.
-        UltraGrid1.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.Default
+        UltraGrid1.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.True
         Exit Sub
 
 
