@@ -83,7 +83,7 @@ Public Class Kvertrag_swp_LST_KSPvertragsnr
         UltraGrid1.DataSource = dT
         UltraGrid1.ActiveRow = Nothing
         ' The designer turns row filtering off. It is enabled only once data is bound.
-        UltraGrid1.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.Default
+        UltraGrid1.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.True
         Exit Sub
 ErrorHandler:
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Fehler in Kvertrag_swp_LST_show")
