@@ -129,9 +129,9 @@ errLoad:
                             MsgBox("Bitte Vertragsdokument ggf. manuell aktualisieren.", vbInformation, "Vertragsänderung")
                         End If
                     Else
-                        ' The answer to this Yes/No box is not evaluated, so for IT the removal
-                        ' continues either way.
-                        MsgBox("HINWEIS: Dokument und Vetragspositionen" & vbCrLf & "müssen manuell angepasst werden", vbYesNo, "Löschen bestätigen")
+                        ' For IT, answering No to this Yes/No box aborts before anything is
+                        ' changed.
+                        If MsgBox("HINWEIS: Dokument und Vetragspositionen" & vbCrLf & "müssen manuell angepasst werden", vbYesNo, "Löschen bestätigen") = vbNo Then Exit Sub
                     End If
                     '******************************************************************************
 
@@ -209,6 +209,7 @@ errLoad:
         Exit Sub
 
 errToolbar_Click:
+        Me.Cursor = Cursors.Default
         MsgBox(Err.Number & " " & Err.Description, vbCritical, "Fehler in ToolBar")
     End Sub
     Private Sub UltraGrid1_DoubleClickRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs) Handles UltraGrid1.DoubleClickRow
@@ -325,10 +326,10 @@ errToolbar_Click:
                                 If MsgBox("Werte werden verändert - Vertrag wird neu berechnet" & vbCrLf &
                                           "und Vertragsdokument wird aktualisiert.", vbOKCancel + vbInformation, "Vertragsänderung") = vbCancel Then Exit Sub
                             Else
-                                ' As in removal, the answer is not evaluated, so an IT contract
-                                ' goes ahead. This box appears only for priced units; zero-price
+                                ' As in removal, answering No aborts for an IT contract. This box
+                                ' appears only for priced units; zero-price
                                 ' units get the manual-update hint whatever the country.
-                                MsgBox("HINWEIS: Dokument und Vetragspositionen" & vbCrLf & "müssen manuell angepasst werden", vbYesNo, "Löschen bestätigen")
+                                If MsgBox("HINWEIS: Dokument und Vetragspositionen" & vbCrLf & "müssen manuell angepasst werden", vbYesNo, "Löschen bestätigen") = vbNo Then Exit Sub
                             End If
                         Else
                             MsgBox("Bitte Vertragsdokument ggf. manuell aktualisieren.", vbInformation, "Vertragsänderung")
