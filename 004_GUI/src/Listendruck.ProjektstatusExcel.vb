@@ -229,6 +229,7 @@ Partial Public Class Listendruck
 Fertig:
             Dim AnzahlSheets As Long
             Dim icnt As Long
+            Dim bSpeicherfehler As Boolean = False
             Try
                 AnzahlSheets = CLng(ExcelBook.Sheets.Count)
                 ' Selects A1 on every sheet so each one is saved scrolled to the top. The workbook
@@ -249,7 +250,15 @@ Fertig:
                 ExcelBook.Save()
                 ExcelBook.Close()
             Catch ex As Exception
-
+                If ExcelBook IsNot Nothing Then
+                    bSpeicherfehler = True
+                    Try
+                        ExcelBook.Close(False)
+                    Catch ex2 As Exception
+                    End Try
+                    MsgBox("Fehler beim Speichern von Datei " & nFilename & "!" & vbCrLf & ex.ToString,
+                           MsgBoxStyle.Critical, "Dokument erstellen")
+                End If
             End Try
             ' References are dropped before the cleanup and forced collection so the Excel COM
             ' objects can be released before the file is opened.
@@ -260,10 +269,19 @@ Fertig:
 
             Me.Cursor = System.Windows.Forms.Cursors.Default
 
-            P_OpenFile(nFilename, "VIEW")
+            If Not bSpeicherfehler Then P_OpenFile(nFilename, "VIEW")
 
         Catch ex As Exception
             Me.Cursor = System.Windows.Forms.Cursors.Default
+            If ExcelBook IsNot Nothing Then
+                Try
+                    ExcelBook.Close(False)
+                Catch ex2 As Exception
+                End Try
+                ExcelBook = Nothing
+                ExcelSheet = Nothing
+                Excel_Cleanup()
+            End If
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation, "Auswertung Projektstatus")
         End Try
     End Sub
@@ -332,9 +350,9 @@ Fertig:
                         Case "Einheit"
                             .Art = xt.MNGeinheitennr
                         Case "Frist"
-                            ' Year, month and day are joined without padding, e.g. 5 March 2024
-                            ' gives "202435".
-                            .Art = xt.MNGfr1.Year & xt.MNGfr1.Month & xt.MNGfr1.Day
+                            ' Year, month and day are joined with padding, e.g. 5 March 2024
+                            ' gives "20240305".
+                            .Art = Format(xt.MNGfr1, "yyyyMMdd")
                         Case "Gewerk"
                             .Art = Trim(xt.MNGgewgruppe & "." & xt.MNGgewerknr)
                     End Select
