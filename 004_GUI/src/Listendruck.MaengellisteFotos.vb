@@ -38,7 +38,7 @@ Partial Public Class Listendruck
                             ' tag (0x112) or its EXIF block cannot be read.
                             Orientation = 1
                             Try
-                                For ix As Long = 1 To jpgImage.Page.Exif.ImageFileDirectory.Tags.Count
+                                For ix As Long = 0 To jpgImage.Page.Exif.ImageFileDirectory.Tags.Count - 1
                                     Dim tiffTag As Vintasoft.Imaging.Codecs.ImageFiles.Tiff.TiffTag = jpgImage.Page.Exif.ImageFileDirectory.Tags.Item(ix)
                                     If tiffTag.Id = &H112 Then 'Orientation
                                         Orientation = tiffTag.Data
