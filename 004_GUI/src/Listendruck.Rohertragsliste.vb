@@ -20,6 +20,7 @@ Partial Public Class Listendruck
         Dim bCollInvCC As New SortedList
         Dim rErloes As Double
         Dim rPrognose As Double
+        Dim rRohLJvor As Double
 
         ' Rounding code for the gross prices of unsold investor units. Codes 10 to 12 add a
         ' positive offset before rounding and 20 to 22 a negative one; the last digit gives the
@@ -896,6 +897,7 @@ Partial Public Class Listendruck
                 ' (RohLJ) plus the rest. This must come after every addition to RohLJ above. Later
                 ' code that adds both RohLJ and RohLJrest would count the handed-over part twice.
                 rAR.RohLJrest = rAR.RohLJrest + rAR.RohLJ
+                rRohLJvor = rAR.RohLJ
 
                 ' For projects without a sales lock, or of type ECH, the year columns are rebuilt
                 ' from the whole margin (ErlI + KosI), spread by up to five handover stages. A
@@ -906,6 +908,7 @@ Partial Public Class Listendruck
 
                     If rPJ.PJuegabeP = 0 Then rPJ.PJuegabeP = 100
                     rAR.RohLJrest = 0
+                    rRohLJvor = 0
                     rAR.RohNJ1 = 0
                     rAR.RohNJ2 = 0
                     rAR.RohNJ3 = 0
@@ -1096,7 +1099,7 @@ Partial Public Class Listendruck
                         ' cleared.
                         rPrognose_Alle = 0
                     End If
-                    rAR.RohLJrest = rAR.RohLJrest + rAR.RohLJ
+                    rAR.RohLJrest = rAR.RohLJrest + rAR.RohLJ - rRohLJvor
                 End If
 
                 ' With a sales lock, RohNbil is the accumulated not-yet-booked total. Otherwise it
