@@ -206,9 +206,9 @@ Partial Public Class Listendruck
                 hrep.SORT = rPJ.PJprojektstatus
                 hrep.PJstatus = A_BO.LadeCodebezeichnung("PROJEKTSTATUS", rPJ.PJprojektstatus, "A")
                 hrep.PJwährung = rPJ.PJwcd
-                ' Only the first character of the financing description is kept. Substring(0, 1)
-                ' throws on an empty description, and the handler below then ends the run.
-                hrep.PJfinanzierung = A_BO.LadeCodebezeichnung("FINANZIERUNG", rPJ.PJfinanzierung, "A").Substring(0, 1)
+                ' Only the first character of the financing description is kept. An empty
+                ' description leaves the field empty.
+                hrep.PJfinanzierung = Microsoft.VisualBasic.Strings.Left(A_BO.LadeCodebezeichnung("FINANZIERUNG", rPJ.PJfinanzierung, "A"), 1)
                 hrep.PJvksperre = rPJ.PJvksperre
                 hrep.PJanteil = rPJ.PJanteil
                 hrep.Eigenkapital = rPJ.PJekap
@@ -374,7 +374,7 @@ Partial Public Class Listendruck
                             End If
 
                             'hlist
-                            hlist.Add(xtop.KVTeinheitennr, xtop.KVTeinheitennr)
+                            If Not hlist.ContainsKey(xtop.KVTeinheitennr) Then hlist.Add(xtop.KVTeinheitennr, xtop.KVTeinheitennr)
                         Next i1
                     End If
                 Next j
