@@ -390,6 +390,7 @@ Partial Public Class Listendruck
 
 		inputForm.Text = "   Codetabelle verwalten - " & sTable
 		inputForm.ShowDialog()
+		inputForm.Dispose()
 
 		GBO.A_BO.RefreshCodetabelle(sTable)
 
