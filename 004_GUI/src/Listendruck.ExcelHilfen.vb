@@ -45,10 +45,11 @@ Partial Public Class Listendruck
             Else
                 ExcelApp.Visible = True
             End If
-            ExcelApp = Nothing
-            Me.Cursor = Cursors.Default
         Catch ex As Exception
 
+        Finally
+            ExcelApp = Nothing
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
 
