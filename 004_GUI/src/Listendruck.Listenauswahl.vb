@@ -151,7 +151,7 @@ Partial Public Class Listendruck
             txtSUBE.Visible = True
             NextYPos = NextYPos + 28 : NextTabIndx = NextTabIndx + 1
             ' Rental-contract lists label the address row as landlord.
-            If SelKVertragsnr = 2 Then lblSelAdressnr.Text = "Vermieter"
+            If SelKVertragsnr = 2 Then lblSelAdressnr.Text = "Vermieter" Else lblSelAdressnr.Text = "Adressnummer"
         Else
             lblSelAdressnr.Visible = False : txtSelAdressnr.Visible = False
             txtSUBE.Visible = False
@@ -179,7 +179,7 @@ Partial Public Class Listendruck
             NextYPos = NextYPos + 38 : NextTabIndx = NextTabIndx + 1
         Else
             lblSelMvertragsnr.Visible = False : txtSelMvertragsnr.Visible = False
-            txtSUBEkv.Visible = False
+            If SelKVertragsnr <> 1 Then txtSUBEkv.Visible = False
         End If
 
         If SelMonat Then
