@@ -190,14 +190,14 @@ Partial Public Class Listendruck
         'Selektion für offene Mängel
         If xReportname.StartsWith("Mängelliste_") And Not xReportname.StartsWith("Mängelliste_DE") Then
             ' "offene" keeps rows without an acceptance date after 01.01.1900 and "erledigte"
-            ' keeps those with one. The clause begins with AND, so it needs an earlier filter to
-            ' have opened the WHERE.
+            ' keeps those with one. Like the other filters, the clause begins with WHERE when
+            ' xWhere is still empty and with AND otherwise.
             If txtSELnuroffen.Text = "offene" Then
-                xWhere = xWhere & " AND Not MNGabnahmedatum > '01.01.1900' "
+                xWhere = xWhere & If(xWhere = "", "WHERE", " AND") & " Not MNGabnahmedatum > '01.01.1900' "
                 xReportTitel = xReportTitel & " (offen)"
             End If
             If txtSELnuroffen.Text = "erledigte" Then
-                xWhere = xWhere & " AND MNGabnahmedatum > '01.01.1900' "
+                xWhere = xWhere & If(xWhere = "", "WHERE", " AND") & " MNGabnahmedatum > '01.01.1900' "
                 xReportTitel = xReportTitel & " (erledigt)"
             End If
         End If
@@ -261,7 +261,7 @@ Partial Public Class Listendruck
                 Dim WshNetwork = CreateObject("WScript.Network")
                 'Wenn pdf - dann neuen PDF-Creator aufrufen
                 If VELLENIA.syKonstanten.gUSRpdf = "pd2" Then
-                    Dim objJob As Object
+                    Dim objJob As Object = Nothing
                     Dim aktJOB As Object
                     Dim xCodePos As GBO.CODE_POS
 
@@ -331,6 +331,7 @@ Partial Public Class Listendruck
                             If Not objJob.WaitForJob(20) Then
                                 MsgBox("Abbruch: PDF-Konvertierung nach 20 Sekunden noch nicht abgeschlossen.")
                                 objJob.ReleaseCom()
+                                objJob = Nothing
                                 WshNetwork.SetDefaultPrinter(UserDefaultPrinter)
                                 Me.Cursor = Cursors.Default
                                 Exit Sub
@@ -345,6 +346,7 @@ Partial Public Class Listendruck
                             If Not aktJOB.IsFinished Or Not aktJOB.IsSuccessful Then
                                 MsgBox("Abbruch: PDF-Konvertierung fehlgeschlagen.")
                                 objJob.ReleaseCom()
+                                objJob = Nothing
                                 WshNetwork.SetDefaultPrinter(UserDefaultPrinter)
                                 Me.Cursor = Cursors.Default
                                 Exit Sub
@@ -362,7 +364,6 @@ Partial Public Class Listendruck
                                     xReportname = xCodePos.CTPtxt2
                                     Continue Do
                                 End If
-                                lstMIVILOR.Add(strPDFoutput)
                                 GFALL_eMail_erstellen()
                             End If
                         Catch ex As Exception
@@ -374,6 +375,8 @@ Partial Public Class Listendruck
                         Finally
                             WshNetwork.SetDefaultPrinter(UserDefaultPrinter)
                             Me.Cursor = Cursors.Default
+                            If objJob IsNot Nothing Then objJob.ReleaseCom()
+                            objJob = Nothing
                         End Try
                         Exit Do
                     Loop
@@ -385,7 +388,7 @@ Partial Public Class Listendruck
                     Do
                         myPDFreports = Gen_Reporttitel(xReportTitel)
                         Try
-                            ' PDFC is created once and reused across calls.
+                            ' PDFC is created when it is not present yet.
                             If PDFC Is Nothing Then PDFC = CreateObject("PDFCreator.clsPDFCreator")
 
                             PDFC.cStart("/NoProcessingAtStartup", True)
@@ -433,7 +436,7 @@ Partial Public Class Listendruck
                             ' 100 / 10 seconds, so 10 s at the first prompt and 20 s at the
                             ' second. A result of 2 (Cancel) sets PDFdone and PDFcancel; Retry
                             ' starts the count again.
-                            While PDFC.cOutputFilename = "" And PDFC.cIsConverted = False
+                            While PDFC.cOutputFilename = "" And PDFC.cIsConverted = False And Not PDFdone
                                 System.Windows.Forms.Application.DoEvents()
                                 Threading.Thread.Sleep(100)
                                 myTime = myTime + 1
@@ -459,6 +462,7 @@ Partial Public Class Listendruck
                                     ' remaining wrapper references.
                                     PDFC.cClose()
                                     System.Runtime.InteropServices.Marshal.ReleaseComObject(PDFC)
+                                    PDFC = Nothing
                                     PDFdone = True
                                     System.GC.Collect()
 
@@ -481,6 +485,7 @@ Partial Public Class Listendruck
                                 Else
                                     System.Windows.Forms.Application.DoEvents()
                                     Threading.Thread.Sleep(100)
+                                    If PDFC.cOutputFilename <> "" And PDFC.cIsConverted = True Then PDFready = True
                                     myTime = myTime + 1
                                     If myTime = 100 Then
                                         VELLENIA.syKonstanten.rC = CStr(MessageBox.Show("PDF-Konvertierung nach " & CType(((mySecs + 1) * myTime), Double) / 10 & " Sekunden noch nicht abgeschlossen ...",
@@ -590,6 +595,7 @@ Partial Public Class Listendruck
                                     If VELLENIA.syKonstanten.rC = 2 Then
                                         PDFdone = True
                                         PDFcancel = True
+                                        Exit Do
                                     Else
                                         myTime = 0
                                         mySecs += 1
