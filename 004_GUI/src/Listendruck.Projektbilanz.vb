@@ -318,6 +318,8 @@ Partial Public Class Listendruck
                     .Insert_ZREPORT5(rZU5)
                 End With
             End While
+            dt.Close()
+            cmd.Dispose()
         End If
 
         ' xWhere is emptied on return, while xTitel keeps the project list built above.
