@@ -415,7 +415,7 @@ Partial Public Class Listendruck
                             If xUnterschrift = False And xzr4.KVKunterschrift = "" And Len(xTS.TSTbemerkung) > 0 Then
                                 ' The first ten characters of the reservation remark are used as
                                 ' the signature column when no signature date is requested.
-                                xzr4.KVKunterschrift = xTS.TSTbemerkung.Substring(0, 10)
+                                xzr4.KVKunterschrift = xTS.TSTbemerkung.Substring(0, Math.Min(10, xTS.TSTbemerkung.Length))
                             End If
                             If rPJ.PJland <> "IT" Then
                                 ' Only units whose code value is "1" go into Tops. All other units
