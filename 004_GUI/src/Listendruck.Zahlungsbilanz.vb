@@ -64,8 +64,8 @@ Partial Public Class Listendruck
                     Try
                         ' The invoice type comes from the first contract position linked to the
                         ' invoice; codes not listed pass through unchanged. Art is declared
-                        ' outside both loops, so if this lookup throws, the value from the
-                        ' previous invoice stays.
+                        ' outside both loops, so if this lookup throws, it is cleared in the
+                        ' Catch below.
                         Art = kposListe.Get_KVERTRAG_POS(1).KVPzahlung
                         Select Case Art
                             Case "AG", "AZ", "SW"
@@ -77,6 +77,7 @@ Partial Public Class Listendruck
                             Case Else
                         End Select
                     Catch ex As Exception
+                        Art = ""
                         xTitel = ""
                     End Try
                     '----------------------------------------------------------------------
@@ -124,7 +125,7 @@ Partial Public Class Listendruck
                                 Else
                                     ' Later payment rows carry no invoice gross, so interest is
                                     ' charged on festBetrag instead. festBetrag is the invoice
-                                    ' gross less only the immediately preceding payment. Example:
+                                    ' gross less all preceding payments. Example:
                                     ' gross 10,000, previous payment 6,000, rate 4, 45 days gives
                                     ' 4000 * 4 / 100 / 360 * 45 = 20.00.
                                     z1.Zinsen = VELLENIA.syFunktionen.MathRound(festBetrag * GBO.Programmoptionen.PARSTD.z2 / 100 / 360 * z1.Zinstage, 2)
@@ -137,7 +138,7 @@ Partial Public Class Listendruck
                             ' This balance runs across all invoices of the contract, because
                             ' saldo_min_1 is reset per contract, not per invoice.
                             z1.Saldo = z1.ARKbrutto - z1.ZLGbetrag + z1.Zinsen + saldo_min_1
-                            festBetrag = ge.ARKbrutto - z1.ZLGbetrag
+                            festBetrag = If(a = 1, ge.ARKbrutto, festBetrag) - z1.ZLGbetrag
                             ' Must be taken before the next line blanks Saldo, or the carried
                             ' balance would be lost.
                             saldo_min_1 = z1.Saldo
