@@ -171,9 +171,6 @@ Partial Public Class Listendruck
                             For xT = 1 To xTS.Count_TOP_STATUS
                                 Dim xTSTT As TOP_STATUS = New TOP_STATUS
                                 xTSTT = xTS.Get_TOP_STATUS(xT)
-                                ' Each matched unit is recorded so the first pass does not list it
-                                ' again.
-                                xSL.Add(xTSTT.TSTprojektnr & xTSTT.TSTeinheitennr, xTSTT.TSTprojektnr & xTSTT.TSTeinheitennr)
                                 If xV.TOPeinheitennr <> xTSTT.TSTeinheitennr And Not xSL.Contains(xTSTT.TSTprojektnr & xTSTT.TSTeinheitennr) Then
                                     Dim xTT1 As New TOPS
                                     xTT1 = xTT1.Read_TOPS(xTSTT.TSTprojektnr, xTSTT.TSTeinheitennr, "")
@@ -187,9 +184,12 @@ Partial Public Class Listendruck
                                         End If
                                         xZL.PreisEN += xTT1.TOPvkISTbrutto
                                         xZL.WFLverkauft += xTT1.TOPwohnflaeche
-                                        xZL.EURverkauft += xZL.PreisEN
+                                        xZL.EURverkauft += xTT1.TOPvkISTbrutto
                                     End If
                                 End If
+                                ' Each matched unit is recorded so the first pass does not list it
+                                ' again.
+                                If Not xSL.Contains(xTSTT.TSTprojektnr & xTSTT.TSTeinheitennr) Then xSL.Add(xTSTT.TSTprojektnr & xTSTT.TSTeinheitennr, xTSTT.TSTprojektnr & xTSTT.TSTeinheitennr)
                             Next
                             'Preis pro m2 (netto dazu rechnen)
                             If xZL.WFL <> 0 Then xZL.PreisM2 = xZL.PreisEN / xZL.WFL
