@@ -212,7 +212,7 @@ Partial Public Class MAENGEL_DTL
         Dim xWert As String
         Dim fWind As New FormWindow
         Dim xdtl As New Code_pos_LST_CTPcodename
-        Select Case Me.ActiveControl.ContextMenu.SourceControl.Name.ToLower
+        Select Case context_Code.SourceControl.Name.ToLower
             Case "txtmngmangelart"
                 xRaum = "MÄNGELART"
                 xWert = TxtMNGmangelart.Value
@@ -267,10 +267,11 @@ Partial Public Class MAENGEL_DTL
         fWind.Text = "   Codetabelle verwalten" + " - " + xRaum
 
         fWind.ShowDialog()
+        fWind.Dispose()
         ' Refreshed after the dialog closes and before the lists below are reloaded. The value
         ' read before the dialog is then put back.
         GBO.A_BO.RefreshCodetabelle(xRaum)
-        Select Case Me.ActiveControl.Name.ToLower
+        Select Case context_Code.SourceControl.Name.ToLower
             Case "txtmngmangelart"
                 TxtMNGmangelart.DataSource = GBO.A_BO.LadeCodetabelle("MÄNGELART", "A")
                 TxtMNGmangelart.Value = xWert
