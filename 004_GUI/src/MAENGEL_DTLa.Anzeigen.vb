@@ -495,7 +495,7 @@ Partial Public Class MAENGEL_DTLa
         ' The billing tab needs this option to be "J", and it is hidden when the first value
         ' returned by Initialisieren is 0.
         If GBO.Programmoptionen.PARMNG.x6 = "J" Then
-            Dim ret = ER_VERR_LST1.Initialisieren("3", lMNGprojektnr, TxtMNGid.Value, 0)
+            Dim ret = ER_VERR_LST1.Initialisieren("3", TxtMNGprojektnr.Value, TxtMNGid.Value, 0)
             If ret.Item1 = 0 Then
                 TabControl.Tabs("Verrechnung").Visible = False
             End If
