@@ -95,13 +95,13 @@ Partial Public Class MAENGEL_DTLa
         M.MNGversnr = txtMNGversnr.Value
         M.MNGschaden = TxtMNGschaden.Value
         M.MNGgutachten = chkMNGgutachten.Checked
-        M.MNGzustbereich = txtMNGzustbereich.SelectedItem.DataValue
+        M.MNGzustbereich = If(txtMNGzustbereich.SelectedItem Is Nothing, Nothing, txtMNGzustbereich.SelectedItem.DataValue)
         M.MNGweitere = txtMNGweitere.Value
-        M.MNGarchiviert = txtMNGarchiviert.SelectedItem.DataValue
+        M.MNGarchiviert = If(txtMNGarchiviert.SelectedItem Is Nothing, Nothing, txtMNGarchiviert.SelectedItem.DataValue)
         M.MNGkdbrief = chkMNGkdbrief.Checked
         M.MNGlage = txtMNGlage.Text
-        M.MNGraum = txtMNGraum.SelectedItem.DataValue
-        M.MNGarbeiten = txtMNGarbeiten.SelectedItem.DataValue
+        M.MNGraum = If(txtMNGraum.SelectedItem Is Nothing, Nothing, txtMNGraum.SelectedItem.DataValue)
+        M.MNGarbeiten = If(txtMNGarbeiten.SelectedItem Is Nothing, Nothing, txtMNGarbeiten.SelectedItem.DataValue)
 
 
         M.MNGfd1 = txtMNGfd1.Value
