@@ -422,7 +422,8 @@ Partial Public Class MAENGEL_DTLa
             End If
 
         Catch ex As Exception
-            ' The error is only shown. The row update is not cancelled.
+            ' The error is shown and the row update is cancelled.
+            e.Cancel = True
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation, "Fehler in Unternehmer_BeforeRowUpdate")
         End Try
     End Sub
