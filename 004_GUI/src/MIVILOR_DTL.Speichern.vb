@@ -61,8 +61,8 @@ Partial Public Class MIVILOR_DTL
                 If TxtSTfilename.Text.Length = 0 Then TxtSTfilename.Text = syFunktionen.CreateFileName(lProjektnr, 0, TxtSTstoreid.Value, lBereich, TxtSTtitel.Value)
                 Dim xFilename As New FileInfo(TxtSTfileorig.Text)
                 ' FileInfo.Extension includes the leading dot. For example, ".pdf" becomes "pdf".
-                TxtSTfiletype.Text = xFilename.Extension.Substring(1, Len(xFilename.Extension) - 1)
-                TxtSTfilename.Text = TxtSTfilename.Text & xFilename.Extension
+                TxtSTfiletype.Text = xFilename.Extension.TrimStart("."c)
+                If Not TxtSTfilename.Text.EndsWith(xFilename.Extension) Then TxtSTfilename.Text = TxtSTfilename.Text & xFilename.Extension
 
                 lFileCopy = syKonstanten.gFilePath & TxtSTfilename.Value
                 ' The file is copied into storage before the record is inserted. If the insert
@@ -107,6 +107,7 @@ Partial Public Class MIVILOR_DTL
                             ' The cursor is reset here because the reset after the Try block is
                             ' skipped by Exit Sub.
                             Me.Cursor = Cursors.Default
+                            xQRcode2Pdf.Dispose()
                             MsgBox(ex.ToString, MsgBoxStyle.Critical, "QR-Code anbringen")
                             Exit Sub
                         End Try
@@ -116,8 +117,8 @@ Partial Public Class MIVILOR_DTL
                         If syKonstanten.gCmdRC <> "ok" Then
                             xQRcode2Pdf.TopMost = True
                             xQRcode2Pdf.ShowDialog()
-                            xQRcode2Pdf.Dispose()
                         End If
+                        xQRcode2Pdf.Dispose()
 
                         '... Abbruch
                         If syKonstanten.gCmdRC <> "ok" Then Exit Sub
