@@ -85,9 +85,9 @@ L0:
             vDte = vDte.AddMonths(1)
             vDte = vDte.AddDays(-1)
 
-            ' The lease must have started by the last day of the month and still run at that day.
+            ' The lease must have started by the last day of the month and still run on the first day of the month.
             ' An end date before the year 2000 counts as no end date.
-            If v.MVKbeginn <= vDte And (v.MVKende >= vDte Or v.MVKende < #1/1/2000#) Then
+            If v.MVKbeginn <= vDte And (v.MVKende >= New Date(vDte.Year, vDte.Month, 1) Or v.MVKende < #1/1/2000#) Then
                 If WirdAbgerechnet(v.MVKbeginn, v.MVKende, v.MVKintervall, xxxMonat.DateTime.Date) = True Then
 
                     Dim lAnzahl As Long
@@ -185,7 +185,7 @@ L0:
                         .MVVbruttoG = (v.MVKbrutto + v.MVKbrutto2) * lAnzahl * stSig
                         ' Electricity is charged once per billing interval, so a quarterly lease
                         ' adds it three times.
-                        .MVVbruttoG += (v.MVKstrom * 1.2) * lFaktor
+                        .MVVbruttoG += (v.MVKstrom * (1 + SteuerProz / 100)) * lFaktor
 
                         .MVVbezahlt = 0
                         .MVVnetto1 -= dSta
@@ -223,12 +223,12 @@ L0:
                             .MVSnetto = t.MVTnetto * lAnzahl * stSig - dSta
                             .MVSmwstproz = t.MVTmwstproz
                             .MVSbrutto = t.MVTbrutto * lAnzahl * stSig - dMwt
-                            .MVSmwst = t.MVTbrutto - t.MVTnetto
+                            .MVSmwst = .MVSbrutto - .MVSnetto
                             .MVSnetto2 = t.MVTnetto2 * lAnzahl * stSig
                             .MVSmwstproz2 = t.MVTmwstproz2
                             .MVSmwst2 = (t.MVTmwst2 * lAnzahl) * stSig
                             .MVSbrutto2 = (t.MVTbrutto2 * lAnzahl) * stSig
-                            .MVSbruttoG = t.MVTbrutto + t.MVTbrutto2
+                            .MVSbruttoG = .MVSbrutto + .MVSbrutto2
 
                             .Insert_MVERTRAG_VST(ts)
                         End With
@@ -300,6 +300,7 @@ L0:
             Else
                 lblXXXhalbemiete.Visible = False
                 chkXXXhalbemiete.Visible = False
+                chkXXXhalbemiete.Checked = False
             End If
 
         End If
