@@ -271,7 +271,7 @@ err_:
         ' The click is hit-tested up to its row element. Clicks outside a row, such as on a
         ' header, raise no event.
         uI = CType(UltraGrid1.DisplayLayout.UIElement.ElementFromPoint(e.Location).GetAncestor(GetType(RowUIElement)), RowUIElement)
-        If uI Is Nothing Then Exit Sub
+        If uI Is Nothing OrElse uI.Row.IsFilterRow Then Exit Sub
         Dim objMAENGEL As New MAENGEL
         lRow = uI.Row.ListIndex + 1
         objMAENGEL = CType(mMAENGELListe.Get_MAENGEL(lRow), MAENGEL)
@@ -479,8 +479,8 @@ err_:
     End Sub
 
     Private Sub UltraGrid1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles UltraGrid1.KeyDown
-        If UltraGrid1.ActiveRow Is Nothing Then Exit Sub
-        ' Delete and Enter act only when a row is active, and Delete still checks the rights.
+        If UltraGrid1.ActiveRow Is Nothing OrElse UltraGrid1.ActiveRow.IsFilterRow Then Exit Sub
+        ' Delete and Enter act only when a defect row is active, and Delete still checks the rights.
         If e.KeyCode = Keys.Delete Then Delete_Record()
         If e.KeyCode = Keys.Enter Then Update_Record("UPD")
     End Sub

@@ -41,6 +41,7 @@ namespace Infragistics.Win.UltraWinGrid
         public bool IsTemplateAddRow { get; internal set; }
         public bool IsAddRow => IsTemplateAddRow;
         public bool IsDataRow => !IsTemplateAddRow;
+        public bool IsFilterRow => false; // filters are set in the header menus, so no row is a filter row
         public bool IsActiveRow => grid.ActiveRow == this;
         public bool DataChanged => originalValues != null;
         public UltraGridRow ParentRow => null;
