@@ -78,6 +78,8 @@ Partial Public Class Maengel_LST_MNGprojektnr
             EmailKundeRückfrage = ""
             EmailKundeAbschluss = ""
             EmailUnternehmer = ""
+            EmailUnternehmerNachfrist = ""
+            EmailKundeNachfrist = ""
             EmailUnternehmerPdf = ""
             EmailWeiterleitung = ""
             MängelVersion = ""
@@ -161,7 +163,7 @@ Partial Public Class Maengel_LST_MNGprojektnr
                 If txtID.Value > 0 Then syKonstanten.gSQLwhere += " AND MNGid = " & txtID.Value
             Else
                 If Len(txtLIEF.Text) > 0 Then
-                    syKonstanten.gSQLwhere = "WHERE ADRESSE.ADSUBE like '%" & txtLIEF.Text.Replace("'", "''") & "%' OR MNGweitere like '%" & txtLIEF.Text.Replace("'", "''") & "%'"
+                    syKonstanten.gSQLwhere = "WHERE (ADRESSE.ADSUBE like '%" & txtLIEF.Text.Replace("'", "''") & "%' OR MNGweitere like '%" & txtLIEF.Text.Replace("'", "''") & "%')"
                 End If
                 ' With no project, an ID replaces any contractor filter, so the ID alone selects
                 ' the row.
