@@ -77,11 +77,12 @@ Partial Public Class Maengel_LST_MNGprojektnr
             If row Is Nothing Then
                 Exit Sub
             End If
-            If Not bw.IsBusy Then
+            If bw.IsBusy Then
                 bw.CancelAsync()
+                bw = New BackgroundWorker With {.WorkerSupportsCancellation = True}
             End If
-            ' RunWorkerAsync throws InvalidOperationException while the worker is still running.
-            ' The Catch below then logs it and the click is dropped.
+            ' A worker that is still waiting is cancelled and replaced, so the new click starts its
+            ' own wait and the previous row's click is not raised.
             bw.RunWorkerAsync(row)
 
         Catch ex As Exception
@@ -434,8 +435,7 @@ Partial Public Class Maengel_LST_MNGprojektnr
     End Sub
     ''' <summary>
     ''' F4 opens the lookup of whichever field has focus. The handlers are passed "" and Nothing, so
-    ''' they must not rely on sender or e. MyBase.ProcessCmdKey is not called, and the function
-    ''' always returns False.
+    ''' they must not rely on sender or e. The key is then passed on to MyBase.ProcessCmdKey.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
         If keyData = Keys.F4 Then
@@ -449,6 +449,7 @@ Partial Public Class Maengel_LST_MNGprojektnr
                 txtZUSTAENDIG_EditorButtonClick("", Nothing)
             End If
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub Txtprojektnr_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles Txtprojektnr.EditorButtonClick
