@@ -379,6 +379,7 @@ Partial Public Class Maengel_LST_MNGprojektnr
         Finally
             ' This runs on every path, including each early Exit Sub.
             UltraGrid1.Selected.Rows.Clear()
+            Me.Cursor = Cursors.Default
         End Try
 
     End Sub
