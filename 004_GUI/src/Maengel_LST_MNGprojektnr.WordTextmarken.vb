@@ -32,7 +32,7 @@ Partial Public Class Maengel_LST_MNGprojektnr
                     .Width = 156
                     ' Only a floating shape can be rotated, not an inline picture.
                     With .ConvertToShape
-                        .WrapFormat.Type = 7
+                        .WrapFormat.Type = 4
                         .Rotation = -90.0F
                     End With
                 Else
@@ -118,7 +118,7 @@ Partial Public Class Maengel_LST_MNGprojektnr
 					Dim wBereich = wTextmarke.Range
 					' The bookmark range gets a DISPLAYBARCODE field with the code wrapped in gAZ.
 					' Update renders the barcode.
-					Dim wFeld = wBereich.Fields.Add(wBereich, -1, "{DISPLAYBARCODE " + VELLENIA.syKonstanten.gAZ + "" + nQRcode + "" + VELLENIA.syKonstanten.gAZ + " QR \q 3}", False)
+					Dim wFeld = wBereich.Fields.Add(wBereich, -1, "DISPLAYBARCODE " + VELLENIA.syKonstanten.gAZ + "" + nQRcode + "" + VELLENIA.syKonstanten.gAZ + " QR \q 3", False)
 					wFeld.update()
 				End If
 			End If
