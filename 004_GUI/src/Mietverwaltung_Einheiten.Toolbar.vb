@@ -49,7 +49,7 @@ Partial Public Class Mietverwaltung_Einheiten
                 Next
             End If
         Catch ex As Exception
-
+            syFunktionen.WriteToEventLog(ex.ToString, "Pelvetor", EventLogEntryType.Warning, "Application")
         End Try
 
         'ToolbarGFALL
