@@ -37,6 +37,14 @@ Partial Public Class Mietverwaltung_Einheiten
             Dim mFile As String = VELLENIA.syKonstanten.gDokPath & "\" & nDok
             Dim mDestinationFile As String
 
+            ' The template is checked before the replace step, so existing documents stay when
+            ' it is missing.
+            Dim mInfo As New System.IO.FileInfo(mFile)
+            If mInfo.Exists = False Then
+                MsgBox("Vorlagedokument " & mFile & " nicht gefunden.", MsgBoxStyle.Critical, "Dokument erstellen")
+                Return False
+            End If
+
             ' Matches on the control's project, the unit and the template path. Quotes are doubled
             ' so unit numbers or paths containing ' stay inside the SQL literals.
             DokumenteTOP.Load_DOK_TOP_Liste("", "WHERE DTOprojektnr = " & Me.lTOPprojektnr & " AND DTOeinheitennr = '" & Replace(nTOP.TOPeinheitennr, "'", "''") & "' AND STfileorig = '" & Replace(mFile, "'", "''") & "'", False)
@@ -78,14 +86,6 @@ Partial Public Class Mietverwaltung_Einheiten
                 Next
             End If
 Mischdokument_1:
-
-            ' This check comes after the replace step. When the template is missing, documents
-            ' already confirmed for replacement have been deleted before False is returned.
-            Dim mInfo As New System.IO.FileInfo(mFile)
-            If mInfo.Exists = False Then
-                MsgBox("Vorlagedokument " & mFile & " nicht gefunden.", MsgBoxStyle.Critical, "Dokument erstellen")
-                Return False
-            End If
 
             Speicherdaten.STstoreid = A_BO.GetNewRecordID("ST")
             Speicherdaten.STfilename = VELLENIA.syFunktionen.CreateFileName(nTOP.TOPprojektnr, 0, Speicherdaten.STstoreid, "TO", nTitel)
@@ -313,7 +313,7 @@ Mischdokument_1:
                 ' Example with both areas set: "80m² Verkaufsfläche, 5m² Nutzfläche". Every later
                 ' part brings its own ", " separator.
                 If nTOP.TOPwohnflaeche > 0 Then mFlaechen = nTOP.TOPwohnflaeche & "m² Verkaufsfläche"
-                If Len(mFlaechen) > 0 Then mFlaechen = mFlaechen & ", "
+                If Len(mFlaechen) > 0 And nTOP.TOPnutzflaeche > 0 Then mFlaechen = mFlaechen & ", "
                 If nTOP.TOPnutzflaeche > 0 Then mFlaechen = mFlaechen & nTOP.TOPnutzflaeche & "m² Nutzfläche"
                 If nTOP.TOPterasse > 0 Then mFlaechen = mFlaechen & ", " & nTOP.TOPterasse & "m² Terrasse"
                 If nTOP.TOPbalkon > 0 Then mFlaechen = mFlaechen & ", " & nTOP.TOPbalkon & "m² Balkon"
@@ -556,7 +556,7 @@ Mischdokument_1:
 
                 Dim mFlaechen As String
                 If nTOP.TOPwohnflaeche > 0 Then mFlaechen = nTOP.TOPwohnflaeche & "m² Verkaufsfläche"
-                If Len(mFlaechen) > 0 Then mFlaechen = mFlaechen & ", "
+                If Len(mFlaechen) > 0 And nTOP.TOPnutzflaeche > 0 Then mFlaechen = mFlaechen & ", "
                 If nTOP.TOPnutzflaeche > 0 Then mFlaechen = mFlaechen & nTOP.TOPnutzflaeche & "m² Nutzfläche"
                 If nTOP.TOPterasse > 0 Then mFlaechen = mFlaechen & ", " & nTOP.TOPterasse & "m² Terrasse"
                 If nTOP.TOPbalkon > 0 Then mFlaechen = mFlaechen & ", " & nTOP.TOPbalkon & "m² Balkon"
@@ -618,7 +618,7 @@ Mischdokument_1:
                     Word_Textmarke("Einheitenart3", A_BO.LadeCodebezeichnung_2("EINHEITENART", TOPKE.TOPeinheitenart, "A"))
 
                     Word_Textmarke("Top3Verkaufsfläche", Format(TOPKE.TOPwohnflaeche, "###,##0.00"))
-                    Word_Textmarke("Top32Wohnfläche", Format(TOPKE.TOPwohnflaeche, "###,##0.00"))
+                    Word_Textmarke("Top3Wohnfläche", Format(TOPKE.TOPwohnflaeche, "###,##0.00"))
                     Word_Textmarke("Top3Nutzfläche", Format(TOPKE.TOPnutzflaeche, "###,##0.00"))
 
                     Word_Textmarke("Top3Brutto", Format(TOPKE.TOPvkpreisbrutto, "##,###,##0.00"))
