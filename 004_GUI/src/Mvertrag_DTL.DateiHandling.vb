@@ -345,6 +345,8 @@ Partial Public Class Mvertrag_DTL
 
 			mRec.Update_MVERTRAG_GF(mRec)
 
+			Return True
+
 		Else
 
 			' Replacing keeps the existing store ID and then copies the new file type onto the
