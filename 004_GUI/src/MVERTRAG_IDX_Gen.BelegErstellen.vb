@@ -155,6 +155,9 @@ Partial Public Class Mvertrag_IDX_GEN
             Dim hDokumentart As String = "1"
 
             Do
+                vTopListeIndex1a = False
+                vTopListeIndex2a = False
+                vTopGartenBezeichnung = False
                 If hDokumentart = "1" Then
                     Dim hZusatz As String = ""
                     vMV_DOK = New GFALL_verlinken_MV("MV1", nMVK.MVKprojektnr, nMVK.MVKadnr, nMVK.MVKadnr2, nMVK.MVKvertragsnr, hZusatz, txtDatum.Value)
@@ -709,8 +712,8 @@ Partial Public Class Mvertrag_IDX_GEN
 
                                 vMVTedentified = Nothing
                             Next i
-                            ' The flags are declared outside the document loop and are not reset
-                            ' between passes.
+                            ' The flags are declared outside the document loop and are reset at
+                            ' the start of each pass.
                             If WordDoc.Bookmarks.Exists("TopListeIndex1a") And Not vTopListeIndex1a Then
                                 Try
                                     vTopListeIndex1a = True
@@ -799,7 +802,7 @@ Partial Public Class Mvertrag_IDX_GEN
                                     Else
                                         vNetto = vMVTedentified.MVTnetto2
                                     End If
-                                    vMwSt = MathRound((vMVTedentified.MVTnetto2 * vMVTedentified.MVTmwstproz2) / 100, 2)
+                                    vMwSt = MathRound((vNetto * vMVTedentified.MVTmwstproz2) / 100, 2)
                                     vBrutto = vNetto + vMwSt
                                     WordApp.Selection.TypeText("Betriebskosten Akonto " & LadeCodebezeichnung_2("EINHEITENART", vTOP_einzel.TOPeinheitenart, "A"))
 
@@ -854,6 +857,9 @@ Partial Public Class Mvertrag_IDX_GEN
                     ' kaTops is indexed from 0, while the bookmark number starts at 1.
                     vMVT = vMV.kaTops(i - 1)
                     vTOP_einzel = vTOP_einzel.Read_TOPS(vMietvertrag.kaProjektnr, vMVT.MVTeinheitennr, "")
+                    If vTOP_einzel Is Nothing Then
+                        vTOP_einzel = New TOPS
+                    End If
 
                     Dim vTOP As MVERTRAG_TOP
                     vTOP = vMVT
@@ -958,9 +964,9 @@ Partial Public Class Mvertrag_IDX_GEN
                     vBetrag2x = MathRound(((vBetrag1x * Convert.ToDouble(vTOP.MVTmwstproz2)) / 100), 2)
                     vBetrag3x = vBetrag1x + vBetrag2x
 
-                    Word_Textmarke("TOP" & i & "nettoBKneu", Format(vTOP.MVTnetto2A, "#,###,##0.00"))
-                    Word_Textmarke("TOP" & i & "mwstBKneu", Format(vTOP.MVTmwst2A, "#,###,##0.00"))
-                    Word_Textmarke("TOP" & i & "bruttoBKneu", Format(vTOP.MVTbrutto2A, "#,###,##0.00"))
+                    Word_Textmarke("TOP" & i & "nettoBKneu", Format(vMietvertrag.kaTops(i - 1).MVTnetto2A, "#,###,##0.00"))
+                    Word_Textmarke("TOP" & i & "mwstBKneu", Format(vMietvertrag.kaTops(i - 1).MVTmwst2A, "#,###,##0.00"))
+                    Word_Textmarke("TOP" & i & "bruttoBKneu", Format(vMietvertrag.kaTops(i - 1).MVTbrutto2A, "#,###,##0.00"))
                     If vTOP_einzel.TOPwohnflaeche > 0 Then
                         Word_Textmarke("TOP" & i & "bkprom2neu", Format(MathRound(vBetrag3x / vTOP_einzel.TOPwohnflaeche, 2), "#,##0.00"))
                     End If
@@ -998,7 +1004,7 @@ Partial Public Class Mvertrag_IDX_GEN
                             End If
 
                             ' Only the first unit with a garden sets "Gartenfläche". The flag is
-                            ' never cleared, so later units and the second letter keep that text.
+                            ' cleared only for each new letter, so later units keep that text.
                             If vTOP_einzel.TOPgarten > 0 And Not vTopGartenBezeichnung Then
                                 Word_Textmarke("Gartenfläche", "Der Gartenanteil berträgt ca. " & Trim(Format(vTOP_einzel.TOPgarten, "###,##0.00")) & " m².")
                                 vTopGartenBezeichnung = True
