@@ -138,7 +138,9 @@ Partial Public Class Mvertrag_IDX_GEN
             If txtVPIdatum.Value < #1/1/2000# Then Exit Sub
         End If
 
-        MVK_laden(lMVKprojektnr, txtVPI.SelectedItem.DataValue, CDate(txtVPIdatum.Value))
+        Dim sIndex As String = "0"
+        If txtVPI.SelectedItem IsNot Nothing Then sIndex = txtVPI.SelectedItem.DataValue
+        MVK_laden(lMVKprojektnr, sIndex, CDate(txtVPIdatum.Value))
     End Sub
 
     '*****************************************************************************
