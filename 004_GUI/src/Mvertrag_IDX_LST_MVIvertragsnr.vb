@@ -12,12 +12,13 @@ Public Class Mvertrag_IDX_LST_MVIvertragsnr
     Private dT As New DataTable
 
     Public Sub Mvertrag_IDX_LST_MVIvertragsnr_show(ByVal nAnfang As Long)
-        ' The contract number is stored before any check, so toolbar actions use it even if
-        ' loading fails.
-        lMVIvertragsnr = nAnfang
+        ' The contract number is stored once the rights check has passed, so toolbar actions use
+        ' it even if loading fails.
+        lMVIvertragsnr = 0
         On Error GoTo L0
         gSec = GBO.A_BO.GetSecurity(VELLENIA.syKonstanten.gWinUser, "USRbermietverwaltung")
         If gSec = "0" Then Exit Sub
+        lMVIvertragsnr = nAnfang
         dT.Clear()
         ' dT is kept between calls and Clear removes only rows, so the columns, and the PARSY9
         ' option they depend on, are fixed at the first call.
