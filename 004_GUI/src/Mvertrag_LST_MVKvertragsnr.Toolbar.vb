@@ -5,6 +5,8 @@ Partial Public Class Mvertrag_LST_MVKvertragsnr
         ' Any runtime error in any branch jumps to errhdl. Steps already saved before the error
         ' stay saved.
         On Error GoTo errhdl
+        Dim filterUpdating As Boolean = False
+        Dim oldtext As String = ""
         Select Case e.Tool.Key
             Case "Neu"
                 '*** Neuanlage ***
@@ -69,7 +71,8 @@ Partial Public Class Mvertrag_LST_MVKvertragsnr
                 ' Every BeginUpdate needs its EndUpdate. A step that leaves between them keeps the
                 ' grid from painting.
                 UltraGrid1.BeginUpdate()
-                Dim oldtext As String = txtBereich.Text
+                filterUpdating = True
+                oldtext = txtBereich.Text
                 ' txtBereich is blank only while CHKaktive_CheckedChanged runs. The old text is
                 ' put back afterwards so the field still shows it.
                 txtBereich.Text = ""
@@ -355,6 +358,11 @@ Partial Public Class Mvertrag_LST_MVKvertragsnr
 errhdl:
         ' The error number and text are shown, and the method ends without passing the error on.
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler in ToolBar")
+        If filterUpdating Then
+            filterUpdating = False
+            txtBereich.Text = oldtext
+            UltraGrid1.EndUpdate()
+        End If
     End Sub
 
 End Class
