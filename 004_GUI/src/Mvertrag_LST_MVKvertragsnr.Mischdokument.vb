@@ -130,6 +130,10 @@ Partial Public Class Mvertrag_LST_MVKvertragsnr
                 End With
             Catch ex As Exception
                 Me.Cursor = Cursors.Default
+                Try
+                    Word_Cleanup()
+                Catch
+                End Try
                 MsgBox("Fehler beim Laden von Datei " & vartap.aaDocument & "!" & vbCrLf & ex.ToString, MsgBoxStyle.Critical, "Dokument erstellen")
                 Exit Sub
             End Try
@@ -769,6 +773,8 @@ Partial Public Class Mvertrag_LST_MVKvertragsnr
             If WordDoc.Bookmarks.Exists("TopListeJahresDetail") = True Then
                 Try
                     WordApp.ActiveDocument.Range.Bookmarks.Item("TopListeJahresDetail").Select()
+                    rte = 0
+                    gesb = 0
                     Dim cnt01 As Long = 0
 
                     ' When the year lists were not loaded, this loop does nothing and the template
@@ -881,6 +887,19 @@ raus:
             Me.Cursor = Cursors.Default
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            If Not WordDoc Is Nothing Then
+                Try
+                    WordDoc.Close(False)
+                Catch
+                End Try
+                WordDoc = Nothing
+            End If
+            If Not WordApp Is Nothing Then
+                Try
+                    Word_Cleanup()
+                Catch
+                End Try
+            End If
             MsgBox(ex.ToString, MsgBoxStyle.Critical, "Dokument erstellen")
         End Try
 
