@@ -105,7 +105,9 @@ Partial Public Class Mvertrag_LST_MVKvertragsnr
             End If
 
         Catch ex As Exception
-
+            Me.Cursor = Cursors.Default
+            MsgBox("Fehler bei Anlage des Geschäftsfalls" & ControlChars.NewLine & ControlChars.NewLine &
+                   ex.ToString, MsgBoxStyle.Information, "Geschäftsfall")
         End Try
 
     End Sub
