@@ -362,10 +362,10 @@ L0:
 
             Dim oMVV As New GBO.MVERTRAG_VS
             With oMVV
-                .MVVvertragsnr = VELLENIA.syFunktionen.CheckDBNull(UltraGrid1.ActiveRow.Cells("Mietvertrag").Value, VELLENIA.syKonstanten.enumObjectType.DBNumInteger)
-                .MVVmonat = VELLENIA.syFunktionen.CheckDBNull(UltraGrid1.ActiveRow.Cells("Datum").Value, VELLENIA.syKonstanten.enumObjectType.DBDate)
-                .MVVbelegaus = VELLENIA.syFunktionen.CheckDBNull(UltraGrid1.ActiveRow.Cells("Beleg Ausgang").Value, VELLENIA.syKonstanten.enumObjectType.DBString)
-                .MVVbemerkung = VELLENIA.syFunktionen.CheckDBNull(UltraGrid1.ActiveRow.Cells("Bemerkung").Value, VELLENIA.syKonstanten.enumObjectType.DBString)
+                .MVVvertragsnr = VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("Mietvertrag").Value, VELLENIA.syKonstanten.enumObjectType.DBNumInteger)
+                .MVVmonat = VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("Datum").Value, VELLENIA.syKonstanten.enumObjectType.DBDate)
+                .MVVbelegaus = VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("Beleg Ausgang").Value, VELLENIA.syKonstanten.enumObjectType.DBString)
+                .MVVbemerkung = VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("Bemerkung").Value, VELLENIA.syKonstanten.enumObjectType.DBString)
                 .Update_MVERTRAG_VS_BelegAus(oMVV)
             End With
         End If
