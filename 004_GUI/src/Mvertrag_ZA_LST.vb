@@ -208,12 +208,16 @@ Public Class Mvertrag_ZA_LST
 
         Dim MietObjListe As New GBO.MVERTRAG_VSListe
         ' Oldest open months come first, so the excess fills them in date order.
-        MietObjListe.Load_MVERTRAG_VS_Liste("", "WHERE MVVvertragsnr = " & newObj_ZA.MVZvertragsnr & " AND MVVbruttoG - MVVbezahlt > 0 ORDER BY MVVmonat")
+        MietObjListe.Load_MVERTRAG_VS_Liste("", "WHERE MVVvertragsnr = " & newObj_ZA.MVZvertragsnr & " AND MVVmonat <> '" & nMonat.ToShortDateString & "' AND MVVbruttoG - MVVbezahlt > 0 ORDER BY MVVmonat")
 
         If MietObjListe.Count_MVERTRAG_VS > 0 Then
           If (MsgBox("Sollen der Mehrbetrag auf offene Positionen aufgeteilt werden?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Betrag aufteilen") = MsgBoxResult.Yes) Then
 
             xAufteilung = True
+
+            ' Only the amount above the month's gross is spread; the gross stays in this month.
+            Dim yBrutto As Double = newObj_VS.MVVbruttoG
+            xBezahlt -= yBrutto
 
             Dim xPosition As Long
             For xPosition = 1 To MietObjListe.Count_MVERTRAG_VS
@@ -274,6 +278,8 @@ Public Class Mvertrag_ZA_LST
               End If
 
             Next
+
+            xBezahlt += yBrutto
           End If
         End If
       End If
