@@ -325,7 +325,8 @@ err_:
     '----------------------------------------------------------------------------------------------------------------------------------------------------
     Private Sub UltraGrid1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles UltraGrid1.KeyDown
         If UltraGrid1.ActiveRow Is Nothing Then Exit Sub
-        ' Enter and Delete skip the contract status check done for toolbar clicks and
+        If Parent.Controls("txtMVKtopstatus").Text = "1" Or Parent.Controls("txtMVKtopstatus").Text = "beendet" Then Exit Sub
+        ' Enter and Delete use the same contract status check as toolbar clicks and
         ' double-click. Delete_Record still checks rights itself.
         If e.KeyCode = Keys.Delete Then
             Delete_Record()
