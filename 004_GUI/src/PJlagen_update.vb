@@ -41,6 +41,7 @@ Public Class PJlagen_update
 
 Err_:
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler in PJlagen_update_show")
+        cmdOK.Enabled = False
 
     End Sub
 
