@@ -277,7 +277,7 @@ Partial Public Class PROJEKT_AD_DTL
         txtPJAaeda.Text = CStr(mRec.PJAaeda)
       End If
       txtPJAaeuser.Text = mRec.PJAaeuser
-      If mRec.PJAerda >= #1/1/1900# Then
+      If mRec.PJAerda > #1/1/1900# Then
         txtPJAerda.Text = CStr(mRec.PJAerda)
       End If
       txtPJAeruser.Text = mRec.PJAeruser
