@@ -132,6 +132,10 @@ Err_Projekt_AD:
                 Me.Toolbar.Visible = True
                 Me.Toolbar.Toolbars("Toolbar").Visible = True
             Case "Import"
+                If gSec <> "2" Then
+                    MsgBox("Keine Berechtigung für diese Funktion", 0, "Berechtigung PROJEKT_AD")
+                Exit Sub
+                End If
                 Dim lPJAwvnr As Long
                 Dim rPJ_SEL As New Projekt_SEL_PJname_show
                 ' This local list hides the field, so the displayed list and its row mapping are
