@@ -45,6 +45,9 @@ Partial Public Class PROJEKT_DTL
                 ' The message includes the full exception text so the cause of the failed open can
                 ' be seen.
                 MsgBox("Fehler beim Laden von Datei " & Docablage & " !" & vbNewLine & ex.ToString, MsgBoxStyle.Critical, "Dokument erstellen")
+                ExcelBook = Nothing
+                ExcelSheet = Nothing
+                Me.Excel_Cleanup()
                 Exit Sub
             End Try
             'Bezeichnungen holen und einsetzen
@@ -195,10 +198,10 @@ Partial Public Class PROJEKT_DTL
                 oBaulos = oBL.Get_BAULOS(i)
                 Excel_Textmarke("Baulos" & i, oBaulos.BLbaulos)
                 If oBaulos.BLbaubeginn > #1/1/1900# Then
-                    Excel_Textmarke("Baubeginn" & i, CStr(oBaulos.BLbaubeginn))
+                    Excel_Textmarke("Baubeginn" & i, Format((oBaulos.BLbaubeginn), VELLENIA.syKonstanten.gDatfmt))
                 End If
                 If oBaulos.BLrohbau > #1/1/1900# Then
-                    Excel_Textmarke("RohbauDach" & i, CStr(oBaulos.BLrohbau))
+                    Excel_Textmarke("RohbauDach" & i, Format((oBaulos.BLrohbau), VELLENIA.syKonstanten.gDatfmt))
                 End If
                 If oBaulos.BLrohbau > #1/1/1900# Then
                     Excel_Textmarke("Rohbau" & i, Format((oBaulos.BLrohbau), VELLENIA.syKonstanten.gDatfmt))
@@ -208,18 +211,18 @@ Partial Public Class PROJEKT_DTL
                 End If
 
                 If oBaulos.BLinstall > #1/1/1900# Then
-                    Excel_Textmarke("Rohinstallation" & i, CStr(oBaulos.BLinstall))
+                    Excel_Textmarke("Rohinstallation" & i, Format((oBaulos.BLinstall), VELLENIA.syKonstanten.gDatfmt))
                 End If
 
                 If oBaulos.BLfenster > #1/1/1900# Then
-                    Excel_Textmarke("FensterVerglasung" & i, CStr(oBaulos.BLfenster))
+                    Excel_Textmarke("FensterVerglasung" & i, Format((oBaulos.BLfenster), VELLENIA.syKonstanten.gDatfmt))
                 End If
 
                 If oBaulos.BLfliesen > #1/1/1900# Then
                     Excel_Textmarke("Fliesen" & i, Format((oBaulos.BLfliesen), VELLENIA.syKonstanten.gDatfmt))
                 End If
                 If oBaulos.BLfertigdat > #1/1/1900# Then
-                    Excel_Textmarke("Gesamtanlage" & i, CStr(oBaulos.BLfertigdat))
+                    Excel_Textmarke("Gesamtanlage" & i, Format((oBaulos.BLfertigdat), VELLENIA.syKonstanten.gDatfmt))
                 End If
             Next
 
@@ -260,8 +263,12 @@ Partial Public Class PROJEKT_DTL
             End Try
             ' The workbook is saved in place at Docablage, so the filled values overwrite that
             ' file.
-            ExcelBook.Save()
-            ExcelBook.Close()
+            Try
+                ExcelBook.Save()
+            Catch ex As Exception
+                MsgBox("Fehler beim Speichern von Datei " & Docablage & " !" & vbNewLine & ex.ToString, MsgBoxStyle.Critical, "Dokument erstellen")
+            End Try
+            ExcelBook.Close(False)
             ' The COM references are dropped and a collection is forced so the runtime wrappers
             ' release Excel and the process can exit.
             ExcelBook = Nothing
