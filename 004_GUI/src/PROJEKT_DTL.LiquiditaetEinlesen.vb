@@ -18,6 +18,7 @@ Partial Public Class PROJEKT_DTL
             ' the first message is added.
             If aText = "" Then txtPJlq.Focus()
             MsgBox("Anzahl Quartale ungültig (1-20)", MsgBoxStyle.Exclamation, "Tabelle aufbauen")
+            Exit Sub
         End If
         ' A start date before 1901 counts as missing.
         If txtPJliquid.Value < #1/1/1901# Then
