@@ -112,6 +112,15 @@ Partial Public Class PROJEKT_DTL
         End If
         '========================================================
 
+        If txtPJland3.SelectedItem Is Nothing Then
+            If ERROR_TEXT = "" Then txtPJland3.Focus()
+            ERROR_TEXT = ERROR_TEXT & "- Kostengliederung ungültig" & vbCrLf
+            If nPruef = True Then
+                MsgBox("Folgende Fehler sind aufgetreten:" & vbCrLf & vbCrLf & ERROR_TEXT, MsgBoxStyle.OkOnly, "Liquidität berechnen")
+            End If
+            Return False
+        End If
+
         Dim xxProjekt As New GBO.Einheiten_Summen(txtPJprojektnr.Value, txtPJland3.SelectedItem.DataValue, txtPJprojektart.SelectedItem.DataValue, "2", "", "Brutto", True)
         xxxEinheiten.Value = xxProjekt.xxAnzahlWE + xxProjekt.xxAnzahlGS
         xxxEinheitenVerkauft.Value = xxProjekt.xxAnzahlWEverkauft + xxProjekt.xxAnzahlGSverkauft
