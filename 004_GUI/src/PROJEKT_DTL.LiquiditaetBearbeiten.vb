@@ -166,10 +166,10 @@ Partial Public Class PROJEKT_DTL
         If outDate < nDate Then
             outDate = nDate
         End If
-        ' A date later than txtPJlq quarters after txtPJliquid is pulled back to the last quarter
+        ' A date at or after txtPJlq quarters after txtPJliquid is pulled back to the last quarter
         ' of that window (txtPJlq - 1). With txtPJlq = 8, the result is never later than the start
         ' quarter plus 7.
-        If outDate > DateAdd(DateInterval.Quarter, txtPJlq.Value, txtPJliquid.Value) Then
+        If outDate >= DateAdd(DateInterval.Quarter, txtPJlq.Value, txtPJliquid.Value) Then
             outDate = DateAdd(DateInterval.Quarter, txtPJlq.Value - 1, txtPJliquid.Value)
         End If
         GetQuartal = outDate
