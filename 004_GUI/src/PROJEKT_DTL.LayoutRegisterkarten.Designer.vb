@@ -265,7 +265,7 @@ Partial Class PROJEKT_DTL
         Me.lblPJflallgemeinbereiche.Appearance = Appearance92
         Me.lblPJflallgemeinbereiche.BackColorInternal = System.Drawing.Color.Transparent
         Me.lblPJflallgemeinbereiche.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblPJflallgemeinbereiche.Location = New System.Drawing.Point(392, 367)
+        Me.lblPJflallgemeinbereiche.Location = New System.Drawing.Point(225, 281)
         Me.lblPJflallgemeinbereiche.Name = "lblPJflallgemeinbereiche"
         Me.lblPJflallgemeinbereiche.Size = New System.Drawing.Size(160, 20)
         Me.lblPJflallgemeinbereiche.TabIndex = 55
