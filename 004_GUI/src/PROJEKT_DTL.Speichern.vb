@@ -173,19 +173,19 @@ Partial Public Class PROJEKT_DTL
                 End If
                 If txtPJuegabe2.DateTime.Year > 1900 And (txtPJuegabe2.DateTime.Year = txtPJuegabe3.DateTime.Year Or txtPJuegabe2.DateTime.Year = txtPJuegabe4.DateTime.Year Or txtPJuegabe2.DateTime.Year = txtPJuegabe5.DateTime.Year) Then
                     If Len(strMessage) = 0 Then
-                        txtPJuegabe.Focus()
+                        txtPJuegabe2.Focus()
                     End If
                     strMessage = strMessage & "- Es ist nur 1 Plandatum pro Jahr unterstützt" & vbCrLf
                 End If
                 If txtPJuegabe3.DateTime.Year > 1900 And (txtPJuegabe3.DateTime.Year = txtPJuegabe4.DateTime.Year Or txtPJuegabe3.DateTime.Year = txtPJuegabe5.DateTime.Year) Then
                     If Len(strMessage) = 0 Then
-                        txtPJuegabe.Focus()
+                        txtPJuegabe3.Focus()
                     End If
                     strMessage = strMessage & "- Es ist nur 1 Plandatum pro Jahr unterstützt" & vbCrLf
                 End If
                 If txtPJuegabe4.DateTime.Year > 1900 And txtPJuegabe4.DateTime.Year = txtPJuegabe5.DateTime.Year Then
                     If Len(strMessage) = 0 Then
-                        txtPJuegabe.Focus()
+                        txtPJuegabe4.Focus()
                     End If
                     strMessage = strMessage & "- Es ist nur 1 Plandatum pro Jahr unterstützt" & vbCrLf
                 End If
@@ -194,7 +194,7 @@ Partial Public Class PROJEKT_DTL
                 ' instead of reporting an error. For example, date 1 set and all shares 0 gives
                 ' share 1 = 100, and the pair check below then passes.
                 If txtPJuegabeP.Value + txtPJuegabeP2.Value + txtPJuegabeP3.Value + txtPJuegabeP4.Value + txtPJuegabeP5.Value <> 100 Then
-                    If (txtPJuegabe.DateTime.Year > 1900 And txtPJuegabeP.Value = 0) Then
+                    If (txtPJuegabe.DateTime.Year > 1900 And txtPJuegabeP.Value + txtPJuegabeP2.Value + txtPJuegabeP3.Value + txtPJuegabeP4.Value + txtPJuegabeP5.Value = 0) Then
                         txtPJuegabeP.Value = 100
                     Else
                         If Len(strMessage) = 0 Then
@@ -514,13 +514,10 @@ Partial Public Class PROJEKT_DTL
             oProjekt.PJland3 = txtPJland3.SelectedItem.DataValue
             oProjekt.PJzahlplan = txtPJzahlplan.SelectedItem.DataValue
             ' The stored users must be compared before the assignments just below overwrite them.
-            ' Only a changed pair triggers the update call, which gets the new names.
-            If oProjekt.PJuserZF <> txtPJuserZF.Text Or oProjekt.PJuserZF2 <> txtPJuserZF2.Text Then
-                A_BO.ER_ERfbUser2_Update(oProjekt.PJprojektnr, txtPJuserZF.Text, txtPJuserZF2.Text)
-            End If
-            If oProjekt.PJuserfibu <> txtPJuserfibu.Text Or oProjekt.PJuserfibu2 <> txtPJuserfibu2.Text Then
-                A_BO.ER_ERfbUser_Update(oProjekt.PJprojektnr, txtPJuserfibu.Text, txtPJuserfibu2.Text)
-            End If
+            ' Only a changed pair triggers the update call after the project is saved, which gets
+            ' the new names.
+            Dim ZFchanged As Boolean = (oProjekt.PJuserZF <> txtPJuserZF.Text Or oProjekt.PJuserZF2 <> txtPJuserZF2.Text)
+            Dim FIBUchanged As Boolean = (oProjekt.PJuserfibu <> txtPJuserfibu.Text Or oProjekt.PJuserfibu2 <> txtPJuserfibu2.Text)
             oProjekt.PJuserfibu = txtPJuserfibu.Text
             oProjekt.PJuserZF = txtPJuserZF.Text
             oProjekt.PJuserfibu2 = txtPJuserfibu2.Text
@@ -639,6 +636,12 @@ Partial Public Class PROJEKT_DTL
                         OleCommand(cmdupd, "KVERTRAG")
                     End If
                 End If
+            End If
+            If ZFchanged Then
+                A_BO.ER_ERfbUser2_Update(oProjekt.PJprojektnr, txtPJuserZF.Text, txtPJuserZF2.Text)
+            End If
+            If FIBUchanged Then
+                A_BO.ER_ERfbUser_Update(oProjekt.PJprojektnr, txtPJuserfibu.Text, txtPJuserfibu2.Text)
             End If
             ' Under security mode "2", user access is rebuilt for new projects and whenever
             ' PJbereich changed.
