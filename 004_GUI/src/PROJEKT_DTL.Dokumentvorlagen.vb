@@ -48,6 +48,10 @@ Partial Public Class PROJEKT_DTL
                         ' Stores the path relative to gDokPath by dropping that path and its
                         ' backslash. The "Bearbeiten" case and other readers add gDokPath & "\"
                         ' back in front.
+                        If Not lFI.FullName.StartsWith(gDokPath & IO.Path.DirectorySeparatorChar, StringComparison.OrdinalIgnoreCase) Then
+                            MsgBox("Die Vorlage muss im Dokumentverzeichnis liegen", , "Dokumentvorlage")
+                            Exit Sub
+                        End If
                         ec_file.Text = lFI.FullName.Substring(gDokPath.Length + 1)
                     End If
                     DOKVL.ActiveRow.Cells("Datei").Value = ec_file.Text
@@ -82,7 +86,7 @@ Partial Public Class PROJEKT_DTL
             DOKVL.ActiveRow.Cells("Bezeichnung").Value = DOKVL.ActiveRow.Cells("Bereich").Text
         End If
         If CheckDBNull(DOKVL.ActiveRow.Cells("Datei").Value, enumObjectType.StrType) = "" Then
-            l_Err = "- Vorlagedokument fehlt" & vbCrLf
+            l_Err &= "- Vorlagedokument fehlt" & vbCrLf
         End If
         ' Len of an unset string is 0, so the row is only cancelled when a message was set.
         If Len(l_Err) > 0 Then
