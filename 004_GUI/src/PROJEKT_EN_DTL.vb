@@ -144,7 +144,7 @@ Err_Renamed:
 
         Else    ' UPD
 
-            mPROJEKT_EN.PEaeda = txtPEaeda.Text
+            mPROJEKT_EN.PEaeda = Now
 
             If mPROJEKT_EN.Update_PROJEKT_EN(mPROJEKT_EN) = False Then
                 Exit Sub
