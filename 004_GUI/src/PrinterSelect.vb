@@ -39,6 +39,7 @@ L0:     MsgBox(Err().Number & " " & Err().Description, MsgBoxStyle.Critical, "Fe
         Else
             xPrinter = ""
             If Not Me.txtDrucker.SelectedItem Is Nothing Then xPrinter = CStr(Me.txtDrucker.SelectedItem.DataValue)
+            xCopies = CLng(Me.TxtCopies.Value)
             VELLENIA.syKonstanten.gCmdRC = "ok"
             ' The caller reads gCmdRC and xPrinter after the host closes. On exit, xPrinter keeps
             ' its earlier value.
