@@ -20,9 +20,11 @@ Partial Public Class Programmoptionen
         OpenFileDialog.ShowDialog()
         If OpenFileDialog.FileName <> "" Then
             fi = New System.IO.FileInfo(OpenFileDialog.FileName)
-            ' Stores the path relative to gDokPath, and the + 1 drops the separator. This assumes
-            ' the chosen file lies under gDokPath.
-            SY5x1.Text = fi.FullName.Substring(gDokPath.Length + 1)
+            ' Stores the path relative to gDokPath, and the + 1 drops the separator. A file
+            ' outside gDokPath is not taken over.
+            If fi.FullName.StartsWith(gDokPath & IO.Path.DirectorySeparatorChar, StringComparison.OrdinalIgnoreCase) Then
+                SY5x1.Text = fi.FullName.Substring(gDokPath.Length + 1)
+            End If
         End If
     End Sub
     Private Sub SY5x2_EditorButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles SY5x2.EditorButtonClick
@@ -290,9 +292,9 @@ Partial Public Class Programmoptionen
             ' String keys have quotes doubled so that values containing ' do not break the
             ' statement.
             ERL.Load_ER_Liste("", "WHERE ERprojektnr = " & GEW.GEWprojektnr & _
-                                  "AND   ERbaulos = '" & Replace(GEW.GEWbaulos, "'", "''") & "'" & _
-                                  "AND   ERgewgruppe = '" & Replace(GEW.GEWgewgruppe, "'", "''") & "'" & _
-                                  "AND   ERgewerknr = '" & Replace(GEW.GEWgewerknr, "'", "''") & "'", False)
+                                  " AND   ERbaulos = '" & Replace(GEW.GEWbaulos, "'", "''") & "'" & _
+                                  " AND   ERgewgruppe = '" & Replace(GEW.GEWgewgruppe, "'", "''") & "'" & _
+                                  " AND   ERgewerknr = '" & Replace(GEW.GEWgewerknr, "'", "''") & "'", False)
             For j = 1 To ERL.Count_ER
                 ER = New ER
                 ER = ERL.Get_ER(j)
