@@ -143,6 +143,10 @@ l0:
 
     End Sub
     Private Sub Update_Record(ByVal nModus As String)
+        If gSec <> "2" Then
+            MsgBox("Keine Berechtigung für diese Funktion", , "Berechtigung PROJEKT_USR")
+            Exit Sub
+        End If
         VELLENIA.syKonstanten.gMousePosX = System.Windows.Forms.Control.MousePosition.X
         VELLENIA.syKonstanten.gMousePosY = System.Windows.Forms.Control.MousePosition.Y
         Dim mProhand As GBO.PROJEKT_USR
