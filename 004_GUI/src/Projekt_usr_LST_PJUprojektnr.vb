@@ -149,6 +149,10 @@ L4:
     Private Sub Update_Record(ByVal nModus As String)
         Dim PROJEKT_USR_Recd As New PROJEKT_USR
 
+        If gSec <> "2" Then
+            MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung PROJEKT_USR")
+            Exit Sub
+        End If
 
         ' 0 means no project is set.
         If lPJUprojektnr = 0 Then
