@@ -46,7 +46,7 @@ Public Class QRcode2pdf
         If gCustOpt51 <> "2" Then
             'Vintasoft ab hier
             Try
-                Dim inputDocument As Vintasoft.Imaging.Pdf.PdfDocument = New Vintasoft.Imaging.Pdf.PdfDocument(nSourceFile, True)
+                Using inputDocument As Vintasoft.Imaging.Pdf.PdfDocument = New Vintasoft.Imaging.Pdf.PdfDocument(nSourceFile, True)
 
                 px = inputDocument.Pages(0).Size.Width
                 py = inputDocument.Pages(0).Size.Height
@@ -80,7 +80,7 @@ Public Class QRcode2pdf
 
                 ' Marker size in preview pixels, never below 20. Example: pm 1.2 gives 70/1.4 =
                 ' 50.
-                If (70.0 / (pm - 0.2)) > 20 Then
+                If (70.0 / (pm + 0.2)) > 20 Then
                     QR.Size = New System.Drawing.Size(70.0 / (pm + 0.2), 70.0 / (pm + 0.2))
                 Else
                     QR.Size = New System.Drawing.Size(20, 20)
@@ -101,7 +101,7 @@ Public Class QRcode2pdf
 
                 QR.Location = New System.Drawing.Point(X, Y)
 
-                inputDocument.Dispose()
+                End Using
                 gCmdRC = "exit"
             Catch ex As Exception
                 Try
@@ -205,9 +205,10 @@ Public Class QRcode2pdf
     ''' </summary>
     Private Sub QR_Click(sender As Object, e As EventArgs) Handles QR.DoubleClick
         If gCustOpt51 <> "2" Then
+            Dim reader As iTextSharp.text.pdf.PdfReader = Nothing
+            Dim stamper As iTextSharp.text.pdf.PdfStamper = Nothing
+            Dim targetStream As System.IO.FileStream = Nothing
             Try
-                Dim reader As iTextSharp.text.pdf.PdfReader = Nothing
-                Dim stamper As iTextSharp.text.pdf.PdfStamper = Nothing
                 Dim qrImage As iTextSharp.text.Image = Nothing
                 Dim canvas As iTextSharp.text.pdf.PdfContentByte = Nothing
                 Dim size As iTextSharp.text.Rectangle = Nothing
@@ -218,7 +219,8 @@ Public Class QRcode2pdf
                 Me.Cursor = Cursors.WaitCursor
 
                 reader = New iTextSharp.text.pdf.PdfReader(nSourceFile)
-                stamper = New iTextSharp.text.pdf.PdfStamper(reader, New System.IO.FileStream(nTargetFile, System.IO.FileMode.Create))
+                targetStream = New System.IO.FileStream(nTargetFile, System.IO.FileMode.Create)
+                stamper = New iTextSharp.text.pdf.PdfStamper(reader, targetStream)
                 size = reader.GetPageSizeWithRotation(1)
 
 
@@ -226,11 +228,12 @@ Public Class QRcode2pdf
                 ' Level H lets the code still scan with about 30% of it damaged.
                 Dim data = generator.CreateQrCode(nQRtext, QRCoder.QRCodeGenerator.ECCLevel.H)
                 Dim qrCode As New QRCoder.QRCode(data)
-                Dim qrCodeImage As System.Drawing.Bitmap = qrCode.GetGraphic(20)
+                Using qrCodeImage As System.Drawing.Bitmap = qrCode.GetGraphic(20)
 
 
-                qrCodeImage.SetResolution(300, 300)
-                qrCodeImage.Save(nImageFile, Imaging.ImageFormat.Png)
+                    qrCodeImage.SetResolution(300, 300)
+                    qrCodeImage.Save(nImageFile, Imaging.ImageFormat.Png)
+                End Using
                 qrImage = iTextSharp.text.Image.GetInstance(nImageFile)
                 ' nSize is a String and is converted implicitly, so it must be numeric in the
                 ' current culture.
@@ -263,11 +266,12 @@ Public Class QRcode2pdf
                 reader.Close()
 
 
-                ' A failed copy is not reported, and the target is still deleted below.
+                ' A failed copy is reported, and the target is then kept.
                 Try
                     My.Computer.FileSystem.CopyFile(nTargetFile, nSourceFile, True)
                 Catch ex As Exception
                     Me.Cursor = Cursors.Default
+                    Throw
                 End Try
                 My.Computer.FileSystem.DeleteFile(nTargetFile)
                 IO.File.Delete(nImageFile)
@@ -279,6 +283,12 @@ Public Class QRcode2pdf
 
             Catch ex As Exception
                 Me.Cursor = Cursors.Default
+                Try
+                    stamper?.Close()
+                Catch
+                End Try
+                reader?.Close()
+                targetStream?.Dispose()
                 Throw ex
             End Try
         Else
@@ -338,6 +348,7 @@ Public Class QRcode2pdf
                     My.Computer.FileSystem.CopyFile(nTargetFile, nSourceFile, True)
                 Catch ex As Exception
                     Me.Cursor = Cursors.Default
+                    Throw
                 End Try
                 My.Computer.FileSystem.DeleteFile(nTargetFile)
                 gCmdRC = "ok"
@@ -346,6 +357,12 @@ Public Class QRcode2pdf
 
             Catch ex As Exception
                 Me.Cursor = Cursors.Default
+                xImage?.Dispose()
+                pdfDoc?.Dispose()
+                Try
+                    IO.File.Delete(nImageFile)
+                Catch
+                End Try
                 Throw ex
             End Try
         End If
@@ -353,10 +370,11 @@ Public Class QRcode2pdf
 
 
     Private Sub QR_default()
+        Dim reader As iTextSharp.text.pdf.PdfReader = Nothing
+        Dim stamper As iTextSharp.text.pdf.PdfStamper = Nothing
+        Dim targetStream As System.IO.FileStream = Nothing
         Try
 
-            Dim reader As iTextSharp.text.pdf.PdfReader = Nothing
-            Dim stamper As iTextSharp.text.pdf.PdfStamper = Nothing
             Dim qrImage As iTextSharp.text.Image = Nothing
             Dim canvas As iTextSharp.text.pdf.PdfContentByte = Nothing
             Dim size As iTextSharp.text.Rectangle = Nothing
@@ -367,7 +385,8 @@ Public Class QRcode2pdf
             Me.Cursor = Cursors.WaitCursor
 
             reader = New iTextSharp.text.pdf.PdfReader(nSourceFile)
-            stamper = New iTextSharp.text.pdf.PdfStamper(reader, New System.IO.FileStream(nTargetFile, System.IO.FileMode.Create))
+            targetStream = New System.IO.FileStream(nTargetFile, System.IO.FileMode.Create)
+            stamper = New iTextSharp.text.pdf.PdfStamper(reader, targetStream)
             size = reader.GetPageSizeWithRotation(1)
 
 
@@ -410,6 +429,12 @@ Public Class QRcode2pdf
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            Try
+                stamper?.Close()
+            Catch
+            End Try
+            reader?.Close()
+            targetStream?.Dispose()
             Throw ex
         End Try
 
