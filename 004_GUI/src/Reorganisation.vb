@@ -330,7 +330,6 @@ Public Class Reorganisation
                     ListText(" Codetabelle für " & hCODE.CTKcodename & " wird reorganisiert ...")
                     For j = 1 To oCODEPOS_Liste.Count_CODE_POS
                         hCODEPOS = oCODEPOS_Liste.Get_CODE_POS(j)
-                        hCODEPOS.Delete_CODE_POS(hCODEPOS)
                         strSql = ""
                         If gDBsql = "S" Then strSql = "DELETE CODE_POS FROM "
                         If gDBsql = "A" Then strSql = "DELETE CODE_POS.* FROM "
