@@ -153,6 +153,11 @@ Public Class ReportViewer
             End If
         Catch Ex As Exception
             MsgBox(Ex.ToString, MsgBoxStyle.Critical, "Report-Viewer")
+        Finally
+            If Me.CrystalReportViewer.ReportSource IsNot rpt Then
+                rpt.Close()
+                rpt.Dispose()
+            End If
         End Try
 
     End Sub
