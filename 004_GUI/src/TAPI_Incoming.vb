@@ -190,8 +190,7 @@ Partial Public Class TAPI_Incoming
                 CallUnknown = False
 
                 ' lACI is read from index 1 to Count_AD_CI. Every handler later maps a grid row
-                ' back with lACI.Get_AD_CI(ListIndex + 1), so each row added to dT must sit at the
-                ' same position as its entry in lACI.
+                ' back to its lACI entry through the "Nr." column of the row.
                 For xi = 1 To lACI.Count_AD_CI
 
                     Dim xACI As New GBO.AD_CI
@@ -327,6 +326,18 @@ Partial Public Class TAPI_Incoming
 
     End Sub
 
+    Private Function Get_RowACI() As GBO.AD_CI
+
+        Dim xi As Long
+
+        For xi = 1 To lACI.Count_AD_CI
+            If lACI.Get_AD_CI(xi).ACIadnr = CLng(UltraGrid1.ActiveRow.Cells("Nr.").Value) Then Return lACI.Get_AD_CI(xi)
+        Next xi
+
+        Return Nothing
+
+    End Function
+
     Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOK.Click
 
         If Not UltraGrid1.ActiveRow Is Nothing Then
@@ -336,7 +347,7 @@ Partial Public Class TAPI_Incoming
             If lbemerkung <> TxtADbemerkung.Text And lACI.Count_AD_CI > 0 Then
 
                 Dim xA As New GBO.ADRESSE
-                xA = xA.Read_ADRESSE(lACI.Get_AD_CI(UltraGrid1.ActiveRow.ListIndex + 1).ACIadnr, False)
+                xA = xA.Read_ADRESSE(Get_RowACI().ACIadnr, False)
 
                 xA.ADbemerkung = TxtADbemerkung.Text
 
@@ -494,7 +505,7 @@ Partial Public Class TAPI_Incoming
                     Try
                         ' If the active row has no lACI entry or the lookup throws, the action
                         ' ends without a message.
-                        wADnr = lACI.Get_AD_CI(UltraGrid1.ActiveRow.ListIndex + 1).ACIadnr
+                        wADnr = Get_RowACI().ACIadnr
                     Catch ex As Exception
                         Exit Sub
                     End Try
@@ -539,7 +550,7 @@ Partial Public Class TAPI_Incoming
                     Dim wText As String
 
                     Try
-                        wADnr = lACI.Get_AD_CI(UltraGrid1.ActiveRow.ListIndex + 1).ACIadnr
+                        wADnr = Get_RowACI().ACIadnr
                     Catch ex As Exception
                         Exit Sub
                     End Try
@@ -627,7 +638,7 @@ Partial Public Class TAPI_Incoming
             RecNr = UltraGrid1.ActiveRow.ListIndex + 1
         End If
 
-        xACI = lACI.Get_AD_CI(RecNr)
+        xACI = Get_RowACI()
 
         If xACI Is Nothing Then Exit Sub
 
@@ -662,6 +673,7 @@ Partial Public Class TAPI_Incoming
         Dim xc As New GBO.Adresse_aufbereitet(xACI.ACIadnr, "P", False, True)
 
         lName = xc.aaNameoA
+        lNameF = xc.aaFirma
         lAdnr = xACI.ACIadnr
 
     End Sub
@@ -757,7 +769,7 @@ Partial Public Class TAPI_Incoming
             End If
 
             Try
-                wADnr = lACI.Get_AD_CI(UltraGrid1.ActiveRow.ListIndex + 1).ACIadnr
+                wADnr = Get_RowACI().ACIadnr
             Catch ex As Exception
                 Exit Sub
             End Try
@@ -788,9 +800,9 @@ Partial Public Class TAPI_Incoming
         xForm.ShowDialog()
         xForm.Dispose()
 
-        ' After a new contact is saved, the search is repeated with the already normalized
-        ' lNummer. From then on lNummerRecall holds the normalized number, not the received one.
-        If nModus = "NEW" Then TAPI_show(Nothing, Nothing, lAddress, lNummer)
+        ' After a new contact is saved, the search is repeated with the number as received, so
+        ' lNummerRecall keeps the received number.
+        If nModus = "NEW" Then TAPI_show(Nothing, Nothing, lAddress, lNummerRecall)
 
     End Sub
 
