@@ -526,7 +526,7 @@ Partial Public Class TOP_DTL
         ' The rent tab is always hidden here; rent is enabled only through the checkbox below.
         TabControl.Tabs("Miete").Visible = False
 
-        chkTOPmiete.Enabled = gPgmMV
+        chkTOPmiete.Enabled = gPgmMV AndAlso gSec <> "1"
 
         ' The defects tab shows only when option x5 is "J", and never for a new unit.
         If Not GBO.Programmoptionen.PARVK0.x5 = "J" Or Me.Tag = "NEU" Then
