@@ -110,7 +110,11 @@ Partial Public Class TOP_DTL
         Else
             boTops.TOPsonstflaeche = txtTOPsonstflaeche.SelectedItem.DataValue
         End If
-        boTops.TOPausführung = txtTOPausführung.SelectedItem.DataValue
+        If txtTOPausführung.SelectedItem Is Nothing Then
+            boTops.TOPausführung = vbNullString
+        Else
+            boTops.TOPausführung = txtTOPausführung.SelectedItem.DataValue
+        End If
         boTops.TOPsonstige = txtTOPsonstige.Value
         boTops.TOPausrichtung = txtTOPausrichtung.Text
 
@@ -229,7 +233,7 @@ Partial Public Class TOP_DTL
                 boWWW.WWvktopz = txtWWvktopz.Value
                 boWWW.WWsort = txtWWsort.Value
                 boWWW.WWbes = txtWWbes.Value    ' Bezeichnung OTS
-                boWWW.WWhaus = txtWWhaus.SelectedItem.DataValue
+                If Not txtWWhaus.SelectedItem Is Nothing Then boWWW.WWhaus = txtWWhaus.SelectedItem.DataValue
                 If txtWWlink2.Text <> "" Then
                     ' The two links are stored in one field, separated by "|". The separator is
                     ' added only when a second link exists.
@@ -248,7 +252,7 @@ Partial Public Class TOP_DTL
                 boWWW.WWvktopz = txtWWvktopz.Value
                 boWWW.WWsort = txtWWsort.Value
                 boWWW.WWbes = txtWWbes.Value    ' Bezeichnung OTS
-                boWWW.WWhaus = txtWWhaus.SelectedItem.DataValue
+                If Not txtWWhaus.SelectedItem Is Nothing Then boWWW.WWhaus = txtWWhaus.SelectedItem.DataValue
                 If txtWWlink2.Text <> "" Then
                     boWWW.WWlink = txtWWlink1.Text & "|" & txtWWlink2.Text
                 Else
