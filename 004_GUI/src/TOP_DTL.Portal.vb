@@ -118,7 +118,7 @@ Partial Public Class TOP_DTL
                     If txtTOPgarten.Value > 0 Then
                         xBez = xBez & " Gartenwohnung"
                     Else
-                        If txtTOPgeschoss.SelectedItem.DisplayText = "DG" Then
+                        If txtTOPgeschoss.SelectedItem IsNot Nothing AndAlso txtTOPgeschoss.SelectedItem.DisplayText = "DG" Then
                             xBez = xBez & " Dachgeschosswohnung"
                         Else
                             If txtTOPterasse.Value > 0 Then
