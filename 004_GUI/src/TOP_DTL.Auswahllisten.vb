@@ -46,6 +46,7 @@ Partial Public Class TOP_DTL
         x1.Width = 384
         x1.Text = "   Codetabelle verwalten - " & _Codebereich
         x1.ShowDialog()
+        x1.Dispose()
         ' ShowDialog blocks, so the refresh runs only after the dialog is closed and before the
         ' choices are reloaded.
         Call A_BO.RefreshCodetabelle(_Codebereich)
