@@ -388,7 +388,7 @@ Partial Public Class TOP_DTL_MK
         End If
 
 
-        ChkTOPmiete.Enabled = gPgmMV
+        ChkTOPmiete.Enabled = gPgmMV AndAlso gSec <> "1"
         ' The gross price editors are always locked, for every user and for both new and existing
         ' records.
         txtTOPvkpreisbrutto.Enabled = False
