@@ -181,7 +181,7 @@ Partial Public Class TOP_DTL_MK
                     top_W.WWvktopz = txtWWvktopz.Value
                     top_W.WWsort = txtWWsort.Value
                     top_W.WWbes = txtWWbes.Value
-                    top_W.WWhaus = txtWWhaus.SelectedItem.DataValue
+                    If Not txtWWhaus.SelectedItem Is Nothing Then top_W.WWhaus = txtWWhaus.SelectedItem.DataValue
                     top_W.WWgeol = txtWWgeol.Value
                     top_W.WWgeob = txtWWgeob.Value
                     ' Two links are stored as "link1|link2". The separator is added only when the
@@ -203,7 +203,7 @@ Partial Public Class TOP_DTL_MK
                     top_W.WWvktopz = txtWWvktopz.Value
                     top_W.WWsort = txtWWsort.Value
                     top_W.WWbes = txtWWbes.Value
-                    top_W.WWhaus = txtWWhaus.SelectedItem.DataValue
+                    If Not txtWWhaus.SelectedItem Is Nothing Then top_W.WWhaus = txtWWhaus.SelectedItem.DataValue
                     top_W.WWgeol = txtWWgeol.Value
                     top_W.WWgeob = txtWWgeob.Value
                     If txtWWlink2.Text <> "" Then
