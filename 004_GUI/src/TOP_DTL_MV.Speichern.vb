@@ -176,7 +176,7 @@ Partial Public Class TOP_DTL_MV
                 xWWW.WWvktopz = txtWWvktopz.Value
                 xWWW.WWsort = txtWWsort.Value
                 xWWW.WWbes = txtWWbes.Value
-                xWWW.WWhaus = txtWWhaus.SelectedItem.DataValue
+                If Not txtWWhaus.SelectedItem Is Nothing Then xWWW.WWhaus = txtWWhaus.SelectedItem.DataValue
                 If txtWWlink2.Text <> "" Then
                     ' Two links are stored in one field separated by "|", for example "a|b". A
                     ' second link without a first gives "|b".
@@ -196,7 +196,7 @@ Partial Public Class TOP_DTL_MV
                 xWWW.WWvktopz = txtWWvktopz.Value
                 xWWW.WWsort = txtWWsort.Value
                 xWWW.WWbes = txtWWbes.Value
-                xWWW.WWhaus = txtWWhaus.SelectedItem.DataValue
+                If Not txtWWhaus.SelectedItem Is Nothing Then xWWW.WWhaus = txtWWhaus.SelectedItem.DataValue
                 If txtWWlink2.Text <> "" Then
                     xWWW.WWlink = txtWWlink1.Text & "|" & txtWWlink2.Text
                 Else
