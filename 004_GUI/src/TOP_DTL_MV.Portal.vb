@@ -23,11 +23,13 @@ Partial Public Class TOP_DTL_MV
             txtTOPeinheitennrKE.Visible = False
             boxDetail.Visible = False
         End If
-        ' This check calls LadeCodebezeichnung without "A", unlike the check above, and only ever
-        ' sets these controls visible.
+        ' This check calls LadeCodebezeichnung without "A", unlike the check above.
         If GBO.A_BO.LadeCodebezeichnung("EINHEITENART", txtTOPeinheitenart.SelectedItem.DataValue) = "P" Then
             lblTOPtgsuv.Visible = True
             txtTOPtgsuv.Visible = True
+        Else
+            lblTOPtgsuv.Visible = False
+            txtTOPtgsuv.Visible = False
         End If
     End Sub
 
@@ -85,7 +87,7 @@ Partial Public Class TOP_DTL_MV
                     End If
                     ' Order decides the word: a garden wins over top floor ("DG"), which wins over
                     ' a terrace. Otherwise it is plain "Wohnung".
-                    If txtTOPgarten.Value > 0 Then werbe1 &= " Gartenwohnung" Else If (txtTOPgeschoss.SelectedItem.DisplayText = "DG") Then werbe1 &= " Dachgeschosswohnung" Else If (txtTOPterasse.Value > 0) Then werbe1 &= " Terrassenwohnung" Else werbe1 &= " Wohnung"
+                    If txtTOPgarten.Value > 0 Then werbe1 &= " Gartenwohnung" Else If (txtTOPgeschoss.SelectedItem IsNot Nothing AndAlso txtTOPgeschoss.SelectedItem.DisplayText = "DG") Then werbe1 &= " Dachgeschosswohnung" Else If (txtTOPterasse.Value > 0) Then werbe1 &= " Terrassenwohnung" Else werbe1 &= " Wohnung"
                 Else
                     werbe1 = GBO.A_BO.LadeCodebezeichnung("EINHEITENART", txtTOPeinheitenart.SelectedItem.DataValue, "A")
                 End If
@@ -251,7 +253,7 @@ End Sub
                 wert = txtTOPsonstflaeche.Value
         End Select
         ' In VB, Nothing compares equal to "", so unsupported controls exit here.
-        If x = "" Then Exit Sub
+        If x = "" Then dlg2.Dispose() : dlg1.Dispose() : Exit Sub
         dlg2.Code_pos_LST_CTPcodename_show(x)
         dlg2.Dock = DockStyle.Fill
 
@@ -270,6 +272,7 @@ End Sub
         dlg1.Width = 384
         dlg1.Text = "   Codetabelle verwalten - " + x
         dlg1.ShowDialog()
+        dlg1.Dispose()
         ' The code table is refreshed after editing. The list is then reloaded and the previous
         ' value restored, which relies on the same control still being active after the dialog
         ' closes.
