@@ -374,12 +374,13 @@ Fehler:
 
             If Not obj Is Nothing Then
 
-                If Not bw.IsBusy Then
+                If bw.IsBusy Then
                     bw.CancelAsync()
+                    bw = New System.ComponentModel.BackgroundWorker With {.WorkerSupportsCancellation = True}
                 End If
 
-                ' If the worker is still running, RunWorkerAsync throws. The exception is only
-                ' logged and that click raises no event.
+                ' A still running worker is cancelled and replaced by a new one, so this click
+                ' starts its own run.
                 bw.RunWorkerAsync(obj)
 
             End If
