@@ -25,6 +25,7 @@ Partial Public Class TOP_STATUS_RES : Inherits System.Windows.Forms.UserControl
         Dim sDatei As String
 
         rDVL = rDVL.Read_DOKVL_Bereich(lTSTprojektnr, "RES")
+        If rDVL Is Nothing Then Return ""
 
         Dim rGFall As New GBO.GFALL_verlinken("RES", lTSTprojektnr, txtTSTadnr.Value, txtTSTadnr2.Value, 0, rDVL.DVLlfdnr)
         ' A business-case number of zero means no linked document was created, so the empty string
@@ -199,17 +200,20 @@ Partial Public Class TOP_STATUS_RES : Inherits System.Windows.Forms.UserControl
         ' example, template "Res.docx", type "W" and unit "12" give "Res W 12.pdf" in the user's
         ' temp folder.
         sDatei = String.Format("{0}\temp\{1} {2} {3}.pdf", VELLENIA.syKonstanten.gUserApplPath, Path.GetFileNameWithoutExtension(rGFall.aaVorlage), colTops(0).Cells("Art").Value, colTops(0).Cells("Einheit").Value)
-        ' Removing an old copy first keeps the export from writing over a stale or locked file.
-        File.Delete(sDatei)
-        ' The filled document is saved before export, so the linked business-case file keeps the
-        ' entries.
-        WordDoc.save()
-        ' 17 is Word's PDF format. The final True requests PDF/A (ISO 19005-1) output.
-        WordDoc.ExportAsFixedFormat(sDatei, 17, False, System.Reflection.Missing.Value, System.Reflection.Missing.Value, System.Reflection.Missing.Value, System.Reflection.Missing.Value, System.Reflection.Missing.Value, System.Reflection.Missing.Value, System.Reflection.Missing.Value, System.Reflection.Missing.Value, System.Reflection.Missing.Value, System.Reflection.Missing.Value, True)
-        ' False closes without a save prompt, since the document was saved just before.
-        WordDoc.Close(False)
-        WordDoc = Nothing
-        Word_Cleanup()
+        Try
+            ' Removing an old copy first keeps the export from writing over a stale or locked file.
+            File.Delete(sDatei)
+            ' The filled document is saved before export, so the linked business-case file keeps the
+            ' entries.
+            WordDoc.save()
+            ' 17 is Word's PDF format. The final True requests PDF/A (ISO 19005-1) output.
+            WordDoc.ExportAsFixedFormat(sDatei, 17, False, System.Reflection.Missing.Value, System.Reflection.Missing.Value, System.Reflection.Missing.Value, System.Reflection.Missing.Value, System.Reflection.Missing.Value, System.Reflection.Missing.Value, System.Reflection.Missing.Value, System.Reflection.Missing.Value, System.Reflection.Missing.Value, System.Reflection.Missing.Value, True)
+        Finally
+            ' False closes without a save prompt.
+            WordDoc.Close(False)
+            WordDoc = Nothing
+            Word_Cleanup()
+        End Try
         Return sDatei
 
     End Function
