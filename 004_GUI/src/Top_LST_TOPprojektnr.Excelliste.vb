@@ -120,15 +120,16 @@ Partial Public Class Top_LST_TOPprojektnr
 
         ' Only names ending in "xlsx" or "xls" get a target path, and the copy keeps the
         ' template's format.
-        If (OpenFileDialog1.FileName.EndsWith("xlsx")) Then xlDatei1 = gTempPath & "\Einheiten_Export.xlsx"
-        If (OpenFileDialog1.FileName.EndsWith("xls")) Then xlDatei1 = gTempPath & "\Einheiten_Export.xls"
+        If (OpenFileDialog1.FileName.EndsWith("xlsx", StringComparison.OrdinalIgnoreCase)) Then xlDatei1 = gTempPath & "\Einheiten_Export.xlsx"
+        If (OpenFileDialog1.FileName.EndsWith("xls", StringComparison.OrdinalIgnoreCase)) Then xlDatei1 = gTempPath & "\Einheiten_Export.xls"
 
         Try
             'Vorlage kopieren
             FileIO.FileSystem.CopyFile((OpenFileDialog1.FileName), xlDatei1, True)
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation, "Vorlagedokument kopieren")
-            Exit Function
+            Inhalt = ""
+            GoTo LBL_Save
         End Try
 
         Try
@@ -142,13 +143,19 @@ Partial Public Class Top_LST_TOPprojektnr
             GoTo LBL_Save
         End Try
 
-        ' The sheet chosen here must match the layout detected above.
-        If Not xlX Then
-            ExcelSheet = ExcelBook.Worksheets.Item("Liste")
-        Else
-            ExcelSheet = ExcelBook.Worksheets.Item("Pelvetor")
-        End If
-        ExcelSheet.Activate()
+        ' The sheet chosen here must match the layout detected above. A copy without it, for
+        ' example when the template could not be saved, ends the export.
+        Try
+            If Not xlX Then
+                ExcelSheet = ExcelBook.Worksheets.Item("Liste")
+            Else
+                ExcelSheet = ExcelBook.Worksheets.Item("Pelvetor")
+            End If
+            ExcelSheet.Activate()
+        Catch ex As Exception
+            Inhalt = ""
+            GoTo LBL_Save
+        End Try
 
         Proj = New GBO.PROJEKT
         Proj = Proj.Read_PROJEKT(txtPROJEKTNR.Value)
@@ -264,14 +271,14 @@ Partial Public Class Top_LST_TOPprojektnr
 
                 TOPflaechen = ""
                 If TOP.TOPwohnflaeche > 0 Then TOPflaechen = TOP.TOPwohnflaeche & "m² Verkaufsfläche"
-                If Len(TOPflaechen) > 0 Then TOPflaechen = TOPflaechen & ", "
-                If TOP.TOPnutzflaeche > 0 Then TOPflaechen = TOPflaechen & TOP.TOPnutzflaeche & "m² Nutzfläche"
+                If TOP.TOPnutzflaeche > 0 Then TOPflaechen = TOPflaechen & ", " & TOP.TOPnutzflaeche & "m² Nutzfläche"
                 If TOP.TOPterasse > 0 Then TOPflaechen = TOPflaechen & ", " & TOP.TOPterasse & "m² Terrasse"
                 If TOP.TOPterrbox > 0 Then TOPflaechen = TOPflaechen & ", " & TOP.TOPterrbox & "m² Terrassenbox"
                 If TOP.TOPbalkon > 0 Then TOPflaechen = TOPflaechen & ", " & TOP.TOPbalkon & "m² Balkon"
                 If TOP.TOPgarten > 0 Then TOPflaechen = TOPflaechen & ", " & TOP.TOPgarten & "m² Garten"
                 If TOP.TOPkellerabteil > 0 Then TOPflaechen = TOPflaechen & ", " & TOP.TOPkellerabteil & "m² Kellerabteil"
                 If TOP.TOPsonstige > 0 Then TOPflaechen = TOPflaechen & ", " & TOP.TOPsonstige & "m² " & A_BO.LadeCodebezeichnung("SONSTFLAECHE", TOP.TOPsonstflaeche, "A")
+                If TOPflaechen.StartsWith(", ") Then TOPflaechen = TOPflaechen.Substring(2)
                 Excel_Textmarke("TopFlächen", TOPflaechen, True)
 
                 Excel_Textmarke("TopG", TOP.TOPeinheitennrTG, True)
