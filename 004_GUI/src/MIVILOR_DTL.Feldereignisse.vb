@@ -57,7 +57,7 @@ Partial Public Class MIVILOR_DTL
 				' backslash. For example "C:\a\Report.pdf" gives index 4 and start 6, which yields
 				' "Report.pdf". Cutting at the last dot then yields "Report".
 				TxtSTtitel.Text = Mid(TxtSTfileorig.Text, TxtSTfileorig.Text.LastIndexOf("\") + 2)
-				TxtSTtitel.Text = Mid(TxtSTtitel.Text, 1, TxtSTtitel.Text.LastIndexOf("."))
+				If TxtSTtitel.Text.LastIndexOf(".") >= 0 Then TxtSTtitel.Text = Mid(TxtSTtitel.Text, 1, TxtSTtitel.Text.LastIndexOf("."))
 			End If
 		End If
 
@@ -200,6 +200,7 @@ Partial Public Class MIVILOR_DTL
 		rWindow.Width = 384
 		rWindow.Text = "   Codetabelle verwalten - " & codename
 		rWindow.ShowDialog()
+		rWindow.Dispose()
 
 		' The cached table is refreshed before the combo is reloaded, so edits made in the popup
 		' show up.
@@ -230,13 +231,13 @@ Partial Public Class MIVILOR_DTL
 		End If
 
 
+		Dim xmlObj As System.Xml.XmlTextWriter = Nothing
 		Try
 			Try
 				' Removes a leftover file from an earlier run. A failure here is ignored.
 				Microsoft.VisualBasic.FileIO.FileSystem.DeleteFile(VELLENIA.syKonstanten.gTempPath & "\" & nST.STstoreid & ".ccl")
 			Catch
 			End Try
-			Dim xmlObj As System.Xml.XmlTextWriter = Nothing
 
 			xmlObj = New System.Xml.XmlTextWriter(VELLENIA.syKonstanten.gTempPath & "\" & nST.STstoreid & ".ccl", Encoding.UTF8)
 			With xmlObj
@@ -317,6 +318,7 @@ Partial Public Class MIVILOR_DTL
 			End Try
 
 		Catch ex As Exception
+			If xmlObj IsNot Nothing Then xmlObj.Close()
 			' Any failure while writing or copying clears the cloud flag and stores it, so the
 			' record is not left marked for the cloud without a sync file.
 			nST.STcloud = 0
