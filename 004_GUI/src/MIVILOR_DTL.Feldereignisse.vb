@@ -111,7 +111,7 @@ Partial Public Class MIVILOR_DTL
 				' The title is filled from the file name only when the user has not typed one.
 				If Len(TxtSTtitel.Text) = 0 Then
 					TxtSTtitel.Text = Mid(TxtSTfileorig.Text, TxtSTfileorig.Text.LastIndexOf("\") + 2)
-					TxtSTtitel.Text = Mid(TxtSTtitel.Text, 1, TxtSTtitel.Text.LastIndexOf("."))
+					If TxtSTtitel.Text.LastIndexOf(".") >= 0 Then TxtSTtitel.Text = Mid(TxtSTtitel.Text, 1, TxtSTtitel.Text.LastIndexOf("."))
 				End If
 
 			ElseIf e.Data.GetDataPresent("FileGroupDescriptor") Then
@@ -152,7 +152,7 @@ Partial Public Class MIVILOR_DTL
 					TxtSTfileorig.Value = tempPath
 					If Len(TxtSTtitel.Text) = 0 Then
 						TxtSTtitel.Text = Mid(TxtSTfileorig.Text, TxtSTfileorig.Text.LastIndexOf("\") + 2)
-						TxtSTtitel.Text = Mid(TxtSTtitel.Text, 1, TxtSTtitel.Text.LastIndexOf("."))
+						If TxtSTtitel.Text.LastIndexOf(".") >= 0 Then TxtSTtitel.Text = Mid(TxtSTtitel.Text, 1, TxtSTtitel.Text.LastIndexOf("."))
 					End If
 				Else
 					MsgBox("Fehler beim Erstellen der temp. Datei", vbOKOnly, "DragDrop")
@@ -356,7 +356,7 @@ Public Class Mivilor_DTL_show
 					nFileOrig = xFileOrig
 					If Len(nTitel) = 0 Then
 						nTitel = Mid(xFileOrig, xFileOrig.LastIndexOf("\") + 2)
-						nTitel = Mid(nTitel, 1, nTitel.LastIndexOf("."))
+						If nTitel.LastIndexOf(".") >= 0 Then nTitel = Mid(nTitel, 1, nTitel.LastIndexOf("."))
 					End If
 				Else
 					' Cancelling sets gCmdRC to "exit" and returns before any window opens,
