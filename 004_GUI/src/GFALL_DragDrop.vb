@@ -199,9 +199,8 @@ Public Class GFALL_DragDrop
             ' 100.
             If Len(GFALL.GFbezeichnung) > 100 Then GFALL.GFbezeichnung = GFALL.GFbezeichnung.Substring(0, 100)
             GFALL.GFdatum = Today ' Das Tagesdatum aktuell setzen
-            ' A file without an extension makes Substring(1, -1) throw, and the outer catch then
-            ' deletes the case.
-            GFALL.GFfiletype = fifresh.Extension.Substring(1, Len(fifresh.Extension) - 1)
+            ' A file without an extension gets an empty file type.
+            GFALL.GFfiletype = fifresh.Extension.TrimStart("."c)
             GFALL.GFAart = "D"
             GFALL.GFAvorlage = nFiles(0)
             GFALL.GFAjournal = -1
@@ -337,7 +336,7 @@ Public Class GFALL_DragDrop
                 Mivilor.STfileorig = nFiles(0)
                 Mivilor.STfilename = stmpFileName
                 Mivilor.STfilesize = fifresh.Length
-                Mivilor.STfiletype = fifresh.Extension.Substring(1, Len(fifresh.Extension) - 1)
+                Mivilor.STfiletype = fifresh.Extension.TrimStart("."c)
                 If Mivilor.Insert_MIVILOR(Mivilor) = False Then
                     GoTo Error_rutine
                 End If
@@ -362,7 +361,7 @@ Public Class GFALL_DragDrop
                 Mivilor.STdatum = Now
                 Mivilor.STfilesize = 0
                 Mivilor.STfilename = VELLENIA.syFunktionen.CreateFileName(0, GFALL.GFgfnummer, Mivilor.STstoreid, "GF", Mivilor.STtitel) & fifresh.Extension
-                Mivilor.STfiletype = fifresh.Extension.Substring(1, Len(fifresh.Extension) - 1)
+                Mivilor.STfiletype = fifresh.Extension.TrimStart("."c)
                 FileCopy(nFiles(lcx), VELLENIA.syKonstanten.gFilePath & Mivilor.STfilename)
 
                 If Mivilor.Insert_MIVILOR(Mivilor) = False Then
