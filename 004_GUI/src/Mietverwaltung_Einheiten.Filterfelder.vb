@@ -230,7 +230,7 @@ Partial Public Class Mietverwaltung_Einheiten
             newForm.Dispose()
             If gCmdRC = "ok" Then
                 Mietverwaltung_Einheiten_show(lTOPprojektnr, txtSUBE.Text)
-                If nIdx >= 0 Then
+                If nIdx >= 0 AndAlso nIdx < Me.UltraGrid1.Rows.Count Then
                     Me.UltraGrid1.Rows(nIdx).Activate()
                 End If
             End If
