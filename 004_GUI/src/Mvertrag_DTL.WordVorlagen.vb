@@ -31,6 +31,7 @@ Partial Public Class Mvertrag_DTL
         Dim wdold As Integer
         Dim gartenfl As Boolean
         Dim suv As Boolean
+        Dim wordAktiv As Boolean
 
         Dim rGF As New GBO.GFALL
         Dim rMV As New GBO.MVERTRAG
@@ -79,7 +80,6 @@ Partial Public Class Mvertrag_DTL
                         MsgBox("Keine Vorlage definiert; nur die Ablage" & vbCrLf & "von vorhandenen Dokumenten ist möglich", MsgBoxStyle.OkOnly, "Mietvertrag erstellen")
                         Exit Sub
                     End If
-                    If neu = False Then cmdExit.Enabled = False
 
                     ' ad1 and ad2 are read with "P" and ad3 and ad4 with "H". ad1 and ad2 supply
                     ' the tenants' company register numbers, and ad3 supplies the landlord's
@@ -104,6 +104,7 @@ Partial Public Class Mvertrag_DTL
                         Else
                             IstGeladen = True
                         End If
+                        wordAktiv = True
                     Catch ex As Exception
                         MsgBox("Word kann nicht gestartet werden", MsgBoxStyle.Critical, "Mietvertrag erstellen")
                         Exit Sub
@@ -116,8 +117,10 @@ Partial Public Class Mvertrag_DTL
                         Dim gf As New GBO.GFALL_verlinken_MV("MV", txtMVKprojektnr.Value, txtMVKadnr.Value, txtMVKadnr2.Value, txtMVKvertragsnr.Value, dlMV.Get_DOKVL(dxMV).DVLfile, Date.MinValue)
 
                         If gf.aaGfnummer = 0 Then
+                            Word_Cleanup()
                             Exit Sub
                         Else
+                            cmdExit.Enabled = False
                             gnr = gf.aaGfnummer
                             txtMVKgfnummer.Value = gf.aaGfnummer
                             txtMVKgfnrpos.Value = gf.aaGfnrpos
@@ -1092,8 +1095,8 @@ Partial Public Class Mvertrag_DTL
                                 If rT.TOPterasse > 0 Then Word_Textmarke("TOP" & aa & "terrasse", Format(rT.TOPterasse - 0.49, "###,##0"))
                                 If rT.TOPbalkon > 0 Then Word_Textmarke("TOP" & aa & "balkon", Format(rT.TOPbalkon - 0.49, "###,##0"))
                                 If rT.TOPkellerabteil > 0 Then Word_Textmarke("TOP" & aa & "keller", Format(rT.TOPkellerabteil - 0.49, "###,##0"))
-                                If rT.TOPloggia > 0 Then Word_Textmarke("TOP" & aa & "loggia", Format(rT.TOPloggia - 0.49, "###,##0.00"))
-                                If rT.TOPsonstige > 0 Then Word_Textmarke("TOP" & aa & "sonstige", Format(rT.TOPsonstige - 0.49, "###,##0.00"))
+                                If rT.TOPloggia > 0 Then Word_Textmarke("TOP" & aa & "loggia", Format(rT.TOPloggia - 0.49, "###,##0"))
+                                If rT.TOPsonstige > 0 Then Word_Textmarke("TOP" & aa & "sonstige", Format(rT.TOPsonstige - 0.49, "###,##0"))
                                 If rT.TOPgarten > 0 And gartenfl = False Then
                                     Word_Textmarke("Gartenfläche", "Der Gartenanteil berträgt ca. " & Trim(Format(rT.TOPgarten - 0.49, "###,##0")) & " m².")
                                     gartenfl = True
@@ -1105,8 +1108,8 @@ Partial Public Class Mvertrag_DTL
                                 Word_Textmarke("TOP" & aa & "terrasse", Format(rT.TOPterasse - 0.49, "###,##0"))
                                 Word_Textmarke("TOP" & aa & "balkon", Format(rT.TOPbalkon - 0.49, "###,##0"))
                                 Word_Textmarke("TOP" & aa & "keller", Format(rT.TOPkellerabteil - 0.49, "###,##0"))
-                                Word_Textmarke("TOP" & aa & "loggia", Format(rT.TOPloggia - 0.49, "###,##0.00"))
-                                Word_Textmarke("TOP" & aa & "sonstige", Format(rT.TOPsonstige - 0.49, "###,##0.00"))
+                                Word_Textmarke("TOP" & aa & "loggia", Format(rT.TOPloggia - 0.49, "###,##0"))
+                                Word_Textmarke("TOP" & aa & "sonstige", Format(rT.TOPsonstige - 0.49, "###,##0"))
                                 If gartenfl = False Then
                                     Word_Textmarke("Gartenfläche", "Der Gartenanteil berträgt ca. " & Trim(Format(rT.TOPgarten - 0.49, "###,##0")) & " m².")
                                     gartenfl = True
@@ -1138,6 +1141,7 @@ Partial Public Class Mvertrag_DTL
                     WordDoc = Nothing
 
                     Word_Cleanup()
+                    wordAktiv = False
                 End If
 
                 ' Wizard ENDE
@@ -1146,8 +1150,19 @@ Partial Public Class Mvertrag_DTL
 
             Catch ex As Exception
                 ' Any failure in the steps above ends here with the full exception text. Word is
-                ' not cleaned up on this path.
+                ' cleaned up here if this run reached it and did not clean it up yet.
                 MsgBox(ex.ToString, MsgBoxStyle.Critical, "cmdVertragEdit_Click")
+                If wordAktiv Then
+                    Try
+                        If WordDoc IsNot Nothing Then WordDoc.Close(False)
+                    Catch
+                    End Try
+                    WordDoc = Nothing
+                    Try
+                        Word_Cleanup()
+                    Catch
+                    End Try
+                End If
             End Try
 
         End If
