@@ -14,7 +14,7 @@ Partial Public Class Mvertrag_DTL
     Private Sub cmdVertragDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdVertragDelete.Click
         'Geschäftsfall löschen
         Try
-            ' Without a linked case (number 0) the click does nothing.
+            ' Without a linked case (number 0) a notice is shown instead.
             If txtMVKgfnummer.Value > 0 Then
 
                 VELLENIA.syKonstanten.rC = MessageBox.Show("Bestehenden Vertrag löschen ?", "Mietvertrag bearbeiten", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
@@ -29,11 +29,11 @@ Partial Public Class Mvertrag_DTL
                     Dim cmdTab As New Infragistics.Win.Misc.UltraButton
                     cmdTab.Text = "Mietvertrag"
                     cmdOK_Click(cmdTab, e)
-                Else
-                    MessageBox.Show("Es wurde noch kein Vertragsdokument erstellt", "Mietvertrag bearbeiten", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    Exit Sub
                 End If
 
+            Else
+                MessageBox.Show("Es wurde noch kein Vertragsdokument erstellt", "Mietvertrag bearbeiten", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
             End If
         Catch Ex As Exception
             MsgBox(Ex.ToString, MsgBoxStyle.Critical, "cmdVertragDelete_Click")
