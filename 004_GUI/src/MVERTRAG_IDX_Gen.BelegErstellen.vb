@@ -1048,10 +1048,10 @@ Partial Public Class Mvertrag_IDX_GEN
                                 Word_Textmarke("TOP" & i & "keller", Format(Convert.ToDouble(vTOP_einzel.TOPkellerabteil) - 0.49, "###,##0"))
                             End If
                             If vTOP_einzel.TOPloggia > 0 Then
-                                Word_Textmarke("TOP" & i & "loggia", Format(Convert.ToDouble(vTOP_einzel.TOPloggia) - 0.49, "###,##0.00"))
+                                Word_Textmarke("TOP" & i & "loggia", Format(Convert.ToDouble(vTOP_einzel.TOPloggia) - 0.49, "###,##0"))
                             End If
                             If vTOP_einzel.TOPsonstige > 0 Then
-                                Word_Textmarke("TOP" & i & "sonstige", Format(Convert.ToDouble(vTOP_einzel.TOPsonstige) - 0.49, "###,##0.00"))
+                                Word_Textmarke("TOP" & i & "sonstige", Format(Convert.ToDouble(vTOP_einzel.TOPsonstige) - 0.49, "###,##0"))
                             End If
 
                             If vTOP_einzel.TOPgarten > 0 And Not vTopGartenBezeichnung Then
@@ -1065,8 +1065,8 @@ Partial Public Class Mvertrag_IDX_GEN
                             Word_Textmarke("TOP" & i & "terrasse", Format(Convert.ToDouble(vTOP_einzel.TOPterasse) - 0.49, "###,##0"))
                             Word_Textmarke("TOP" & i & "balkon", Format(Convert.ToDouble(vTOP_einzel.TOPbalkon) - 0.49, "###,##0"))
                             Word_Textmarke("TOP" & i & "keller", Format(Convert.ToDouble(vTOP_einzel.TOPkellerabteil) - 0.49, "###,##0"))
-                            Word_Textmarke("TOP" & i & "loggia", Format(Convert.ToDouble(vTOP_einzel.TOPloggia) - 0.49, "###,##0.00"))
-                            Word_Textmarke("TOP" & i & "sonstige", Format(Convert.ToDouble(vTOP_einzel.TOPsonstige) - 0.49, "###,##0.00"))
+                            Word_Textmarke("TOP" & i & "loggia", Format(Convert.ToDouble(vTOP_einzel.TOPloggia) - 0.49, "###,##0"))
+                            Word_Textmarke("TOP" & i & "sonstige", Format(Convert.ToDouble(vTOP_einzel.TOPsonstige) - 0.49, "###,##0"))
 
                             If Not vTopGartenBezeichnung Then
                                 Word_Textmarke("Gartenfläche", "Der Gartenanteil berträgt ca. " & Trim(Format(Convert.ToDouble(vTOP_einzel.TOPgarten) - 0.49, "###,##0")) & " m².")
