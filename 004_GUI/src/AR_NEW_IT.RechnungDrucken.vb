@@ -580,8 +580,7 @@ Partial Public Class AR_NEW_IT
                         Else  ' wir rechnen weiter wie die Natur uns denkt
                             If Programmoptionen.PARSY6.x6 <> "N" Then
                                 ' With no decimals in the format, 72.50 m² becomes 72.01 and
-                                ' prints as "72". Fields formatted with ".00" show the
-                                ' subtraction, so 80.00 prints as "79.51".
+                                ' prints as "72".
                                 If rT.TOPwohnflaeche > 0 Then Word_Textmarke("TOP" & i & "verkaufsfläche", Format(CDbl(rT.TOPwohnflaeche) - 0.49, "###,##0"))
                                 If rT.TOPwohnflaeche > 0 Then Word_Textmarke("TOP" & i & "wohnfläche", Format(CDbl(rT.TOPwohnflaeche) - 0.49, "###,##0"))
                                 If rT.TOPnutzflaeche > 0 Then Word_Textmarke("TOP" & i & "fläche", Format(CDbl(rT.TOPnutzflaeche) - 0.49, "###,##0"))
@@ -589,11 +588,11 @@ Partial Public Class AR_NEW_IT
                                 '-----------------------------------------------------------------------------------------------------------------------
                                 If rT.TOPgarten > 0 Then Word_Textmarke("TOP" & i & "garten", Format(CDbl(rT.TOPgarten) - 0.49, "###,##0"))
                                 If rT.TOPterasse > 0 Then Word_Textmarke("TOP" & i & "terrasse", Format(CDbl(rT.TOPterasse) - 0.49, "###,##0"))
-                                If rT.TOPterrbox > 0 Then Word_Textmarke("TOP" & i & "terrassenbox", Format(CDbl(rT.TOPterrbox) - 0.49, "###,##0.00"))
+                                If rT.TOPterrbox > 0 Then Word_Textmarke("TOP" & i & "terrassenbox", Format(CDbl(rT.TOPterrbox) - 0.49, "###,##0"))
                                 If rT.TOPbalkon > 0 Then Word_Textmarke("TOP" & i & "balkon", Format(CDbl(rT.TOPbalkon) - 0.49, "###,##0"))
                                 If rT.TOPkellerabteil > 0 Then Word_Textmarke("TOP" & i & "keller", Format(CDbl(rT.TOPkellerabteil) - 0.49, "###,##0"))
-                                If rT.TOPloggia > 0 Then Word_Textmarke("TOP" & i & "loggia", Format(CDbl(rT.TOPloggia) - 0.49, "###,##0.00"))
-                                If rT.TOPsonstige > 0 Then Word_Textmarke("TOP" & i & "sonstige", Format(CDbl(rT.TOPsonstige) - 0.49, "###,##0.00"))
+                                If rT.TOPloggia > 0 Then Word_Textmarke("TOP" & i & "loggia", Format(CDbl(rT.TOPloggia) - 0.49, "###,##0"))
+                                If rT.TOPsonstige > 0 Then Word_Textmarke("TOP" & i & "sonstige", Format(CDbl(rT.TOPsonstige) - 0.49, "###,##0"))
 
                                 '-----------------------------------------------------------------------------------------------------------------------
                                 If rT.TOPgarten > 0 And Not bGartenText Then
@@ -609,11 +608,11 @@ Partial Public Class AR_NEW_IT
                                 ' ------------------------------------------------------------------------------------------------------------------------
                                 Word_Textmarke("TOP" & i & "garten", Format(CDbl(rT.TOPgarten) - 0.49, "###,##0"))
                                 Word_Textmarke("TOP" & i & "terrasse", Format(CDbl(rT.TOPterasse) - 0.49, "###,##0"))
-                                Word_Textmarke("TOP" & i & "terrassenbox", Format(CDbl(rT.TOPterrbox) - 0.49, "###,##0.00"))
+                                Word_Textmarke("TOP" & i & "terrassenbox", Format(CDbl(rT.TOPterrbox) - 0.49, "###,##0"))
                                 Word_Textmarke("TOP" & i & "balkon", Format(CDbl(rT.TOPbalkon) - 0.49, "###,##0"))
                                 Word_Textmarke("TOP" & i & "keller", Format(CDbl(rT.TOPkellerabteil) - 0.49, "###,##0"))
-                                Word_Textmarke("TOP" & i & "loggia", Format(CDbl(rT.TOPloggia) - 0.49, "###,##0.00"))
-                                Word_Textmarke("TOP" & i & "sonstige", Format(CDbl(rT.TOPsonstige) - 0.49, "###,##0.00"))
+                                Word_Textmarke("TOP" & i & "loggia", Format(CDbl(rT.TOPloggia) - 0.49, "###,##0"))
+                                Word_Textmarke("TOP" & i & "sonstige", Format(CDbl(rT.TOPsonstige) - 0.49, "###,##0"))
 
                                 ' --------------------------------------------------------------------------------------------------------------------------
 
