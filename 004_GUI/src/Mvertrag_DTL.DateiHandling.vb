@@ -194,6 +194,7 @@ Partial Public Class Mvertrag_DTL
 			.Width = 384
 			.Text = "   Codetabelle verwalten - " & xTabelle
 			.ShowDialog()
+			.Dispose()
 		End With
 
 		' The code table is refreshed before the list is reloaded and the old value set again.
