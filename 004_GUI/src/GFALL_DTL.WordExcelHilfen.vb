@@ -62,7 +62,7 @@ Partial Public Class GFALL_DTL
                 Dim nField
                 ' The type -1 tells Word to take the whole string as the field code. The update
                 ' right after renders the QR code at once instead of on the next field refresh.
-                nField = nRange.Fields.Add(nRange, -1, "{DISPLAYBARCODE " & gAZ & nQRcode & gAZ & " QR \q 3}", False)
+                nField = nRange.Fields.Add(nRange, -1, "DISPLAYBARCODE " & gAZ & nQRcode & gAZ & " QR \q 3", False)
                 nField.update()
             End If
         Catch ex As Exception
