@@ -8,12 +8,15 @@ Imports VELLENIA.syKonstanten
 ''' Zahlungseingang einer Vorschreibung (Mvertrag_ZA_LST): die Eingabezeile ist mit dem offenen Betrag
 ''' vorbelegt; nur was der Benutzer darin eingibt, wird zur Zahlung, ein bloßes Durchgehen nicht. Ein zweiter
 ''' Eingang im Monat liest die früheren (der Monat steht als deutsches Datum im SQL) und zählt sie mit.
+''' Die Vorschreibung (MVERTRAG_VS_Gen) halbiert bei halber Miete auch Steuer und Summe der Einheit und
+''' schreibt einen Vertrag, der in der Monatsmitte endet, in seinem letzten Monat noch vor.
 ''' </summary>
 <Collection("Datenbank")>
 Public Class MieteingangTests
     Implements IDisposable
 
     Private Const MV As Long = 995801
+    Private Const MV2 As Long = 995802
     Private ReadOnly mMonat As New Date(2024, 3, 1)
 
     Public Sub New()
@@ -29,6 +32,9 @@ Public Class MieteingangTests
     Public Sub Dispose() Implements IDisposable.Dispose
         syFunktionen.OleCommand(New OleDbCommand("DELETE FROM MVERTRAG_ZA WHERE MVZvertragsnr = " & MV, gCnn), "TEST")
         syFunktionen.OleCommand(New OleDbCommand("DELETE FROM MVERTRAG_VS WHERE MVVvertragsnr = " & MV, gCnn), "TEST")
+        For Each s As String In {"MVERTRAG WHERE MVKvertragsnr", "MVERTRAG_TOP WHERE MVTvertragsnr", "MVERTRAG_VS WHERE MVVvertragsnr", "MVERTRAG_VST WHERE MVSvertragsnr"}
+            syFunktionen.OleCommand(New OleDbCommand("DELETE FROM " & s & " = " & MV2, gCnn), "TEST")
+        Next
     End Sub
 
     ' geht in die Zelle (Zeile, Spalte), tippt den Text (Nothing: nichts) und geht mit Tab weiter
@@ -82,5 +88,34 @@ Public Class MieteingangTests
         Assert.Empty(Eingang(1045, False, "500"))
         Assert.Empty(Eingang(1045, False, "545"))
         Assert.Equal(1045D, CDec(New OleDbCommand("SELECT MVVbezahlt FROM MVERTRAG_VS WHERE MVVvertragsnr = " & MV, gCnn).ExecuteScalar()))
+    End Sub
+
+    ' erstellt die Vorschreibung des Monats für den Vertrag MV2, wie der Benutzer es tut
+    Private Shared Sub Vorschreiben(ByVal nMonat As Date, ByVal nHalbeMiete As Boolean)
+        Keine(Maske.Meldungen(Sub()
+                                  Using frm As New Form
+                                      Dim dlg As New GUI.MVERTRAG_VS_Gen
+                                      frm.Controls.Add(dlg)
+                                      dlg.MVERTRAG_VS_Gen_show(MV2, "Mieter")
+                                      frm.Show()
+                                      CType(Feld(dlg, "xxxMonat"), Infragistics.Win.UltraWinEditors.UltraDateTimeEditor).Value = nMonat
+                                      CType(Feld(dlg, "chkXXXhalbemiete"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = nHalbeMiete
+                                      Klicken(dlg, "cmdOK")
+                                  End Using
+                              End Sub))
+    End Sub
+
+    <Fact>
+    Public Sub Vorschreibung_HalbeMieteDerEinheitUndLetzterMonatEinesVertrags()
+        ' Vertrag vom 1.3. bis 15.5.2024, monatlich, eine Einheit mit 500 netto, 100 Steuer, 600 brutto
+        Ausführen("INSERT INTO MVERTRAG (MVKvertragsnr, MVKbeginn, MVKende, MVKintervall, MVKtopstatus) VALUES (?, ?, ?, 'M', '0')", MV2, New Date(2024, 3, 1), New Date(2024, 5, 15))
+        Ausführen("INSERT INTO MVERTRAG_TOP (MVTvertragsnr, MVTeinheitennr, MVTnetto, MVTmwstproz, MVTmwst, MVTbrutto) VALUES (?, 'T1', 500, 20, 100, 600)", MV2)
+        Vorschreiben(New Date(2024, 3, 1), True)
+        Using r = New OleDbCommand("SELECT MVSnetto, MVSmwst, MVSbrutto, MVSbruttoG FROM MVERTRAG_VST WHERE MVSvertragsnr = " & MV2, gCnn).ExecuteReader()
+            Assert.True(r.Read())
+            Assert.Equal({250D, 50D, 300D, 300D}, {CDec(r(0)), CDec(r(1)), CDec(r(2)), CDec(r(3))})
+        End Using
+        Vorschreiben(New Date(2024, 5, 1), False)
+        Assert.Equal(600D, CDec(Wert("SELECT MVVbruttoG FROM MVERTRAG_VS WHERE MVVvertragsnr = ? AND MVVmonat = ?", MV2, New Date(2024, 5, 1))))
     End Sub
 End Class
