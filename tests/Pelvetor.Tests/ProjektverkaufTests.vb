@@ -5,7 +5,8 @@ Imports VELLENIA.syKonstanten
 ''' Projekte, Einheiten und Verkauf auf der ausgelieferten Datenbank, wie ein Benutzer sie eingibt: jede
 ''' Maske speichert den neuen Satz mit den Vorgaben, die sie aus den Codetabellen und Optionen setzt
 ''' (Projektart und Bereich "0", Rechnungskreis, Finanzierung, Ausführung "0", Raum "0",
-''' Garantieart "E", Vertragsart "1" ...).
+''' Garantieart "E", Vertragsart "1" ...). Ein Dokument einer Einheit aus einer Datei ohne Endung wird
+''' mit leerem Dateityp abgelegt.
 ''' </summary>
 <Collection("Datenbank")>
 Public Class ProjektverkaufTests
@@ -19,8 +20,10 @@ Public Class ProjektverkaufTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Maske.Ausführen("DELETE FROM MIVILOR WHERE STstoreid IN (SELECT DTOstoreid FROM DOK_TOP WHERE DTOprojektnr = " & PJ & ")")
         For Each t As String() In {New String() {"PROJEKT", "PJprojektnr"}, New String() {"TOPS", "TOPprojektnr"}, New String() {"MAENGEL", "MNGprojektnr"},
-                                   New String() {"KVERTRAG", "KVKprojektnr"}, New String() {"DOKVL", "DVLprojektnr"}, New String() {"AR", "ARKprojektnr"}}
+                                   New String() {"KVERTRAG", "KVKprojektnr"}, New String() {"DOKVL", "DVLprojektnr"}, New String() {"AR", "ARKprojektnr"},
+                                   New String() {"DOK_TOP", "DTOprojektnr"}}
             Maske.Ausführen("DELETE FROM " & t(0) & " WHERE " & t(1) & " = " & PJ)
         Next
     End Sub
@@ -148,5 +151,23 @@ Public Class ProjektverkaufTests
                                 End Sub)
         Maske.Keine(m)
         Assert.Equal(100D, CDec(Maske.Wert("SELECT ARKnetto FROM AR WHERE ARKarechnungsnr = ?", ar.ARKarechnungsnr)))
+    End Sub
+
+    <Fact>
+    Public Sub Dokument_EinerEinheitAusEinerDateiOhneEndung()
+        ' wie eine Datei ohne Endung, die der Benutzer auf die Dokumente der Einheit zieht
+        Projekt_anlegen(PJ)
+        Dim datei As String = IO.Path.Combine(Maske.Ordner, "Aufmass")
+        IO.File.WriteAllText(datei, "Aufmaß")
+        Dim st As Long = GBO.A_BO.GetNewRecordID("ST")
+        Dim dtl As New GUI.MIVILOR_DTL
+        Dim m = Maske.Meldungen(Sub()
+                                    dtl.MIVILOR_DTL_show("TO", PJ, PJ, "T1", "Aufmass", st, "", 0, datei, 0)
+                                    Using frm = Maske.Fenster(dtl)
+                                        Maske.Klicken(dtl, "cmdOK")
+                                    End Using
+                                End Sub)
+        Maske.Keine(m)
+        Assert.Equal("", Maske.Wert("SELECT STfiletype FROM MIVILOR WHERE STstoreid = ?", st))
     End Sub
 End Class
