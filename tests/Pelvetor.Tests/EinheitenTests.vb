@@ -5,7 +5,8 @@ Imports VELLENIA.syKonstanten
 
 ''' <summary>
 ''' Die Einheitenliste eines Projekts (Top_LST_TOPprojektnr) zeigt nach einer Änderung am Verkaufsstatus
-''' (Top_status_Update_TOPvkstatus, UpdateStatusInView) den neuen Status der Einheit.
+''' (Top_status_Update_TOPvkstatus, UpdateStatusInView) den neuen Status der Einheit. Die Einheiten der
+''' Mietverwaltung (Mietverwaltung_Einheiten) lassen die Dokumente einer Vorlage stehen, wenn die Vorlage fehlt.
 ''' </summary>
 <Collection("Datenbank")>
 Public Class EinheitenTests
@@ -26,6 +27,9 @@ Public Class EinheitenTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        syFunktionen.OleCommand(New OleDbCommand("DELETE FROM CODE_POS WHERE CTPcodename = 'TOPDOKUMENTE' AND CTPindex = '" & PJ & "'", gCnn), "TEST")
+        syFunktionen.OleCommand(New OleDbCommand("DELETE FROM MIVILOR WHERE STstoreid = " & PJ, gCnn), "TEST")
+        syFunktionen.OleCommand(New OleDbCommand("DELETE FROM DOK_TOP WHERE DTOprojektnr = " & PJ, gCnn), "TEST")
         syFunktionen.OleCommand(New OleDbCommand("DELETE FROM TOPS WHERE TOPprojektnr = " & PJ, gCnn), "TEST")
         syFunktionen.OleCommand(New OleDbCommand("DELETE FROM PROJEKT WHERE PJprojektnr = " & PJ, gCnn), "TEST")
     End Sub
@@ -40,5 +44,29 @@ Public Class EinheitenTests
             l.UpdateStatusInView(New GUI.TOP_STATUS_Args(New GBO.TOP_STATUS With {.TSTprojektnr = PJ, .TSTeinheitennr = "E1"}))
             Assert.Equal("reserviert", CStr(grid.Rows(0).Cells("Status").Value))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub Mietverwaltung_DokumentOhneVorlageLässtDieVorhandenenStehen()
+        ' ein Mietanbot der Einheit aus der Vorlage Fehlt.docx, die es im Vorlagenordner nicht mehr gibt
+        Maske.Anmelden()
+        Maske.Ausführen("UPDATE TOPS SET TOPmiete = 500 WHERE TOPprojektnr = ?", PJ)
+        Maske.Ausführen("INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPsort, CTPtxt1, CTPtxt2, CTPtxt3) VALUES ('TOPDOKUMENTE', ?, 'A', 9999, 'Mietanbot', 'Fehlt.docx', 'M')", CStr(PJ))
+        Maske.Ausführen("INSERT INTO MIVILOR (STstoreid, STtitel, STfileorig) VALUES (?, 'Mietanbot', ?)", PJ, gDokPath & "\Fehlt.docx")
+        Maske.Ausführen("INSERT INTO DOK_TOP (DTOprojektnr, DTOeinheitennr, DTOstoreid) VALUES (?, 'E1', ?)", PJ, PJ)
+        Dim werkzeug As String = "E:" & (GBO.A_BO.LadeCodetabelle2("TOPDOKUMENTE").Rows.Cast(Of DataRow).ToList.FindIndex(Function(r) CStr(r("CodeText2")) = "Fehlt.docx") + 1)
+        mProjektnr = 0
+        Using l As New GUI.Mietverwaltung_Einheiten, frm = Maske.Fenster(l)
+            ' der Benutzer bestätigt das Ersetzen, wenn gefragt wird
+            Dim m = Maske.Meldungen(Sub()
+                                        l.Mietverwaltung_Einheiten_show(PJ)
+                                        CType(Maske.Feld(l, "UltraGrid1"), Infragistics.Win.UltraWinGrid.UltraGrid).Rows(0).Activate()
+                                        Maske.Aufklappen(l, "Dokumente")
+                                        Maske.Werkzeug(l, werkzeug)
+                                    End Sub)
+            Assert.Equal("Dokument erstellen: Vorlagedokument " & gDokPath & "\Fehlt.docx nicht gefunden.", m.Last)
+        End Using
+        Assert.Equal(1L, CLng(Maske.Wert("SELECT COUNT(*) FROM DOK_TOP WHERE DTOprojektnr = ?", PJ)))
+        Assert.Equal(1L, CLng(Maske.Wert("SELECT COUNT(*) FROM MIVILOR WHERE STstoreid = ?", PJ)))
     End Sub
 End Class

@@ -147,6 +147,12 @@ Friend Module Maske
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Öffnet das Menü nKey einer Symbolleiste der Maske; erst dann hat es seine Einträge.</summary>
+    Friend Sub Aufklappen(ByVal nMaske As Control, ByVal nKey As String)
+        Dim items = Alle(nMaske).OfType(Of ToolStrip).SelectMany(Function(ts) Einträge(ts.Items))
+        CType(items.First(Function(i) i.AccessibleName = nKey), ToolStripDropDownItem).ShowDropDown()
+    End Sub
+
     Private Function Einträge(ByVal nItems As ToolStripItemCollection) As IEnumerable(Of ToolStripItem)
         Return nItems.Cast(Of ToolStripItem).SelectMany(Function(i) {i}.Concat(If(TypeOf i Is ToolStripDropDownItem, Einträge(CType(i, ToolStripDropDownItem).DropDownItems), {})))
     End Function
