@@ -260,6 +260,10 @@ Public Class Gfall_vtl_LST_GFVadnr
                 End If
                 Update_Record("NEW")
             Case "Notiz"
+                If gSec <> "2" Then
+                    MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung GFALL_VTL")
+                    Exit Sub
+                End If
                 If lGFVadnr = 0 Then
                     MsgBox("Zuerst muß eine Adresse ausgewählt werden", MsgBoxStyle.Critical, "Neuer Geschäftsfall")
                     Exit Sub
@@ -380,6 +384,10 @@ Public Class Gfall_vtl_LST_GFVadnr
                 UltraGrid1.DisplayLayout.Bands(0).ColumnFilters.ClearAllFilters()
 
             Case "Kopieren"
+                If gSec <> "2" Then
+                    MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung GFALL_VTL")
+                    Exit Sub
+                End If
                 Copy_Record()
 
             Case "Aktualisieren"
@@ -451,6 +459,7 @@ errlabel:
                 Select Case oGFALL_VTL._GFlink
                     Case "KV"
                         If VELLENIA.syKonstanten.gSecVKpreise Then
+                            Me.Cursor = Cursors.Default
                             MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Kaufvertrag")
                             Exit Sub
                         End If
