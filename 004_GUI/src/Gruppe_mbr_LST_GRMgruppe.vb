@@ -289,6 +289,14 @@ L0:
                 UltraGrid1.DisplayLayout.Bands(0).ColumnFilters.ClearAllFilters()
 
             Case "Import"
+                If gSec <> "2" Then
+                    MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung GRUPPE_MBR")
+                    Exit Sub
+                End If
+                If Len(lGRMgruppe) = 0 Then
+                    MsgBox("Zuerst muß eine Gruppe ausgewählt werden", MsgBoxStyle.Critical, "Adressen zuordnen")
+                    Exit Sub
+                End If
                 ' Mauszeiger
                 gMousePosX = Control.MousePosition.X
                 gMousePosY = Control.MousePosition.Y
