@@ -7,7 +7,8 @@ Imports VELLENIA.syKonstanten
 ''' <summary>
 ''' Kostenplan (Gewerke_LST_GEWprojektnr, Ribbon "PJK"): die Liste lädt die Gewerke des Projekts mit
 ''' der Projektwährung im Werkzeug "Umrechnen", und "KALK exportieren" im Menü des Knopfs KALK schreibt
-''' die Vorkalkulationstabelle des Projekts in die gewählte Datei.
+''' die Vorkalkulationstabelle des Projekts in die gewählte Datei. "Umrechnen" in eine andere Währung
+''' rechnet alle Beträge mit deren Kurs um; "Einstellungen speichern" mit Nein lässt die gespeicherten stehen.
 ''' </summary>
 <Collection("Datenbank")>
 Public Class KostenplanTests
@@ -39,9 +40,11 @@ Public Class KostenplanTests
     End Sub
 
     Private Shared Sub Aufräumen()
-        For Each s As String In {"PROJEKT WHERE PJprojektnr = 995931", "GEWERKE WHERE GEWprojektnr = 995931", "MIVILOR WHERE STstoreid = 995932"}
+        For Each s As String In {"PROJEKT WHERE PJprojektnr = 995931", "GEWERKE WHERE GEWprojektnr = 995931", "MIVILOR WHERE STstoreid = 995932",
+                                 "BENUTZER_GEW WHERE USGprojektnr = 995931", "WCODE WHERE WCDwcode IN ('USD', 'CHF') AND WCDdatum = '2000-01-01'"}
             syFunktionen.OleCommand(New OleDbCommand("DELETE FROM " & s, gCnn), "TEST")
         Next
+        GBO.A_BO.InitWährungsKurse()
     End Sub
 
     ' wie der Bereich Kosten (CTL_Projekte_KM): init, dann show
@@ -76,6 +79,60 @@ Public Class KostenplanTests
             Dim tb = CType(GetType(GUI.Gewerke_LST_GEWprojektnr).GetProperty("Toolbar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(lst), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
             Assert.Equal("EUR", CType(tb.Tools("Umrechnen"), Infragistics.Win.UltraWinToolbars.ComboBoxTool).Value)
         End Using
+    End Sub
+
+    ' USD, dann gleich CHF im Werkzeug "Umrechnen"; der angebotene Kurs wird übernommen
+    <Fact>
+    Public Sub Umrechnen_InEineAndereWährung_RechnetAlleBeträgeMitIhremKurs()
+        Maske.Anmelden()
+        For Each s As String In {"INSERT INTO WCODE (WCDwcode, WCDdatum, WCDwkurs) VALUES ('USD', '2000-01-01', 1.5)",
+                                 "INSERT INTO WCODE (WCDwcode, WCDdatum, WCDwkurs) VALUES ('CHF', '2000-01-01', 0.8)",
+                                 "UPDATE GEWERKE SET GEWart = '2', GEWka_netto = 100, GEWps_netto = 100, GEWks_netto = 80 WHERE GEWprojektnr = 995931"}
+            Call New OleDbCommand(s, gCnn).ExecuteNonQuery()
+        Next
+        GBO.A_BO.InitWährungsKurse()
+        Dim mMeldungen As New List(Of String)
+        Dim angeboten As New List(Of Double)
+        Using frm As New Form, lst As GUI.Gewerke_LST_GEWprojektnr = Laden(frm, mMeldungen)
+            Dim tb = CType(GetType(GUI.Gewerke_LST_GEWprojektnr).GetProperty("Toolbar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(lst), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
+            Dim tool = CType(tb.Tools("Umrechnen"), Infragistics.Win.UltraWinToolbars.ComboBoxTool)
+            For Each w As String In {"USD", "CHF"}
+                tool.Text = w
+                Maske.Keine(Maske.Meldungen(Sub() tb.GetType.GetMethod("RaiseAfterToolCloseup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tb, {tool}),
+                                            Function(f As Form)
+                                                Dim kurs = f.Controls.Find("xxxKurs", True)
+                                                If kurs.Length = 0 Then Return False
+                                                angeboten.Add(CDbl(CType(kurs(0), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value))
+                                                f.BeginInvoke(New MethodInvoker(AddressOf CType(Maske.Feld(f, "cmdOK"), Button).PerformClick))
+                                                Return True
+                                            End Function))
+            Next
+            Dim grid = CType(lst.Controls.Find("UltraGrid1", True)(0), Infragistics.Win.UltraWinGrid.UltraGrid)
+            Dim zeile = grid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("Gew.Nr.").Value) = "201")
+            Assert.Equal({1.5, 0.8}, angeboten)
+            Assert.Equal(80D, CDec(zeile.Cells("Vorkalkulation netto").Value))
+            Assert.Equal(16D, CDec(zeile.Cells("PS-KS netto").Value))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EinstellungenSpeichern_MitNein_BehältDieGespeichertenEinstellungen()
+        Maske.Anmelden()
+        Call New OleDbCommand("INSERT INTO BENUTZER_GEW (USGbenutzer, USGprojektnr, USGnetto) VALUES ('pelvetor', 995931, 1)", gCnn).ExecuteNonQuery()
+        Dim mMeldungen As New List(Of String)
+        Using frm As New Form, lst As GUI.Gewerke_LST_GEWprojektnr = Laden(frm, mMeldungen)
+            Dim gefragt As Boolean
+            Maske.Keine(Maske.Meldungen(Sub() Maske.Werkzeug(lst, "Einstellungen speichern"),
+                                        Function(f As Form)
+                                            Dim nein = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.DialogResult = DialogResult.No OrElse b.Text = "No")
+                                            If nein Is Nothing Then Return False
+                                            gefragt = True
+                                            f.BeginInvoke(New MethodInvoker(AddressOf nein.PerformClick))
+                                            Return True
+                                        End Function))
+            Assert.True(gefragt)
+        End Using
+        Assert.Equal(1, CInt(New OleDbCommand("SELECT COUNT(*) FROM BENUTZER_GEW WHERE USGbenutzer = 'pelvetor' AND USGprojektnr = 995931", gCnn).ExecuteScalar()))
     End Sub
 
     <Fact>
