@@ -195,6 +195,10 @@ err_Gfall_LST_GFmngid_show:
                 End If
 
             Case "Kopieren"
+                If gSec <> "2" Then
+                    MsgBox("Keine Berechtigung für diese Funktion", , "Berechtigung GFALL")
+                    Exit Sub
+                End If
                 Copy_Record()
 
             Case "Filter löschen"
