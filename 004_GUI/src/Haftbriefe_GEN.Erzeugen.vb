@@ -192,9 +192,9 @@ Err_Toolbar_ToolClick:
                     If Me.SaveFileDialog1.FileName = Nothing Then
                         Exit Sub
                     End If
-                    ' EndsWith is case-sensitive, so a name typed as "Liste.XLSX" is saved as
-                    ' "Liste.XLSX.xlsx".
-                    If Not Me.SaveFileDialog1.FileName.EndsWith(".xlsx") Then
+                    ' EndsWith ignores case here, so a name typed as "Liste.XLSX" keeps its
+                    ' extension.
+                    If Not Me.SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) Then
                         Me.SaveFileDialog1.FileName = Trim(Me.SaveFileDialog1.FileName) & ".xlsx"
                     End If
                     ' Excel2007 writes the .xlsx format that the file name was given above.
@@ -267,7 +267,7 @@ Err_Toolbar_ToolClick:
                     If Me.SaveFileDialog1.FileName = Nothing Then
                         Exit Sub
                     End If
-                    If Not Me.SaveFileDialog1.FileName.EndsWith(".xlsx") Then
+                    If Not Me.SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) Then
                         Me.SaveFileDialog1.FileName = Trim(Me.SaveFileDialog1.FileName) & ".xlsx"
                     End If
                     Call Me.UltraGridExcelExporter1.Export(Me.UltraGrid2, Me.SaveFileDialog1.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)
@@ -301,7 +301,23 @@ Err_Toolbar_ToolClick:
         Exit Sub
 
 Err_cmdOK_Click:
+        Me.Cursor = Cursors.Default
+        If Me.TabControl.ActiveTab.Key = "HG" Then Call GridLayoutZuruecksetzen(Me.UltraGrid1)
+        If Me.TabControl.ActiveTab.Key = "EG" Then Call GridLayoutZuruecksetzen(Me.UltraGrid2)
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler In AR_cmdOK_Click")
+    End Sub
+
+    ''' <summary>
+    ''' After a failed OK click the grid shows all rows and the selection column again, as on load.
+    ''' </summary>
+    Private Sub GridLayoutZuruecksetzen(ByVal grid As Infragistics.Win.UltraWinGrid.UltraGrid)
+        Try
+            grid.DisplayLayout.Bands(0).ColumnFilters("Ausw").FilterConditions.Clear()
+            grid.DisplayLayout.Bands(0).Columns("Ausw").Hidden = False
+            grid.DisplayLayout.Bands(0).Columns("Projekt").Hidden = True
+            grid.DisplayLayout.Bands(0).Columns("Baulos").Hidden = (txtSELbaulos.Items.Count <= 1)
+        Catch
+        End Try
     End Sub
 
     Private Sub cmdExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExit.Click
