@@ -214,7 +214,7 @@ Public Class KAMPR_DTL
         tblKPR.KPRmailtel = txtKPRmailtel.Value
         tblKPR.KPRbemerkungen = txtKPRbemerkungen.Text
         tblKPR.KPRtext = txtKPRtext.Text
-        tblKPR.KPRart = txtKPRart.SelectedItem.DataValue
+        tblKPR.KPRart = If(txtKPRart.SelectedItem Is Nothing, txtKPRart.Text, txtKPRart.SelectedItem.DataValue)
         tblKPR.KPRuser = txtKPRuser.Text
         tblKPR.KPRbereich = txtKPRbereich.SelectedItem.DataValue
         tblKPR.KPRprojektnr = txtKPRprojektnr.Value
@@ -399,7 +399,7 @@ Err_Renamed:
                                 "Kontakt:" & "&nbsp;&nbsp;&nbsp;" & txtKPRmailtel.Text & "<br>" & vbCrLf & _
                                 "Datum  :" & "&nbsp;&nbsp;&nbsp;" & txtKPRdatum.Text
 
-        If Len(txtKPRmailbody.Text) > 0 Then bodytxt = bodytxt & "<br><br>" & vbCrLf & vbCrLf & txtKPRmailbody.Text & "<br>"
+        If Len(txtKPRmailbody.DocumentText) > 0 Then bodytxt = bodytxt & "<br><br>" & vbCrLf & vbCrLf & txtKPRmailbody.DocumentText & "<br>"
         bodytxt += "</p></FONT></BODY></HTML>"
 
         SendEmail(0, 0, 0, 0, "", "", "", "Interessent", bodytxt, mAL, 0, "", "0", False, "", "0", "", "", "", "", Nothing)
