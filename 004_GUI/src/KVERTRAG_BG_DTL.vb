@@ -14,7 +14,7 @@ Public Class KVERTRAG_BG_DTL
         KVERTRAG_BG_DTL_colors()
 
         ' Access level "0" leaves the panel without loading any data. Level "1" makes all inputs
-        ' read-only and hides Save.
+        ' read-only and hides Save and the document changes.
         gSec = A_BO.GetSecurity(syKonstanten.gWinUser, "KVERTRAG_BG")
         Select Case gSec
             Case "0"
@@ -35,6 +35,7 @@ Public Class KVERTRAG_BG_DTL
                 txtKVBbemerkung.Enabled = False : txtKVBbemerkung.Appearance = syKonstanten.gAppDisabled
 
                 cmdOK.Visible = False
+                cmdDOC_delete.Visible = False : cmdDOC_ersetzen.Visible = False : cmdDOC.AllowDrop = False
         End Select
 
         Dim usrArgs As KVERTRAG_BG_Args = CType(e, KVERTRAG_BG_Args)
