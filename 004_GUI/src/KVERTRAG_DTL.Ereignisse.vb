@@ -161,16 +161,16 @@ Partial Public Class KVERTRAG_DTL
                                  MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
             If rC = 6 Then
                 Dim rec As New GFALL
-                ' The business case comes from mRec, the loaded record, not from the text box that
-                ' the create button rewrites.
-                rec = rec.Read_GFALL(mRec.KVKkvgfnummer)
+                ' The business case comes from the text box, which the create button rewrites with
+                ' the new business case number.
+                rec = rec.Read_GFALL(TxtKVKkvgfnummer.Value)
 
                 If A_BO.Datei_laden(TxtKVKprojektnr.Value, "KV", rec.GFAstoreid, "", "", "") Then
                     Dim recSTO As New MIVILOR
                     recSTO = recSTO.Read_MIVILOR(rec.GFAstoreid)
                     ' The key is set explicitly before the file type is written back, so the
                     ' business case matches the newly loaded file.
-                    rec.GFgfnummer = mRec.KVKkvgfnummer
+                    rec.GFgfnummer = TxtKVKkvgfnummer.Value
                     rec.GFfiletype = recSTO.STfiletype
                     rec.Update_GFALL_GFfiletype(rec)
                 End If
