@@ -335,16 +335,16 @@ Partial Public Class KVERTRAG_NEW
     ''' <summary>
     ''' Italian version only. Ticking "Ausw" copies the current VAT rate from txtKVKmwstproz into
     ''' the row, and unticking clears it. Rows that are already ticked keep their rate when
-    ''' txtKVKmwstproz changes later. This relies on the grid row index matching the table row
-    ''' index.
+    ''' txtKVKmwstproz changes later. The table row is taken from the grid row's bound data item,
+    ''' so it stays correct when the grid is sorted.
     ''' </summary>
     Private Sub UltraGrid1_CellChange(sender As Object, e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles UltraGrid1.CellChange
         If Länderversion = "IT" Then
             If e.Cell.Column.Key = "Ausw" Then
                 If e.Cell.Text = "True" Then
-                    dT.Rows(UltraGrid1.ActiveRow.Index)("MWST") = txtKVKmwstproz.Value
+                    CType(e.Cell.Row.ListObject, DataRowView).Row("MWST") = txtKVKmwstproz.Value
                 Else
-                    dT.Rows(UltraGrid1.ActiveRow.Index)("MWST") = DBNull.Value
+                    CType(e.Cell.Row.ListObject, DataRowView).Row("MWST") = DBNull.Value
                 End If
             End If
         End If
