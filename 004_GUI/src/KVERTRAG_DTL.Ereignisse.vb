@@ -61,7 +61,7 @@ Partial Public Class KVERTRAG_DTL
 
     Private Sub cmdVertragEdit_Click(sender As Object, e As EventArgs) Handles cmdVertragEdit.Click
         Dim Gf As New GFALL_DTL
-        Gf.GFALL_durchführen(mRec.KVKkvgfnummer)
+        Gf.GFALL_durchführen(TxtKVKkvgfnummer.Value)
         ' An empty document path means the business case has no document, and nothing is opened.
         If Gf.GFdokument <> "" Then
             ' Dokument zum Geschäftsfall öffnen

@@ -179,13 +179,13 @@ Partial Public Class KVERTRAG_DTL
             Dim GFAL As GFALL = New GFALL
             ' The existing document entry is replaced under its current store id, and no new entry
             ' is created.
-            GFAL = GFAL.Read_GFALL(mRec.KVKkvgfnummer)
+            GFAL = GFAL.Read_GFALL(TxtKVKkvgfnummer.Value)
 
             If A_BO.Datei_laden(TxtKVKprojektnr.Value, "KV", GFAL.GFAstoreid, "", "", nFile) Then
 
                 Dim Store As MIVILOR = New MIVILOR
                 Store = Store.Read_MIVILOR(GFAL.GFAstoreid)
-                GFAL.GFgfnummer = mRec.KVKkvgfnummer
+                GFAL.GFgfnummer = TxtKVKkvgfnummer.Value
                 ' The file type is taken from the store after loading, so the document entry
                 ' matches the newly loaded file.
                 GFAL.GFfiletype = Store.STfiletype
@@ -215,8 +215,8 @@ Partial Public Class KVERTRAG_DTL
             Dim filePaths As New ArrayList
 
             ' Without a contract document number, there is nothing to drag.
-            If mRec.KVKkvgfnummer = 0 Then Exit Sub
-            mGFAL = mGFAL.Read_GFALL(mRec.KVKkvgfnummer)
+            If TxtKVKkvgfnummer.Value = 0 Then Exit Sub
+            mGFAL = mGFAL.Read_GFALL(TxtKVKkvgfnummer.Value)
             mStore = mStore.Read_MIVILOR(mGFAL.GFAstoreid)
             If mStore Is Nothing Then Exit Sub
             If syFunktionen.FileExists(syKonstanten.gFilePath + mStore.STfilename) Then
