@@ -22,8 +22,8 @@ Partial Public Class WVERTRAG_BG_DTL
         On Error GoTo L2
         WVERTRAG_BG_DTL_colors()
 
-        ' Access level "1" makes every input read-only and hides OK. "0" and any other value leave
-        ' the form editable.
+        ' Access level "1" makes every input read-only and hides OK and the document changes. "0"
+        ' and any other value leave the form editable.
         gSec = A_BO.GetSecurity(VELLENIA.syKonstanten.gWinUser, "Haftbriefe")
         Select Case gSec
             Case "0"
@@ -65,6 +65,7 @@ Partial Public Class WVERTRAG_BG_DTL
                 txtWVBbemerkung.Appearance = VELLENIA.syKonstanten.gAppDisabled
 
                 cmdOK.Visible = False
+                cmdDOC_delete.Visible = False : cmdDOC_ersetzen.Visible = False : cmdDOC.AllowDrop = False
 
         End Select
 
