@@ -310,9 +310,9 @@ Partial Public Class Immo_Portale_Export
                             If oPROJEKT.PJplz.StartsWith("9") Then .Region = "Kärnten"
                             If oPROJEKT.PJplz.StartsWith("6") Then .Region = "Tirol"
                             ' This runs after the "6" rule, so it overrides Tirol. It is a string
-                            ' comparison: "6850" > "6700" gives Vorarlberg, while "6700" stays
+                            ' comparison: "6700" and "6850" give Vorarlberg, while "6020" stays
                             ' Tirol.
-                            If oPROJEKT.PJplz.StartsWith("6") AndAlso oPROJEKT.PJplz > "6700" Then .Region = "Vorarlberg"
+                            If oPROJEKT.PJplz.StartsWith("6") AndAlso oPROJEKT.PJplz >= "6700" Then .Region = "Vorarlberg"
                         End With
                 End Select
 
@@ -340,7 +340,7 @@ Partial Public Class Immo_Portale_Export
                                 If oTOP.TOPplz.StartsWith("8") Then .Region = "Steiermark"
                                 If oTOP.TOPplz.StartsWith("9") Then .Region = "Kärnten"
                                 If oTOP.TOPplz.StartsWith("6") Then .Region = "Tirol"
-                                If oTOP.TOPplz.StartsWith("6") AndAlso oTOP.TOPplz > "6700" Then .Region = "Vorarlberg"
+                                If oTOP.TOPplz.StartsWith("6") AndAlso oTOP.TOPplz >= "6700" Then .Region = "Vorarlberg"
                             End With
                     End Select
                 End If

@@ -241,9 +241,9 @@ Partial Public Class Immo_Portale_Export
                             If pRJ.PJplz.StartsWith("6") Then aV = "Tirol"
                             ' The ordering matters: every postcode starting with "6" is first set
                             ' to Tirol, and this line then overrides it with Vorarlberg when the
-                            ' postcode compares above "6700" as a string. For example, "6850"
-                            ' gives Vorarlberg, while "6020" and "6700" itself stay Tirol.
-                            If pRJ.PJplz.StartsWith("6") AndAlso pRJ.PJplz > "6700" Then aV = "Vorarlberg"
+                            ' postcode compares from "6700" up as a string. For example, "6700"
+                            ' and "6850" give Vorarlberg, while "6020" stays Tirol.
+                            If pRJ.PJplz.StartsWith("6") AndAlso pRJ.PJplz >= "6700" Then aV = "Vorarlberg"
                             If aV <> "" Then : writer.WriteElementString("bundesland", aV) : End If
                         End If
                         writer.WriteEndElement()
@@ -624,7 +624,7 @@ Partial Public Class Immo_Portale_Export
                         If rPJ.PJplz.StartsWith("8") Then bClean = "Steiermark"
                         If rPJ.PJplz.StartsWith("9") Then bClean = "Kärnten"
                         If rPJ.PJplz.StartsWith("6") Then bClean = "Tirol"
-                        If rPJ.PJplz.StartsWith("6") AndAlso rPJ.PJplz > "6700" Then bClean = "Vorarlberg"
+                        If rPJ.PJplz.StartsWith("6") AndAlso rPJ.PJplz >= "6700" Then bClean = "Vorarlberg"
                         If bClean <> "" Then : writer.WriteElementString("bundesland", bClean) : End If
                     End If
                     If rWWW_OBJ.WWgeol > 0 Then

@@ -248,10 +248,10 @@ Partial Public Class Immo_Portale_Export
                     If rPj.PJplz.StartsWith("7") Then bundesland = "Burgenland"
                     If rPj.PJplz.StartsWith("8") Then bundesland = "Steiermark"
                     If rPj.PJplz.StartsWith("9") Then bundesland = "Kärnten"
-                    If rPj.PJplz.StartsWith("6") Then bundesland = "Tirol" 'von 6000 bis 6700
+                    If rPj.PJplz.StartsWith("6") Then bundesland = "Tirol" 'von 6000 bis 6699
                     ' This must come after the Tirol line so that it overrides it. It is a string
-                    ' comparison, so "6701" becomes Vorarlberg while "6700" stays Tirol.
-                    If rPj.PJplz.StartsWith("6") AndAlso rPj.PJplz > "6700" Then bundesland = "Vorarlberg"
+                    ' comparison, so "6700" becomes Vorarlberg while "6691" stays Tirol.
+                    If rPj.PJplz.StartsWith("6") AndAlso rPj.PJplz >= "6700" Then bundesland = "Vorarlberg"
 
                     If bundesland <> "" Then
                         writer.WriteElementString("bundesland", bundesland)
