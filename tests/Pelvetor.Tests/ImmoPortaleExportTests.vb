@@ -150,4 +150,23 @@ Public Class ImmoPortaleExportTests
         Threading.SynchronizationContext.SetSynchronizationContext(vorher)
         WindowsFormsSynchronizationContext.AutoInstall = True
     End Sub
+
+    <Fact>
+    Public Sub Export_IS24_BundeslandNachPostleitzahl()
+        Dim vorher = Threading.SynchronizationContext.Current
+        Using p As New GUI.Immo_Portale, frm As New Form With {.Size = New Drawing.Size(900, 700)}
+            frm.Controls.Add(p)
+            frm.Show()
+            Application.DoEvents()
+            WindowsFormsSynchronizationContext.AutoInstall = False
+            Threading.SynchronizationContext.SetSynchronizationContext(New Fensterkontext(frm))
+            Exportieren(p)
+            ' Projekt A liegt in 1010 Wien, Projekt B in 8010 Graz
+            Dim region = Directory.GetFiles(Path.Combine(mIS24, "realestates"), "*.xml").Select(Function(f) XElement.Load(f)).ToDictionary(Function(x) x.Element("externalId").Value, Function(x) x.Descendants("region").Single.Value)
+            Assert.Equal("Wien", region("995801-T1"))
+            Assert.Equal("Steiermark", region("995802-T2"))
+        End Using
+        Threading.SynchronizationContext.SetSynchronizationContext(vorher)
+        WindowsFormsSynchronizationContext.AutoInstall = True
+    End Sub
 End Class

@@ -134,6 +134,32 @@ Public Class ProjektverkaufTests
     End Sub
 
     <Fact>
+    Public Sub Kaufvertrag_BehältDieBesonderenVereinbarungen()
+        Projekt_anlegen(PJ)
+        Maske.Ausführen("INSERT INTO TOPS (TOPprojektnr, TOPeinheitennr, TOPeinheitenart, TOPehstatus, TOPgeschoss) VALUES (?, 'T1', 'W', '1', '0')", PJ)
+        Maske.Ausführen("INSERT INTO ADRESSE (ADadnr, ADznf1, ADsube, ADanrede, ADzuskennz, ADland) VALUES (996111, 'Käufertest', 'Käufertest', '1', 'P', 'A')")
+        Maske.Ausführen("INSERT INTO DOKVL (DVLprojektnr, DVLlfdnr, DVLbereich, DVLbezeichnung, DVLfile) VALUES (?, 1, 'KV1', 'Kaufvertrag', 'Kaufvertrag.docx')", PJ)
+        Dim dtl As New GUI.KVERTRAG_NEW
+        Try
+            Dim m = Maske.Meldungen(Sub()
+                                        dtl.KVERTRAG_NEW_show("", New GUI.KVERTRAG_Args(Nothing), 996111, PJ)
+                                        Using frm = Maske.Fenster(dtl)
+                                            CType(Maske.Feld(dtl, "UltraGrid1"), Infragistics.Win.UltraWinGrid.UltraGrid).Rows(0).Cells("Ausw").Value = True
+                                            Maske.Tippen(dtl, "txtKVKzpname", "STD")
+                                            Maske.Tippen(dtl, "txtKVKbesonderes", "Einbauküche bleibt")
+                                            Maske.Klicken(dtl, "cmdOK")
+                                        End Using
+                                    End Sub)
+            Maske.Keine(m)
+            Assert.Equal("Einbauküche bleibt", Maske.Wert("SELECT KVKbesonderes FROM KVERTRAG WHERE KVKprojektnr = ?", PJ))
+        Finally
+            Maske.Ausführen("DELETE FROM KVERTRAG_TOP WHERE KVTvertragsnr IN (SELECT KVKvertragsnr FROM KVERTRAG WHERE KVKprojektnr = ?)", PJ)
+            Maske.Ausführen("DELETE FROM KVERTRAG_POS WHERE KVPvertragsnr IN (SELECT KVKvertragsnr FROM KVERTRAG WHERE KVKprojektnr = ?)", PJ)
+            Maske.Ausführen("DELETE FROM ADRESSE WHERE ADadnr = 996111")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Sofortrechnung_WirdGespeichert()
         ' wie "Sofortfaktura" der Rechnungsliste: die Rechnung steht, bevor die Maske aufgeht
         Projekt_anlegen(PJ)

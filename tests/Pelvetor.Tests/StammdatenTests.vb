@@ -120,6 +120,21 @@ Public Class StammdatenTests
     End Sub
 
     <Fact>
+    Public Sub Anfrage_OhneArtWirdGespeichert()
+        ' die Art bleibt leer, wie die Maske sie für eine neue Anfrage vorgibt
+        Dim dtl As New GUI.KAMPR_DTL
+        Dim m = Maske.Meldungen(Sub()
+                                    dtl.KAMPR_DTL_show("", New GUI.KAMPR_Args(Nothing), 1)
+                                    Using frm = Maske.Fenster(dtl)
+                                        Maske.Tippen(dtl, "txtKPRname", "Stammtest")
+                                        Maske.Klicken(dtl, "cmdOK")
+                                    End Using
+                                End Sub)
+        Maske.Keine(m)
+        Assert.Equal(1, CInt(Maske.Wert("SELECT COUNT(*) FROM KAMPR WHERE KPRname = 'Stammtest'")))
+    End Sub
+
+    <Fact>
     Public Sub Geschäftsfall_AusDerBriefvorlageLegtDasDokumentAb()
         ' wie NEWGF: der Geschäftsfall hat seine Nummer, bevor die Maske aufgeht
         Dim gf As New GBO.GFALL With {.GFgfnummer = GBO.A_BO.GetNewRecordID("GF")}
