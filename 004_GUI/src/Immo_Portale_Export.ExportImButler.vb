@@ -273,7 +273,12 @@ Partial Public Class Immo_Portale_Export
         ' Only the Upload folder is packed. The archive is written one level up in Tempdir, so it
         ' never contains itself. The folder was recreated at the start, so no files from an
         ' earlier run are included.
-        System.IO.Compression.ZipFile.CreateFromDirectory(TempdirUpload, Tempdir & xSTR & ".zip")
+        Try
+            System.IO.Compression.ZipFile.CreateFromDirectory(TempdirUpload, Tempdir & xSTR & ".zip")
+        Catch
+            FTP.Close()
+            Throw
+        End Try
 
         ' A bare file name is enough here because the batch file changes into Tempdir with pushd
         ' before starting ftp.

@@ -603,7 +603,7 @@ Partial Public Class Immo_Portale_Export
                 End If
             End Try
 
-            If BW.CancellationPending Then Exit Sub
+            If BW.CancellationPending Then FTP.Close() : Exit Sub
 
             ' FTPsize here is the sum of the copied attachments, without the XML. For example,
             ' 5,242,880 bytes show as 5 MB.
@@ -612,7 +612,12 @@ Partial Public Class Immo_Portale_Export
             ' ZipFile.CreateFromDirectory throws if the target file already exists. The archive is
             ' written to Tempdir, outside the zipped folder, so it is never packed into itself. It
             ' only works on a rerun because Tempdir is deleted at the start.
-            System.IO.Compression.ZipFile.CreateFromDirectory(TempdirUpload, Tempdir & "Pelvetor_Export.zip")
+            Try
+                System.IO.Compression.ZipFile.CreateFromDirectory(TempdirUpload, Tempdir & "Pelvetor_Export.zip")
+            Catch
+                FTP.Close()
+                Throw
+            End Try
 
             BW.ReportProgress(xBW, "Daten wurden für FTP-Upload bereitgestellt")
 
