@@ -119,8 +119,9 @@ Partial Public Class Kvertrag_LST_KVKvertragsnr
 
                 End If
             End If
-            UltraGrid1.EndUpdate()
         Catch
+        Finally
+            UltraGrid1.EndUpdate()
         End Try
     End Sub
 
