@@ -585,6 +585,7 @@ L1:    ' Fehler insert / rollback
 
             Catch pError As Exception
                 Cursor = Cursors.Default
+                Excel_Cleanup()
                 MsgBox("Fehler beim Laden von Datei " & Docablage & " !" & vbCrLf & pError.ToString, MsgBoxStyle.Critical, "Dokument erstellen")
                 Exit Sub
             End Try
