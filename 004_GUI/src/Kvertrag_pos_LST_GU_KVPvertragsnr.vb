@@ -60,7 +60,7 @@ Public Class Kvertrag_pos_LST_GU_KVPvertragsnr
         UltraGrid1.DataSource = dT
         UltraGrid1.ActiveRow = Nothing
         ' The designer turns filtering off; it is enabled only once data is bound.
-        UltraGrid1.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.Default
+        UltraGrid1.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.True
         Exit Sub
 L0:
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler in KVERTRAG_POS_LST_show")
