@@ -409,6 +409,8 @@ Partial Public Class KVERTRAG_SWK_DTL
 
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Critical, "Fehler in KVERTRAG_SWK_cmdOK_Click")
+        Finally
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
 
