@@ -196,4 +196,97 @@ Public Class ProjektverkaufTests
         Maske.Keine(m)
         Assert.Equal("", Maske.Wert("SELECT STfiletype FROM MIVILOR WHERE STstoreid = ?", st))
     End Sub
+
+    <Fact>
+    Public Sub Sonderwunsch_AnzahlungNachProjektsatz()
+        ' österreichisches Projekt mit 3 % Anzahlung (PJkvkreg), Anzahlungszeilen eingeschaltet (PARVK1.x3 "J")
+        Projekt_anlegen(PJ)
+        Maske.Ausführen("UPDATE PROJEKT SET PJkvkreg = 3 WHERE PJprojektnr = ?", PJ)
+        Maske.Ausführen("INSERT INTO KVERTRAG (KVKvertragsnr, KVKprojektnr, KVKadnr, KVKsteuertyp, KVKmwstproz) VALUES (?, ?, 0, '2', 20)", PJ, PJ)
+        Dim x3 As String = GBO.Programmoptionen.PARVK1.x3
+        GBO.Programmoptionen.PARVK1.x3 = "J"
+        Dim dtl As New GUI.KVERTRAG_SWK_DTL
+        Try
+            Dim m = Maske.Meldungen(Sub()
+                                        dtl.KVERTRAG_SWK_DTL_show("", New GUI.KVERTRAG_SWK_Args(Nothing), PJ)
+                                        Using frm = Maske.Fenster(dtl)
+                                            Maske.Tippen(dtl, "txtKSKeinheitennr", "T1")
+                                            Maske.Tippen(dtl, "txtKSKbeschreibung", "Küche")
+                                            Maske.Tippen(dtl, "txtKSKnetto", 1000D)
+                                            Maske.Klicken(dtl, "cmdOK")
+                                        End Using
+                                    End Sub)
+            Maske.Keine(m)
+            Assert.Equal(30D, CDec(Maske.Wert("SELECT KSPnetto FROM KVERTRAG_SWP WHERE KSPvertragsnr = ? AND KSPposnr = -3", PJ)))
+        Finally
+            GBO.Programmoptionen.PARVK1.x3 = x3
+            Maske.Ausführen("DELETE FROM KVERTRAG_SWP WHERE KSPvertragsnr = ?", PJ)
+            Maske.Ausführen("DELETE FROM KVERTRAG_SWK WHERE KSKvertragsnr = ?", PJ)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EinheitEntfernen_ItalienNeinLässtDieEinheit()
+        Projekt_anlegen(PJ)
+        Maske.Ausführen("UPDATE PROJEKT SET PJland = 'IT' WHERE PJprojektnr = ?", PJ)
+        Maske.Ausführen("INSERT INTO TOPS (TOPprojektnr, TOPeinheitennr, TOPeinheitenart, TOPehstatus, TOPgeschoss) VALUES (?, 'T1', 'W', '4', '0')", PJ)
+        Maske.Ausführen("INSERT INTO KVERTRAG (KVKvertragsnr, KVKprojektnr, KVKadnr) VALUES (?, ?, 0)", PJ, PJ)
+        Maske.Ausführen("INSERT INTO KVERTRAG_TOP (KVTvertragsnr, KVTprojektnr, KVTeinheitennr, KVTnetto, KVTbrutto) VALUES (?, ?, 'T1', 100000, 100000)", PJ, PJ)
+        Dim lst As New GUI.Kvertrag_top_LST_KVTvertragsnr
+        ' die zweite Rückfrage (Hinweis auf die manuelle Anpassung) wird mit Nein beantwortet
+        Dim n As Integer
+        Dim nein = Function(f As Form)
+                       If f.Text <> "Löschen bestätigen" Then Return False
+                       n += 1
+                       If n < 2 Then Return False
+                       Dim b = f.Controls.OfType(Of Button).First(Function(x) x.DialogResult = DialogResult.No OrElse x.Text = "No")
+                       f.BeginInvoke(New MethodInvoker(AddressOf b.PerformClick))
+                       Return True
+                   End Function
+        Try
+            Dim m = Maske.Meldungen(Sub()
+                                        Using frm = Maske.Fenster(lst)
+                                            lst.Kvertrag_top_LST_KVTvertragsnr_show(PJ)
+                                            Dim grid = CType(Maske.Feld(lst, "UltraGrid1"), Infragistics.Win.UltraWinGrid.UltraGrid)
+                                            grid.ActiveRow = grid.Rows(0)
+                                            ' "Löschen" im Kontextmenü der Liste
+                                            grid.ContextMenuStrip.Show(grid, New Drawing.Point(10, 30))
+                                            Dim löschen = grid.ContextMenuStrip.Items.Cast(Of ToolStripItem).First(Function(i) i.AccessibleName = "Löschen")
+                                            grid.ContextMenuStrip.Close()
+                                            löschen.PerformClick()
+                                            Application.DoEvents()
+                                        End Using
+                                    End Sub, nein)
+            Assert.Equal(2, n)
+            Assert.Equal(1L, CLng(Maske.Wert("SELECT COUNT(*) FROM KVERTRAG_TOP WHERE KVTvertragsnr = ?", PJ)))
+        Finally
+            Maske.Ausführen("DELETE FROM KVERTRAG_TOP WHERE KVTvertragsnr = ?", PJ)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub GuPositionen_EinePositionTrägtDasMwStKennzeichen()
+        Projekt_anlegen(PJ)
+        Maske.Ausführen("INSERT INTO KVERTRAG (KVKvertragsnr, KVKprojektnr, KVKadnr) VALUES (?, ?, 0)", PJ, PJ)
+        Maske.Ausführen("INSERT INTO ZAHLPLAN (ZPKzpname, ZPKbezeichnung, ZPKgrundlage, ZPKland, ZPKsort, ZPKloek) VALUES ('VT1', 'Verkaufstest', 'GU', '', 1, '')")
+        Maske.Ausführen("INSERT INTO ZAHLPLAN_POS (ZPPzpname, ZPPposnr, ZPPbezeichnung, ZPPanteil) VALUES ('VT1', 1, 'Übergabe', 100)")
+        Dim dlg As New GUI.Kvertrag_POS_NEW_GU
+        Try
+            Dim m = Maske.Meldungen(Sub()
+                                        dlg.Kvertrag_POS_NEW_GU_show("", New GUI.KVERTRAG_POS_Args(New GBO.KVERTRAG_POS), PJ, PJ, 20)
+                                        Using frm = Maske.Fenster(dlg)
+                                            Maske.Tippen(dlg, "txtKVKzpname", "VT1")
+                                            Maske.Tippen(dlg, "xxxSummeNetto", 1000D)
+                                            Maske.Klicken(dlg, "cmdOK")
+                                        End Using
+                                    End Sub)
+            Maske.Keine(m)
+            Assert.Equal(200D, CDec(Maske.Wert("SELECT KVPmwst FROM KVERTRAG_POS WHERE KVPvertragsnr = ?", PJ)))
+            Assert.Equal(1L, CLng(Maske.Wert("SELECT KVPmwstkz FROM KVERTRAG_POS WHERE KVPvertragsnr = ?", PJ)))
+        Finally
+            Maske.Ausführen("DELETE FROM KVERTRAG_POS WHERE KVPvertragsnr = ?", PJ)
+            Maske.Ausführen("DELETE FROM ZAHLPLAN_POS WHERE ZPPzpname = 'VT1'")
+            Maske.Ausführen("DELETE FROM ZAHLPLAN WHERE ZPKzpname = 'VT1'")
+        End Try
+    End Sub
 End Class
