@@ -216,7 +216,7 @@ Partial Public Class MAENGEL_DTLa
         Dim pCodeblank As String
 
         ' pCodeblank holds the current selection so it can be restored after the list is reloaded.
-        Select Case Me.ActiveControl.ContextMenu.SourceControl.Name.ToLower
+        Select Case context_Code.SourceControl.Name.ToLower
             Case "txtmngmangelart"
                 pCode = "MÄNGELART"
                 pCodeblank = TxtMNGmangelart.Value
@@ -274,6 +274,7 @@ Partial Public Class MAENGEL_DTLa
         fwin.Width = 384
         fwin.Text = "   Codetabelle verwalten - " & pCode
         fwin.ShowDialog()
+        fwin.Dispose()
 
 
         ' The cached table is refreshed before the combos reload it, so edits made in the dialog
@@ -281,7 +282,7 @@ Partial Public Class MAENGEL_DTLa
         Call A_BO.RefreshCodetabelle(pCode)
 
         'Comboinhalte neu laden
-        Select Case Me.ActiveControl.Name.ToLower
+        Select Case context_Code.SourceControl.Name.ToLower
             Case "txtmngmangelart"
                 TxtMNGmangelart.DataSource = A_BO.LadeCodetabelle("MÄNGELART", "A")
                 TxtMNGmangelart.Value = pCodeblank
