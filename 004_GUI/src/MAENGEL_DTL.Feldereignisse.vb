@@ -436,6 +436,7 @@ Partial Public Class MAENGEL_DTL
 
 
         Catch ex As Exception
+            e.Cancel = True
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation, "Fehler in Unternehmer_BeforeRowUpdate")
         End Try
 
