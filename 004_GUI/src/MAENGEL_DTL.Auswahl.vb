@@ -79,14 +79,14 @@ Partial Public Class MAENGEL_DTL
     myMangel.MNGversnr = txtMNGversnr.Value
     myMangel.MNGschaden = txtMNGschaden.Value
     myMangel.MNGgutachten = CInt(chkMNGgutachten.Checked)
-    myMangel.MNGzustbereich = txtMNGzustbereich.SelectedItem.DataValue
+    myMangel.MNGzustbereich = If(txtMNGzustbereich.SelectedItem Is Nothing, Nothing, txtMNGzustbereich.SelectedItem.DataValue)
     myMangel.MNGweitere = txtMNGweitere.Value
-    myMangel.MNGarchiviert = txtMNGarchiviert.SelectedItem.DataValue
+    myMangel.MNGarchiviert = If(txtMNGarchiviert.SelectedItem Is Nothing, Nothing, txtMNGarchiviert.SelectedItem.DataValue)
     myMangel.MNGkdbrief = CInt(chkMNGkdbrief.Checked)
     ' Info
     myMangel.MNGlage = txtMNGlage.Text
-    myMangel.MNGraum = txtMNGraum.SelectedItem.DataValue
-    myMangel.MNGarbeiten = txtMNGarbeiten.SelectedItem.DataValue
+    myMangel.MNGraum = If(txtMNGraum.SelectedItem Is Nothing, Nothing, txtMNGraum.SelectedItem.DataValue)
+    myMangel.MNGarbeiten = If(txtMNGarbeiten.SelectedItem Is Nothing, Nothing, txtMNGarbeiten.SelectedItem.DataValue)
     myMangel.MNGfd1 = txtMNGfd1.Value
     myMangel.MNGfd2 = txtMNGfd2.Value
     myMangel.MNGfd3 = txtMNGfd3.Value
