@@ -100,7 +100,7 @@ Partial Public Class Listendruck
 				rZR18.SORT = rPJ.PJprojektstatus
 				rZR18.PJstatus = GBO.A_BO.LadeCodebezeichnung("PROJEKTSTATUS", rPJ.PJprojektstatus, "A")
 				rZR18.PJwährung = rPJ.PJwcd
-				rZR18.PJfinanzierung = GBO.A_BO.LadeCodebezeichnung("FINANZIERUNG", rPJ.PJfinanzierung, "A").Substring(0, 1)
+				rZR18.PJfinanzierung = Microsoft.VisualBasic.Strings.Left(GBO.A_BO.LadeCodebezeichnung("FINANZIERUNG", rPJ.PJfinanzierung, "A"), 1)
 				rZR18.PJvksperre = rPJ.PJvksperre
 				rZR18.PJanteil = rPJ.PJanteil
 

@@ -209,9 +209,9 @@ Partial Public Class Listendruck
                 rAR.SORT = rPJ.PJprojektstatus
                 rAR.PJstatus = A_BO.LadeCodebezeichnung("PROJEKTSTATUS", rPJ.PJprojektstatus, "A")
                 rAR.PJwährung = rPJ.PJwcd
-                ' Only the first character of the financing description is kept, so the
-                ' description must not be empty.
-                rAR.PJfinanzierung = A_BO.LadeCodebezeichnung("FINANZIERUNG", rPJ.PJfinanzierung, "A").Substring(0, 1)
+                ' Only the first character of the financing description is kept. An empty
+                ' description leaves the field empty.
+                rAR.PJfinanzierung = Microsoft.VisualBasic.Strings.Left(A_BO.LadeCodebezeichnung("FINANZIERUNG", rPJ.PJfinanzierung, "A"), 1)
                 rAR.PJvksperre = rPJ.PJvksperre
                 rAR.PJbasvst = rPJ.PJbasvst
                 rAR.PJanteil = rPJ.PJanteil
