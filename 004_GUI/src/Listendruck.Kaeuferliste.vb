@@ -210,9 +210,8 @@ Partial Public Class Listendruck
                     '----------------------------------
                     For Zle = 1 To xKA.kaTopsW.Count
                         ' Every unit of a listed contract goes into xList so the reserved section
-                        ' skips it. Keys must be unique: a unit found in two contracts makes Add
-                        ' throw, and the outer Catch ends the whole run.
-                        xList.Add(xKA.kaTopsW.GetByIndex(Zle - 1).KVTprojektnr & xKA.kaTopsW.GetByIndex(Zle - 1).KVTeinheitennr, xKA.kaTopsW.GetByIndex(Zle - 1).KVTprojektnr & xKA.kaTopsW.GetByIndex(Zle - 1).KVTeinheitennr)
+                        ' skips it. A unit found in two contracts is entered once.
+                        If Not xList.Contains(xKA.kaTopsW.GetByIndex(Zle - 1).KVTprojektnr & xKA.kaTopsW.GetByIndex(Zle - 1).KVTeinheitennr) Then xList.Add(xKA.kaTopsW.GetByIndex(Zle - 1).KVTprojektnr & xKA.kaTopsW.GetByIndex(Zle - 1).KVTeinheitennr, xKA.kaTopsW.GetByIndex(Zle - 1).KVTprojektnr & xKA.kaTopsW.GetByIndex(Zle - 1).KVTeinheitennr)
                         If Zle = 1 Then
                             xrep4.Tops = xKA.kaTopsW.GetByIndex(Zle - 1).KVTeinheitennr
                             xrep4.TopsPar = xKA.kaTopsW.GetByIndex(Zle - 1)._TOPparifizierung
@@ -231,7 +230,7 @@ Partial Public Class Listendruck
                         xrep4.TopsPar = xKA.kaTopsListeAP.Replace(", ", vbNewLine).Replace(" und ", vbNewLine)
                     Else
                         For Zle = 1 To xKA.kaTopsTG.Count
-                            xList.Add(xKA.kaTopsTG.GetByIndex(Zle - 1).KVTprojektnr & xKA.kaTopsTG.GetByIndex(Zle - 1).KVTeinheitennr, xKA.kaTopsTG.GetByIndex(Zle - 1).KVTprojektnr & xKA.kaTopsTG.GetByIndex(Zle - 1).KVTeinheitennr)
+                            If Not xList.Contains(xKA.kaTopsTG.GetByIndex(Zle - 1).KVTprojektnr & xKA.kaTopsTG.GetByIndex(Zle - 1).KVTeinheitennr) Then xList.Add(xKA.kaTopsTG.GetByIndex(Zle - 1).KVTprojektnr & xKA.kaTopsTG.GetByIndex(Zle - 1).KVTeinheitennr, xKA.kaTopsTG.GetByIndex(Zle - 1).KVTprojektnr & xKA.kaTopsTG.GetByIndex(Zle - 1).KVTeinheitennr)
                             If Zle = 1 Then
                                 If Not xTopTGnichtPar Then xrep4.TopTG = xKA.kaTopsTG.GetByIndex(Zle - 1)._TOPparifizierung Else xrep4.TopTG = xKA.kaTopsTG.GetByIndex(Zle - 1).KVTeinheitennr
                             Else
