@@ -478,7 +478,6 @@ Partial Public Class Listendruck
                                             xReportname = xCodePos.CTPtxt2
                                             Continue Do
                                         End If
-                                        lstMIVILOR.Add(String.Concat(VELLENIA.syKonstanten.gUserApplPath, "\temp\", myPDFreports.Replace("/", "").Replace("\", "").Replace("|", "_").Replace("*", "").Replace(":", "_").Replace("<", "").Replace(">", "").Replace(" ", "_"), ".pdf"))
                                         GFALL_eMail_erstellen()
 
                                     End If
@@ -617,7 +616,6 @@ Partial Public Class Listendruck
                                     xReportname = xCodePos.CTPtxt2
                                     Continue Do
                                 End If
-                                lstMIVILOR.Add(String.Concat(VELLENIA.syKonstanten.gUserApplPath, "\temp\", myPDFreports.Replace("/", "").Replace("\", "").Replace("|", "_").Replace("*", "").Replace(":", "_").Replace("<", "").Replace(">", "").Replace(" ", "_"), ".pdf"))
                                 GFALL_eMail_erstellen()
                             End If
                             If PDFcancel Then
