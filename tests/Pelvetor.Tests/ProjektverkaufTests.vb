@@ -85,6 +85,38 @@ Public Class ProjektverkaufTests
         Assert.Equal("0", Maske.Wert("SELECT MNGraum FROM MAENGEL WHERE MNGprojektnr = ?", PJ))
     End Sub
 
+    ''' <summary>
+    ''' Wiedervorlage aus einem Mangel (Mangelart mit Wiedervorlage), dessen Zuständigkeitsbereich leer ist:
+    ''' das Wiedervorlagefenster geht auf.
+    ''' </summary>
+    <Fact>
+    Public Sub Mangel_WiedervorlageOhneZuständigkeitsbereich()
+        Projekt_anlegen(PJ)
+        Maske.Ausführen("INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPsort, CTPtxt1, CTPtxt2, CTPtxt3) VALUES ('MÄNGELART', '99', 'A', 99, 'mit Wiedervorlage', '', 'J')")
+        Maske.Ausführen("INSERT INTO MAENGEL (MNGid, MNGprojektnr, MNGeinheitennr, MNGmangelart, MNGzustbereich, MNGbeschreibung) VALUES (?, ?, '', '99', '', 'Fenster undicht')", PJ, PJ)
+        GBO.A_BO.RefreshCodetabelle("MÄNGELART")
+        Dim dtl As New GUI.MAENGEL_DTLa
+        Dim wv As Boolean
+        Try
+            Dim m = Maske.Meldungen(Sub()
+                                        dtl.MAENGEL_DTLa_show("", New GUI.MAENGEL_Args(New GBO.MAENGEL().Read_MAENGEL(PJ)), PJ, "")
+                                        Using frm = Maske.Fenster(dtl)
+                                            Maske.Klicken(dtl, "cmdWVcreate")
+                                        End Using
+                                    End Sub, Function(f)
+                                                 If f.Text <> "   Wiedervorlage" Then Return False
+                                                 wv = True
+                                                 f.Close()
+                                                 Return True
+                                             End Function)
+            Maske.Keine(m)
+            Assert.True(wv)
+        Finally
+            Maske.Ausführen("DELETE FROM CODE_POS WHERE CTPcodename = 'MÄNGELART' AND CTPindex = '99'")
+            GBO.A_BO.RefreshCodetabelle("MÄNGELART")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub Bankgarantie_ZumKaufvertrag()
         Projekt_anlegen(PJ)
