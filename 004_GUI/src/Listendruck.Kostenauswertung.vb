@@ -365,7 +365,7 @@ Partial Public Class Listendruck
 		Dim inputModule As New Code_pos_LST_CTPcodename
 		Dim ctlName As String
 
-		ctlName = ActiveControl.Name
+		ctlName = context_Code.SourceControl.Name
 		Select Case ctlName
 			Case "txtListe"
 				sTable = lListbereich
@@ -394,7 +394,7 @@ Partial Public Class Listendruck
 
 		GBO.A_BO.RefreshCodetabelle(sTable)
 
-		ctlName = ActiveControl.Name
+		ctlName = context_Code.SourceControl.Name
 		Select Case ctlName
 			Case "txtListe"
 				lDl = GBO.A_BO.LadeDrucklisten(lListbereich)
