@@ -24,12 +24,13 @@ Public Class Mvertrag_VS_LST_MVVvertragsnr
     ''' instead of propagating.
     ''' </summary>
     Public Sub Mvertrag_VS_LST_MVVvertragsnr_show(ByVal nAnfang As Long)
-        lMVVvertragsnr = nAnfang
+        lMVVvertragsnr = 0
         On Error GoTo L0
         gSec = GetSecurity(VELLENIA.syKonstanten.gWinUser, "USRbermietverwaltung")
         ' Without access the method returns before the table is cleared, so previously shown rows
         ' remain.
         If gSec = "0" Then Exit Sub
+        lMVVvertragsnr = nAnfang
         dT.Clear()
         ' Clear keeps the columns, so the schema is built only on the first call and later reloads
         ' reuse it.
