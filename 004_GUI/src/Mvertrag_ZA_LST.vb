@@ -134,9 +134,9 @@ Public Class Mvertrag_ZA_LST
     Try
 
       ' A row with an amount but no date gets the current time as its date.
-      If syFunktionen.CheckDBNull(UltraGrid1.ActiveRow.Cells("Datum").Value, syKonstanten.enumObjectType.DateType) < #1/1/1901# And _
-        syFunktionen.CheckDBNull(UltraGrid1.ActiveRow.Cells("Betrag").Value, syKonstanten.enumObjectType.DoubleType) <> 0 Then
-        UltraGrid1.ActiveRow.Cells("Datum").Value = Now
+      If syFunktionen.CheckDBNull(e.Row.Cells("Datum").Value, syKonstanten.enumObjectType.DateType) < #1/1/1901# And _
+        syFunktionen.CheckDBNull(e.Row.Cells("Betrag").Value, syKonstanten.enumObjectType.DoubleType) <> 0 Then
+        e.Row.Cells("Datum").Value = Now
       End If
 
     Catch ex As Exception

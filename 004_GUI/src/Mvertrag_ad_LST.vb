@@ -72,29 +72,29 @@ Err_Insert_Click:
             Dim rMVA As New GBO.MVERTRAG_AD
 
 
-            If VELLENIA.syFunktionen.CheckDBNull(Ultragrid1.ActiveRow.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.Number) = 0 Then
-                If VELLENIA.syFunktionen.CheckDBNull(Ultragrid1.ActiveRow.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.Number) = 0 Then
+            If VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.Number) = 0 Then
+                If VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.Number) = 0 Then
                     e.Cancel = True
                 Else
                     rMVA.MVAvertragsnr = lMVAvertragsnr
-                    rMVA.MVAadnr = Ultragrid1.ActiveRow.Cells("ADNR").Value
+                    rMVA.MVAadnr = e.Row.Cells("ADNR").Value
                     rMVA.Insert_MVERTRAG_AD(rMVA)
                     ADNR_Add_Del(rMVA.MVAadnr, "ADD")
                 End If
-            ElseIf VELLENIA.syFunktionen.CheckDBNull(Ultragrid1.ActiveRow.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.Number) = 0 Then
+            ElseIf VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.Number) = 0 Then
                 rMVA.MVAvertragsnr = lMVAvertragsnr
-                rMVA.MVAadnr = VELLENIA.syFunktionen.CheckDBNull(Ultragrid1.ActiveRow.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.Number)
+                rMVA.MVAadnr = VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.Number)
                 rMVA.Delete_MVERTRAG_AD(rMVA)
                 ADNR_Add_Del(rMVA.MVAadnr, "DEL")
 
-            ElseIf VELLENIA.syFunktionen.CheckDBNull(Ultragrid1.ActiveRow.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.Number) <> _
-                VELLENIA.syFunktionen.CheckDBNull(Ultragrid1.ActiveRow.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.Number) Then
+            ElseIf VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.Number) <> _
+                VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.Number) Then
                 rMVA.MVAvertragsnr = lMVAvertragsnr
 
-                rMVA.MVAadnr = VELLENIA.syFunktionen.CheckDBNull(Ultragrid1.ActiveRow.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.Number)
+                rMVA.MVAadnr = VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.Number)
                 rMVA.Delete_MVERTRAG_AD(rMVA)
                 ADNR_Add_Del(rMVA.MVAadnr, "DEL")
-                rMVA.MVAadnr = Ultragrid1.ActiveRow.Cells("ADNR").Value
+                rMVA.MVAadnr = e.Row.Cells("ADNR").Value
                 rMVA.Insert_MVERTRAG_AD(rMVA)
                 ADNR_Add_Del(rMVA.MVAadnr, "ADD")
             End If
