@@ -395,9 +395,9 @@ Partial Public Class Mvertrag_LST_MVKvertragsnr
 				If txtBereich.SelectedItem.DataValue <> "0" Then UltraGrid1.DisplayLayout.Bands(0).ColumnFilters("Bereich").FilterConditions.Add(FilterComparisionOperator.Equals, txtBereich.SelectedItem.DataValue)
 			End If
 
-			UltraGrid1.EndUpdate()
 		Catch
 		End Try
+		UltraGrid1.EndUpdate()
 
     End Sub
 
