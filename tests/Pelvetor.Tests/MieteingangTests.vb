@@ -118,4 +118,21 @@ Public Class MieteingangTests
         Vorschreiben(New Date(2024, 5, 1), False)
         Assert.Equal(600D, CDec(Wert("SELECT MVVbruttoG FROM MVERTRAG_VS WHERE MVVvertragsnr = ? AND MVVmonat = ?", MV2, New Date(2024, 5, 1))))
     End Sub
+
+    <Fact>
+    Public Sub Zahlungseingang_NurDerMehrbetragGehtAufOffeneMonate()
+        ' 1200 auf die 935 des März: 935 bleiben im März, die 265 darüber gehen auf den offenen April
+        Dim cmd As New OleDbCommand("INSERT INTO MVERTRAG_VS (MVVvertragsnr, MVVmonat, MVVbruttoG) VALUES (?, ?, 935)", gCnn)
+        cmd.Parameters.AddWithValue("?", MV)
+        cmd.Parameters.AddWithValue("?", mMonat.AddMonths(1))
+        cmd.ExecuteNonQuery()
+        Assert.Equal({"Betrag aufteilen: Sollen der Mehrbetrag auf offene Positionen aufgeteilt werden?"}, Eingang(935, False, "1200"))
+        Dim l As New List(Of Decimal)
+        Using r = New OleDbCommand("SELECT MVVbezahlt FROM MVERTRAG_VS WHERE MVVvertragsnr = " & MV & " ORDER BY MVVmonat", gCnn).ExecuteReader()
+            While r.Read()
+                l.Add(CDec(r(0)))
+            End While
+        End Using
+        Assert.Equal({935D, 265D}, l)
+    End Sub
 End Class
