@@ -43,6 +43,12 @@ Partial Public Class PROJEKT_DTL
                 aText = aText & "- Standard-Zahlplan ist nicht angegeben" & vbNewLine
             End If
         End If
+        If txtPJland3.SelectedItem Is Nothing Then
+            If aText = "" Then txtPJland3.Focus()
+            aText = aText & "- Kostengliederung ungültig" & vbNewLine
+            MsgBox("Folgende Fehler sind aufgetreten:" & vbNewLine & vbNewLine & aText, MsgBoxStyle.OkOnly, "Liquidität berechnen")
+            Exit Sub
+        End If
 
         Dim xB As New GBO.Einheiten_Summen(txtPJprojektnr.Value, txtPJland3.SelectedItem.DataValue, txtPJprojektart.SelectedItem.DataValue, "2", "", "Brutto", True)
 
