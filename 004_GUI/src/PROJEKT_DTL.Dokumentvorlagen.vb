@@ -36,8 +36,11 @@ Partial Public Class PROJEKT_DTL
                         ' Cuts off the start-up path plus the 8 characters of "\Report\", so only
                         ' the name inside the report folder is stored. Example:
                         ' "C:\App\Report\logo.jpg" with start-up path "C:\App" gives "logo.jpg". A
-                        ' file outside that folder yields a wrong name, or an exception if its
-                        ' path is shorter than the cut.
+                        ' file outside that folder is not taken.
+                        If Not lFI.FullName.StartsWith(IO.Path.Combine(Application.StartupPath, "Report") & IO.Path.DirectorySeparatorChar, StringComparison.OrdinalIgnoreCase) Then
+                            MsgBox("Das Logo muss im Report-Verzeichnis liegen", , "Logo-Vorlage")
+                            Exit Sub
+                        End If
                         ec_file.Text = lFI.FullName.Substring(Application.StartupPath.Length + 8)
                     Else
                         If lFI.Extension.ToLower <> ".doc" And lFI.Extension.ToLower <> ".docx" _
