@@ -35,7 +35,9 @@ Partial Public Class Programmoptionen
         OpenFileDialog.ShowDialog()
         If OpenFileDialog.FileName <> "" Then
             fi = New System.IO.FileInfo(OpenFileDialog.FileName)
-            SY5x2.Text = fi.FullName.Substring(gDokPath.Length + 1)
+            If fi.FullName.StartsWith(gDokPath & IO.Path.DirectorySeparatorChar, StringComparison.OrdinalIgnoreCase) Then
+                SY5x2.Text = fi.FullName.Substring(gDokPath.Length + 1)
+            End If
         End If
     End Sub
 #End Region
