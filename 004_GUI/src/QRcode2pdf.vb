@@ -166,7 +166,7 @@ Public Class QRcode2pdf
                         PicBox.Size = PicBox.Image.Size
                     End Using
 
-                    If (70.0 / (pm - 0.2)) > 20 Then
+                    If (70.0 / (pm + 0.2)) > 20 Then
                         Dim qsize As Integer = 70.0 / (pm + 0.2)
                         QR.Size = New System.Drawing.Size(qsize, qsize)
                     Else
@@ -309,9 +309,10 @@ Public Class QRcode2pdf
                 Dim qrgen As New QRCoder.QRCodeGenerator()
                 Dim myQRdata = qrgen.CreateQrCode(nQRtext, QRCoder.QRCodeGenerator.ECCLevel.H)
                 Dim qrCode As New QRCoder.QRCode(myQRdata)
-                Dim qrCodeImage As System.Drawing.Bitmap = qrCode.GetGraphic(20)
-                qrCodeImage.SetResolution(300, 300)
-                qrCodeImage.Save(nImageFile, Imaging.ImageFormat.Png)
+                Using qrCodeImage As System.Drawing.Bitmap = qrCode.GetGraphic(20)
+                    qrCodeImage.SetResolution(300, 300)
+                    qrCodeImage.Save(nImageFile, Imaging.ImageFormat.Png)
+                End Using
                 xImage = PdfSharp.Drawing.XImage.FromFile(nImageFile)
 
                 X = QR.Location.X * pm
@@ -395,11 +396,12 @@ Public Class QRcode2pdf
 
 
             Dim qrCode As New QRCoder.QRCode(data)
-            Dim qrCodeImage As System.Drawing.Bitmap = qrCode.GetGraphic(20)
+            Using qrCodeImage As System.Drawing.Bitmap = qrCode.GetGraphic(20)
 
 
-            qrCodeImage.SetResolution(300, 300)
-            qrCodeImage.Save(nImageFile, Imaging.ImageFormat.Png)
+                qrCodeImage.SetResolution(300, 300)
+                qrCodeImage.Save(nImageFile, Imaging.ImageFormat.Png)
+            End Using
             qrImage = iTextSharp.text.Image.GetInstance(nImageFile)
             qrImage.ScaleToFit(nSize, nSize)
             ' Uses the first page's rotated width for every page; nX is measured from the right
