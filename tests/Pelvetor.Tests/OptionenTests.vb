@@ -136,4 +136,26 @@ Public Class OptionenTests
             If neu Then IO.Directory.Delete(report)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub SpalteBezahltNeuBerechnen_SummiertDieZahlungenJeGewerk()
+        ' ein Gewerk mit einer bezahlten Eingangsrechnung (119 brutto bei 19 %)
+        Maske.Ausführen("INSERT INTO GEWERKE (GEWprojektnr, GEWbaulos, GEWgewgruppe, GEWgewerknr) VALUES (995801, '1', '01', '001')")
+        Maske.Ausführen("INSERT INTO ER (ERwvnr, ERposnr, ERprojektnr, ERbaulos, ERgewgruppe, ERgewerknr, ERrechnungsart, ERrevCharge, ERzahlbetrag, ERustproz) VALUES (995801, 1, 995801, '1', '01', '001', 'TR', 'N', 119, 19)")
+        Dim po As New GUI.Programmoptionen
+        Try
+            Dim m = Maske.Meldungen(Sub()
+                                        po.Programmoptionen_show(Nothing, Nothing)
+                                        Using frm = Maske.Fenster(po)
+                                            CType(Maske.Feld(po, "TabControl"), Infragistics.Win.UltraWinTabControl.UltraTabControl).Tabs.Cast(Of Infragistics.Win.UltraWinTabControl.UltraTab).First(Function(t) t.Text = "Kosten-2").Selected = True
+                                            Maske.Klicken(po, "cmdERbezahltBerechnen")
+                                        End Using
+                                    End Sub)
+            Assert.Equal("Neueberechnung Spalte bezahlt: Neuberechnung der Spalte bezahlt" & vbCrLf & "für alle Projekt durchgeführt.", m.Last())
+            Assert.Equal({100D, 19D, 119D}, {"GEWza_netto", "GEWza_ust", "GEWza_brutto"}.Select(Function(c) CDec(Maske.Wert("SELECT " & c & " FROM GEWERKE WHERE GEWprojektnr = 995801"))))
+        Finally
+            Maske.Ausführen("DELETE FROM GEWERKE WHERE GEWprojektnr = 995801")
+            Maske.Ausführen("DELETE FROM ER WHERE ERwvnr = 995801")
+        End Try
+    End Sub
 End Class

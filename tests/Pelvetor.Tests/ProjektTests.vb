@@ -61,4 +61,23 @@ Public Class ProjektTests
         Assert.Equal("ok", gCmdRC)
         Assert.Equal("Plandaten geändert", New GBO.PROJEKT().Read_PROJEKT(PJ).PJname)
     End Sub
+
+    <Fact>
+    Public Sub Speichern_AnteilNurBeimZweitenPlandatum_WirdAbgewiesen()
+        Dim frm As New Form With {.Size = New Drawing.Size(1000, 750)}
+        Dim dtl As New GUI.PROJEKT_DTL
+        Dim m = Maske.Meldungen(Sub()
+                                    dtl.PROJEKT_DTL_show("", New GUI.PROJEKT_Args(New GBO.PROJEKT().Read_PROJEKT(PJ)), False)
+                                    frm.Controls.Add(dtl)
+                                    frm.Show()
+                                    ' Plandatum 1 ohne Anteil, Plandatum 2 mit 50 %: zusammen nicht 100
+                                    Maske.Tippen(dtl, "txtPJuegabe", New Date(2026, 3, 1))
+                                    Maske.Tippen(dtl, "txtPJuegabe2", New Date(2027, 3, 1))
+                                    Maske.Tippen(dtl, "txtPJuegabeP2", 50D)
+                                    Maske.Klicken(dtl, "cmdOK")
+                                End Sub)
+        frm.Dispose()
+        Assert.Contains(m, Function(x) x.Contains("- Die Summe der Übergabe-Anteile muss 100 sein"))
+        Assert.Equal(0D, New GBO.PROJEKT().Read_PROJEKT(PJ).PJuegabeP2)
+    End Sub
 End Class
