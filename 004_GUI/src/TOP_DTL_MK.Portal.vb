@@ -188,7 +188,7 @@ Partial Public Class TOP_DTL_MK
         If e.Tab.Key = "Portal" Then
             ' Defaults are filled only when the field is empty, so user edits are kept.
             If txtWWtext2a.Text = "" Then txtWWtext2a.Text = txtTOPobjekt.Text
-            If txtWWtext1a.Text = "" Then
+            If txtWWtext1a.Text = "" AndAlso txtTOPeinheitenart.SelectedItem IsNot Nothing Then
                 If txtTOPeinheitenart.SelectedItem.DataValue = "W" Then
                     If txtTOPzimmer.Value > 0 Then
                         ' Whole room counts print without decimals: 3 gives "3-Zimmer" and 2.5
@@ -205,7 +205,7 @@ Partial Public Class TOP_DTL_MK
                     If txtTOPgarten.Value > 0 Then
                         sString &= (" Gartenwohnung")
                     Else
-                        If txtTOPgeschoss.SelectedItem.DisplayText = "DG" Then
+                        If txtTOPgeschoss.SelectedItem IsNot Nothing AndAlso txtTOPgeschoss.SelectedItem.DisplayText = "DG" Then
                             sString &= (" Dachgeschosswohnung")
                         Else
                             If txtTOPterasse.Value > 0 Then
