@@ -100,7 +100,7 @@ Partial Public Class TOP_DTL
         If e.Tab.Key = "Portal" Then
             ' The title is built only while it is empty, so later user edits are never
             ' overwritten.
-            If txtWWtext1a.Text = "" Then   ' => beim ersten Aufrufen Benennung Portale befüllen
+            If txtWWtext1a.Text = "" AndAlso txtTOPeinheitenart.SelectedItem IsNot Nothing Then   ' => beim ersten Aufrufen Benennung Portale befüllen
                 Dim xBez As String
                 If txtTOPeinheitenart.SelectedItem.DataValue = "W" Then
                     If txtTOPzimmer.Value > 0 Then

@@ -76,7 +76,7 @@ Partial Public Class TOP_DTL_MV
             ' Defaults are filled only into empty fields, so text the user already entered is
             ' kept.
             If txtWWtext2a.Text = "" Then txtWWtext2a.Text = txtTOPobjekt.Text
-            If txtWWtext1a.Text = "" Then
+            If txtWWtext1a.Text = "" AndAlso txtTOPeinheitenart.SelectedItem IsNot Nothing Then
                 Dim werbe1 As String = ""
 
                 If txtTOPeinheitenart.SelectedItem.DataValue = "W" Then
