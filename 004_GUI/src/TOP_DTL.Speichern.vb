@@ -471,11 +471,13 @@ errHandler:
 
         End If
 
-        ' The parking-space fields are only made visible here. This handler never hides them
-        ' again.
+        ' The parking-space fields show only for parking unit types.
         If LadeCodebezeichnung_5("EINHEITENART", txtTOPeinheitenart.SelectedItem.DataValue) = "P" Then
             Me.lblTOPtgsuv.Visible = True
             Me.txtTOPtgsuv.Visible = True
+        Else
+            Me.lblTOPtgsuv.Visible = False
+            Me.txtTOPtgsuv.Visible = False
         End If
     End Sub
 
