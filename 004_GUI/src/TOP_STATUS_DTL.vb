@@ -413,7 +413,7 @@ Public Class TOP_STATUS_DTL
             xTSTrec.TSTadnr = txtTSTadnr.Value
             xTSTrec.TSTvkstatus = txtTSTvkstatus.SelectedItem.DataValue
 
-            xTSTrec.TSTvkstatusEH = txtTSTvkstatusEH.SelectedItem.DataValue
+            If txtTSTvkstatusEH.SelectedItem IsNot Nothing Then xTSTrec.TSTvkstatusEH = txtTSTvkstatusEH.SelectedItem.DataValue
             xTSTrec.TSTbemerkung = txtTSTbemerkung.Value
             xTSTrec.TSTerstdat = txtTSTerstdat.Value
             xTSTrec.TSTresdat = txtTSTresdat.Value
@@ -631,17 +631,27 @@ Public Class TOP_STATUS_DTL
     End Sub
 
     ''' <summary>
-    ''' Uses the stored record's key (mRec), not the edited fields. The case is inserted before the
-    ''' dialog opens and deleted again if the dialog is cancelled.
+    ''' Uses the stored record's key (mRec), not the edited fields; a new record, having none yet,
+    ''' uses its entered fields. The case is inserted before the dialog opens and deleted again if
+    ''' the dialog is cancelled.
     ''' </summary>
     Private Sub cmdINFINA_Click(sender As Object, e As EventArgs) Handles cmdINFINA.Click
 
+        Dim xKey As GBO.TOP_STATUS = mRec
+        If xKey Is Nothing Then
+            xKey = New GBO.TOP_STATUS
+            xKey.TSTprojektnr = txtTSTprojektnr.Value
+            xKey.TSTeinheitennr = txtTSTeinheitennr.Value
+            xKey.TSTadnr = txtTSTadnr.Value
+        End If
         Dim TopADrec As New GBO.ADRESSE
-        TopADrec = TopADrec.Read_ADRESSE(mRec.TSTadnr, False)
+        TopADrec = TopADrec.Read_ADRESSE(xKey.TSTadnr, False)
+        ' Without a readable address no case is created.
+        If TopADrec Is Nothing Then Exit Sub
         Dim GFrec As New GBO.GFALL
         GFrec.GFgfnummer = GBO.A_BO.GetNewRecordID("GF")
-        GFrec.GFprojektnr = mRec.TSTprojektnr
-        GFrec.GFeinheitennr = mRec.TSTeinheitennr
+        GFrec.GFprojektnr = xKey.TSTprojektnr
+        GFrec.GFeinheitennr = xKey.TSTeinheitennr
         GFrec.GFbezeichnung = "Lead-Meldung INFINA "
         GFrec.GFAart = "N"
         GFrec.GFgfvorlagenr = -6
@@ -915,7 +925,9 @@ Public Class TOP_STATUS_DTL
 
         ' Uses the same "reserviert" text rule as the save check. Bindung is offered only for
         ' projects with PJland "IT". Elsewhere it is hidden and reset to "0", and leaving a
-        ' reserved status also clears the reservation date so none is saved.
+        ' reserved status also clears the reservation date so none is saved. Without a selection,
+        ' for example after the list is reloaded, nothing changes.
+        If txtTSTvkstatus.SelectedItem Is Nothing Then Exit Sub
         If txtTSTvkstatus.SelectedItem.DisplayText.Contains("reserviert") = True Then
             lblTSTresdat.Visible = True
             txtTSTresdat.Visible = True
@@ -973,6 +985,7 @@ Public Class TOP_STATUS_DTL
 
         winFRM.Text = "   Codetabelle verwalten - " + selCTP
         winFRM.ShowDialog()
+        winFRM.Dispose()
         GBO.A_BO.RefreshCodetabelle(selCTP)
         Select Case Me.ActiveControl.Name
             Case "txtTSTvkstatusEH"
