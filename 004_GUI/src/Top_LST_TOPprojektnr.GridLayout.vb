@@ -13,7 +13,11 @@ Partial Public Class Top_LST_TOPprojektnr
             ' scrollbars or empty grid space have no row ancestor and return Nothing.
             Dim selectedRow As Object = UltraGrid1.DisplayLayout.UIElement.ElementFromPoint(e.Location).GetAncestor(GetType(Infragistics.Win.UltraWinGrid.RowUIElement))
             If selectedRow Is Nothing Then Return
-            If Not bw.IsBusy Then bw.CancelAsync()
+            ' A still running worker is cancelled and replaced, so this click starts its own run.
+            If bw.IsBusy Then
+                bw.CancelAsync()
+                bw = New BackgroundWorker With {.WorkerSupportsCancellation = True}
+            End If
             bw.RunWorkerAsync(selectedRow)
 
         Catch ex As Exception
