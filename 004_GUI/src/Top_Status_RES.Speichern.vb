@@ -100,6 +100,7 @@ Partial Public Class TOP_STATUS_RES
             End If
 
             colTops.Clear()
+            retTops.Clear()
             ' Grid rows are indexed from 0 and the bound is mTOPListe.Count_TOPS. The grid must
             ' hold at least that many rows. For example, Count_TOPS = 5 reads rows 0 to 4.
             For iPos = 1 To mTOPListe.Count_TOPS
