@@ -75,7 +75,7 @@ Partial Public Class Top_LST_TOPprojektnr
                     If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                         If OpenFileDialog1.FileName = Nothing Then Exit Sub
                         ' A name without an .xls or .xlsx ending gets ".xls" appended.
-                        If Not OpenFileDialog1.FileName.EndsWith(".xls") And Not OpenFileDialog1.FileName.EndsWith(".xlsx") Then OpenFileDialog1.FileName = Trim(OpenFileDialog1.FileName) & ".xls"
+                        If Not OpenFileDialog1.FileName.EndsWith(".xls", StringComparison.OrdinalIgnoreCase) And Not OpenFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) Then OpenFileDialog1.FileName = Trim(OpenFileDialog1.FileName) & ".xls"
                         Dim xDatei As String = Export_Excelliste()
                         ' An empty return means the chosen template is not set up for export.
                         If xDatei = "" Then
