@@ -345,8 +345,7 @@ Partial Public Class Top_LST_TOPprojektnr
                 wbfBezeichnung = ""
                 ' Only areas above zero are listed.
                 If nTOP.TOPwohnflaeche > 0 Then wbfBezeichnung = nTOP.TOPwohnflaeche & "m² Verkaufsfläche"
-                If Len(wbfBezeichnung) > 0 Then wbfBezeichnung = wbfBezeichnung & ", "
-                If nTOP.TOPnutzflaeche > 0 Then wbfBezeichnung = wbfBezeichnung & nTOP.TOPnutzflaeche & "m² Nutzfläche"
+                If nTOP.TOPnutzflaeche > 0 Then wbfBezeichnung = wbfBezeichnung & ", " & nTOP.TOPnutzflaeche & "m² Nutzfläche"
                 If nTOP.TOPterasse > 0 Then wbfBezeichnung = wbfBezeichnung & ", " & nTOP.TOPterasse & "m² Terrasse"
                 If nTOP.TOPterrbox > 0 Then wbfBezeichnung = wbfBezeichnung & ", " & nTOP.TOPterrbox & "m² Terrassenbox"
                 If nTOP.TOPbalkon > 0 Then wbfBezeichnung = wbfBezeichnung & ", " & nTOP.TOPbalkon & "m² Balkon"
@@ -354,6 +353,7 @@ Partial Public Class Top_LST_TOPprojektnr
                 If nTOP.TOPgarten > 0 Then wbfBezeichnung = wbfBezeichnung & ", " & nTOP.TOPgarten & "m² Garten"
                 If nTOP.TOPkellerabteil > 0 Then wbfBezeichnung = wbfBezeichnung & ", " & nTOP.TOPkellerabteil & "m² Kellerabteil"
                 If nTOP.TOPsonstige > 0 Then wbfBezeichnung = wbfBezeichnung & ", " & nTOP.TOPsonstige & "m² " & LadeCodebezeichnung("SONSTFLAECHE", nTOP.TOPsonstflaeche, "A")
+                If wbfBezeichnung.StartsWith(", ") Then wbfBezeichnung = wbfBezeichnung.Substring(2)
 
                 Excel_Textmarke("TopFlächen", wbfBezeichnung, True)
                 Excel_Textmarke("TopFlächenCa", "ca. " & wbfBezeichnung, True)
@@ -569,8 +569,7 @@ Partial Public Class Top_LST_TOPprojektnr
                 wbfBezeichnung = ""
 
                 If nTOP.TOPwohnflaeche > 0 Then wbfBezeichnung = nTOP.TOPwohnflaeche & "m² Verkaufsfläche"
-                If Len(wbfBezeichnung) > 0 Then wbfBezeichnung = wbfBezeichnung & ", "
-                If nTOP.TOPnutzflaeche > 0 Then wbfBezeichnung = wbfBezeichnung & nTOP.TOPnutzflaeche & "m² Nutzfläche"
+                If nTOP.TOPnutzflaeche > 0 Then wbfBezeichnung = wbfBezeichnung & ", " & nTOP.TOPnutzflaeche & "m² Nutzfläche"
                 If nTOP.TOPterasse > 0 Then wbfBezeichnung = wbfBezeichnung & ", " & nTOP.TOPterasse & "m² Terrasse"
                 If nTOP.TOPterrbox > 0 Then wbfBezeichnung = wbfBezeichnung & ", " & nTOP.TOPterrbox & "m² Terrassenbox"
                 If nTOP.TOPbalkon > 0 Then wbfBezeichnung = wbfBezeichnung & ", " & nTOP.TOPbalkon & "m² Balkon"
@@ -578,6 +577,7 @@ Partial Public Class Top_LST_TOPprojektnr
                 If nTOP.TOPgarten > 0 Then wbfBezeichnung = wbfBezeichnung & ", " & nTOP.TOPgarten & "m² Garten"
                 If nTOP.TOPkellerabteil > 0 Then wbfBezeichnung = wbfBezeichnung & ", " & nTOP.TOPkellerabteil & "m² Kellerabteil"
                 If nTOP.TOPsonstige > 0 Then wbfBezeichnung = wbfBezeichnung & ", " & nTOP.TOPsonstige & "m² " & LadeCodebezeichnung("SONSTFLAECHE", nTOP.TOPsonstflaeche, "A")
+                If wbfBezeichnung.StartsWith(", ") Then wbfBezeichnung = wbfBezeichnung.Substring(2)
                 Word_Textmarke("TopFlächen", wbfBezeichnung)
 
                 Word_Textmarke("TopBrutto", Format(nTOP.TOPvkpreisbrutto, "##,###,##0.00"))
