@@ -174,6 +174,7 @@ Partial Public Class TOP_DTL_MK
         winC.Width = 384
         winC.Text = "   Codetabelle verwalten - " & tabC
         winC.ShowDialog()
+        winC.Dispose()
 
         ' The cached table is refreshed first so that the reload picks up codes edited in the
         ' dialog.
