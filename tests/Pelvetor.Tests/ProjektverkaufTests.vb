@@ -23,7 +23,7 @@ Public Class ProjektverkaufTests
         Maske.Ausführen("DELETE FROM MIVILOR WHERE STstoreid IN (SELECT DTOstoreid FROM DOK_TOP WHERE DTOprojektnr = " & PJ & ")")
         For Each t As String() In {New String() {"PROJEKT", "PJprojektnr"}, New String() {"TOPS", "TOPprojektnr"}, New String() {"MAENGEL", "MNGprojektnr"},
                                    New String() {"KVERTRAG", "KVKprojektnr"}, New String() {"DOKVL", "DVLprojektnr"}, New String() {"AR", "ARKprojektnr"},
-                                   New String() {"DOK_TOP", "DTOprojektnr"}}
+                                   New String() {"DOK_TOP", "DTOprojektnr"}, New String() {"WWW", "WWprojektnr"}}
             Maske.Ausführen("DELETE FROM " & t(0) & " WHERE " & t(1) & " = " & PJ)
         Next
     End Sub
@@ -67,6 +67,25 @@ Public Class ProjektverkaufTests
         Assert.Equal("0", Maske.Wert("SELECT TOPausführung FROM TOPS WHERE TOPprojektnr = ? AND TOPeinheitennr = 'T1'", PJ))
         ' ohne Verkaufsstatus "" (frei), nicht NULL: der Kaufvertragsassistent wählt TOPehstatus <> '4'
         Assert.Equal("", Maske.Wert("SELECT TOPehstatus FROM TOPS WHERE TOPprojektnr = ? AND TOPeinheitennr = 'T1'", PJ))
+    End Sub
+
+    <Fact>
+    Public Sub Einheit_MitPortaltextOhneHaus_WirdGespeichert()
+        ' ein Portalsatz ohne Haus (WWhaus leer), wie ihn die Mietansicht ohne Hausauswahl anlegt
+        Projekt_anlegen(PJ)
+        Maske.Ausführen("INSERT INTO TOPS (TOPprojektnr, TOPeinheitennr, TOPeinheitenart, TOPgeschoss, TOPausführung, TOPaeda) VALUES (?, 'T1', 'W', '0', '0', ?)", PJ, Today)
+        Maske.Ausführen("INSERT INTO WWW (WWart, WWprojektnr, WWeinheitennr, WWtext1) VALUES ('T', ?, 'T1', 'Wohnung (Top T1)')", PJ)
+        Dim dtl As New GUI.TOP_DTL
+        gCmdRC = ""
+        Dim m = Maske.Meldungen(Sub()
+                                    dtl.TOP_DTL_show("", New GUI.TOP_Args(New GBO.TOPS().Read_TOPS(PJ, "T1", "1")), PJ, False)
+                                    Using frm = Maske.Fenster(dtl)
+                                        Maske.Tippen(dtl, "txtTOPzimmer", 3D)
+                                        Maske.Klicken(dtl, "cmdOK")
+                                    End Using
+                                End Sub)
+        Maske.Keine(m)
+        Assert.Equal("ok", gCmdRC)
     End Sub
 
     <Fact>
