@@ -196,12 +196,12 @@ Partial Public Class ADRESSE_DTL
 		Try
 			' An empty original Art marks a row the user just added. Existing rows only get the
 			' Art check here, and their Info is saved in AfterRowUpdate.
-			If CheckDBNull(Kontaktinfos.ActiveRow.Cells("Art").OriginalValue, enumObjectType.StrType) = "" Then
-				If CheckDBNull(Kontaktinfos.ActiveRow.Cells("Art").Value, enumObjectType.StrType) = "" Then
+			If CheckDBNull(e.Row.Cells("Art").OriginalValue, enumObjectType.StrType) = "" Then
+				If CheckDBNull(e.Row.Cells("Art").Value, enumObjectType.StrType) = "" Then
 					e.Cancel = True
 					Exit Sub
 				End If
-				If CheckDBNull(Kontaktinfos.ActiveRow.Cells("Info").Value, enumObjectType.StrType) = "" Then
+				If CheckDBNull(e.Row.Cells("Info").Value, enumObjectType.StrType) = "" Then
 					e.Cancel = True
 					Exit Sub
 				End If
@@ -209,28 +209,28 @@ Partial Public Class ADRESSE_DTL
 				' Each Art may occur once per address. A new row whose Art is already stored is
 				' rejected before anything is inserted.
 				Dim wAD_CI As New AD_CI
-				wAD_CI = wAD_CI.Read_AD_CI(txtADadnr.Value, CStr(Kontaktinfos.ActiveRow.Cells("Art").Value))
+				wAD_CI = wAD_CI.Read_AD_CI(txtADadnr.Value, CStr(e.Row.Cells("Art").Value))
 				If Not wAD_CI Is Nothing Then
 					MsgBox("Kontaktart wird bereits verwendet", MsgBoxStyle.OkOnly, "Kontaktinformationen")
 					e.Cancel = True
 					Exit Sub
 				End If
 
-				If CheckDBNull(Kontaktinfos.ActiveRow.Cells("Info").Value, enumObjectType.StrType) = "" Then
+				If CheckDBNull(e.Row.Cells("Info").Value, enumObjectType.StrType) = "" Then
 					e.Cancel = True
 					Exit Sub
 				Else
 					wAD_CI = New AD_CI
 					wAD_CI.ACIadnr = txtADadnr.Value
-					wAD_CI.ACIart = CStr(Kontaktinfos.ActiveRow.Cells("Art").Value)
+					wAD_CI.ACIart = CStr(e.Row.Cells("Art").Value)
 					' Contact info is always stored in lower case, both on insert and on update.
-					wAD_CI.ACIkontakt = Kontaktinfos.ActiveRow.Cells("Info").Text.ToLower
+					wAD_CI.ACIkontakt = e.Row.Cells("Info").Text.ToLower
 					wAD_CI.Insert_AD_CI(wAD_CI)
 				End If
 			Else
 				' The Art of an existing row is its key and cannot be edited. To change it, clear
 				' Info, which deletes the entry, and add a new row.
-				If Kontaktinfos.ActiveRow.Cells("Art").Value <> Kontaktinfos.ActiveRow.Cells("Art").OriginalValue Then
+				If e.Row.Cells("Art").Value <> e.Row.Cells("Art").OriginalValue Then
 					MsgBox("Kontaktart kann nicht geändert werden.", MsgBoxStyle.OkOnly, "Kontaktinformationen")
 					e.Cancel = True
 					Exit Sub
@@ -247,15 +247,15 @@ Partial Public Class ADRESSE_DTL
 
 			' Clearing Info on an existing row deletes the stored entry instead of saving an empty
 			' value.
-			If CheckDBNull(Kontaktinfos.ActiveRow.Cells("Info").Value, enumObjectType.StrType) = "" Then
+			If CheckDBNull(e.Row.Cells("Info").Value, enumObjectType.StrType) = "" Then
 				wAD_CI.ACIadnr = txtADadnr.Value
-				wAD_CI.ACIart = CStr(Kontaktinfos.ActiveRow.Cells("Art").Value)
+				wAD_CI.ACIart = CStr(e.Row.Cells("Art").Value)
 				wAD_CI.Delete_AD_CI(wAD_CI)
-				dt.Rows.RemoveAt(Kontaktinfos.ActiveRow.ListIndex)
+				dt.Rows.RemoveAt(e.Row.ListIndex)
 			Else
 				wAD_CI.ACIadnr = txtADadnr.Value
-				wAD_CI.ACIart = CStr(Kontaktinfos.ActiveRow.Cells("Art").Value)
-				wAD_CI.ACIkontakt = Kontaktinfos.ActiveRow.Cells("Info").Text.ToLower
+				wAD_CI.ACIart = CStr(e.Row.Cells("Art").Value)
+				wAD_CI.ACIkontakt = e.Row.Cells("Info").Text.ToLower
 				wAD_CI.Update_AD_CI(wAD_CI)
 			End If
 			' The grid is reloaded after every save or delete, so it always shows what is stored.

@@ -51,18 +51,18 @@ Partial Public Class ADRESSE_DTL
 
         ' An empty original name marks a new row. It is only saved when both a value and a field
         ' name are set.
-        If CheckDBNull(ZusatzFelder.ActiveRow.Cells("Feldname").OriginalValue, enumObjectType.StrType) = "" Then
-            If CheckDBNull(ZusatzFelder.ActiveRow.Cells("Feldwert").Value, enumObjectType.StrType) = "" Then
+        If CheckDBNull(e.Row.Cells("Feldname").OriginalValue, enumObjectType.StrType) = "" Then
+            If CheckDBNull(e.Row.Cells("Feldwert").Value, enumObjectType.StrType) = "" Then
                 e.Cancel = True
             Else
-                If CheckDBNull(ZusatzFelder.ActiveRow.Cells("Feldname").Value, enumObjectType.StrType) = "" Then
+                If CheckDBNull(e.Row.Cells("Feldname").Value, enumObjectType.StrType) = "" Then
                     e.Cancel = True
                 End If
             End If
         Else
             ' The field name is part of the stored key (ADFadnr, ADFnr, ADFpos) used in
             ' AfterRowUpdate, so it cannot change on a stored row.
-            If ZusatzFelder.ActiveRow.Cells("Feldname").Value <> ZusatzFelder.ActiveRow.Cells("Feldname").OriginalValue Then
+            If e.Row.Cells("Feldname").Value <> e.Row.Cells("Feldname").OriginalValue Then
                 MsgBox("Feldname kann nicht geändert werden.", vbOKOnly, "Adresse - Zusatzfelder")
                 e.Cancel = True
             End If
@@ -73,53 +73,53 @@ Partial Public Class ADRESSE_DTL
         Dim xAD_FLD As New AD_FLD
         Dim xFLDREF As New FLDREF
 
-        xFLDREF = xFLDREF.Read_FLDREF(ZusatzFelder.ActiveRow.Cells("Feldname").Value)
+        xFLDREF = xFLDREF.Read_FLDREF(e.Row.Cells("Feldname").Value)
         If xFLDREF Is Nothing Then xFLDREF = New FLDREF
 
         ' An empty value deletes the stored entry and removes the row from dtF at the grid row's
         ' list position, so dtF must keep the grid's list order.
-        If CheckDBNull(ZusatzFelder.ActiveRow.Cells("Feldwert").Value, enumObjectType.StrType) = "" Then
+        If CheckDBNull(e.Row.Cells("Feldwert").Value, enumObjectType.StrType) = "" Then
             xAD_FLD.ADFadnr = txtADadnr.Value
-            xAD_FLD.ADFnr = ZusatzFelder.ActiveRow.Cells("Feldname").Value
-            xAD_FLD.ADFpos = ZusatzFelder.ActiveRow.Cells("Feldpos").Value
+            xAD_FLD.ADFnr = e.Row.Cells("Feldname").Value
+            xAD_FLD.ADFpos = e.Row.Cells("Feldpos").Value
             Call xAD_FLD.Delete_AD_FLD(xAD_FLD)
-            dtF.Rows.RemoveAt(ZusatzFelder.ActiveRow.ListIndex)
-        ElseIf CheckDBNull(ZusatzFelder.ActiveRow.Cells("Feldpos").Value, enumObjectType.LngType) = 0 Then
+            dtF.Rows.RemoveAt(e.Row.ListIndex)
+        ElseIf CheckDBNull(e.Row.Cells("Feldpos").Value, enumObjectType.LngType) = 0 Then
             xAD_FLD.ADFadnr = txtADadnr.Value
-            xAD_FLD.ADFnr = ZusatzFelder.ActiveRow.Cells("Feldname").Value
+            xAD_FLD.ADFnr = e.Row.Cells("Feldname").Value
             xAD_FLD.ADFpos = A_BO.ADF_GetPosnr(xAD_FLD.ADFadnr, xAD_FLD.ADFnr)
             Select Case xFLDREF.FLDtyp
                 Case "D"
                     ' Dates are stored as yyyyMMdd, taken from a dd.MM.yyyy display text:
                     ' characters 6-9 give the year, 3-4 the month and 0-1 the day. A text shorter
                     ' than 10 characters throws here.
-                    xAD_FLD.ADFwert = ZusatzFelder.ActiveRow.Cells("Feldwert").Text.Substring(6, 4) & ZusatzFelder.ActiveRow.Cells("Feldwert").Text.Substring(3, 2) & ZusatzFelder.ActiveRow.Cells("Feldwert").Text.Substring(0, 2)
+                    xAD_FLD.ADFwert = e.Row.Cells("Feldwert").Text.Substring(6, 4) & e.Row.Cells("Feldwert").Text.Substring(3, 2) & e.Row.Cells("Feldwert").Text.Substring(0, 2)
                 Case "N"
                     ' Numbers are stored zero-padded to 10 integer digits and 2 decimals, e.g.
                     ' 42.5 becomes 0000000042.50. For non-negative values the text order then
                     ' matches the numeric order. The decimal separator follows the current
                     ' culture.
-                    xAD_FLD.ADFwert = Format(ToDouble(ZusatzFelder.ActiveRow.Cells("Feldwert").Text), "0000000000.00")
+                    xAD_FLD.ADFwert = Format(ToDouble(e.Row.Cells("Feldwert").Text), "0000000000.00")
                 Case "C"
                     ' A code list field stores the cell Value, not the displayed Text.
-                    xAD_FLD.ADFwert = ZusatzFelder.ActiveRow.Cells("Feldwert").Value
+                    xAD_FLD.ADFwert = e.Row.Cells("Feldwert").Value
                 Case Else
-                    xAD_FLD.ADFwert = ZusatzFelder.ActiveRow.Cells("Feldwert").Text
+                    xAD_FLD.ADFwert = e.Row.Cells("Feldwert").Text
             End Select
             Call xAD_FLD.Insert_AD_FLD(xAD_FLD)
         Else ' Update
             xAD_FLD.ADFadnr = txtADadnr.Value
-            xAD_FLD.ADFnr = ZusatzFelder.ActiveRow.Cells("Feldname").Value
-            xAD_FLD.ADFpos = ZusatzFelder.ActiveRow.Cells("Feldpos").Value
+            xAD_FLD.ADFnr = e.Row.Cells("Feldname").Value
+            xAD_FLD.ADFpos = e.Row.Cells("Feldpos").Value
             Select Case xFLDREF.FLDtyp
                 Case "D"
-                    xAD_FLD.ADFwert = ZusatzFelder.ActiveRow.Cells("Feldwert").Text.Substring(6, 4) & ZusatzFelder.ActiveRow.Cells("Feldwert").Text.Substring(3, 2) & ZusatzFelder.ActiveRow.Cells("Feldwert").Text.Substring(0, 2)
+                    xAD_FLD.ADFwert = e.Row.Cells("Feldwert").Text.Substring(6, 4) & e.Row.Cells("Feldwert").Text.Substring(3, 2) & e.Row.Cells("Feldwert").Text.Substring(0, 2)
                 Case "N"
-                    xAD_FLD.ADFwert = Format(ToDouble(ZusatzFelder.ActiveRow.Cells("Feldwert").Text), "0000000000.00")
+                    xAD_FLD.ADFwert = Format(ToDouble(e.Row.Cells("Feldwert").Text), "0000000000.00")
                 Case "C"
-                    xAD_FLD.ADFwert = ZusatzFelder.ActiveRow.Cells("Feldwert").Value
+                    xAD_FLD.ADFwert = e.Row.Cells("Feldwert").Value
                 Case Else
-                    xAD_FLD.ADFwert = ZusatzFelder.ActiveRow.Cells("Feldwert").Text
+                    xAD_FLD.ADFwert = e.Row.Cells("Feldwert").Text
             End Select
             Call xAD_FLD.Update_AD_FLD(xAD_FLD)
         End If

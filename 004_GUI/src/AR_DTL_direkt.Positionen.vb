@@ -190,25 +190,25 @@ Partial Public Class AR_DTL_direkt
         ' A Pos of 0 or DBNull marks a row that is not yet stored. It gets the next position
         ' number and is inserted, and the number is written back so the next edit of this row
         ' takes the update branch.
-        If VELLENIA.syFunktionen.CheckDBNull(Positionen.ActiveRow.Cells("Pos").Value, VELLENIA.syKonstanten.enumObjectType.otLong) = 0 Then
+        If VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("Pos").Value, VELLENIA.syKonstanten.enumObjectType.otLong) = 0 Then
             Dim mRP As New GBO.AR_TXT
             mRP.ARTarechnungsnr = txtARKarechnungsnr.Value
             mRP.ARTarechnungspos = GBO.A_BO.ART_GetPosnr(mRP.ARTarechnungsnr)
-            mRP.ARTtext = Positionen.ActiveRow.Cells("Text").Text
-            mRP.ARTbetrag = VELLENIA.syFunktionen.CheckDBNull(Positionen.ActiveRow.Cells("Betrag").Value, VELLENIA.syKonstanten.enumObjectType.otCurrency)
+            mRP.ARTtext = e.Row.Cells("Text").Text
+            mRP.ARTbetrag = VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("Betrag").Value, VELLENIA.syKonstanten.enumObjectType.otCurrency)
             mRP.ARTmwst = VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("MwSt").Value, VELLENIA.syKonstanten.enumObjectType.otString)
             mRP.Insert_AR_TXT(mRP)
-            Positionen.ActiveRow.Cells("Pos").Value = mRP.ARTarechnungspos
+            e.Row.Cells("Pos").Value = mRP.ARTarechnungspos
         Else
             Dim mRP As New GBO.AR_TXT
             mRP.ARTarechnungsnr = txtARKarechnungsnr.Value
-            mRP.ARTarechnungspos = Positionen.ActiveRow.Cells("Pos").Value
-            mRP.ARTtext = Positionen.ActiveRow.Cells("Text").Text
-            mRP.ARTbetrag = VELLENIA.syFunktionen.CheckDBNull(Positionen.ActiveRow.Cells("Betrag").Value, VELLENIA.syKonstanten.enumObjectType.otCurrency)
+            mRP.ARTarechnungspos = e.Row.Cells("Pos").Value
+            mRP.ARTtext = e.Row.Cells("Text").Text
+            mRP.ARTbetrag = VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("Betrag").Value, VELLENIA.syKonstanten.enumObjectType.otCurrency)
             mRP.ARTmwst = VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("MwSt").Value, VELLENIA.syKonstanten.enumObjectType.otString)
             mRP.Update_AR_TXT(mRP)
         End If
-        Positionen.ActiveRow.PerformAutoSize()
+        e.Row.PerformAutoSize()
     End Sub
 
     Private Sub Pos_Row_Delete_Click(sender As Object, e As EventArgs) Handles Pos_Row_Delete.Click

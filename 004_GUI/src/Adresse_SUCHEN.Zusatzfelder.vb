@@ -332,8 +332,8 @@ Partial Public Class Adresse_SUCHEN
     Private Sub ZusatzFelder_AfterRowUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.RowEventArgs) Handles ZusatzFelder.AfterRowUpdate
         ' A criterion row left with both bounds empty is removed after it is committed, so empty
         ' rows never stay in dtF.
-        If CheckDBNull(Me.ZusatzFelder.ActiveRow.Cells("FeldwertVon").Value, enumObjectType.Text) = "" And CheckDBNull(Me.ZusatzFelder.ActiveRow.Cells("FeldwertBis").Value, enumObjectType.Text) = "" Then
-            dtF.Rows.RemoveAt(Me.ZusatzFelder.ActiveRow.ListIndex)
+        If CheckDBNull(e.Row.Cells("FeldwertVon").Value, enumObjectType.Text) = "" And CheckDBNull(e.Row.Cells("FeldwertBis").Value, enumObjectType.Text) = "" Then
+            dtF.Rows.RemoveAt(e.Row.ListIndex)
         End If
     End Sub
     Private Sub ZusatzFelder_AfterCellUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles ZusatzFelder.AfterCellUpdate

@@ -164,11 +164,11 @@ Public Class Adresse_Zusatzfelder
 
         ' An empty original name marks a new row. It is committed only when both the name and the
         ' value are filled in; otherwise the update is cancelled.
-        If VELLENIA.syFunktionen.CheckDBNull(ZusatzFelder.ActiveRow.Cells("Feldname").OriginalValue, VELLENIA.syKonstanten.enumObjectType.Zeichen) = "" Then
-            If VELLENIA.syFunktionen.CheckDBNull(ZusatzFelder.ActiveRow.Cells("Feldwert").Value, VELLENIA.syKonstanten.enumObjectType.Zeichen) = "" Then
+        If VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("Feldname").OriginalValue, VELLENIA.syKonstanten.enumObjectType.Zeichen) = "" Then
+            If VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("Feldwert").Value, VELLENIA.syKonstanten.enumObjectType.Zeichen) = "" Then
                 e.Cancel = True
             Else
-                If VELLENIA.syFunktionen.CheckDBNull(ZusatzFelder.ActiveRow.Cells("Feldname").Value, VELLENIA.syKonstanten.enumObjectType.Zeichen) = "" Then
+                If VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("Feldname").Value, VELLENIA.syKonstanten.enumObjectType.Zeichen) = "" Then
                     e.Cancel = True
                 Else
                 End If
@@ -177,7 +177,7 @@ Public Class Adresse_Zusatzfelder
         Else
             ' For a stored row, the name is part of the key used for update and delete, so
             ' changing it is refused.
-            If ZusatzFelder.ActiveRow.Cells("Feldname").Value <> ZusatzFelder.ActiveRow.Cells("Feldname").OriginalValue Then
+            If e.Row.Cells("Feldname").Value <> e.Row.Cells("Feldname").OriginalValue Then
                 MsgBox("Feldname kann nicht geändert werden.", , "Adresse - Zusatzfelder")
                 e.Cancel = True
             Else
@@ -192,56 +192,56 @@ Public Class Adresse_Zusatzfelder
         Dim oFLDREF As New GBO.FLDREF
         ' The field type is read before branching because the insert and update paths format the
         ' value by that type.
-        oFLDREF = oFLDREF.Read_FLDREF(ZusatzFelder.ActiveRow.Cells("Feldname").Value)
+        oFLDREF = oFLDREF.Read_FLDREF(e.Row.Cells("Feldname").Value)
         If oFLDREF Is Nothing Then oFLDREF = New GBO.FLDREF
 
         ' Clearing the value deletes the stored entry and removes the row from the table.
-        If VELLENIA.syFunktionen.CheckDBNull(ZusatzFelder.ActiveRow.Cells("Feldwert").Value, VELLENIA.syKonstanten.enumObjectType.Zeichen) = "" Then 'delete
+        If VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("Feldwert").Value, VELLENIA.syKonstanten.enumObjectType.Zeichen) = "" Then 'delete
             lAD_FLD.ADFadnr = lADadnr
-            lAD_FLD.ADFnr = ZusatzFelder.ActiveRow.Cells("Feldname").Value
-            lAD_FLD.ADFpos = ZusatzFelder.ActiveRow.Cells("Feldpos").Value
+            lAD_FLD.ADFnr = e.Row.Cells("Feldname").Value
+            lAD_FLD.ADFpos = e.Row.Cells("Feldpos").Value
             lAD_FLD.Delete_AD_FLD(lAD_FLD)
-            dtF.Rows.RemoveAt(ZusatzFelder.ActiveRow.ListIndex)
+            dtF.Rows.RemoveAt(e.Row.ListIndex)
 
         Else
             ' An empty or zero position means the row has never been stored. ADF_GetPosnr assigns
             ' its position before the insert.
-            If VELLENIA.syFunktionen.CheckDBNull(ZusatzFelder.ActiveRow.Cells("Feldpos").Value, VELLENIA.syKonstanten.enumObjectType.ZahlLng) = 0 Then 'Insert
+            If VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("Feldpos").Value, VELLENIA.syKonstanten.enumObjectType.ZahlLng) = 0 Then 'Insert
                 lAD_FLD.ADFadnr = lADadnr
-                lAD_FLD.ADFnr = ZusatzFelder.ActiveRow.Cells("Feldname").Value
+                lAD_FLD.ADFnr = e.Row.Cells("Feldname").Value
                 lAD_FLD.ADFpos = GBO.A_BO.ADF_GetPosnr(lAD_FLD.ADFadnr, lAD_FLD.ADFnr)
 
                 Select Case oFLDREF.FLDtyp
                     Case "D"
                         ' This reverses the load format: the cell text must be exactly dd.MM.yyyy,
                         ' so characters 6-9, 3-4 and 0-1 give yyyyMMdd.
-                        lAD_FLD.ADFwert = ZusatzFelder.ActiveRow.Cells("Feldwert").Text.Substring(6, 4) + ZusatzFelder.ActiveRow.Cells("Feldwert").Text.Substring(3, 2) + ZusatzFelder.ActiveRow.Cells("Feldwert").Text.Substring(0, 2)
+                        lAD_FLD.ADFwert = e.Row.Cells("Feldwert").Text.Substring(6, 4) + e.Row.Cells("Feldwert").Text.Substring(3, 2) + e.Row.Cells("Feldwert").Text.Substring(0, 2)
                     Case "N"
                         ' Numbers are stored fixed width with two decimals, so 1234.5 is stored as
                         ' 0000001234.50. The grid shows them through "##,###,##0", which has no
                         ' decimal places.
-                        lAD_FLD.ADFwert = Format(VELLENIA.syFunktionen.ToDouble(ZusatzFelder.ActiveRow.Cells("Feldwert").Text), "0000000000.00")
+                        lAD_FLD.ADFwert = Format(VELLENIA.syFunktionen.ToDouble(e.Row.Cells("Feldwert").Text), "0000000000.00")
                     Case "C"
-                        lAD_FLD.ADFwert = ZusatzFelder.ActiveRow.Cells("Feldwert").Value
+                        lAD_FLD.ADFwert = e.Row.Cells("Feldwert").Value
                     Case Else
-                        lAD_FLD.ADFwert = ZusatzFelder.ActiveRow.Cells("Feldwert").Text
+                        lAD_FLD.ADFwert = e.Row.Cells("Feldwert").Text
                 End Select
 
                 lAD_FLD.Insert_AD_FLD(lAD_FLD)
 
             Else
                 lAD_FLD.ADFadnr = lADadnr
-                lAD_FLD.ADFnr = ZusatzFelder.ActiveRow.Cells("Feldname").Value
-                lAD_FLD.ADFpos = ZusatzFelder.ActiveRow.Cells("Feldpos").Value
+                lAD_FLD.ADFnr = e.Row.Cells("Feldname").Value
+                lAD_FLD.ADFpos = e.Row.Cells("Feldpos").Value
                 Select Case oFLDREF.FLDtyp
                     Case "D"
-                        lAD_FLD.ADFwert = ZusatzFelder.ActiveRow.Cells("Feldwert").Text.Substring(6, 4) + ZusatzFelder.ActiveRow.Cells("Feldwert").Text.Substring(3, 2) + ZusatzFelder.ActiveRow.Cells("Feldwert").Text.Substring(0, 2)
+                        lAD_FLD.ADFwert = e.Row.Cells("Feldwert").Text.Substring(6, 4) + e.Row.Cells("Feldwert").Text.Substring(3, 2) + e.Row.Cells("Feldwert").Text.Substring(0, 2)
                     Case "N"
-                        lAD_FLD.ADFwert = Format(VELLENIA.syFunktionen.ToDouble(ZusatzFelder.ActiveRow.Cells("Feldwert").Text), "0000000000.00")
+                        lAD_FLD.ADFwert = Format(VELLENIA.syFunktionen.ToDouble(e.Row.Cells("Feldwert").Text), "0000000000.00")
                     Case "C"
-                        lAD_FLD.ADFwert = ZusatzFelder.ActiveRow.Cells("Feldwert").Value
+                        lAD_FLD.ADFwert = e.Row.Cells("Feldwert").Value
                     Case Else
-                        lAD_FLD.ADFwert = ZusatzFelder.ActiveRow.Cells("Feldwert").Text
+                        lAD_FLD.ADFwert = e.Row.Cells("Feldwert").Text
                 End Select
                 lAD_FLD.Update_AD_FLD(lAD_FLD)
             End If

@@ -111,8 +111,8 @@ Partial Public Class BENUTZER_DTL
     Private Sub ProjektFolder_BeforeRowUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CancelableRowEventArgs) Handles ProjektFolder.BeforeRowUpdate
         Dim sMsg As String
         ' Both checks add to one message, and any text in it cancels the row update.
-        If CheckDBNull(Me.ProjektFolder.ActiveRow.Cells("Ordner").Value, gInteger) = "" Then sMsg = "- Ordner fehlt" & vbNewLine
-        If CheckDBNull(Me.ProjektFolder.ActiveRow.Cells("Projekt").Value, gLong) = 0 Then sMsg = sMsg & "- Projektnummer fehlt" & vbNewLine
+        If CheckDBNull(e.Row.Cells("Ordner").Value, gInteger) = "" Then sMsg = "- Ordner fehlt" & vbNewLine
+        If CheckDBNull(e.Row.Cells("Projekt").Value, gLong) = 0 Then sMsg = sMsg & "- Projektnummer fehlt" & vbNewLine
         If Len(sMsg) > 0 Then
             MsgBox(sMsg, MsgBoxStyle.OkOnly, "Projektordner")
             e.Cancel = True
@@ -122,10 +122,10 @@ Partial Public Class BENUTZER_DTL
 
     Private Sub ProjektFolder_AfterRowUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.RowEventArgs) Handles ProjektFolder.AfterRowUpdate
         Dim oUSF As New GBO.BENUTZER_FLR
-        If Not CheckDBNull(Me.ProjektFolder.ActiveRow.Cells("Ordner").Value, gInteger) = "" Then
+        If Not CheckDBNull(e.Row.Cells("Ordner").Value, gInteger) = "" Then
             oUSF.USFbenutzer = Me.TxtUSRbenutzer.Value
-            oUSF.USFprojektnr = Me.ProjektFolder.ActiveRow.Cells("Projekt").Value
-            oUSF.USFfolder = Me.ProjektFolder.ActiveRow.Cells("FolderId").Value
+            oUSF.USFprojektnr = e.Row.Cells("Projekt").Value
+            oUSF.USFfolder = e.Row.Cells("FolderId").Value
             oUSF.Insert_BENUTZER_FLR(oUSF)
             oUSF.Update_BENUTZER_FLR(oUSF)
         End If

@@ -69,43 +69,43 @@ Public Class ER_LIEF_LST
     Private Sub Unternehmer_BeforeRowUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CancelableRowEventArgs) Handles Unternehmer.BeforeRowUpdate
         Try
             ' An original address of 0 marks a row that is not yet stored, such as the add row.
-            If VELLENIA.syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.I4Type) = 0 Then  'New Row => Insert
-                If VELLENIA.syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.I4Type) = 0 Then 'Keine Lieferant wählen
+            If VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.I4Type) = 0 Then  'New Row => Insert
+                If VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.I4Type) = 0 Then 'Keine Lieferant wählen
                     ' A new row without an address is not committed.
                     e.Cancel = True
                 Else
                     Dim SB As New GBO.ER_LIEF
-                    SB.ERLprojektnr = VELLENIA.syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("PJNR").Value, VELLENIA.syKonstanten.enumObjectType.I4Type)
-                    SB.ERLadnr = Unternehmer.ActiveRow.Cells("ADNR").Value
+                    SB.ERLprojektnr = VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("PJNR").Value, VELLENIA.syKonstanten.enumObjectType.I4Type)
+                    SB.ERLadnr = e.Row.Cells("ADNR").Value
 
                     SB.Insert_ER_LIEF(SB)
                 End If
             Else 'Update or Delete
                 ' Clearing the address of a stored row removes the stored pair, which is found by
                 ' its original values.
-                If VELLENIA.syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.I4Type) = 0 Then  'No Adr. => Delete
+                If VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.I4Type) = 0 Then  'No Adr. => Delete
                     Dim SB As New GBO.ER_LIEF
-                    SB.ERLprojektnr = VELLENIA.syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("PJNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.I4Type)
-                    SB.ERLadnr = VELLENIA.syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.I4Type)
+                    SB.ERLprojektnr = VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("PJNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.I4Type)
+                    SB.ERLadnr = VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.I4Type)
 
                     SB.Delete_ER_LIEF(SB)
                 Else 'Update
                     ' The key is project plus address, so a change to either is a delete of the
                     ' old pair followed by an insert of the new one. Unchanged rows write nothing.
-                    If VELLENIA.syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.I4Type) <> VELLENIA.syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.I4Type) Or
-                        VELLENIA.syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("PJNR").Value, VELLENIA.syKonstanten.enumObjectType.I4Type) <> VELLENIA.syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("PJNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.I4Type) Then
+                    If VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.I4Type) <> VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.I4Type) Or
+                        VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("PJNR").Value, VELLENIA.syKonstanten.enumObjectType.I4Type) <> VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("PJNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.I4Type) Then
                         Dim SB As New GBO.ER_LIEF
                         'alten Eintrag löschen ... 
-                        SB.ERLprojektnr = VELLENIA.syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("PJNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.I4Type)
-                        SB.ERLadnr = VELLENIA.syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.I4Type)
+                        SB.ERLprojektnr = VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("PJNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.I4Type)
+                        SB.ERLadnr = VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.I4Type)
                         SB.Delete_ER_LIEF(SB)
                         'und mit neuen Wert einfügen
-                        SB.ERLprojektnr = VELLENIA.syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("PJNR").Value, VELLENIA.syKonstanten.enumObjectType.I4Type)
-                        SB.ERLadnr = Unternehmer.ActiveRow.Cells("ADNR").Value
+                        SB.ERLprojektnr = VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("PJNR").Value, VELLENIA.syKonstanten.enumObjectType.I4Type)
+                        SB.ERLadnr = e.Row.Cells("ADNR").Value
                         If Not SB.Insert_ER_LIEF(SB) Then
                             'alten Eintrag wiederherstellen
-                            SB.ERLprojektnr = VELLENIA.syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("PJNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.I4Type)
-                            SB.ERLadnr = VELLENIA.syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.I4Type)
+                            SB.ERLprojektnr = VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("PJNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.I4Type)
+                            SB.ERLadnr = VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.I4Type)
                             SB.Insert_ER_LIEF(SB)
                             e.Cancel = True
                         End If

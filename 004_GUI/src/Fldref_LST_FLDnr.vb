@@ -111,21 +111,21 @@ L0:     MsgBox(CStr(Err.Number) & " " & Err.Description, MsgBoxStyle.Critical, "
     Private Sub Ultragrid1_BeforeRowUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CancelableRowEventArgs) Handles UltraGrid1.BeforeRowUpdate
         ' A row counts as new when its stored Feldnr. is 0, which is the column's default for the
         ' add row. Only new rows need a name, a type, and a code for type "C".
-        If syFunktionen.CheckDBNull(UltraGrid1.ActiveRow.Cells("Feldnr.").OriginalValue, syKonstanten.enumObjectType.VTInteger) = 0 Then
-            If syFunktionen.CheckDBNull(UltraGrid1.ActiveRow.Cells("Bezeichnung").Value, syKonstanten.enumObjectType.VTString) = "" Then
+        If syFunktionen.CheckDBNull(e.Row.Cells("Feldnr.").OriginalValue, syKonstanten.enumObjectType.VTInteger) = 0 Then
+            If syFunktionen.CheckDBNull(e.Row.Cells("Bezeichnung").Value, syKonstanten.enumObjectType.VTString) = "" Then
                 MsgBox("Bezeichnung fehlt", MsgBoxStyle.OkOnly, "Adresse - Zusatzfelder")
                 e.Cancel = True
-            ElseIf syFunktionen.CheckDBNull(UltraGrid1.ActiveRow.Cells("Feldtyp").Value, syKonstanten.enumObjectType.VTString) = "" Then
+            ElseIf syFunktionen.CheckDBNull(e.Row.Cells("Feldtyp").Value, syKonstanten.enumObjectType.VTString) = "" Then
                 MsgBox("Feldtyp muss angegeben werden", MsgBoxStyle.OkOnly, "Adresse - Zusatzfelder")
                 e.Cancel = True
-            ElseIf syFunktionen.CheckDBNull(UltraGrid1.ActiveRow.Cells("Feldtyp").Value, syKonstanten.enumObjectType.VTString) = "C" And syFunktionen.CheckDBNull(UltraGrid1.ActiveRow.Cells("Codeart").Value, syKonstanten.enumObjectType.VTString) = "" Then
+            ElseIf syFunktionen.CheckDBNull(e.Row.Cells("Feldtyp").Value, syKonstanten.enumObjectType.VTString) = "C" And syFunktionen.CheckDBNull(e.Row.Cells("Codeart").Value, syKonstanten.enumObjectType.VTString) = "" Then
                 MsgBox("Für Feldtyp CODEART muss ein Code angegeben werden", MsgBoxStyle.OkOnly, "Adresse - Zusatzfelder")
                 e.Cancel = True
             Else
             End If
         Else
             ' Existing definitions may be renamed or re-sorted, but their type stays fixed.
-            If syFunktionen.CheckDBNull(UltraGrid1.ActiveRow.Cells("Feldtyp").Value, syKonstanten.enumObjectType.VTString) <> syFunktionen.CheckDBNull(UltraGrid1.ActiveRow.Cells("Feldtyp").OriginalValue, syKonstanten.enumObjectType.VTString) Then
+            If syFunktionen.CheckDBNull(e.Row.Cells("Feldtyp").Value, syKonstanten.enumObjectType.VTString) <> syFunktionen.CheckDBNull(e.Row.Cells("Feldtyp").OriginalValue, syKonstanten.enumObjectType.VTString) Then
                 MsgBox("Feldtyp kann nicht geändert werden.", MsgBoxStyle.OkOnly, "Adresse - Zusatzfelder")
                 e.Cancel = True
             Else
@@ -136,23 +136,23 @@ L0:     MsgBox(CStr(Err.Number) & " " & Err.Description, MsgBoxStyle.Critical, "
     Private Sub Ultragrid1_AfterRowUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.RowEventArgs) Handles UltraGrid1.AfterRowUpdate
         Dim zFLDREF As New GBO.FLDREF
         ' Rows without a name are neither inserted nor updated, and no message is shown.
-        If syFunktionen.CheckDBNull(UltraGrid1.ActiveRow.Cells("Bezeichnung").Value, syKonstanten.enumObjectType.VTString) <> "" Then
-            If syFunktionen.CheckDBNull(UltraGrid1.ActiveRow.Cells("Feldnr.").Value, syKonstanten.enumObjectType.VTInteger) = 0 Then 'neuer Datensatz
+        If syFunktionen.CheckDBNull(e.Row.Cells("Bezeichnung").Value, syKonstanten.enumObjectType.VTString) <> "" Then
+            If syFunktionen.CheckDBNull(e.Row.Cells("Feldnr.").Value, syKonstanten.enumObjectType.VTInteger) = 0 Then 'neuer Datensatz
                 ' New definitions get their number from FLD_GetPosnr, never from the grid.
                 zFLDREF.FLDnr = GBO.A_BO.FLD_GetPosnr
-                zFLDREF.FLDname = CStr(UltraGrid1.ActiveRow.Cells("Bezeichnung").Value)
-                zFLDREF.FLDtyp = CStr(UltraGrid1.ActiveRow.Cells("Feldtyp").Value)
-                zFLDREF.FLDsort = CLng(syFunktionen.CheckDBNull(UltraGrid1.ActiveRow.Cells("Sortierfeld").Value, syKonstanten.enumObjectType.VTInteger))
+                zFLDREF.FLDname = CStr(e.Row.Cells("Bezeichnung").Value)
+                zFLDREF.FLDtyp = CStr(e.Row.Cells("Feldtyp").Value)
+                zFLDREF.FLDsort = CLng(syFunktionen.CheckDBNull(e.Row.Cells("Sortierfeld").Value, syKonstanten.enumObjectType.VTInteger))
                 ' Codeart is only copied for type "C". Other types leave the value the new FLDREF
                 ' starts with.
-                If zFLDREF.FLDtyp = "C" Then zFLDREF.FLDcodeart = CStr(UltraGrid1.ActiveRow.Cells("Codeart").Value)
+                If zFLDREF.FLDtyp = "C" Then zFLDREF.FLDcodeart = CStr(e.Row.Cells("Codeart").Value)
                 zFLDREF.Insert_FLDREF(zFLDREF)
             Else
-                zFLDREF.FLDnr = CLng(syFunktionen.CheckDBNull(UltraGrid1.ActiveRow.Cells("Feldnr.").Value, syKonstanten.enumObjectType.VTInteger))
-                zFLDREF.FLDname = CStr(UltraGrid1.ActiveRow.Cells("Bezeichnung").Value)
-                zFLDREF.FLDtyp = CStr(UltraGrid1.ActiveRow.Cells("Feldtyp").Value)
-                zFLDREF.FLDsort = CLng(syFunktionen.CheckDBNull(UltraGrid1.ActiveRow.Cells("Sortierfeld").Value, syKonstanten.enumObjectType.VTInteger))
-                If zFLDREF.FLDtyp = "C" Then zFLDREF.FLDcodeart = CStr(UltraGrid1.ActiveRow.Cells("Codeart").Value)
+                zFLDREF.FLDnr = CLng(syFunktionen.CheckDBNull(e.Row.Cells("Feldnr.").Value, syKonstanten.enumObjectType.VTInteger))
+                zFLDREF.FLDname = CStr(e.Row.Cells("Bezeichnung").Value)
+                zFLDREF.FLDtyp = CStr(e.Row.Cells("Feldtyp").Value)
+                zFLDREF.FLDsort = CLng(syFunktionen.CheckDBNull(e.Row.Cells("Sortierfeld").Value, syKonstanten.enumObjectType.VTInteger))
+                If zFLDREF.FLDtyp = "C" Then zFLDREF.FLDcodeart = CStr(e.Row.Cells("Codeart").Value)
                 zFLDREF.Update_FLDREF(zFLDREF)
             End If
             ' Reloading gives a new row its assigned number and keeps table rows aligned with lFLD

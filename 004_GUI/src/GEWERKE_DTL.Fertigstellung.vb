@@ -67,28 +67,28 @@ Partial Public Class GEWERKE_DTL
     End Sub
     Private Sub Fertigstellung_BeforeRowUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CancelableRowEventArgs) Handles Fertigstellung.BeforeRowUpdate
         ' An empty date or one before 1900 is rejected, and a percentage of 0 counts as missing.
-        If CheckDBNull(Fertigstellung.ActiveRow.Cells("Datum").Value, enumObjectType.DateType) < New DateTime(1900, 1, 1) Or CheckDBNull(Fertigstellung.ActiveRow.Cells("Datum").Value, enumObjectType.DateType) = Nothing Then
+        If CheckDBNull(e.Row.Cells("Datum").Value, enumObjectType.DateType) < New DateTime(1900, 1, 1) Or CheckDBNull(e.Row.Cells("Datum").Value, enumObjectType.DateType) = Nothing Then
             MsgBox("Datum fehlt", , "Fertigstellung")
             e.Cancel = True
-        ElseIf CheckDBNull(Fertigstellung.ActiveRow.Cells("Prozent").Value, enumObjectType.DecimalType) = 0 Then
+        ElseIf CheckDBNull(e.Row.Cells("Prozent").Value, enumObjectType.DecimalType) = 0 Then
             MsgBox("Prozentsatz Fertigstellung fehlt", , "Fertigstellung")
             e.Cancel = True
         End If
     End Sub
     Private Sub Fertigstellung_AfterRowUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.RowEventArgs) Handles Fertigstellung.AfterRowUpdate
         Dim xGFS As New GBO.GEWFST
-        If CheckDBNull(Fertigstellung.ActiveRow.Cells("Datum"), enumObjectType.DateType).Value.Day > 1 Then
+        If CheckDBNull(e.Row.Cells("Datum"), enumObjectType.DateType).Value.Day > 1 Then
             ' Moves the date back to the first of its month, e.g. the 17th minus 16 days gives the
             ' 1st.
-            Fertigstellung.ActiveRow.Cells("Datum").Value = DateAdd(DateInterval.Day, (Fertigstellung.ActiveRow.Cells("Datum").Value.Day - 1) * -1, Fertigstellung.ActiveRow.Cells("Datum").Value)
+            e.Row.Cells("Datum").Value = DateAdd(DateInterval.Day, (e.Row.Cells("Datum").Value.Day - 1) * -1, e.Row.Cells("Datum").Value)
         End If
-        If CheckDBNull(Fertigstellung.ActiveRow.Cells("KZneu").Value, enumObjectType.StringType) <> "*" Then
+        If CheckDBNull(e.Row.Cells("KZneu").Value, enumObjectType.StringType) <> "*" Then
             xGFS.GFSprojektnr = txtGEWprojektnr.Value
             xGFS.GFSbaulos = uBaulos
             xGFS.GFSgewgruppe = txtGEWgewgruppe.Value
             xGFS.GFSgewerknr = txtGEWgewerknr.Value
-            xGFS.GFSdat = Fertigstellung.ActiveRow.Cells("Datum").Value
-            xGFS.GFSfstproz = Fertigstellung.ActiveRow.Cells("Prozent").Value
+            xGFS.GFSdat = e.Row.Cells("Datum").Value
+            xGFS.GFSfstproz = e.Row.Cells("Prozent").Value
             xGFS.Insert_GEWFST(xGFS)
         Else
             xGFS.GFSprojektnr = txtGEWprojektnr.Value
@@ -97,9 +97,9 @@ Partial Public Class GEWERKE_DTL
             xGFS.GFSgewerknr = txtGEWgewerknr.Value
             ' The stored date from before the edit locates the record, and the edited date goes in
             ' as the new value, so changing a date moves the entry rather than adding one.
-            xGFS.GFSdat = Fertigstellung.ActiveRow.Cells("Datum").OriginalValue
-            xGFS.GFSfstproz = Fertigstellung.ActiveRow.Cells("Prozent").Value
-            xGFS.Update_GEWFST(xGFS, Fertigstellung.ActiveRow.Cells("Datum").Value)
+            xGFS.GFSdat = e.Row.Cells("Datum").OriginalValue
+            xGFS.GFSfstproz = e.Row.Cells("Prozent").Value
+            xGFS.Update_GEWFST(xGFS, e.Row.Cells("Datum").Value)
         End If
         ' Reloading resets every row to "*" and restores list order, which deleting depends on.
         Fertigstellung_einlesen()

@@ -82,33 +82,33 @@ Err_out:
     ''' </summary>
     Private Sub Ultragrid1_BeforeRowUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CancelableRowEventArgs) Handles Ultragrid1.BeforeRowUpdate
         Try
-            If VELLENIA.syFunktionen.CheckDBNull(Ultragrid1.ActiveRow.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.ObjLong) = 0 Then
-                If VELLENIA.syFunktionen.CheckDBNull(Ultragrid1.ActiveRow.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.ObjLong) = 0 Then
+            If VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.ObjLong) = 0 Then
+                If VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.ObjLong) = 0 Then
                     e.Cancel = True
                 Else
                     Dim rTOS As New GBO.KVERTRAG_AD
                     rTOS.KVAvertragsnr = lKVAvertragsnr
-                    rTOS.KVAadnr = Ultragrid1.ActiveRow.Cells("ADNR").Value
+                    rTOS.KVAadnr = e.Row.Cells("ADNR").Value
                     rTOS.Insert_KVERTRAG_AD(rTOS)
                     ADNR_Add_Del(rTOS.KVAadnr, "ADD")
                 End If
             Else
-                If VELLENIA.syFunktionen.CheckDBNull(Ultragrid1.ActiveRow.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.ObjLong) = 0 Then
+                If VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.ObjLong) = 0 Then
                     Dim rTOS As New GBO.KVERTRAG_AD
                     rTOS.KVAvertragsnr = lKVAvertragsnr
-                    rTOS.KVAadnr = VELLENIA.syFunktionen.CheckDBNull(Ultragrid1.ActiveRow.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.ObjLong)
+                    rTOS.KVAadnr = VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.ObjLong)
                     rTOS.Delete_KVERTRAG_AD(rTOS)
                     ADNR_Add_Del(rTOS.KVAadnr, "DEL")
-                ElseIf VELLENIA.syFunktionen.CheckDBNull(Ultragrid1.ActiveRow.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.ObjLong) <> VELLENIA.syFunktionen.CheckDBNull(Ultragrid1.ActiveRow.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.ObjLong) Then
+                ElseIf VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.ObjLong) <> VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.ObjLong) Then
                     Dim rTOS As New GBO.KVERTRAG_AD
                     rTOS.KVAvertragsnr = lKVAvertragsnr
-                    rTOS.KVAadnr = VELLENIA.syFunktionen.CheckDBNull(Ultragrid1.ActiveRow.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.ObjLong)
+                    rTOS.KVAadnr = VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.ObjLong)
                     rTOS.Delete_KVERTRAG_AD(rTOS)
                     ADNR_Add_Del(rTOS.KVAadnr, "DEL")
 
                     ' The same rTOS is reused, so the contract number set above carries over and
                     ' only the address changes.
-                    rTOS.KVAadnr = Ultragrid1.ActiveRow.Cells("ADNR").Value
+                    rTOS.KVAadnr = e.Row.Cells("ADNR").Value
                     rTOS.Insert_KVERTRAG_AD(rTOS)
                     ADNR_Add_Del(rTOS.KVAadnr, "ADD")
                 End If

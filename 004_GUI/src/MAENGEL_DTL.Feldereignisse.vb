@@ -377,21 +377,21 @@ Partial Public Class MAENGEL_DTL
 
         Try
             'aktuelle Zelle = "adnr": add Record / modify Record: Insert / Update
-            If VELLENIA.syFunktionen.CheckDBNull(Me.Unternehmer.ActiveRow.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.LongType) = 0 Then
+            If VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.LongType) = 0 Then
                 ' Skips a row that never got an address, so no MAENGEL_AD record with address 0 is
                 ' written.
-                If VELLENIA.syFunktionen.CheckDBNull(Me.Unternehmer.ActiveRow.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.LongType) = 0 Then
+                If VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.LongType) = 0 Then
                     e.Cancel = True
                     Exit Sub
                 End If
                 Dim xMngAD As New GBO.MAENGEL_AD
                 xMngAD.MNAid = TxtMNGid.Value
-                xMngAD.MNAadnr = CLng(Me.Unternehmer.ActiveRow.Cells("ADNR").Value)
+                xMngAD.MNAadnr = CLng(e.Row.Cells("ADNR").Value)
                 xMngAD.Insert_MAENGEL_AD(xMngAD)
 
-                If VELLENIA.syFunktionen.CheckDBNull(Me.Unternehmer.ActiveRow.Cells("SUBE").Value, VELLENIA.syKonstanten.enumObjectType.StrType) = "" Then
-                    Me.Unternehmer.ActiveRow.Cells("blank").Value = "anz."
-                    Me.Unternehmer.ActiveRow.Cells("SUBE").Value = GBO.ADRESSE.GetF_ADsube(xMngAD.MNAadnr, False)
+                If VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("SUBE").Value, VELLENIA.syKonstanten.enumObjectType.StrType) = "" Then
+                    e.Row.Cells("blank").Value = "anz."
+                    e.Row.Cells("SUBE").Value = GBO.ADRESSE.GetF_ADsube(xMngAD.MNAadnr, False)
                 End If
 
                 ' Each branch has already written to the database, so cmdExit stays disabled after
@@ -404,14 +404,14 @@ Partial Public Class MAENGEL_DTL
 
 
             'aktuelle Zelle = "adnr": delete Record Alt : Alter Inhalt von "adnr" - gelöscht
-            If VELLENIA.syFunktionen.CheckDBNull(Me.Unternehmer.ActiveRow.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.LongType) = 0 Then
+            If VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.LongType) = 0 Then
                 Dim xMngAD As New GBO.MAENGEL_AD
                 xMngAD.MNAid = TxtMNGid.Value
-                xMngAD.MNAadnr = CLng(VELLENIA.syFunktionen.CheckDBNull(Me.Unternehmer.ActiveRow.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.LongType))
+                xMngAD.MNAadnr = CLng(VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.LongType))
                 xMngAD.Delete_MAENGEL_AD(xMngAD)
 
-                Me.Unternehmer.ActiveRow.Cells("blank").Value = ""
-                Me.Unternehmer.ActiveRow.Cells("SUBE").Value = ""
+                e.Row.Cells("blank").Value = ""
+                e.Row.Cells("SUBE").Value = ""
 
                 cmdExit.Enabled = False
                 Me.Unternehmer.Refresh()
@@ -419,14 +419,14 @@ Partial Public Class MAENGEL_DTL
             End If
 
             'aktuelle Zelle = "adnr": update Record: alter Inhalt von "adnr" ungleich neuem Inhalt von "adnr"
-            If VELLENIA.syFunktionen.CheckDBNull(Me.Unternehmer.ActiveRow.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.LongType) <> VELLENIA.syFunktionen.CheckDBNull(Me.Unternehmer.ActiveRow.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.LongType) Then
+            If VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.LongType) <> VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.LongType) Then
                 Dim xMngAD As New GBO.MAENGEL_AD
                 xMngAD.MNAid = TxtMNGid.Value
-                xMngAD.MNAadnr = CLng(VELLENIA.syFunktionen.CheckDBNull(Me.Unternehmer.ActiveRow.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.LongType))
+                xMngAD.MNAadnr = CLng(VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("ADNR").OriginalValue, VELLENIA.syKonstanten.enumObjectType.LongType))
                 ' The old link is deleted before the new one is inserted. With equal values the
                 ' insert would otherwise meet the still existing record.
                 xMngAD.Delete_MAENGEL_AD(xMngAD)
-                xMngAD.MNAadnr = CLng(Me.Unternehmer.ActiveRow.Cells("ADNR").Value)
+                xMngAD.MNAadnr = CLng(e.Row.Cells("ADNR").Value)
                 xMngAD.Insert_MAENGEL_AD(xMngAD)
 
                 cmdExit.Enabled = False

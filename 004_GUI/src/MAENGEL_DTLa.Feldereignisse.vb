@@ -370,50 +370,50 @@ Partial Public Class MAENGEL_DTLa
     Private Sub Unternehmer_BeforeRowUpdate(sender As Object, e As Infragistics.Win.UltraWinGrid.CancelableRowEventArgs) Handles Unternehmer.BeforeRowUpdate
         Try
             'NEUanlage
-            If syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("ADNR").OriginalValue, enumObjectType.clsLong) = 0 Then
+            If syFunktionen.CheckDBNull(e.Row.Cells("ADNR").OriginalValue, enumObjectType.clsLong) = 0 Then
                 ' A new row without an address number is rejected, so no link with ADNR 0 is
                 ' written.
-                If syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("ADNR").Value, enumObjectType.clsLong) = 0 Then e.Cancel = True : Exit Sub
+                If syFunktionen.CheckDBNull(e.Row.Cells("ADNR").Value, enumObjectType.clsLong) = 0 Then e.Cancel = True : Exit Sub
                 Dim mnga As New GBO.MAENGEL_AD
                 With mnga
                     .MNAid = TxtMNGid.Value
-                    .MNAadnr = Unternehmer.ActiveRow.Cells("ADNR").Value
+                    .MNAadnr = e.Row.Cells("ADNR").Value
                     .Insert_MAENGEL_AD(mnga)
                     ' The name is filled in only when SUBE is still empty. A name already entered
                     ' is kept.
-                    If syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("SUBE").Value, enumObjectType.clsString) = "" Then
-                        Unternehmer.ActiveRow.Cells("blank").Value = "anz."
-                        Unternehmer.ActiveRow.Cells("SUBE").Value = GBO.ADRESSE.GetF_ADsube(.MNAadnr, False)
+                    If syFunktionen.CheckDBNull(e.Row.Cells("SUBE").Value, enumObjectType.clsString) = "" Then
+                        e.Row.Cells("blank").Value = "anz."
+                        e.Row.Cells("SUBE").Value = GBO.ADRESSE.GetF_ADsube(.MNAadnr, False)
                     End If
 
                 End With
                 cmdExit.Enabled = False
                 Unternehmer.Refresh()
 
-            ElseIf syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("ADNR").Value, enumObjectType.clsLong) = 0 Then
+            ElseIf syFunktionen.CheckDBNull(e.Row.Cells("ADNR").Value, enumObjectType.clsLong) = 0 Then
 
                 'Bestehenden Adress-Link löschen
                 Dim mnga2 As New GBO.MAENGEL_AD
                 With mnga2
                     .MNAid = TxtMNGid.Value
-                    .MNAadnr = syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("ADNR").OriginalValue, enumObjectType.clsLong)
+                    .MNAadnr = syFunktionen.CheckDBNull(e.Row.Cells("ADNR").OriginalValue, enumObjectType.clsLong)
                     .Delete_MAENGEL_AD(mnga2)
-                    Unternehmer.ActiveRow.Cells("blank").Value = ""
-                    Unternehmer.ActiveRow.Cells("SUBE").Value = ""
+                    e.Row.Cells("blank").Value = ""
+                    e.Row.Cells("SUBE").Value = ""
                 End With
                 cmdExit.Enabled = False
                 Unternehmer.Refresh()
-            ElseIf syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("ADNR").Value, enumObjectType.clsLong) _
-                <> syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("ADNR").OriginalValue, enumObjectType.clsLong) Then
+            ElseIf syFunktionen.CheckDBNull(e.Row.Cells("ADNR").Value, enumObjectType.clsLong) _
+                <> syFunktionen.CheckDBNull(e.Row.Cells("ADNR").OriginalValue, enumObjectType.clsLong) Then
 
                 Dim mnga As New GBO.MAENGEL_AD
                 With mnga
                     .MNAid = TxtMNGid.Value
                     ' The old link must be deleted using the original value before MNAadnr is
                     ' overwritten with the new one.
-                    .MNAadnr = syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("ADNR").OriginalValue, enumObjectType.clsLong)
+                    .MNAadnr = syFunktionen.CheckDBNull(e.Row.Cells("ADNR").OriginalValue, enumObjectType.clsLong)
                     .Delete_MAENGEL_AD(mnga)
-                    .MNAadnr = Unternehmer.ActiveRow.Cells("ADNR").Value
+                    .MNAadnr = e.Row.Cells("ADNR").Value
                     .Insert_MAENGEL_AD(mnga)
                 End With
                 cmdExit.Enabled = False

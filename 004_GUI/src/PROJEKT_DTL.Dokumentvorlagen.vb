@@ -78,17 +78,17 @@ Partial Public Class PROJEKT_DTL
 
     Private Sub DOKVL_BeforeRowUpdate(sender As Object, e As Infragistics.Win.UltraWinGrid.CancelableRowEventArgs) Handles DOKVL.BeforeRowUpdate
         Dim l_Err As String
-        If CheckDBNull(DOKVL.ActiveRow.Cells("Bereich").Value, enumObjectType.StrType) = "Leer" _
-        Or CheckDBNull(DOKVL.ActiveRow.Cells("Bereich").Value, enumObjectType.StrType) = "" _
-        Or CheckDBNull(DOKVL.ActiveRow.Cells("Bereich").Value, enumObjectType.StrType) = CheckDBNull(DOKVL.ActiveRow.Cells("Bereich").Text, enumObjectType.StrType) Then
+        If CheckDBNull(e.Row.Cells("Bereich").Value, enumObjectType.StrType) = "Leer" _
+        Or CheckDBNull(e.Row.Cells("Bereich").Value, enumObjectType.StrType) = "" _
+        Or CheckDBNull(e.Row.Cells("Bereich").Value, enumObjectType.StrType) = CheckDBNull(e.Row.Cells("Bereich").Text, enumObjectType.StrType) Then
             l_Err = "- Verwendungsbereich ungültig" & vbCrLf
         End If
-        If CheckDBNull(DOKVL.ActiveRow.Cells("Bezeichnung").Value, enumObjectType.StrType) = "" Then
+        If CheckDBNull(e.Row.Cells("Bezeichnung").Value, enumObjectType.StrType) = "" Then
             ' An empty name is filled from the displayed area text. This happens even when the row
             ' is cancelled below.
-            DOKVL.ActiveRow.Cells("Bezeichnung").Value = DOKVL.ActiveRow.Cells("Bereich").Text
+            e.Row.Cells("Bezeichnung").Value = e.Row.Cells("Bereich").Text
         End If
-        If CheckDBNull(DOKVL.ActiveRow.Cells("Datei").Value, enumObjectType.StrType) = "" Then
+        If CheckDBNull(e.Row.Cells("Datei").Value, enumObjectType.StrType) = "" Then
             l_Err &= "- Vorlagedokument fehlt" & vbCrLf
         End If
         ' Len of an unset string is 0, so the row is only cancelled when a message was set.
@@ -103,27 +103,27 @@ Partial Public Class PROJEKT_DTL
     Private Sub DOKVL_AfterRowUpdate(sender As Object, e As Infragistics.Win.UltraWinGrid.RowEventArgs) Handles DOKVL.AfterRowUpdate
         Dim lRec As New GBO.DOKVL
         ' Rows without a file are not written, but the grid is still reloaded below.
-        If CheckDBNull(DOKVL.ActiveRow.Cells("Datei").Value, enumObjectType.StrType) <> "" Then
+        If CheckDBNull(e.Row.Cells("Datei").Value, enumObjectType.StrType) <> "" Then
             ' Lfdnr 0 marks a row not yet stored. It gets the next running number of this project
             ' on insert.
-            If CheckDBNull(DOKVL.ActiveRow.Cells("Lfdnr").Value, enumObjectType.LngType) = 0 Then
+            If CheckDBNull(e.Row.Cells("Lfdnr").Value, enumObjectType.LngType) = 0 Then
                 'neuer Eintrag
                 lRec.DVLprojektnr = txtPJprojektnr.Value
                 lRec.DVLlfdnr = A_BO.DVL_GetPosnr(txtPJprojektnr.Value)
-                lRec.DVLbezeichnung = DOKVL.ActiveRow.Cells("Bezeichnung").Value
-                lRec.DVLbereich = DOKVL.ActiveRow.Cells("Bereich").Value
-                lRec.DVLfile = CheckDBNull(DOKVL.ActiveRow.Cells("Datei").Value, enumObjectType.StrType)
+                lRec.DVLbezeichnung = e.Row.Cells("Bezeichnung").Value
+                lRec.DVLbereich = e.Row.Cells("Bereich").Value
+                lRec.DVLfile = CheckDBNull(e.Row.Cells("Datei").Value, enumObjectType.StrType)
                 lRec.Insert_DOKVL(lRec)
             Else
-                lRec = lRec.Read_DOKVL(txtPJprojektnr.Value, CheckDBNull(DOKVL.ActiveRow.Cells("Lfdnr").Value, enumObjectType.LngType))
-                lRec.DVLbereich = DOKVL.ActiveRow.Cells("Bereich").Value
-                lRec.DVLbezeichnung = DOKVL.ActiveRow.Cells("Bezeichnung").Value
-                lRec.DVLfile = CheckDBNull(DOKVL.ActiveRow.Cells("Datei").Value, enumObjectType.StrType)
+                lRec = lRec.Read_DOKVL(txtPJprojektnr.Value, CheckDBNull(e.Row.Cells("Lfdnr").Value, enumObjectType.LngType))
+                lRec.DVLbereich = e.Row.Cells("Bereich").Value
+                lRec.DVLbezeichnung = e.Row.Cells("Bezeichnung").Value
+                lRec.DVLfile = CheckDBNull(e.Row.Cells("Datei").Value, enumObjectType.StrType)
                 lRec.Update_DOKVL(lRec)
             End If
             ' The file name is copied into the project field of the same area. KV1 and KV2 have no
             ' such field.
-            Select Case DOKVL.ActiveRow.Cells("Bereich").Value
+            Select Case e.Row.Cells("Bereich").Value
                 Case "KV1"
                 Case "KV2"
                 Case "RE0"

@@ -16,12 +16,12 @@ Partial Public Class PROJEKT_DTL
         Dim nPQ As New GBO.PROJEKT_LQ
         ' The stored record is found by project number and the row's hidden "lfd" key. Only the
         ' four editable values are copied back.
-        nPQ = nPQ.Read_PROJEKT_LQ(txtPJprojektnr.Value, LIQ.ActiveRow.Cells("lfd").Value)
+        nPQ = nPQ.Read_PROJEKT_LQ(txtPJprojektnr.Value, e.Row.Cells("lfd").Value)
         With nPQ
-            .PQplaneinnproz = CheckDBNull(LIQ.ActiveRow.Cells("VK-Stand%").Value, enumObjectType.ObjDbl)
-            .PQplanEH = CheckDBNull(LIQ.ActiveRow.Cells("EH").Value, enumObjectType.ObjLong)
-            .PQplankostproz = CheckDBNull(LIQ.ActiveRow.Cells("Kosten%").Value, enumObjectType.ObjDbl)
-            .PQplankostManuell = CheckDBNull(LIQ.ActiveRow.Cells("Kosten Ist").Value, enumObjectType.ObjDbl)
+            .PQplaneinnproz = CheckDBNull(e.Row.Cells("VK-Stand%").Value, enumObjectType.ObjDbl)
+            .PQplanEH = CheckDBNull(e.Row.Cells("EH").Value, enumObjectType.ObjLong)
+            .PQplankostproz = CheckDBNull(e.Row.Cells("Kosten%").Value, enumObjectType.ObjDbl)
+            .PQplankostManuell = CheckDBNull(e.Row.Cells("Kosten Ist").Value, enumObjectType.ObjDbl)
             .Update_PROJEKT_LQ(nPQ)
             ' Once any row has been saved, the exit button and the form's close box are disabled.
             cmdExit.Enabled = False
