@@ -471,7 +471,7 @@ L4:
     End Sub
 
     Private Sub UltraGrid1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Ultragrid1.KeyDown
-        If UltraGrid1.ActiveRow Is Nothing Then Exit Sub
+        If UltraGrid1.ActiveRow Is Nothing OrElse UltraGrid1.ActiveRow.IsFilterRow Then Exit Sub
         If e.KeyCode = Keys.Enter Then
             Select_Record(False)
         End If

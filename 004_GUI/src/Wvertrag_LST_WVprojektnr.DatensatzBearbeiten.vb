@@ -147,7 +147,7 @@ Partial Public Class Wvertrag_LST_WVprojektnr
     '=== UltraGrid1 ======================================================
     '======================================================================
     Private Sub UltraGrid1_KeyDown(sender As Object, e As KeyEventArgs) Handles UltraGrid1.KeyDown
-        If UltraGrid1.ActiveRow Is Nothing Then Exit Sub
+        If UltraGrid1.ActiveRow Is Nothing OrElse UltraGrid1.ActiveRow.IsFilterRow Then Exit Sub
         If e.KeyCode = Keys.Delete Then Call Delete_Record()
         If e.KeyCode = Keys.Enter Then Call Update_Record("UPD")
     End Sub

@@ -77,7 +77,7 @@ Partial Public Class Wvertrag_LST_WVprojektnr
         ' for them.
         oUIE = UltraGrid1.DisplayLayout.UIElement.ElementFromPoint(e.Location).GetAncestor(GetType(Infragistics.Win.UltraWinGrid.RowUIElement))
         'Wenn eine Zeile angeklickt wird
-        If oUIE Is Nothing = False Then
+        If oUIE Is Nothing = False AndAlso Not oUIE.Row.IsFilterRow Then
             Dim lCurrID As Long
             Dim CurrWVERTRAG As New GBO.WVERTRAG
 

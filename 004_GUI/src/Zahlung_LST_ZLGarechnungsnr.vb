@@ -123,7 +123,7 @@ L6:     MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler
         'hole das angeklickte row-Object aus der Grid
         Dim lRowElement As RowUIElement = _
             UltraGrid1.DisplayLayout.UIElement.ElementFromPoint(e.Location).GetAncestor(GetType(RowUIElement))
-        If lRowElement Is Nothing Then Exit Sub
+        If lRowElement Is Nothing OrElse lRowElement.Row.IsFilterRow Then Exit Sub
 
         Dim i As Long
         Dim W_ZAHLUNG As New ZAHLUNG
@@ -303,7 +303,7 @@ L6:     MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler
     Private Sub UltraGrid1_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles UltraGrid1.KeyDown
         ' Delete goes through Delete_Record, which checks permission. Enter opens the edit dialog
         ' without that check.
-        If UltraGrid1.ActiveRow Is Nothing Then Exit Sub
+        If UltraGrid1.ActiveRow Is Nothing OrElse UltraGrid1.ActiveRow.IsFilterRow Then Exit Sub
         If e.KeyCode = Keys.Delete Then
             Call Delete_Record()
         End If
