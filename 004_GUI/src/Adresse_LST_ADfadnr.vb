@@ -133,7 +133,7 @@ Public Class Adresse_LST_ADfadnr
         UltraGrid1.DataSource = dT
         ' No row is preselected, so row actions ask for a selection until the user picks one.
         UltraGrid1.ActiveRow = Nothing
-        UltraGrid1.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.Default
+        UltraGrid1.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.True
         ' Rows marked "*" in gelöscht are hidden. If a user removes this filter, InitializeRow
         ' still shows them shaded.
         UltraGrid1.DisplayLayout.Bands(0).ColumnFilters("gelöscht").FilterConditions.Add(Infragistics.Win.UltraWinGrid.FilterComparisionOperator.NotEquals, "*")

@@ -144,7 +144,7 @@ ANZEIGE:
         ' No row is active after a reload, so Enter and Delete do nothing until the user picks a
         ' row.
         Me.UltraGrid1.ActiveRow = Nothing
-        Me.UltraGrid1.DisplayLayout.Override.AllowRowFiltering = DefaultableBoolean.Default
+        Me.UltraGrid1.DisplayLayout.Override.AllowRowFiltering = DefaultableBoolean.True
 
         Exit Sub
 L1:     'error-handling

@@ -120,7 +120,7 @@ Public Class Top_status_LST_TSTadnr
 
         ' Re-enables filtering that the designer switched off. The KV column keeps its own filter
         ' off.
-        UltraGrid1.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.Default
+        UltraGrid1.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.True
 
 
         '#############################################################

@@ -68,7 +68,7 @@ Public Class Wcode_LST_WCDwcode
         ' No row is preselected, so edit, delete and click need an explicit selection.
         UltraGrid1.ActiveRow = Nothing
         ' Filtering is switched on only after binding; the designer turns it off.
-        UltraGrid1.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.Default
+        UltraGrid1.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.True
         Exit Sub
 Error_Handler:
         MsgBox(Err.Number & " " & Err.Description, 16, "Fehler in Wcode_LST_show")

@@ -165,7 +165,7 @@ Partial Public Class Wvertrag_LST_WVgewerknr
             Next i
 
             UltraGrid1.DataSource = dT
-            UltraGrid1.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.Default
+            UltraGrid1.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.True
 
             UltraGrid1.ActiveRow = Nothing
 

@@ -78,7 +78,7 @@ Public Class Wvertrag_nachtrag_LST_WVNwvnr
         UltraGrid1.DataSource = dT
         ' No row stays active after a reload, so edit, delete and send need a new selection.
         UltraGrid1.ActiveRow = Nothing
-        UltraGrid1.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.Default
+        UltraGrid1.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.True
         Exit Sub
 lERR:
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical, "Fehler in WVERTRAG_NACHTRAG_LST_show")

@@ -73,7 +73,7 @@ Public Class Zahlplan_LST_ZPKzpname
         UltraGrid1.DataSource = dT
         ' No row is active after a reload, so Ändern and Löschen need a new selection.
         UltraGrid1.ActiveRow = Nothing
-        UltraGrid1.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.Default
+        UltraGrid1.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.True
 
       Exit Sub
 
