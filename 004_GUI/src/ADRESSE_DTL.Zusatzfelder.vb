@@ -197,6 +197,7 @@ Partial Public Class ADRESSE_DTL
         xFW.Width = 384
         xFW.Text = "   Codetabelle verwalten - " & xCodeart
         xFW.ShowDialog()
+        xFW.Dispose()
 
         ' The code table is refreshed before the lists are reloaded, so the reload sees the
         ' changes made in the popup.
@@ -268,6 +269,7 @@ Partial Public Class ADRESSE_DTL
         xFW.Width = 384
         xFW.Text = "   Codetabelle verwalten - " & xCodeart
         xFW.ShowDialog()
+        xFW.Dispose()
 
         A_BO.RefreshCodetabelle(xCodeart)
 

@@ -662,6 +662,7 @@ PROJEKT_AD_cmdOK_Click_Error:
     FW.Width = 384
     FW.Text = "   Codetabelle verwalten - " & sCT
     FW.ShowDialog()
+    FW.Dispose()
 
 
     ' Codetabelle neu laden

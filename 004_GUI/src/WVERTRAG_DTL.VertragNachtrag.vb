@@ -240,6 +240,7 @@ RESTART:
         win.Width = 384
         win.Text = "   Codetabelle verwalten - " & sCODE_CTKTYP
         win.ShowDialog()
+        win.Dispose()
 
         ' The cached code table is refreshed and rebound because entries may have changed in the
         ' dialog. The previously selected code is then set again.
