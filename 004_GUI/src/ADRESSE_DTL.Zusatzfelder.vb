@@ -322,7 +322,7 @@ Partial Public Class ADRESSE_DTL
         Dim xFileInfo As New System.IO.FileInfo(OpenFileDialog.FileName)
         xSS.STfileorig = OpenFileDialog.FileName
         ' The extension without its leading dot, e.g. ".jpg" gives "jpg".
-        xSS.STfiletype = xFileInfo.Extension.Substring(1, Len(xFileInfo.Extension) - 1)
+        xSS.STfiletype = xFileInfo.Extension.TrimStart("."c)
         xSS.STfilename = xSS.STfilename & xFileInfo.Extension
         xFN = gFilePath & xSS.STfilename
         FileCopy(xSS.STfileorig, xFN)
