@@ -219,8 +219,8 @@ Partial Public Class AR_LST_FIBU
 
                 If SaveFileDialog1.ShowDialog = DialogResult.OK Then
                     If SaveFileDialog1.FileName = Nothing Then Exit Sub
-                    ' A missing .xlsx ending is appended. The comparison is case-sensitive.
-                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx") Then
+                    ' A missing .xlsx ending is appended. The comparison ignores case.
+                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) Then
                         SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
                     End If
                     UltraGridExcelExporter1.Export(UltraGrid1, SaveFileDialog1.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)

@@ -154,7 +154,7 @@ Public Class Abfrage_MELLATRA_Journal
                     If SaveFileDialog1.FileName = vbNullString Then Exit Sub
                     ' Appends ".xlsx" when the chosen name lacks it, so the Excel 2007 file gets a
                     ' matching extension.
-                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx") Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
+                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
                     UltraGridExcelExporter1.Export(UltraGrid1, SaveFileDialog1.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)
                     If FileExists(SaveFileDialog1.FileName) Then
                         P_OpenFile(SaveFileDialog1.FileName, "VIEW")

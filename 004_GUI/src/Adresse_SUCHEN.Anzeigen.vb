@@ -134,9 +134,8 @@ Fehler:
             SaveFileDialog1.FileName = gUserApplPath & "\temp\" & "Suche_Adressen" & ".xlsx"
             If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
                If SaveFileDialog1.FileName = Nothing Then Exit Sub
-               ' The extension check is case-sensitive, so a name ending in ".XLSX" gets ".xlsx"
-               ' appended as well.
-               If SaveFileDialog1.FileName.EndsWith(".xlsx") = False Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
+               ' The extension check ignores case, so a name ending in ".XLSX" keeps its extension.
+               If SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) = False Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
                UltraGridExcelExporter1.Export(Ultragrid1, SaveFileDialog1.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)
                ' The file is opened only if the export actually produced it.
                If FileExists(SaveFileDialog1.FileName) = False Then Exit Sub
@@ -151,7 +150,7 @@ Fehler:
             SaveFileDialog1.FileName = gUserApplPath & "\temp\" & "Suche_Adressen" & ".xlsx"
             If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
                If SaveFileDialog1.FileName = Nothing Then Exit Sub
-               If SaveFileDialog1.FileName.EndsWith(".xlsx") = False Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
+               If SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) = False Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
                UltraGridExcelExporter1.Export(UltraGrid2, SaveFileDialog1.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)
                If FileExists(SaveFileDialog1.FileName) = False Then Exit Sub
                P_OpenFile(SaveFileDialog1.FileName, "VIEW")

@@ -59,9 +59,8 @@ Partial Public Class Ar_LST_ARKarechnungsnr
                     If SaveFileDialog1.FileName = Nothing Then
                         Exit Sub
                     End If
-                    ' The check is case-sensitive, so a name ending in ".XLSX" also gets ".xlsx"
-                    ' appended.
-                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx") Then
+                    ' The check ignores case, so a name ending in ".XLSX" keeps its extension.
+                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) Then
                         SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) + ".xlsx"
                     End If
                     UltraGridExcelExporter1.Export(UltraGrid1, SaveFileDialog1.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)

@@ -301,8 +301,8 @@ Err_:
                     SaveFileDialog1.FileName = gUserApplPath & "\" & "temp\" & "Codetabelle.xlsx"
                     If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
                         If SaveFileDialog1.FileName = Nothing Then Exit Sub
-                        ' The check is case-sensitive: "Liste.XLSX" becomes "Liste.XLSX.xlsx".
-                        If Not SaveFileDialog1.FileName.EndsWith(".xlsx") Then
+                        ' The check ignores case: "Liste.XLSX" keeps its name.
+                        If Not SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) Then
                             SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) + ".xlsx"
                         End If
 

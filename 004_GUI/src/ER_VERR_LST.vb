@@ -619,7 +619,7 @@ Public Class ER_VERR_LST
                         If SaveFileDialog1.FileName = Nothing Then Exit Sub
                         ' The grid is written as an Excel 2007 workbook, so the extension is added
                         ' when missing.
-                        If Not SaveFileDialog1.FileName.EndsWith(".xlsx") Then
+                        If Not SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) Then
                             SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
 
                         End If

@@ -161,8 +161,8 @@ Public Class Gewerk_vorlage_pos_LST_GWPgwvorlage
                     If SaveFileDialog1.FileName = vbNullString Then
                         Exit Sub
                     End If
-                    ' The check is case-sensitive, so a name ending in ".XLSX" gets ".xlsx" added.
-                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx") Then
+                    ' The check ignores case, so a name ending in ".XLSX" keeps its extension.
+                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) Then
                         SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
                     End If
                     UltraGridExcelExporter1.Export(Me.UltraGrid1, SaveFileDialog1.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)

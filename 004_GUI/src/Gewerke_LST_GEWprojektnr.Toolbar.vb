@@ -201,7 +201,7 @@ Partial Public Class Gewerke_LST_GEWprojektnr
                 SaveFileDialog1.FileName = gUserApplPath & "\temp\Kostenübersicht.xlsx"
                 If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                     If SaveFileDialog1.FileName = Nothing Then Exit Sub
-                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx") Then
+                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) Then
                         SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
                     End If
                     Call UltraGridExcelExporter1.Export(UltraGrid1, SaveFileDialog1.FileName, WorkbookFormat.Excel2007)

@@ -369,9 +369,8 @@ Public Class Gewerke_Vergleich
                 Me.SaveFileDialog1.FileName = VELLENIA.syKonstanten.gUserApplPath & "\" & "temp\Kennzahlenvergleich.xlsx"
                 If Me.SaveFileDialog1.ShowDialog() = DialogResult.OK Then
                     If Me.SaveFileDialog1.FileName = Nothing Then Exit Sub
-                    ' The check is case-sensitive, so a name ending in ".XLSX" gets ".xlsx"
-                    ' appended as well.
-                    If Not Me.SaveFileDialog1.FileName.EndsWith(".xlsx") Then
+                    ' The check ignores case, so a name ending in ".XLSX" keeps its extension.
+                    If Not Me.SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) Then
                         Me.SaveFileDialog1.FileName = Trim(Me.SaveFileDialog1.FileName) & ".xlsx"
                     End If
                     Me.UltraGridExcelExporter1.Export(Me.UltraGrid1, Me.SaveFileDialog1.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)

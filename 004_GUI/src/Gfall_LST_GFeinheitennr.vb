@@ -201,7 +201,7 @@ L0:
                 SaveFileDialog1.FileName = gUserApplPath & "\temp\Geschäftsfälle.xlsx"
                 If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
                     If SaveFileDialog1.FileName = Nothing Then Exit Sub
-                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx") Then
+                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) Then
                         SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
                     End If
                     Me.UltraGridExcelExporter1.Export(Me.UltraGrid1, SaveFileDialog1.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)

@@ -198,7 +198,7 @@ Err_Def:
                         If SaveFileDialog1.FileName = Nothing Then Exit Sub
                         ' This makes sure the exporter writes an .xlsx file. The file is opened
                         ' afterwards only if it actually exists.
-                        If Not SaveFileDialog1.FileName.EndsWith(".xlsx") Then
+                        If Not SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) Then
                             SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
                         End If
                         UltraGridExcelExporter1.Export(Me.UltraGrid1, SaveFileDialog1.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)

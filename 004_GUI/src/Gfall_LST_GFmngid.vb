@@ -189,7 +189,7 @@ err_Gfall_LST_GFmngid_show:
                 If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
                     If SaveFileDialog1.FileName = Nothing Then Exit Sub
                     ' An extension is added when the chosen name lacks ".xlsx".
-                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx") Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
+                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
                     UltraGridExcelExporter1.Export(UltraGrid1, SaveFileDialog1.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)
                     If VELLENIA.syFunktionen.FileExists(SaveFileDialog1.FileName) Then VELLENIA.syFunktionen.P_OpenFile(SaveFileDialog1.FileName, "VIEW")
                 End If

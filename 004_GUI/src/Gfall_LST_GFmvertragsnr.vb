@@ -228,7 +228,7 @@ Err_Control:
                     If SaveFileDialog1.FileName = Nothing Then Exit Sub
                     ' A file name without the .xlsx extension gets it appended, so the Excel 2007
                     ' format always matches the name.
-                    If (Not (SaveFileDialog1.FileName.EndsWith(".xlsx"))) Then
+                    If (Not (SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase))) Then
                         SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
                     End If
                     UltraGridExcelExporter1.Export(UltraGrid1, SaveFileDialog1.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)

@@ -373,7 +373,7 @@ Public Class Gfall_vtl_LST_GFVadnr
                 SaveFileDialog1.FileName = VELLENIA.syKonstanten.gUserApplPath & "\temp\Geschäftsfälle_" + Trim(xADsube).Replace(" ", "_").Replace(",", "_").Replace(".", "_").Replace("__", "_").Replace("__", "_") & ".xlsx"
                 If SaveFileDialog1.ShowDialog = System.Windows.Forms.DialogResult.OK Then
                     If SaveFileDialog1.FileName = Nothing Then Exit Sub
-                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx") Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) + ".xlsx"
+                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) + ".xlsx"
                     UltraGridExcelExporter1.Export(UltraGrid1, SaveFileDialog1.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)
                     ' The file is opened only if the export actually wrote it.
                     If Not VELLENIA.syFunktionen.FileExists(SaveFileDialog1.FileName) Then Exit Sub

@@ -273,7 +273,7 @@ L0:
                         Exit Sub
                     End If
                     ' An extension is appended when the chosen name does not end in ".xlsx".
-                    If SaveFileDialog1.FileName.EndsWith(".xlsx") = False Then
+                    If SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) = False Then
                         SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) + ".xlsx"
                     End If
                     UltraGridExcelExporter1.Export(UltraGrid1, SaveFileDialog1.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)

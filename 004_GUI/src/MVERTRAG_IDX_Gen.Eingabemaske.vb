@@ -519,9 +519,9 @@ ErrorHandler:
         ofd.FileName = gUserApplPath & "\temp\Indexierung.xlsx"
         If ofd.ShowDialog() = DialogResult.OK Then
             If ofd.FileName = Nothing Then Exit Sub
-            ' The check is case-sensitive. A name ending in another case of ".xlsx" gets the
-            ' extension added again.
-            If ofd.FileName.EndsWith(".xlsx") = False Then
+            ' The check ignores case. A name ending in another case of ".xlsx" keeps its
+            ' extension.
+            If ofd.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) = False Then
                 ofd.FileName = Trim(ofd.FileName) & ".xlsx"
             End If
 

@@ -147,7 +147,7 @@ Public Class Maengel_LST_MNGeinheitennr
                 If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
                     If SaveFileDialog1.FileName = Nothing Then Exit Sub
                     ' A missing ".xlsx" extension is appended before exporting.
-                    If SaveFileDialog1.FileName.EndsWith(".xlsx") = False Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
+                    If SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) = False Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
                     UltraGridExcelExporter1.Export(UltraGrid1, SaveFileDialog1.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)
                     ' The file is opened only if the export actually created it.
                     If syFunktionen.FileExists(SaveFileDialog1.FileName) = False Then Exit Sub

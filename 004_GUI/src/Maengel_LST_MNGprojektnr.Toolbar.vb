@@ -58,7 +58,7 @@ Partial Public Class Maengel_LST_MNGprojektnr
                         If SaveFileDialog1.FileName = Nothing Then
                         Else
                             ' A name without the .xlsx ending gets it appended.
-                            If Not SaveFileDialog1.FileName.EndsWith(".xlsx") Then
+                            If Not SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) Then
                                 SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
                             End If
                             Me.UltraGridExcelExporter1.Export(Me.UltraGrid1, SaveFileDialog1.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)

@@ -131,7 +131,7 @@ Partial Public Class Mietverwaltung_Einheiten
                         If SaveFileDialog1.FileName = Nothing Then Exit Sub
                         ' Appends the extension when it is missing, e.g. "Liste" becomes
                         ' "Liste.xlsx".
-                        If Not SaveFileDialog1.FileName.EndsWith(".xlsx") Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
+                        If Not SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
                         UltraGridExcelExporter1.Export(UltraGrid1, SaveFileDialog1.FileName, CType(2, Infragistics.Documents.Excel.WorkbookFormat))
                         ' The file is opened only when the export actually produced it.
                         If syFunktionen.FileExists(SaveFileDialog1.FileName) Then

@@ -45,7 +45,7 @@ Partial Public Class Mvertrag_LST_MVKvertragsnr
                     If SaveFileDialog1.FileName = Nothing Then Exit Sub
                     ' The extension is added when missing so the file name matches the Excel 2007
                     ' format written below.
-                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx") Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
+                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
                     UltraGridExcelExporter1.Export(Me.UltraGrid1, SaveFileDialog1.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)
                     ' The file is opened only if the export actually produced it.
                     If VELLENIA.syFunktionen.FileExists(SaveFileDialog1.FileName) Then

@@ -44,9 +44,9 @@ Partial Public Class Top_LST_TOPprojektnr
                         ' In VB, comparing a string with Nothing is the same as comparing it with
                         ' "", so an empty name ends the handler.
                         If SaveFileDialog1.FileName = Nothing Then Exit Sub
-                        ' ".xlsx" is appended when the name lacks that exact lowercase ending. For
+                        ' ".xlsx" is appended when the name lacks that ending in any case. For
                         ' example, "Liste" becomes "Liste.xlsx".
-                        If Not SaveFileDialog1.FileName.EndsWith(".xlsx") Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
+                        If Not SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
                         UltraGridExcelExporter1.Export(UltraGrid1, SaveFileDialog1.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)
                         If FileExists(SaveFileDialog1.FileName) = True Then
                             P_OpenFile(SaveFileDialog1.FileName, "VIEW")
@@ -59,7 +59,7 @@ Partial Public Class Top_LST_TOPprojektnr
                     SaveFileDialog1.FileName = gUserApplPath & "\temp\Einheiten.xlsx"
                     If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                         If SaveFileDialog1.FileName = Nothing Then Exit Sub
-                        If Not SaveFileDialog1.FileName.EndsWith(".xlsx") Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
+                        If Not SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
                         ' This exports UltraGrid2 rather than the visible grid, because this
                         ' export covers all columns.
                         UltraGridExcelExporter1.Export(UltraGrid2, SaveFileDialog1.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)

@@ -63,7 +63,7 @@ Partial Public Class Top_status_LST_TSTprojektnr
                 If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
                     ' An empty file name ends the handler without exporting.
                     If SaveFileDialog1.FileName = Nothing Then Return
-                    If SaveFileDialog1.FileName.EndsWith(".xlsx") = False Then
+                    If SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) = False Then
                         SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
                     End If
                     UltraGridExcelExporter1.Export(Me.UltraGrid1, SaveFileDialog1.FileName, WorkbookFormat.Excel2007)
@@ -81,7 +81,7 @@ Partial Public Class Top_status_LST_TSTprojektnr
 
                 If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
                     If SaveFileDialog1.FileName = Nothing Then Return
-                    If SaveFileDialog1.FileName.EndsWith(".xlsx") = False Then
+                    If SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) = False Then
                         SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
                     End If
                     UltraGridExcelExporter1.Export(Me.UltraGrid2, SaveFileDialog1.FileName, WorkbookFormat.Excel2007)

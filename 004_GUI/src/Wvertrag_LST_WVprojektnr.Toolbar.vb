@@ -196,7 +196,7 @@ Partial Public Class Wvertrag_LST_WVprojektnr
                 If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     If SaveFileDialog1.FileName = Nothing Then Exit Sub
                     ' The name must end in ".xlsx" to match the Excel2007 format passed to Export.
-                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx") Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
+                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
                     UltraGridExcelExporter1.Export(UltraGrid1, SaveFileDialog1.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)
                     ' The file is opened only if the export actually wrote it.
                     If FileExists(SaveFileDialog1.FileName) = False Then Exit Sub

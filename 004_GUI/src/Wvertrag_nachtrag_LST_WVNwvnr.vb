@@ -121,7 +121,7 @@ lERR:
                     If SaveFileDialog1.FileName = Nothing Then Exit Sub
                     ' A name without the extension gets it appended, e.g. "Liste" becomes
                     ' "Liste.xlsx".
-                    If SaveFileDialog1.FileName.EndsWith(".xlsx") = False Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
+                    If SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) = False Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
                     UltraGridExcelExporter1.Export(UltraGrid1, SaveFileDialog1.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)
                     ' The file is only opened if the export actually wrote it.
                     If VELLENIA.syFunktionen.FileExists(SaveFileDialog1.FileName) = False Then Exit Sub

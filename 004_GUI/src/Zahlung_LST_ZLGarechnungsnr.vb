@@ -102,7 +102,7 @@ L0:     MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler
                 SaveFileDialog1.FileName = gUserApplPath & "\temp\Zahlungen.xlsx"
                 If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     If SaveFileDialog1.FileName = Nothing Then Exit Sub
-                    If SaveFileDialog1.FileName.EndsWith(".xlsx") = False Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
+                    If SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) = False Then SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
                     UltraGridExcelExporter1.Export(UltraGrid1, SaveFileDialog1.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel2007)
                     ' The file is opened only if the export actually produced it.
                     If FileExists(SaveFileDialog1.FileName) = False Then Exit Sub

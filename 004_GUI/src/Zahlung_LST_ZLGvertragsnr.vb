@@ -206,7 +206,7 @@ L0:
                     End If
 
                     ' Adds the extension when the name does not end in ".xlsx".
-                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx") Then
+                    If Not SaveFileDialog1.FileName.EndsWith(".xlsx", StringComparison.OrdinalIgnoreCase) Then
 
                         SaveFileDialog1.FileName = Trim(SaveFileDialog1.FileName) & ".xlsx"
 
