@@ -231,10 +231,11 @@ Partial Public Class Mietverwaltung_Einheiten
             If row IsNot Nothing Then
 
                 ' A click only starts a 250 ms delay, so a double click can cancel it before the
-                ' row is reported. If a delay is still running, RunWorkerAsync throws, the
-                ' exception is logged, and the earlier click is the one delivered.
-                If Not bw.IsBusy Then
+                ' row is reported. A still running delay is cancelled and replaced, so this click
+                ' starts its own run.
+                If bw.IsBusy Then
                     bw.CancelAsync() ' Request cancellation.
+                    bw = New System.ComponentModel.BackgroundWorker With {.WorkerSupportsCancellation = True}
                 End If
 
                 bw.RunWorkerAsync(row)

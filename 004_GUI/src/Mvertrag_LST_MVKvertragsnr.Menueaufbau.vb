@@ -184,11 +184,11 @@ Partial Public Class Mvertrag_LST_MVKvertragsnr
       ' Only clicks inside a row count; headers and empty space are ignored.
       Dim objClicked = UltraGrid1.DisplayLayout.UIElement.ElementFromPoint(e.Location).GetAncestor(GetType(Infragistics.Win.UltraWinGrid.RowUIElement))
       If objClicked Is Nothing Then Return
-      If Not bw.IsBusy Then
+      ' A still running worker is cancelled and replaced, so this click starts its own run.
+      If bw.IsBusy Then
         bw.CancelAsync()
+        bw = New System.ComponentModel.BackgroundWorker With {.WorkerSupportsCancellation = True}
       End If
-      ' A click while the worker is still running makes RunWorkerAsync throw; the Catch only logs
-      ' it, so the second click of a pair starts nothing.
       bw.RunWorkerAsync(objClicked)
     Catch ex As Exception
       WriteToEventLog(ex.ToString, "Pelvetor", EventLogEntryType.Warning, "Application")
