@@ -384,7 +384,7 @@ Public Class BENUTZER_OLsynch
                     End If
 
                     Dim rAD_CIListe As New GBO.AD_CIListe
-                    rAD_CIListe.Load_AD_CI_Liste("", "WHERE ACIadnr = " & rAdresse.ADadnr & "AND ACIart > '000'")
+                    rAD_CIListe.Load_AD_CI_Liste("", "WHERE ACIadnr = " & rAdresse.ADadnr & " AND ACIart > '000'")
                     If rAD_CIListe.Count_AD_CI > 0 Then
                         Dim k1 As Long, k2 As Long
                         Dim rAD_CI As GBO.AD_CI

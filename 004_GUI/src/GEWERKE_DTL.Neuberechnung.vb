@@ -33,7 +33,7 @@ Partial Public Class GEWERKE_DTL
         Dim sPJwcd = VELLENIA.syKonstanten.gPJwcd
         Dim rWVListe As New GBO.WVERTRAGListe
         Dim rERListe As New GBO.ERListe
-        rWVListe.Load_WVERTRAG_Liste("", "WHERE WVprojektnr = " & Me.txtGEWprojektnr.Value & "AND   WVbaulos = '" & Replace(uBaulos & "", "'", "''") & "'" & "AND   WVgewgruppe = '" & Replace(Me.txtGEWgewgruppe.SelectedItem.DataValue & "", "'", "''") & "'" & "AND   WVgewerknr = '" & Replace(Me.txtGEWgewerknr.Value & "", "'", "''") & "'")
+        rWVListe.Load_WVERTRAG_Liste("", "WHERE WVprojektnr = " & Me.txtGEWprojektnr.Value & " AND   WVbaulos = '" & Replace(uBaulos & "", "'", "''") & "'" & " AND   WVgewgruppe = '" & Replace(Me.txtGEWgewgruppe.SelectedItem.DataValue & "", "'", "''") & "'" & " AND   WVgewerknr = '" & Replace(Me.txtGEWgewerknr.Value & "", "'", "''") & "'")
         Dim lreccount = rWVListe.Count_WVERTRAG
         For i = 1 To lreccount
             Dim rWV As New GBO.WVERTRAG
@@ -147,7 +147,7 @@ Partial Public Class GEWERKE_DTL
         Me.txtGEWza_brutto.Value = 0
         ' This query has no ERwvnr filter, so the re and za totals cover every invoice of the
         ' trade. Only the block at 211 is limited to invoices without a contract.
-        rERListe.Load_ER_Liste("", "WHERE ERprojektnr = " & Me.txtGEWprojektnr.Value & "AND   ERbaulos = '" & Replace(uBaulos & "", "'", "''") & "'" & "AND   ERgewgruppe = '" & Replace(Me.txtGEWgewgruppe.SelectedItem.DataValue & "", "'", "''") & "'" & "AND   ERgewerknr = '" & Replace(Me.txtGEWgewerknr.Value & "", "'", "''") & "'", False)
+        rERListe.Load_ER_Liste("", "WHERE ERprojektnr = " & Me.txtGEWprojektnr.Value & " AND   ERbaulos = '" & Replace(uBaulos & "", "'", "''") & "'" & " AND   ERgewgruppe = '" & Replace(Me.txtGEWgewgruppe.SelectedItem.DataValue & "", "'", "''") & "'" & " AND   ERgewerknr = '" & Replace(Me.txtGEWgewerknr.Value & "", "'", "''") & "'", False)
         lreccount = rERListe.Count_ER
         For i = 1 To lreccount
             Dim rER As New GBO.ER

@@ -181,7 +181,7 @@ Public Class GFALL_DTLinfina
 
         ' Only the first distribution entry with GFVkopie = 0 supplies the contact address and the
         ' consent flag.
-        gListeGFs.Load_GFALL_VTL_Liste_OL("", "WHERE GFVgfnummer =" & mRec.GFgfnummer & "And GFVkopie = 0")
+        gListeGFs.Load_GFALL_VTL_Liste_OL("", "WHERE GFVgfnummer =" & mRec.GFgfnummer & " And GFVkopie = 0")
 
         If gListeGFs.Count_GFALL_VTL > 0 Then
 

@@ -59,7 +59,7 @@ Public Class Projekt_ad_LST_PJAadnr
         gSQLlimit = "" ' SQL Server
         ' Loads assignments of the address itself and of its parent company (ADfadnr), so both
         ' appear in one list.
-        gSQLwhere = "WHERE PJAadnr = " & lPJAadnr & "OR PJAadnr = " & objADR.ADfadnr & " " & _
+        gSQLwhere = "WHERE PJAadnr = " & lPJAadnr & " OR PJAadnr = " & objADR.ADfadnr & " " & _
                   "ORDER BY PJAprojektnr, AD1.ADsube, AD2.ADsube"
 
         mPROJEKT_ADListe.Load_PROJEKT_AD_Liste(gSQLlimit, gSQLwhere, Nothing, "A")

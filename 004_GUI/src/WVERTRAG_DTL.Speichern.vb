@@ -146,10 +146,10 @@ Partial Public Class WVERTRAG_DTL
 
                         Dim WVERTRAGListe1 As New WVERTRAGListe
                         WVERTRAGListe1.Load_WVERTRAG_Liste("", "WHERE WVprojektnr = " & rGEWERKE.GEWprojektnr & _
-                                                               "AND   WVbaulos = '" & Replace(bauloskennung, "'", "''") & "'" & _
-                                                               "AND   WVgewgruppe = '" & Replace(rGEWERKE.GEWgewgruppe, "'", "''") & "'" & _
-                                                               "AND   WVgewerknr = '" & Replace(rGEWERKE.GEWgewerknr, "'", "''") & "'" & _
-                                                               "AND   WVwvnr <> " & txtWVwvnr.Value)
+                                                               " AND   WVbaulos = '" & Replace(bauloskennung, "'", "''") & "'" & _
+                                                               " AND   WVgewgruppe = '" & Replace(rGEWERKE.GEWgewgruppe, "'", "''") & "'" & _
+                                                               " AND   WVgewerknr = '" & Replace(rGEWERKE.GEWgewerknr, "'", "''") & "'" & _
+                                                               " AND   WVwvnr <> " & txtWVwvnr.Value)
 
                         ' Adds the other contracts on the same trade position, excluding this one.
                         ' Settled contracts (status "*") count with their invoiced net, open ones
