@@ -321,6 +321,7 @@ Mischdokument_1:
                 If nTOP.TOPgarten > 0 Then mFlaechen = mFlaechen & ", " & nTOP.TOPgarten & "m² Garten"
                 If nTOP.TOPkellerabteil > 0 Then mFlaechen = mFlaechen & ", " & nTOP.TOPkellerabteil & "m² Kellerabteil"
                 If nTOP.TOPsonstige > 0 Then mFlaechen = mFlaechen & ", " & nTOP.TOPsonstige & "m² " & A_BO.LadeCodebezeichnung("SONSTFLAECHE", nTOP.TOPsonstflaeche, "A")
+                If mFlaechen.StartsWith(", ") Then mFlaechen = mFlaechen.Substring(2)
                 Excel_Textmarke("TopFlächen", mFlaechen, True)
                 Excel_Textmarke("TopFlächenCa", "ca. " & mFlaechen, True)
 
@@ -554,7 +555,7 @@ Mischdokument_1:
 
                 Word_Textmarke("TopLangbezeichnung", mBezeichnung)
 
-                Dim mFlaechen As String
+                Dim mFlaechen As String = ""
                 If nTOP.TOPwohnflaeche > 0 Then mFlaechen = nTOP.TOPwohnflaeche & "m² Verkaufsfläche"
                 If Len(mFlaechen) > 0 And nTOP.TOPnutzflaeche > 0 Then mFlaechen = mFlaechen & ", "
                 If nTOP.TOPnutzflaeche > 0 Then mFlaechen = mFlaechen & nTOP.TOPnutzflaeche & "m² Nutzfläche"
@@ -564,6 +565,7 @@ Mischdokument_1:
                 If nTOP.TOPgarten > 0 Then mFlaechen = mFlaechen & ", " & nTOP.TOPgarten & "m² Garten"
                 If nTOP.TOPkellerabteil > 0 Then mFlaechen = mFlaechen & ", " & nTOP.TOPkellerabteil & "m² Kellerabteil"
                 If nTOP.TOPsonstige > 0 Then mFlaechen = mFlaechen & ", " & nTOP.TOPsonstige & "m² " & A_BO.LadeCodebezeichnung("SONSTFLAECHE", nTOP.TOPsonstflaeche, "A")
+                If mFlaechen.StartsWith(", ") Then mFlaechen = mFlaechen.Substring(2)
                 Word_Textmarke("TopFlächen", mFlaechen)
 
                 Word_Textmarke("TopBrutto", Format(nTOP.TOPvkpreisbrutto, "##,###,##0.00"))
