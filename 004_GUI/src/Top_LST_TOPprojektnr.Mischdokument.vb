@@ -623,7 +623,7 @@ Partial Public Class Top_LST_TOPprojektnr
                     Word_Textmarke("Top3Parifizierung", vTopk.TOPparifizierung)
                     Word_Textmarke("Einheitenart3", LadeCodebezeichnung_2("EINHEITENART", vTopk.TOPeinheitenart, "A"))
                     Word_Textmarke("Top3Verkaufsfläche", Format(vTopk.TOPwohnflaeche, "###,##0.00"))
-                    Word_Textmarke("Top32Wohnfläche", Format(vTopk.TOPwohnflaeche, "###,##0.00"))
+                    Word_Textmarke("Top3Wohnfläche", Format(vTopk.TOPwohnflaeche, "###,##0.00"))
                     Word_Textmarke("Top3Nutzfläche", Format(vTopk.TOPnutzflaeche, "###,##0.00"))
                     Word_Textmarke("Top3Brutto", Format(vTopk.TOPvkpreisbrutto, "##,###,##0.00"))
                     Word_Textmarke("Top3Netto", Format(vTopk.TOPvkpreisnetto, "##,###,##0.00"))
