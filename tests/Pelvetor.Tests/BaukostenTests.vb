@@ -5,7 +5,7 @@ Imports VELLENIA.syKonstanten
 ''' Baukosten auf der ausgelieferten Datenbank, wie ein Benutzer sie eingibt: eine Eingangsrechnung zu
 ''' einem Gewerk der Kostenübersicht (Einbehaltevorlage, Rechnungsart, Fälligkeit aus den Optionen)
 ''' und ein Werkvertrag (Rechnungsermittlung, Arbeiten "0", Einbehaltevorlage) mit einem Nachtrag
-''' (Nachtragsart).
+''' (Nachtragsart); das Neuberechnen des Gewerks zählt eine Rechnung ohne Werkvertrag mit.
 ''' </summary>
 <Collection("Datenbank")>
 Public Class BaukostenTests
@@ -84,5 +84,23 @@ Public Class BaukostenTests
                             End Sub)
         Maske.Keine(m)
         Assert.Equal("1", Maske.Wert("SELECT WVNnachtragsart FROM WVERTRAG_NACHTRAG WHERE WVNwvnr = ?", wv))
+    End Sub
+
+    <Fact>
+    Public Sub Gewerk_NeuBerechnen_ZähltDieRechnungOhneWerkvertrag()
+        Maske.Ausführen("INSERT INTO ER (ERwvnr, ERposnr, ERprojektnr, ERbaulos, ERgewgruppe, ERgewerknr, ERrechnungsart, ERnetto4)" &
+                      " VALUES (0, ?, ?, '', '2', '01', 'ER', 1000)", PJ, PJ)
+        Dim dtl As New GUI.GEWERKE_DTL
+        Dim netto As Decimal
+        Dim m = Maske.Meldungen(Sub()
+                                    dtl.GEWERKE_DTL_show("", New GUI.GEWERKE_Args(New GBO.GEWERKE().Read_GEWERKE(PJ, "", "2", "01")), PJ, "", "2", "01")
+                                    Using frm = Maske.Fenster(dtl)
+                                        ' Doppelklick auf das Kopfbild, die Rückfrage mit Ja
+                                        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Maske.Feld(dtl, "picHeader"), {EventArgs.Empty})
+                                        netto = CDec(CType(Maske.Feld(dtl, "txtGEWre_netto"), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value)
+                                    End Using
+                                End Sub)
+        Assert.Equal({"Gewerk neu berechnen"}, m.Select(Function(t) t.Split(":"c)(0)))
+        Assert.Equal(1000D, netto)
     End Sub
 End Class
