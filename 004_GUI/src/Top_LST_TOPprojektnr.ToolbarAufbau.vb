@@ -51,7 +51,7 @@ Partial Public Class Top_LST_TOPprojektnr
                     End If
                 Next
 
-                cMenu.SharedProps.Visible = True
+                cMenu.SharedProps.Visible = (cMenu.Tools.Count > 0)
 
             End If
 
@@ -82,13 +82,13 @@ Partial Public Class Top_LST_TOPprojektnr
                 cMenu.Tools.AddTool("E:" & iCount.ToString)
             Next
 
-            If iCount > 0 Then
+            If cMenu.Tools.Count > 0 Then
                 cMenu.SharedProps.Visible = True
             End If
 
 
         Catch ex As Exception
-
+            MsgBox("Fehler beim Erstellen der Dokumentliste" & vbCrLf & vbCrLf & ex.ToString, MsgBoxStyle.Critical, "Hinweis")
         End Try
 
 
