@@ -141,7 +141,9 @@ Partial Public Class Top_LST_TOPprojektnr
             xPdfDoc.Dispose()
             '------------------------- Speichern -------------------------------
             If nPelvetor <> "Verzeichnis" Then
-                If nPelvetor = "Ersetzen" Then
+                ' A name of placeholders only leaves the title "_", and "%__%" would match every
+                ' document of the unit.
+                If nPelvetor = "Ersetzen" And xTitelKurz.Trim("_"c) <> "" Then
                     '-------------- alte Dokumente löschenals Datei am Server oder FTP
                     pDoktopL.Load_DOK_TOP_Liste("", "WHERE DTOprojektnr = " & lTOPprojektnr & " AND DTOeinheitennr = '" & nTOP.TOPeinheitennr.Replace("'", "''") & "' AND STfilename like '%_" & xTitelKurz.Replace("'", "''") & "%'", False)
                     If pDoktopL.Count_DOK_TOP > 0 Then
@@ -254,10 +256,12 @@ Partial Public Class Top_LST_TOPprojektnr
 
         Me.Cursor = Cursors.WaitCursor
 
+        Dim xPdfDoc As PdfDocument = Nothing
+        Dim xPdfDoc1 As PdfDocument = Nothing
         Try
             '------------------------- Temp Ordner & Dateineame  -------------------------------
+            If nEXPdir = "" Then nEXPdir = gUserApplPath & "\temp\Expose"
             If nEXPdir <> "" Then
-                If nEXPdir = "" Then nEXPdir = gUserApplPath & "\temp\Expose"
                 CreateDirectory(nEXPdir)
 
                 Dim nLogKz As Boolean
@@ -269,7 +273,7 @@ Partial Public Class Top_LST_TOPprojektnr
                 ' placeholders are removed.
                 xFileName = nEXPdir & "\" & nEXPname.Replace("&P", CStr(lTOPprojektnr)).Replace("&B", "").Replace("&T", "").Replace("&G", "").Replace("&Z", "").Replace(" ", "_") & ".pdf"
 
-                Dim xPdfDoc As New PdfDocument(xFileName, IO.FileMode.Create, New PdfFormat("1.6", True, True))
+                xPdfDoc = New PdfDocument(xFileName, IO.FileMode.Create, New PdfFormat("1.6", True, True))
                 Dim i As Integer
                 Dim x As Long
                 ' Per-unit rows add one file for each unit that passes the filters, in list order.
@@ -293,7 +297,7 @@ Partial Public Class Top_LST_TOPprojektnr
                                                 MsgBox("Top " & lTOPS.Get_TOPS(x).TOPeinheitennr & ": Datei " & xFile & " nicht gefunden.", MsgBoxStyle.Critical, "Exposé erstellen")
                                                 nLogKz = True
                                             Else
-                                                Dim xPdfDoc1 As New PdfDocument(xFile, True)
+                                                xPdfDoc1 = New PdfDocument(xFile, True)
                                                 xPdfDoc.Pages.AddRange(xPdfDoc1.Pages.ToArray())
                                                 xPdfDoc1.Dispose()
                                                 xPdfDoc.SaveChanges()
@@ -307,7 +311,7 @@ Partial Public Class Top_LST_TOPprojektnr
 
                     Else
                         xFile = CStr(nEXPdoc.Rows(i).Item("PfadDatei"))
-                        Dim xPdfDoc1 As New PdfDocument(xFile, True)
+                        xPdfDoc1 = New PdfDocument(xFile, True)
                         xPdfDoc.Pages.AddRange(xPdfDoc1.Pages.ToArray())
                         xPdfDoc1.Dispose()
                         xPdfDoc.SaveChanges()
@@ -348,6 +352,8 @@ Partial Public Class Top_LST_TOPprojektnr
 
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Critical, "Dokument erstellen")
+            If xPdfDoc1 IsNot Nothing Then xPdfDoc1.Dispose()
+            If xPdfDoc IsNot Nothing Then xPdfDoc.Dispose()
             Return False
         End Try
 
@@ -363,7 +369,7 @@ Partial Public Class Top_LST_TOPprojektnr
         ' Plan.pdf" and unit "12" the pattern is "Top 12*", and the first match is taken.
         If nFile.ToLower.StartsWith("top ") Or nFile.ToLower.StartsWith("top_") Then
             Try
-                xFile = Directory.GetFiles(nPfad, nFile.Substring(0, 4) & nEinheitennr & "*")(0)
+                xFile = FirstTopMatch(nPfad, nFile.Substring(0, 4) & nEinheitennr)
             Catch ex As Exception
                 ' With no match or no folder, this returns a name ending in "..." that is used
                 ' only for the not-found message.
@@ -385,6 +391,14 @@ Partial Public Class Top_LST_TOPprojektnr
 
         Return xFile
 
+    End Function
+
+    Private Function FirstTopMatch(ByVal nPfad As String, ByVal nPrefix As String) As String
+        For Each f As String In Directory.GetFiles(nPfad, nPrefix & "*")
+            Dim xName As String = IO.Path.GetFileName(f)
+            If xName.Length = nPrefix.Length OrElse Not Char.IsDigit(xName(nPrefix.Length)) Then Return f
+        Next
+        Throw New FileNotFoundException(nPrefix)
     End Function
 
 #End Region
