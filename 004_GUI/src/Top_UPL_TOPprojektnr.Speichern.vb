@@ -35,8 +35,9 @@ Partial Public Class Top_UPL_TOPprojektnr
         TOPS.TOPbaulos = CStr(VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("Baulos").Value, VELLENIA.syKonstanten.enumObjectType.A_string))
         TOPS.TOPparifizierung = CStr(VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("Parifiz.").Value, VELLENIA.syKonstanten.enumObjectType.A_string))
         ' An empty parification falls back to the unit number as read, which is the old number
-        ' when a rename follows.
-        If TOPS.TOPparifizierung = "" Then TOPS.TOPparifizierung = TOPS.TOPeinheitennr
+        ' when a rename follows; the rename below then carries it to the new number.
+        Dim bParifLeer As Boolean = (TOPS.TOPparifizierung = "")
+        If bParifLeer Then TOPS.TOPparifizierung = TOPS.TOPeinheitennr
         TOPS.TOPeinheitenart = CStr(VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("Art").Value, VELLENIA.syKonstanten.enumObjectType.A_string))
         TOPS.TOPgeschoss = CStr(VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("Geschoss").Value, VELLENIA.syKonstanten.enumObjectType.A_string))
         TOPS.TOPausrichtung = CStr(VELLENIA.syFunktionen.CheckDBNull(e.Row.Cells("Ausrichtung").Value, VELLENIA.syKonstanten.enumObjectType.A_string))
@@ -122,6 +123,7 @@ Partial Public Class Top_UPL_TOPprojektnr
                     ' The unit record itself is renamed here. From this point it can only be found
                     ' under sEinheit2.
                     If Not Einheit_umschreiben("TOPS", "TOPeinheitennr", sEinheit1, sEinheit2, " AND TOPprojektnr = " & lTOPprojektnr, False) Then GoTo Fehler
+                    If bParifLeer AndAlso Not Einheit_umschreiben("TOPS", "TOPparifizierung", sEinheit1, sEinheit2, " AND TOPprojektnr = " & lTOPprojektnr & " AND TOPeinheitennr = '" & Replace(sEinheit2, "'", "''") & "'", False) Then GoTo Fehler
                     If Not Einheit_umschreiben("TOP_STATUS", "TSTeinheitennr", sEinheit1, sEinheit2, " AND TSTprojektnr = " & lTOPprojektnr, False) Then GoTo Fehler
                     If Not Einheit_umschreiben("TOPSNU", "TSNeinheitennr", sEinheit1, sEinheit2, " AND TSNprojektnr = " & lTOPprojektnr, False) Then GoTo Fehler
                     ' TOPSNU refers to the unit in two columns, so both are renamed.
@@ -204,6 +206,7 @@ Fehler:
                     Einheit_umschreiben("KVERTRAG_TOP", "KVTeinheitennr", sEinheit1, sEinheit2, " AND KVTprojektnr = " & lTOPprojektnr, True)
                     Einheit_umschreiben("MVERTRAG_TOP", "MVTeinheitennr", sEinheit1, sEinheit2, " AND MVTprojektnr = " & lTOPprojektnr, True)
                     Einheit_umschreiben("MAENGEL", "MNGeinheitennr", sEinheit1, sEinheit2, " AND MNGprojektnr = " & lTOPprojektnr, True)
+                    If bParifLeer Then Einheit_umschreiben("TOPS", "TOPparifizierung", sEinheit1, sEinheit2, " AND TOPprojektnr = " & lTOPprojektnr & " AND TOPeinheitennr = '" & Replace(sEinheit2, "'", "''") & "'", True)
                     Einheit_umschreiben("TOPS", "TOPeinheitennr", sEinheit1, sEinheit2, " AND TOPprojektnr = " & lTOPprojektnr, True)
                     Einheit_umschreiben("TOP_STATUS", "TSTeinheitennr", sEinheit1, sEinheit2, " AND TSTprojektnr = " & lTOPprojektnr, True)
                     Einheit_umschreiben("TOPSNU", "TSNeinheitennr", sEinheit1, sEinheit2, " AND TSNprojektnr = " & lTOPprojektnr, True)
