@@ -12,8 +12,7 @@ Partial Public Class Top_UPL_TOPprojektnr
 		' This assumes the active grid row's index equals the row's position in dT.
 		Dim drOld As DataRow = Me.dT.Rows(UltraGrid1.ActiveRow.Index)
 		Dim bNFL As Boolean = (e.Cell.Column.Key = "WFL m²") And (drOld("NFL m²") = 0)
-		' Copying WFL into NFL here does not refresh the subsidy, because that only happens when
-		' NFL itself is edited.
+		' Copying WFL into NFL here also refreshes the subsidy below, as an NFL edit would.
 		If (bNFL) Then drOld("NFL m²") = drOld("WFL m²")
 		Dim bWFL As Boolean = (e.Cell.Column.Key = "NFL m²") And (drOld("WFL m²") = 0)
 		If (bWFL) Then drOld("WFL m²") = drOld("NFL m²")
@@ -161,7 +160,7 @@ Partial Public Class Top_UPL_TOPprojektnr
 
 		End If
 
-		Dim bWBF_N As Boolean = (e.Cell.Column.Key = "NFL m²") And (drOld("WBF") = True)
+		Dim bWBF_N As Boolean = ((e.Cell.Column.Key = "NFL m²") Or bNFL) And (drOld("WBF") = True)
 		If bWBF_N Then
 			' This compares the cap with the newly entered area. An area equal to the cap takes
 			' the cap branch, which gives the same result.
