@@ -202,6 +202,8 @@ Partial Public Class Top_status_LST_TSTprojektnr
             UltraGrid1.DisplayLayout.Bands(0).Columns("Bindung").ExcludeFromColumnChooser = ExcludeFromColumnChooser.True
             UltraGrid1.DisplayLayout.Bands(0).Columns("Bindung").Hidden = True
         Else
+            ' Hidden above for a project of another country, it is shown again.
+            If UltraGrid1.DisplayLayout.Bands(0).Columns("Bindung").ExcludeFromColumnChooser = ExcludeFromColumnChooser.True Then UltraGrid1.DisplayLayout.Bands(0).Columns("Bindung").Hidden = False
             UltraGrid1.DisplayLayout.Bands(0).Columns("Bindung").ExcludeFromColumnChooser = ExcludeFromColumnChooser.False
 
         End If
@@ -235,6 +237,7 @@ Partial Public Class Top_status_LST_TSTprojektnr
 L0:
         ' Any runtime error after this point ends the load with a message showing the error number
         ' and description.
+        Me.Cursor = Cursors.Default
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler in TOP_STATUS_LST_show")
 
     End Sub
