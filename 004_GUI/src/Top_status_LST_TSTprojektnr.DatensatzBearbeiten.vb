@@ -30,10 +30,14 @@ Partial Public Class Top_status_LST_TSTprojektnr
         ' Grid ListIndex is zero-based and the list is one-based, so the first row (ListIndex 0)
         ' maps to item 1.
         lTOP_STATUS = mTOP_STATUSListe.Get_TOP_STATUS(UltraGrid1.ActiveRow.ListIndex + 1)
-        ' A buyer entry (status "4") is protected only when it has a contract number; with
+        ' A buyer ("4") or tenant ("6") entry is protected only when it has a contract number; with
         ' TSTvertragsnr 0 it can be replaced.
         If lTOP_STATUS.TSTvkstatus = "4" And lTOP_STATUS.TSTvertragsnr <> 0 Then
             MsgBox("Eintrag mit Status 'Käufer' kann nicht gelöscht werden.", MsgBoxStyle.Critical, "Löschen Datensatz")
+            Exit Sub
+        End If
+        If lTOP_STATUS.TSTvkstatus = "6" And lTOP_STATUS.TSTvertragsnr <> 0 Then
+            MsgBox("Eintrag mit Status 'Mieter' kann nicht gelöscht werden.", MsgBoxStyle.Critical, "Löschen Datensatz")
             Exit Sub
         End If
         If lTSTprojektnr <> 0 Then
@@ -165,7 +169,6 @@ Partial Public Class Top_status_LST_TSTprojektnr
                 With lTOP_STATUS2
                     .TSTvkstatus = "1"
                     .Update_TOP_STATUS(lTOP_STATUS2, .TSTprojektnr, .TSTeinheitennr, .TSTadnr)
-                    A_BO.TOPS_UpdateVKstatus(.TSTprojektnr, .TSTeinheitennr)
                     If .TSTeinheitennr <> "" Then
                         A_BO.TOPS_UpdateVKstatus(.TSTprojektnr, .TSTeinheitennr)
                     Else
