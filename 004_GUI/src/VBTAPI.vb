@@ -23,7 +23,9 @@ Public Class VBTAPI
     Friend WithEvents tbn As New TaskBarNotifier
     Public Active As Boolean
 
-    Private CallNotificationObject As ITCallNotificationEvent
+    <ThreadStatic()> Private Shared CallNotificationObject As ITCallNotificationEvent
+    Private hTrayIcon As IntPtr = IntPtr.Zero
+    Private Declare Function DestroyIcon Lib "user32" (ByVal hIcon As IntPtr) As Boolean
 
     Public Sub New(ByVal xNebenstelle As String)
 
@@ -144,12 +146,12 @@ Public Class VBTAPI
 
                 ' The notification is handled on its own thread so this TAPI callback returns at
                 ' once, while the caller window below blocks in ShowDialog.
-                Dim oThread As New Thread(AddressOf Me.CallNotificationEvent)
-
-
-                ' The event is passed to the new thread through this field, so it must be set
-                ' before Start.
-                CallNotificationObject = CType(pEvent, ITCallNotificationEvent)
+                Dim oEvent As ITCallNotificationEvent = CType(pEvent, ITCallNotificationEvent)
+                ' Each thread keeps its own event in this field.
+                Dim oThread As New Thread(Sub()
+                                              CallNotificationObject = oEvent
+                                              Me.CallNotificationEvent()
+                                          End Sub)
 
                 ' If the apartment state cannot be set, this is only traced and the thread still
                 ' starts.
@@ -282,6 +284,7 @@ Public Class VBTAPI
 
             ' All non-digits are stripped, so "+43 (1) 234-56" becomes "43123456".
             xAnrufTelefon = System.Text.RegularExpressions.Regex.Replace(xAnrufTelefon, "[^\d]", "")
+            If Len(xAnrufTelefon) < 4 Then Exit Do
 
             Dim zAnrufAufgezeichnet As Boolean
             zAnrufAufgezeichnet = False
@@ -338,6 +341,7 @@ Public Class VBTAPI
 
 
             Dim xFormWindow As FormWindow = New FormWindow
+            Dim hFormIcon As IntPtr = IntPtr.Zero
             Dim xTAPI_Incoming As TAPI_Incoming = New TAPI_Incoming
             Trace.WriteLine("Anruffenster gTAPImin = " & VELLENIA.syKonstanten.gTAPImin)
 
@@ -356,7 +360,8 @@ Public Class VBTAPI
                     xFormWindow.ShowInTaskbar = True
                     DirectCast(xFormWindow, Form).Text = Now.ToShortTimeString & " - unbekannt"
                     xFormWindow.StartPosition = FormStartPosition.CenterScreen
-                    xFormWindow.Icon = System.Drawing.Icon.FromHandle(syKonstanten.gIconPhone.GetHicon)
+                    hFormIcon = syKonstanten.gIconPhone.GetHicon
+                    xFormWindow.Icon = System.Drawing.Icon.FromHandle(hFormIcon)
 
                     If VELLENIA.syKonstanten.gTAPImin = "N" Then xFormWindow.Activate()
                     If VELLENIA.syKonstanten.gTAPImin = "N" Then xFormWindow.Focus()
@@ -374,7 +379,8 @@ Public Class VBTAPI
                 xFormWindow.ShowInTaskbar = True
                 DirectCast(xFormWindow, Form).Text = Now.ToShortTimeString & " - " & xTAPI_Incoming.CallKnownName
                 xFormWindow.StartPosition = FormStartPosition.CenterScreen
-                xFormWindow.Icon = System.Drawing.Icon.FromHandle(syKonstanten.gIconPhone.GetHicon)
+                hFormIcon = syKonstanten.gIconPhone.GetHicon
+                xFormWindow.Icon = System.Drawing.Icon.FromHandle(hFormIcon)
 
                 If VELLENIA.syKonstanten.gTAPImin = "N" Then xFormWindow.Activate()
                 If VELLENIA.syKonstanten.gTAPImin = "N" Then xFormWindow.Focus()
@@ -384,6 +390,8 @@ Public Class VBTAPI
                 If VELLENIA.syKonstanten.gTAPImin <> "K" Then xFormWindow.ShowDialog()
             End If
 
+            xFormWindow.Dispose()
+            IconFreigeben(hFormIcon)
             Exit Sub
         Loop
 
@@ -473,7 +481,29 @@ Public Class VBTAPI
         ' be matched there. A caller name containing "[" would shift the parsed number.
         Me.ContextMenu1.MenuItems.Add(New MenuItem(Now.ToShortTimeString & " - " & nAnrufer & " [" & nNummer & "]", AddressOf Me.mnuCALL_Click))
         ' The yellow icon marks new entries until the menu is next opened.
-        Me.NotifyIcon.Icon = System.Drawing.Icon.FromHandle(New System.Drawing.Bitmap(Me.GetType, "telephone_yellow.ico").GetHicon())
+        SetTrayIcon("telephone_yellow.ico")
+    End Sub
+
+    Private Sub SetTrayIcon(ByVal xIconName As String)
+        SyncLock Me
+            Dim hOldIcon As IntPtr = hTrayIcon
+            Using oBitmap As New System.Drawing.Bitmap(Me.GetType, xIconName)
+                hTrayIcon = oBitmap.GetHicon()
+            End Using
+            Me.NotifyIcon.Icon = System.Drawing.Icon.FromHandle(hTrayIcon)
+            IconFreigeben(hOldIcon)
+        End SyncLock
+    End Sub
+
+    ''' <summary>
+    ''' Frees a handle from GetHicon. Where user32 has no DestroyIcon (Mono), the handle stays.
+    ''' </summary>
+    Private Sub IconFreigeben(ByVal hIcon As IntPtr)
+        If hIcon = IntPtr.Zero Then Exit Sub
+        Try
+            DestroyIcon(hIcon)
+        Catch ex As Exception
+        End Try
     End Sub
     ''' <summary>
     ''' The two fixed items are added on each popup and removed on collapse, so they always sit
@@ -484,7 +514,7 @@ Public Class VBTAPI
         Me.ContextMenu1.MenuItems.Add(mnuEXIT)
         ' Returns to the plain icon once the list has been opened, after AnrufListeAdd switched it
         ' to yellow.
-        Me.NotifyIcon.Icon = System.Drawing.Icon.FromHandle(New System.Drawing.Bitmap(Me.GetType, "telephone.ico").GetHicon())
+        SetTrayIcon("telephone.ico")
     End Sub
 
     Private Sub ContextMenu1_Collapse(ByVal sender As Object, ByVal e As System.EventArgs) Handles ContextMenu1.Collapse
