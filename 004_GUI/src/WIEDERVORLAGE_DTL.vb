@@ -396,15 +396,17 @@ Error_:
 
             Dim nRec As New MAENGEL
             nRec = nRec.Read_MAENGEL(txtTMNmngid.Value)
-            Dim sec As New MAENGEL_Args(nRec)
+            If nRec IsNot Nothing Then
+                Dim sec As New MAENGEL_Args(nRec)
 
-            Dim nFW As New FormWindow
-            Dim nC As New MAENGEL_DTL
-            Call nC.MAENGEL_DTL_show("", sec, nRec.MNGprojektnr, nRec.MNGeinheitennr)
-            nFW.Controls.Add(nC)
-            nFW.Text = "   Ändern"
-            nFW.ShowDialog()
-            nFW.Dispose()
+                Dim nFW As New FormWindow
+                Dim nC As New MAENGEL_DTL
+                Call nC.MAENGEL_DTL_show("", sec, nRec.MNGprojektnr, nRec.MNGeinheitennr)
+                nFW.Controls.Add(nC)
+                nFW.Text = "   Ändern"
+                nFW.ShowDialog()
+                nFW.Dispose()
+            End If
         End If
 
         If lTMNart = "V" Then
