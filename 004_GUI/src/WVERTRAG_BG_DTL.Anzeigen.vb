@@ -83,7 +83,9 @@ Partial Public Class WVERTRAG_BG_DTL
             txtLIEF.Text = ""
             If s.WVNR_Get <> 0 Then
                 TxtWVBwvnr.Value = s.WVNR_Get
-                txtLIEF.Text = ADRESSE.GetF_ADsube(TxtWVBwvnr.Value, False)
+                Dim rWVneu As New WVERTRAG
+                rWVneu = rWVneu.Read_WVERTRAG(s.WVNR_Get)
+                If Not rWVneu Is Nothing Then txtLIEF.Text = ADRESSE.GetF_ADsube(rWVneu.WVadnr, False)
             End If
 
             TxtWVBgarantieart.DataSource = A_BO.LadeCodetabelle("GARANTIEART-L", "A")
@@ -378,6 +380,7 @@ L2:     MsgBox(CStr(Err.Number) & " " & Err.Description, MsgBoxStyle.Critical, "
             Dim nWVwvnr As Long
             nWVwvnr = TxtWVBwvnr.Value
             rWVshow = rWVshow.Read_WVERTRAG(nWVwvnr)
+            If rWVshow Is Nothing Then Exit Sub
             Dim fargs As New WVERTRAG_Args(rWVshow)
 
             Dim DialogFrm As New FormWindow
