@@ -37,10 +37,13 @@ Partial Public Class WVERTRAG_BG_DTL
         Dim nADText As String = GBO.ADRESSE.GetF_ADsube(nWVERTRAG.WVadnr, False) & " | " & "Ablauf Bankgarantie"
         Dim nWVtext As String = txtSUBEbank.Text & vbCrLf & txtSUBEbankP.Text & vbCrLf & TxtWVBdatablauf.DateTime.ToShortDateString
         Dim nUser As String = gWinUser
-        rPJ = rPJ.Read_PROJEKT(nWVERTRAG.WVprojektnr)
+        Dim nPJ = rPJ.Read_PROJEKT(nWVERTRAG.WVprojektnr)
         ' The project's responsible user gets the reminder; the current Windows user is used only
-        ' when that field is empty.
-        If Len(rPJ.PJuserZF) > 0 Then nUser = rPJ.PJuserZF
+        ' when that field is empty or no project is found.
+        If nPJ IsNot Nothing Then
+            rPJ = nPJ
+            If Len(rPJ.PJuserZF) > 0 Then nUser = rPJ.PJuserZF
+        End If
         ' The reminder falls due 14 days before the guarantee expires.
         nWIEDERVORLAGE_DTL.WIEDERVORLAGE_DTL_show("", nWIEDERVORLAGE_Args, _
                     "W", nUser, DateAdd(DateInterval.Day, -14, TxtWVBdatablauf.DateTime), nADText, nWVtext, _
