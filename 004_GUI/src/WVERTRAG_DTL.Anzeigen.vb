@@ -190,7 +190,8 @@ Partial Public Class WVERTRAG_DTL
                 ' *** Baulose laden 
                 txtWVbaulos.DataSource = A_BO.LadeBaulose(lWVprojektnr)
                 txtWVbaulos.Text = Nothing
-                If lWVgewgruppe <> "" Then
+                ' A given trade group fixes the Baulos too, even an empty one.
+                If lWVbaulos <> "" Or lWVgewgruppe <> "" Then
                     txtWVbaulos.Enabled = False
                     txtWVbaulos.Appearance = gAppDisabled
                     txtWVbaulos.Value = lWVbaulos
