@@ -113,7 +113,7 @@ Partial Public Class WVERTRAG_DTL
                 txtWVnt_netto.Value = aWvertrag_nachtraege.nt_netto
                 txtWVnt_brutto.Value = aWvertrag_nachtraege.nt_brutto
 
-                If rPJ.PJvksperre = "J" Then
+                If rPJ.PJvksperre = "J" AndAlso rGEWERKE IsNot Nothing Then
                     Dim ob_baubereich_Aufwand As String
                     ' If the area code cannot be read or split, "N" is assumed, so under setting
                     ' "B" the budget check is skipped.
