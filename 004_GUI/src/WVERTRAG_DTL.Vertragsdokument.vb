@@ -83,9 +83,12 @@ Partial Public Class WVERTRAG_DTL
             ' was used. A filed non-PDF document without update goes straight to display
             ' unchanged.
             If ((mWVArt = "WV" And txtWVgfnummer.Value = 0) Or (mWVArt = "NT" And txtWVgfnummer2.Value = 0)) Or mUpdate Then
+                Dim mExitAn As Boolean = cmdExit.Enabled
+                Dim mControlBoxAn As Boolean = Me.ParentForm.ControlBox
                 If mUpdate = False Then
                     ' For a new document, the exit button and the parent form's control box are
-                    ' disabled before Word is touched. This method does not enable them again.
+                    ' disabled before Word is touched. This method restores their earlier state
+                    ' only when it ends before a document is opened.
                     cmdExit.Enabled = False
                     Me.ParentForm.ControlBox = False
                 End If
@@ -121,6 +124,10 @@ Partial Public Class WVERTRAG_DTL
                     End If
                 Catch EX2 As Exception
                     MsgBox("Word kann nicht gestartet werden", MsgBoxStyle.Critical, "Zahlungsfreigabe drucken")
+                    If mUpdate = False Then
+                        cmdExit.Enabled = mExitAn
+                        Me.ParentForm.ControlBox = mControlBoxAn
+                    End If
                     Exit Sub
                 End Try
 
@@ -134,7 +141,11 @@ Partial Public Class WVERTRAG_DTL
 
                     ' A zero number means no record was created; the method then ends before any
                     ' document is opened.
-                    If rGFALL_verlinken.aaGfnummer = 0 Then Exit Sub
+                    If rGFALL_verlinken.aaGfnummer = 0 Then
+                        cmdExit.Enabled = mExitAn
+                        Me.ParentForm.ControlBox = mControlBoxAn
+                        Exit Sub
+                    End If
 
                     mGFNummer = rGFALL_verlinken.aaGfnummer
                     ' The new number and position are written back only to the fields of the
@@ -956,9 +967,9 @@ Partial Public Class WVERTRAG_DTL
                                         If rWVERTRAG_EA.WVEprozent <> 0 Then
                                             WordApp.Selection.TypeText(Format(rWVERTRAG_EA.WVEprozent, "#0.00") + " % " + rWVERTRAG_EA.WVEbezeichnung)
                                             ' For entries with a rate, the amount is recomputed
-                                            ' from mVSnetto2 before it is printed with a leading
-                                            ' minus sign.
-                                            rWVERTRAG_EA.WVEbetrag = mVSnetto2 * CDbl(rWVERTRAG_EA.WVEprozent) / 100
+                                            ' from mVSnetto1 (basis "1") or mVSnetto2 before it is
+                                            ' printed with a leading minus sign.
+                                            rWVERTRAG_EA.WVEbetrag = If(rWVERTRAG_EA.WVEberbassr = "1", mVSnetto1, mVSnetto2) * CDbl(rWVERTRAG_EA.WVEprozent) / 100
                                         Else
                                             WordApp.Selection.TypeText(rWVERTRAG_EA.WVEbezeichnung)
                                         End If
@@ -1147,6 +1158,15 @@ DokumentAnzeigen:
             ' Any error in lookup, calculation or Word automation ends here with the full
             ' exception text.
             MsgBox(ex.ToString, MsgBoxStyle.Critical, "cmdVertragEdit_Click")
+            If WordDoc IsNot Nothing Then
+                Try
+                    WordDoc.Close(False)
+                Catch
+
+                End Try
+                WordDoc = Nothing
+                Word_Cleanup()
+            End If
         End Try
     End Sub
 #End Region
