@@ -739,6 +739,14 @@ Exit4:
 
         Catch ex As Exception
             MsgBox(ex.ToString, 16, "cmdNachtragEdit_Click")
+            If WordDoc IsNot Nothing Then
+                Try
+                    WordDoc.Close(False) 'wdDONOTSAVECHANGES
+                Catch
+                End Try
+                WordDoc = Nothing
+                Word_Cleanup()
+            End If
         End Try
 
     End Sub
