@@ -200,7 +200,7 @@ Partial Public Class Wvertrag_LST_WVgewerknr
                 Exit Sub
             Else
                 sG_chk = sG_chk.Read_GEWERKE(lWVprojektnr, lWVbaulos, lWVgewgruppe, lWVgewerknr)
-                If sG_chk Is Nothing Or (Not sG_chk.GEWart = "2") Then
+                If sG_chk Is Nothing OrElse (Not sG_chk.GEWart = "2") Then
                     MsgBox("Kein Gewerk ausgewählt", MsgBoxStyle.Critical, "Fehler in ToolBar")
                     Exit Sub
                 Else
@@ -220,7 +220,7 @@ Partial Public Class Wvertrag_LST_WVgewerknr
                 Exit Sub
             Else
                 sG_chk = sG_chk.Read_GEWERKE(lWVprojektnr, lWVbaulos, lWVgewgruppe, lWVgewerknr)
-                If sG_chk Is Nothing Or (Not sG_chk.GEWart = "2") Then
+                If sG_chk Is Nothing OrElse (Not sG_chk.GEWart = "2") Then
                     MsgBox("Kein Gewerk ausgewählt", MsgBoxStyle.Critical, "Fehler in ToolBar")
                     Exit Sub
                 Else
@@ -573,8 +573,8 @@ err_Renamed:
                 .Columns.Item("WV-Datum").CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
                 .Columns.Item("WV-Datum").Hidden = True
             End If
-            .Columns.Item("WV-Nr.").Header.Caption = "Datum"
-            .Columns.Item("WV-Nr.").ColumnChooserCaption = "Datum"
+            .Columns.Item("WV-Datum").Header.Caption = "Datum"
+            .Columns.Item("WV-Datum").ColumnChooserCaption = "Datum"
 
             If .Columns.Item("Bemerkungen").CellActivation <> Infragistics.Win.UltraWinGrid.Activation.NoEdit Then
                 .Columns.Item("Bemerkungen").CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
