@@ -286,6 +286,7 @@ Partial Public Class Wvertrag_LST_WVprojektnr
 
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             MsgBox(ex.ToString, MsgBoxStyle.Critical, "Fehler in Wvertrag_LST_WVprojektnr_show")
         End Try
 
