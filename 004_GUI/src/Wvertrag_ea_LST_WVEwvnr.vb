@@ -154,6 +154,14 @@ L0:     MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler
                 Toolbar.Visible = True
                 Toolbar.Toolbars.Item("Toolbar").Visible = True
             Case "Aktualisieren"
+                If gSec <> "2" Then
+                    MsgBox("Keine Berechtigung für diese Funktion", , "Berechtigung WVERTRAG_EA")
+                    Exit Sub
+                End If
+                If lWVstatus = True Then
+                    MsgBox("Werkvertrag bereits abgerechnet. Keine Änderung möglich", , "Berechtigung WVERTRAG_NACHTRAG")
+                    Exit Sub
+                End If
                 Dim TRvertrag As New GBO.WVERTRAG
 
                 ' If the contract cannot be read, nothing is deleted or rebuilt.
@@ -347,6 +355,10 @@ L6:     MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler
     Private Sub UltraGrid1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles UltraGrid1.KeyDown
         If UltraGrid1.ActiveRow Is Nothing Then Exit Sub
         If e.KeyCode = Windows.Forms.Keys.Delete Then
+            If lWVstatus = True Then
+                MsgBox("Werkvertrag bereits abgerechnet. Keine Änderung möglich", , "Berechtigung WVERTRAG_NACHTRAG")
+                Exit Sub
+            End If
             Call Delete_Record()
         End If
         If e.KeyCode = Windows.Forms.Keys.Return Then
