@@ -176,7 +176,7 @@ lERR:
                 Dim xA As New GBO.WVERTRAG_NACHTRAG
                 ' ListIndex is the row's zero-based position in dT, and dT was filled in list
                 ' order, so adding 1 gives the one-based list position of the same supplement.
-                xA = mWVERTRAG_NACHTRAGListe.Get_WVERTRAG_NACHTRAG(CInt(UltraGrid1.ActiveRow.ListIndex) + 1)
+                xA = mWVERTRAG_NACHTRAGListe.Get_WVERTRAG_NACHTRAG(CInt(e.Cell.Row.ListIndex) + 1)
                 GBO.A_BO.ShowGfallDocument(xA.WVNgfnummer, xA.WVNgfnrpos)
             End If
         End If
@@ -315,6 +315,11 @@ lERR:
 
     Private Sub UltraGrid1_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles UltraGrid1.KeyDown
         If UltraGrid1.ActiveRow Is Nothing Then Exit Sub
+
+        If (e.KeyCode = Keys.Delete Or e.KeyCode = Keys.Enter) AndAlso lWVstatus Then
+            MsgBox("Werkvertrag bereits abgerechnet. Keine Änderung möglich", MsgBoxStyle.OkOnly, "Berechtigung WVERTRAG_NACHTRAG")
+            Exit Sub
+        End If
 
         If e.KeyCode = Keys.Delete Then
             Call Delete_Record()
