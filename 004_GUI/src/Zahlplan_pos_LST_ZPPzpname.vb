@@ -87,7 +87,7 @@ Err_Render:
         Select Case e.Tool.Key
 
             Case "Neu"
-                If gSec = "1" Then
+                If gSec = "0" Or gSec = "1" Then
                     MsgBox("Keine Berechtigung für diese Funktion", , "Berechtigung " + "ZAHLPLAN_POS")
                     Exit Sub
                 End If
