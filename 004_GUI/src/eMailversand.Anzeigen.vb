@@ -137,7 +137,7 @@ Partial Public Class eMailversand
                 dATT.Columns.Add("Originalname", GetType(String))
                 dATT.Columns.Add("File", GetType(String))
 
-                KeyAtt(0) = dTO.Columns("File")
+                KeyAtt(0) = dATT.Columns("File")
                 dATT.PrimaryKey = KeyAtt
             End If
             '---> Datatable KOP
