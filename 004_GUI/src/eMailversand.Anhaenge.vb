@@ -104,7 +104,6 @@ Partial Public Class eMailversand
                 xFile = VELLENIA.syKonstanten.gUserApplPath & "\temp\" & xtitel & "_[" & STORE.STstoreid.ToString & "].PDF"
                 File.Copy(xArrayList.Item(0).STfilename, xFile, True)
             End If
-            STORE.STstoreid = 0
         Else
             ' A non-positive store id means STfilename is used as the attachment path as it
             ' stands, and nothing is copied.
