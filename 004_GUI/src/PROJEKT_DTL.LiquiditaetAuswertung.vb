@@ -432,6 +432,11 @@ ExcelSchliessen:
                 ExcelBook.Close()
 
             Catch ex As Exception
+                If ExcelBook IsNot Nothing Then
+                    Me.Cursor = System.Windows.Forms.Cursors.Default
+                    MsgBox("Fehler beim Speichern von Datei " & xNewFile & "!" & vbNewLine & ex.ToString, MsgBoxStyle.Critical, "Auswertung Liquidität")
+                    Exit Sub
+                End If
             End Try
 
             '------------------------------------------------------------------------------------------------------
