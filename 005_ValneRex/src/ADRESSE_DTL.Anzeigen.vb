@@ -73,6 +73,8 @@ Partial Public Class ADRESSE_DTL
                 txtADquelle.DataSource = LadeCodetabelle("ADRESSHERKUNFT", "A")
                 txtADquelle.Value = "0"
 
+                ChkADnomail.Checked = False
+
                 TxtADledname.Text = Nothing
                 TxtADberuf.Text = Nothing
 
@@ -122,6 +124,7 @@ Partial Public Class ADRESSE_DTL
                 TxtADaeuser.Text = gWinUser
                 TxtADerda.Text = Nothing
                 TxtADeruser.Text = gWinUser
+                txtSUBE.Text = Nothing
                 ' A non-empty newMail overrides the lADemail parameter written a few lines above.
                 If newMail = "" Then
                 Else
@@ -208,10 +211,12 @@ Partial Public Class ADRESSE_DTL
                 TxtADmobil1.Text = mRec.ADmobil1
                 TxtADmobil2.Text = mRec.ADmobil2
 
-                ' Dates on or before 1 Jan 1900 count as "no date", and the editor is not set for
+                ' Dates on or before 1 Jan 1900 count as "no date", and the editor is cleared for
                 ' them.
                 If mRec.ADgebdatum > #1/1/1900# Then
                     TxtADgebdatum.Text = mRec.ADgebdatum
+                Else
+                    TxtADgebdatum.Text = Nothing
                 End If
                 TxtADfamstand.DataSource = LadeCodetabelle("FAMILIENSTAND", "A")
                 TxtADfamstand.Text = mRec.ADfamstand
@@ -251,10 +256,14 @@ Partial Public Class ADRESSE_DTL
 
                 If mRec.ADaeda > #1/1/1900# Then
                     TxtADaeda.Text = mRec.ADaeda
+                Else
+                    TxtADaeda.Text = Nothing
                 End If
                 TxtADaeuser.Text = mRec.ADaeuser
                 If mRec.ADerda > #1/1/1900# Then
                     TxtADerda.Text = mRec.ADerda
+                Else
+                    TxtADerda.Text = Nothing
                 End If
                 TxtADeruser.Text = mRec.ADeruser
 
