@@ -136,12 +136,24 @@ Partial Public Class ADRESSE_DTL
             Trace.WriteLine("Anrede=" & TxtADanrede.SelectedItem.DataValue)
             mRec.ADanrede = TxtADanrede.SelectedItem.DataValue
             mRec.ADbriefa = TxtADbriefa.Text
-            Trace.WriteLine("Titel=" & TxtADtitel.SelectedItem.DataValue)
-            mRec.ADtitel = TxtADtitel.SelectedItem.DataValue
-            Trace.WriteLine("TitelB=" & TxtADtitelB.SelectedItem.DataValue)
-            mRec.ADtitelB = TxtADtitelB.SelectedItem.DataValue
-            Trace.WriteLine("Sprache=" & txtADsprache.SelectedItem.DataValue)
-            mRec.ADsprache = txtADsprache.SelectedItem.DataValue
+            If TxtADtitel.SelectedItem IsNot Nothing Then
+                Trace.WriteLine("Titel=" & TxtADtitel.SelectedItem.DataValue)
+                mRec.ADtitel = TxtADtitel.SelectedItem.DataValue
+            Else
+                mRec.ADtitel = Nothing
+            End If
+            If TxtADtitelB.SelectedItem IsNot Nothing Then
+                Trace.WriteLine("TitelB=" & TxtADtitelB.SelectedItem.DataValue)
+                mRec.ADtitelB = TxtADtitelB.SelectedItem.DataValue
+            Else
+                mRec.ADtitelB = Nothing
+            End If
+            If txtADsprache.SelectedItem IsNot Nothing Then
+                Trace.WriteLine("Sprache=" & txtADsprache.SelectedItem.DataValue)
+                mRec.ADsprache = txtADsprache.SelectedItem.DataValue
+            Else
+                mRec.ADsprache = Nothing
+            End If
             mRec.ADznf1 = TxtADznf1.Value
             mRec.ADvnf2 = TxtADvnf2.Value
             mRec.ADsube = TxtADsube.Value
