@@ -210,7 +210,9 @@ Err_Header:
             End If
         Else
             ' The change date shown at load is passed back with the update.
-            objGFVzuordnung.GFVaeda = Me.TxtGFVaeda.Text
+            If Me.TxtGFVaeda.Text <> "" Then
+                objGFVzuordnung.GFVaeda = Me.TxtGFVaeda.Text
+            End If
             If objGFVzuordnung.Update_GFALL_VTL(objGFVzuordnung) = False Then
                 Exit Sub
             End If
@@ -260,9 +262,11 @@ Err_OK:
         If Me.TxtGFVadnr.Value > 0 Then
             Dim rec As New GBO.ADRESSE
             rec = GBO.ADRESSE.Read_ADRESSE(Me.TxtGFVadnr.Text, False)
-            TxtGFVsort.Value = rec.ADsube
-            TxtGFVzuskennz.Text = rec.ADzuskennz
-            ChkGFVnomail.CheckState = rec.ADnomail
+            If Not rec Is Nothing Then
+                TxtGFVsort.Value = rec.ADsube
+                TxtGFVzuskennz.Text = rec.ADzuskennz
+                ChkGFVnomail.CheckState = rec.ADnomail
+            End If
             cmdOK_Click(sender, e)
         End If
     End Sub
