@@ -212,7 +212,7 @@ L0:     MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler
     End Sub
 
     Private Sub UltraGrid1_AfterRowFilterChanged(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.AfterRowFilterChangedEventArgs) Handles UltraGrid1.AfterRowFilterChanged
-        Gfall_vtl_LST_GFVgfnummer_show(lGFVgfnummer)
+        Gfall_vtl_LST_GFVgfnummer_show(lGFVgfnummer, lProjektnr)
     End Sub
 
     Private Sub Update_Record(ByVal nModus As String)  ' 2012 "Nette" Version
@@ -258,7 +258,7 @@ L0:     MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler
 
         Trace.WriteLine("GFALL_VTL_DTL =" & gCmdRC)
         ' The list reloads only when gCmdRC is "ok" after the dialog closes.
-        If gCmdRC = "ok" Then Gfall_vtl_LST_GFVgfnummer_show(lGFVgfnummer)
+        If gCmdRC = "ok" Then Gfall_vtl_LST_GFVgfnummer_show(lGFVgfnummer, lProjektnr)
 
     End Sub
 
@@ -328,7 +328,7 @@ L0:     MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler
                     ' The company copy takes the contact's sort key, so ORDER BY GFVsort lists it
                     ' next to the contact.
                     mGFALL_VTL2.GFVsort = mGFALL_VTL.GFVsort
-                    mGFALL_VTL.GFVzuskennz = "P"
+                    mGFALL_VTL2.GFVzuskennz = "P"
                     ' Copy entries show in italics and without an e-mail address in the list.
                     mGFALL_VTL2.GFVkopie = True
                     mGFALL_VTL2.Insert_GFALL_VTL_nocheck(mGFALL_VTL2)
@@ -339,7 +339,7 @@ L0:     MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler
         ' While a group is being added, gEventFlag is "G", so the list is not reloaded once per
         ' member. Gruppe_SEL_GRPbezeichnung_Click reloads it once at the end.
         If gEventFlag = "" Then
-            Gfall_vtl_LST_GFVgfnummer_show(lGFVgfnummer)
+            Gfall_vtl_LST_GFVgfnummer_show(lGFVgfnummer, lProjektnr)
         End If
 
     End Sub
@@ -385,7 +385,7 @@ L0:     MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler
             MsgBox(oGRUPPE_MBRListe.Count_GRUPPE_MBR & " Adressen wurden verarbeitet", MsgBoxStyle.Information, "Verteiler auswählen")
         End If
 
-        Gfall_vtl_LST_GFVgfnummer_show(lGFVgfnummer)
+        Gfall_vtl_LST_GFVgfnummer_show(lGFVgfnummer, lProjektnr)
         gEventFlag = ""
         Me.Cursor = Cursors.Default
 
@@ -393,7 +393,7 @@ L0:     MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler
 
     Public Sub RefreshVerteiler(ByVal sender As Object, ByVal e As EventArgs) Handles Mailverteiler.e_RefreshVerteiler
 
-        Gfall_vtl_LST_GFVgfnummer_show(lGFVgfnummer)
+        Gfall_vtl_LST_GFVgfnummer_show(lGFVgfnummer, lProjektnr)
 
     End Sub
 
@@ -429,7 +429,7 @@ L0:     MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler
 
         nForm.ShowDialog()
         nForm.Dispose()
-628:    If gCmdRC = "ok" Then Gfall_vtl_LST_GFVgfnummer_show(lGFVgfnummer)
+628:    If gCmdRC = "ok" Then Gfall_vtl_LST_GFVgfnummer_show(lGFVgfnummer, lProjektnr)
 
     End Sub
 
@@ -451,7 +451,7 @@ L0:     MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler
 
             If rC = vbYes Then
                 mGFALL_VTL.Delete_GFALL_VTL(mGFALL_VTL)
-                Gfall_vtl_LST_GFVgfnummer_show(lGFVgfnummer)
+                Gfall_vtl_LST_GFVgfnummer_show(lGFVgfnummer, lProjektnr)
             End If
         End If
     End Sub
