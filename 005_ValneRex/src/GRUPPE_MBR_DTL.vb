@@ -177,6 +177,11 @@ Err_GRUPPE_MBR_DTL_show:
       If Len(mERR) = 0 Then TxtGRMzusendekez.Focus()
       mERR &= "- Zusendekennzeichen ungültig" & vbNewLine
     End If
+    ' Only a new link is checked: an existing one may belong to a contact not saved yet.
+    If Me.Tag = "NEU" AndAlso GBO.ADRESSE.Read_ADRESSE(CType(TxtGRMadnr.Value, Long), False) Is Nothing Then
+      If Len(mERR) = 0 Then TxtGRMadnr.Focus()
+      mERR &= "- Adresse ist ungültig" & vbNewLine
+    End If
 
     If Len(mERR) > 0 Then
       mERR = "Folgende Fehler sind aufgetreten:" & vbNewLine & vbNewLine & mERR
@@ -203,7 +208,8 @@ Err_GRUPPE_MBR_DTL_show:
         ' A failed save leaves the panel open and gCmdRC unchanged.
         If mGRMrec.Insert_GRUPPE_MBR(mGRMrec) = False Then Exit Sub
       Else
-        mGRMrec.GRMaeda = TxtGRMaeda.Text
+        mGRMrec.GRMaeda = Now
+        mGRMrec.GRMaeuser = VELLENIA.syKonstanten.gWinUser
         If mGRMrec.Update_GRUPPE_MBR(mGRMrec) = False Then
           Exit Sub
         End If
