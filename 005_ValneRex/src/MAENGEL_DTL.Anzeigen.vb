@@ -184,7 +184,13 @@ Partial Public Class MAENGEL_DTL
             txtMNGweiterv.Text = Nothing
             TxtMNGbeschreibung.Text = Nothing
             TxtMNGfestgest_am.Text = Nothing
+            TxtMNGfestgest_von.Text = Nothing
             TxtMNGgemeldet_am.Text = Nothing
+            txtMNGgemeldet_von.Text = Nothing
+            txtMNGabnahme_von.Text = Nothing
+            ChkMNGerledigt.Checked = False
+            chkMNGgutachten.Checked = False
+            chkMNGkdbrief.Checked = False
             txtMNGweiterl_am.Text = Nothing
             txtMNGweiterl_an.Text = Nothing
             TxtMNGabnahmedatum.Text = Nothing
@@ -261,15 +267,15 @@ Partial Public Class MAENGEL_DTL
             txtMNGkurztext.Text = mRec.MNGkurztext
             txtMNGweiterv.Text = mRec.MNGweiterv
             ' Dates on or before 1/1/1900 count as unset, so the field is not filled from them.
-            If mRec.MNGfestgest_am > #1/1/1900# Then TxtMNGfestgest_am.Text = mRec.MNGfestgest_am
+            If mRec.MNGfestgest_am > #1/1/1900# Then TxtMNGfestgest_am.Text = mRec.MNGfestgest_am Else TxtMNGfestgest_am.Text = Nothing
             TxtMNGfestgest_von.Text = mRec.MNGfestgest_von
-            If mRec.MNGgemeldet_am > #1/1/1900# Then TxtMNGgemeldet_am.Text = mRec.MNGgemeldet_am
+            If mRec.MNGgemeldet_am > #1/1/1900# Then TxtMNGgemeldet_am.Text = mRec.MNGgemeldet_am Else TxtMNGgemeldet_am.Text = Nothing
             txtMNGgemeldet_von.Text = mRec.MNGgemeldet_von
-            If mRec.MNGweiterl_am > #1/1/1900# Then txtMNGweiterl_am.Text = mRec.MNGweiterl_am
+            If mRec.MNGweiterl_am > #1/1/1900# Then txtMNGweiterl_am.Text = mRec.MNGweiterl_am Else txtMNGweiterl_am.Text = Nothing
             txtMNGweiterl_an.Text = mRec.MNGweiterl_an
-            If mRec.MNGabnahmedatum > #1/1/1900# Then TxtMNGabnahmedatum.Text = mRec.MNGabnahmedatum
+            If mRec.MNGabnahmedatum > #1/1/1900# Then TxtMNGabnahmedatum.Text = mRec.MNGabnahmedatum Else TxtMNGabnahmedatum.Text = Nothing
             txtMNGabnahme_von.Text = mRec.MNGabnahme_von
-            If mRec.MNGfaellig > #1/1/1900# Then txtMNGfaellig.Text = mRec.MNGfaellig
+            If mRec.MNGfaellig > #1/1/1900# Then txtMNGfaellig.Text = mRec.MNGfaellig Else txtMNGfaellig.Text = Nothing
             ChkMNGerledigt.Checked = mRec.MNGerledigt
             txtMNGgfnummer.Value = mRec.MNGgfnummer
             txtMNGgfnrpos.Value = mRec.MNGgfnrpos
