@@ -98,8 +98,9 @@ Partial Public Class MAENGEL_DTL
         x.MNGzustbereich = txtMNGzustbereich.SelectedItem.DataValue
         Dim iAnz As Long = dT.Rows.Count
         ' Starts at 2 and reads row i - 1, so the first row is skipped. With 3 rows, rows 1 and 2
-        ' become "B" & vbCrLf & "C". With 0 or 1 rows the loop does not run and MNGweitere keeps
-        ' its previous value.
+        ' become "B" & vbCrLf & "C". With 0 or 1 rows the loop does not run and MNGweitere stays
+        ' empty.
+        x.MNGweitere = ""
         For i As Long = 2 To iAnz
             If i = 2 Then
                 x.MNGweitere = dT.Rows(i - 1)("SUBE")
