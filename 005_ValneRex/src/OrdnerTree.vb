@@ -322,7 +322,8 @@ ErrorHandler:
             Me.UltraTree_DropHightLight_DrawFilter.ClearDropHighlight()
         Else
             ' Folders with project number 0 belong to the template and refuse drops.
-            If MyNode.Tag.FLRprojektnr = 0 Then
+            ' Data that is not a grid row selection is refused as well, as in DragEnter.
+            If e.Data.GetFormats(True)(0) <> "Infragistics.Win.UltraWinGrid.SelectedRowsCollection" OrElse MyNode.Tag.FLRprojektnr = 0 Then
                 e.Effect = DragDropEffects.None
                 Me.UltraTree_DropHightLight_DrawFilter.ClearDropHighlight()
             Else
