@@ -38,6 +38,8 @@ Public Class PictureConverter
 		vbPicTypeEMetafile
 	End Enum
 
+	Private Declare Function DeleteObject Lib "gdi32" (ByVal hObject As System.IntPtr) As Boolean
+
 	''''' When subclassing AxHost, a default constructor that calls the base constructor with the AxHost control's Class ID must be implemented.
 	Sub New()
 		MyBase.New("59EE46BA-677D-4D20-BF10-8D8067CB8B33")
@@ -128,7 +130,9 @@ Public Class PictureConverter
 
 		If objBitmap Is Nothing Then Return Nothing
 
-		Dim objImage As System.Drawing.Image = System.Drawing.Image.FromHbitmap(objBitmap.GetHbitmap)
+		Dim hBitmap As System.IntPtr = objBitmap.GetHbitmap
+		Dim objImage As System.Drawing.Image = System.Drawing.Image.FromHbitmap(hBitmap)
+		DeleteObject(hBitmap)
 
 		Return GetIPictureFromPicture(objImage)
 
