@@ -80,7 +80,7 @@ Public Class WIEDERVORLAGE_DTL
                 Case "G"
                     lWhere = lWhere & " AND TMNGfnummer = " & nTMNgfnummer & " AND TMNerledigt = 0"
                 Case "M"
-                    lWhere = lWhere & " AND TMNGfnummer = " & nTMNgfnummer & " AND TMNerledigt = 0"
+                    lWhere = lWhere & " AND TMNGfnummer = " & nTMNgfnummer & " AND TMNmngid = " & nTMNmngid & " AND TMNerledigt = 0"
                 Case "V"
                     lWhere = lWhere & " AND TMNprojektnr = " & nTMNprojektnr & " AND TMNeinheitennr = '" & Replace(nTMNeinheitennr, "'", "''") & "' AND TMNadnr = " & nTMNadnr & " AND TMNerledigt = 0"
                 Case "A"
