@@ -84,7 +84,7 @@ Partial Public Class eMailversand
                 dCC.PrimaryKey = cc
             End If
 
-            Call dCC.Clear()
+            Call dBCC.Clear()
             If dBCC.Columns.Count = 0 Then
                 Call dBCC.Columns.Add("ADNR", GetType(Long))
                 Call dBCC.Columns.Add("Suchbegriff", GetType(String))
@@ -110,7 +110,7 @@ Partial Public Class eMailversand
                 Call dATT.Columns.Add("Dateiname", GetType(String))
                 Call dATT.Columns.Add("Originalname", GetType(String))
                 Call dATT.Columns.Add("File", GetType(String))
-                att(0) = dTO.Columns("File")
+                att(0) = dATT.Columns("File")
                 dATT.PrimaryKey = att
             End If
 
@@ -154,9 +154,8 @@ Partial Public Class eMailversand
                 row("eMail") = ad.ADemail
                 row("Ort") = ad.ADort
                 ' ADNR is the primary key of dTO, so an address that comes twice (twice in nAD, or
-                ' in nAD and again as a group member) raises a constraint error here. The outer
-                ' Catch then shows it and the panel stays half filled.
-                Call dTO.Rows.Add(row)
+                ' in nAD and again as a group member) is added only once.
+                If Not dTO.Rows.Contains(ad.ADadnr) Then Call dTO.Rows.Add(row)
 
                 i = i + 1
             Loop
@@ -196,7 +195,7 @@ Partial Public Class eMailversand
                     row("Mobil Nummer 2") = ad.ADmobil2
                     row("eMail") = ad.ADemail
                     row("Ort") = ad.ADort
-                    Call dTO.Rows.Add(row)
+                    If Not dTO.Rows.Contains(ad.ADadnr) Then Call dTO.Rows.Add(row)
 
                     ii = ii + 1
                 Loop
@@ -258,7 +257,7 @@ Partial Public Class eMailversand
                         at.STfileorig = filename
                         at.STstoreid = 0
                     End If
-                Catch ex As Exception
+                Catch ex As Exception When TypeOf nATT(i - 1) Is String
                     at = New GBO.MIVILOR
                     at.STfileorig = CStr(nATT(i - 1))
                     at.STdescription = at.STfileorig.Substring(at.STfileorig.LastIndexOf("\") + 1)
@@ -367,6 +366,11 @@ Partial Public Class eMailversand
         ' Rows without e-mail are left out of the recipient string and only listed for the later
         ' confirmation. Commas are removed from the name, and entries are joined with "; ".
         ' lAdresse is the first To row that has a mail address.
+        lTO = ""
+        lCC = ""
+        lBCC = ""
+        lKOP = ""
+        lATT.Clear()
         For i = 0 To dTO.Rows.Count - 1
             If CheckDBNull(dTO.Rows(i).Item("eMail")) <> "" Then
                 If lTO = "" Then
@@ -428,7 +432,7 @@ Partial Public Class eMailversand
         tx1 = gUSR.USRmailsig
         ' A salutation is put in front of the signature only when there is exactly one To row.
         If dTO.Rows.Count = 1 Then
-            Dim d_a As New GBO.Adresse_aufbereitet(lAdresse, "P", False, True)
+            Dim d_a As New GBO.Adresse_aufbereitet(CLng(dTO.Rows(0).Item("ADNR")), "P", False, True)
 
             ' gUSR.USRmailsig is either a path to a signature file or the signature text itself.
             ' Text has its line breaks turned into <br> and is wrapped in HTML with gMailFont.
