@@ -88,7 +88,7 @@ Partial Public Class eMailversand
 
         rows = dATT.Select("Storeid = " & sy.STstoreid)
 
-        If rows.Length > 0 Then Exit Sub
+        If sy.STstoreid > 0 AndAlso rows.Length > 0 Then Exit Sub
 
         Dim row As DataRow = dATT.NewRow
         If sy.STstoreid > 0 Then
@@ -112,7 +112,6 @@ Partial Public Class eMailversand
             filename = gUserApplPath & "\temp\" & stitle & "_[" & sy.STstoreid.ToString & "]." & sy.STfilename.Substring(dotpos, anzlen)
             'Kopie mit richtigem Namen
             System.IO.File.Copy(gFilePath & sy.STfilename, filename, True)
-            sy.STstoreid = 0
         Else
             filename = sy.STfilename
             sy.STstoreid = 0
