@@ -99,10 +99,12 @@ Public Class TelefonMonitor
             Dim DBM As New dbConnectionM
             DBM.Connect(gDBM, 1)
 
-            If Not gCnnM.State = ConnectionState.Open Then
-                MessageBox.Show("Datenbank »PelvetorMain.mdb« konnte nicht geöffnet werden" & vbCrLf & vbCrLf & "ConnectionString:" & gCnnM.ConnectionString.Replace("Password=DB_PASSWORD_PLACEHOLDER", ""), "Datenbankfehler", MessageBoxButtons.RetryCancel, MessageBoxIcon.Warning)
-                Exit Sub
-            End If
+            Do While Not gCnnM.State = ConnectionState.Open
+                If MessageBox.Show("Datenbank »PelvetorMain.mdb« konnte nicht geöffnet werden" & vbCrLf & vbCrLf & "ConnectionString:" & gCnnM.ConnectionString.Replace("Password=DB_PASSWORD_PLACEHOLDER", ""), "Datenbankfehler", MessageBoxButtons.RetryCancel, MessageBoxIcon.Warning) <> DialogResult.Retry Then
+                    End
+                End If
+                DBM.Connect(gDBM, 1)
+            Loop
 
             Dim BOFirm As New GBO.FIRMA
             BOFirm = BOFirm.Read_FIRMA(gFirma)
@@ -127,7 +129,7 @@ Public Class TelefonMonitor
 
             If Not gCnn.State = ConnectionState.Open Then
                 MessageBox.Show("Datenbank »Pelvetor« konnte nicht geöffnet werden" & vbCrLf & vbCrLf & "ConnectionString:" & gCnn.ConnectionString.Replace("Password=DB_PASSWORD_PLACEHOLDER", ""), "Datenbankfehler", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                Exit Sub
+                End
             End If
 
             Trace.WriteLine("Directories erstellen")
@@ -268,6 +270,11 @@ Public Class TelefonMonitor
 
         fileSWatch.EnableRaisingEvents = False
         fileSWatch.Dispose()
+
+        Try
+            cTAPI.Closedown()
+        Catch ex As Exception
+        End Try
 
         Try
             gCnn.Close()
