@@ -16,7 +16,7 @@ Public Class Systemfunktionen
 
 
     ' Funktion zum Wählen über TAPI
-    Private Declare Function tapiRequestMakeCall Lib "tapi32.dll" (ByVal stNumber As String, ByVal stDummy1 As String, ByVal stDummy2 As String, ByVal stDummy3 As String) As Long
+    Private Declare Function tapiRequestMakeCall Lib "tapi32.dll" (ByVal stNumber As String, ByVal stDummy1 As String, ByVal stDummy2 As String, ByVal stDummy3 As String) As Integer
 
 
     ' wandelt einen Windows-Laufwerksbuchstaben in einen UNC-Pfad um, z.B. C:\Temp in \\meinRechner\C$\Temp

@@ -27,7 +27,7 @@ int64_t GetWindowsDirectoryA(char *buffer, int64_t size)
 }
 
 /* tapi32.dll: no dialling application is registered to take the request. */
-int64_t tapiRequestMakeCall(const char *destAddress, const char *appName, const char *calledParty, const char *comment)
+int32_t tapiRequestMakeCall(const char *destAddress, const char *appName, const char *calledParty, const char *comment)
 {
     (void)destAddress; (void)appName; (void)calledParty; (void)comment;
     return TAPIERR_NOREQUESTRECIPIENT;
