@@ -138,7 +138,7 @@ Partial Public Class syFunktionen
             If rc > 32 Then
                 Return rc
             End If
-            rc = syKonstanten.shellexecute(hwnd, "Open", DocName.Replace(syKonstanten.gFilePath, syKonstanten.gFilePath2), "", "", 1)
+            rc = syKonstanten.shellexecute(hwnd, "Print", DocName.Replace(syKonstanten.gFilePath, syKonstanten.gFilePath2), "", "", 1)
         Else
             MsgBox("VIEW/PRINT-Parameter undefiniert", , )
         End If
@@ -366,7 +366,7 @@ err_handler:
             Finally
                 FileClose(hFile)
             End Try
-        Else
+        ElseIf IO.File.Exists(fullFilePath.Replace(gFilePath, gFilePath2)) Then
             Try
                 Try
                     FileOpen(hFile, fullFilePath.Replace(gFilePath, gFilePath2), OpenMode.Binary, OpenAccess.ReadWrite, OpenShare.LockReadWrite)
@@ -561,7 +561,11 @@ err_handler:
         subKey = subKey.OpenSubKey(Pr)
 
         ' Read the "Default" value.
-        Return Not (subKey Is Nothing)
+        Dim found As Boolean = Not (subKey Is Nothing)
+        If found Then
+            subKey.Close()
+        End If
+        Return found
     End Function
 
     ''' <summary>
@@ -698,7 +702,7 @@ err_handler:
                 Exit For
             End If
         Next elog
-        If Not elog Is Nothing Then
+        If Not elog Is Nothing AndAlso elog.LogDisplayName = LogName Then
             Return elog.Entries.Item(elog.Entries.Count - 1).Message
         End If
     End Function
@@ -1273,7 +1277,7 @@ err_handler:
             MsgBox(err, MsgBoxStyle.Exclamation, "Datenbankfehler in Tabelle " & nTable)
             If errLine.SQLState = "3218" Then
                 ' Datei ist gesperrt
-                rC2 = MsgBox("Soll der Befehl wiederholt werden ? ", MsgBoxStyle.Question + MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.OkCancel, "Datenbankfehler in Tabelle " & nTable)
+                rC2 = MsgBox("Soll der Befehl wiederholt werden ? ", MsgBoxStyle.Question + MsgBoxStyle.AbortRetryIgnore, "Datenbankfehler in Tabelle " & nTable)
                 Return rC2
             End If
             Return 7 ' retry
@@ -1582,9 +1586,9 @@ err_handler:
     Public Shared Function File2String(ByVal Filename As String) As String
         Try
             Dim str As String = ""
-            Dim sr As New StreamReader(Filename)
-
-            str = sr.ReadToEnd
+            Using sr As New StreamReader(Filename)
+                str = sr.ReadToEnd
+            End Using
 
             Return str
         Catch ex As Exception
@@ -1802,8 +1806,8 @@ err_handler:
                     If R = 3 Then W = W & "tredici"
                     If R = 4 Then W = W & "quattordici"
                     If R = 5 Then W = W & "quindici"
-                    If R = 6 Then W = W & "seidici"
-                    If R = 7 Then W = W & "diciasette"
+                    If R = 6 Then W = W & "sedici"
+                    If R = 7 Then W = W & "diciassette"
                     If R = 8 Then W = W & "diciotto"
                     If R = 9 Then W = W & "diciannove"
                 Case 3
@@ -1920,7 +1924,13 @@ err_handler:
             Dim docW
 
 
-            docW = appWord.Documents.Open(TempDoc)
+            Try
+                docW = appWord.Documents.Open(TempDoc)
+            Catch
+                appWord.Quit()
+                appWord = Nothing
+                Throw
+            End Try
 
             Try
                 docW.ActiveWindow.View.Type = 3   ' Druck-Preview
@@ -2010,6 +2020,7 @@ err_handler:
                 End Try
             End Try
 
+            docW.Save()
             docW.Close()
             docW = Nothing
             appWord.Quit()
@@ -2042,6 +2053,11 @@ err_handler:
                 wbExc = appExc.Workbooks.Open(TempDoc)
             Catch ex As Exception
                 MsgBox("Fehler beim Laden von Datei " & TempDoc & " !" & vbNewLine & ex.ToString, MsgBoxStyle.Critical, "SetDataSource - Datenquelle verbinden")
+                appExc.Quit()
+                Try
+                    System.Runtime.InteropServices.Marshal.ReleaseComObject(appExc)
+                Catch
+                End Try
                 Return False
             End Try
 
@@ -2162,7 +2178,7 @@ err_handler:
             sqlstr = "INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPnum1, CTPaeuser, CTPaeda) VALUES (" _
                     & gAZ & "NUMBERS" & gAZ & ", " & gAZ & Code & gAZ & ", " _
                     & gAZ & "S" & gAZ & ", " & gAZ & LgNextNr & gAZ & ", " _
-                    & gAZ & gWinUser & gAZ & ", " & gAZ & Now() & gAZ & ") "
+                    & gAZ & Replace(gWinUser, "'", "''") & gAZ & ", " & gAZ & Now() & gAZ & ") "
             rrCMD = New OleDbCommand(sqlstr, gCnn)
             ' When OleCommand reports failure the function returns 0.
             If Not OleCommand(rrCMD, "CODE_POS") Then
@@ -2173,7 +2189,7 @@ err_handler:
 
         ' record-id lesen
         sqlstr = "UPDATE CODE_POS set CTPnum1 = " & LgNextNr _
-                & ", CTPaeuser = " & gAZ & gWinUser & gAZ _
+                & ", CTPaeuser = " & gAZ & Replace(gWinUser, "'", "''") & gAZ _
                 & ", CTPaeda = " & gAZ & Now() & gAZ & "  " _
                 & "WHERE CTPcodename = 'NUMBERS' and CTPindex = '" & Replace(Code, "'", "''") & "';"
         rrCMD = New OleDbCommand(sqlstr, gCnn)
