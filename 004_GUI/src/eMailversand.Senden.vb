@@ -171,7 +171,7 @@ Partial Public Class eMailversand
                 ' mPJ is never Nothing here, because an unreadable project number already ended
                 ' the method.
                 lMSGparms.Projektcode = mPJ.PJkurzzeichen
-                If Not mEH Is Nothing Then
+                If txtEinheitennr.Text <> "" And Not mEH Is Nothing Then
                     lMSGparms.Einheit1 = txtEinheitennr.Value
                     lMSGparms.Einheit1Art = A_BO.LadeCodebezeichnung("EINHEITENART", mEH.TOPeinheitenart, "A")
                 End If
@@ -223,7 +223,7 @@ Partial Public Class eMailversand
                         ' vbCancel and DialogResult.Cancel share the value 2, so cancelling the
                         ' dialog aborts without sending.
                         If rC = vbCancel Then Exit Sub
-                        If Not myDialog.FileName.EndsWith(".msg") Then
+                        If Not myDialog.FileName.EndsWith(".msg", StringComparison.OrdinalIgnoreCase) Then
                             Cursor = Cursors.Default
                             MessageBox.Show("Ausgewählte Datei ist keine Outlook-Nachrichtendatei", "Geschäftsfall durchführen", MessageBoxButtons.OK)
                             Exit Sub
