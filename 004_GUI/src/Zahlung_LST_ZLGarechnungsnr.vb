@@ -276,7 +276,7 @@ L6:     MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler
             MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung ZAHLUNG")
             Exit Sub
         End If
-        If UltraGrid1.ActiveRow Is Nothing Then
+        If UltraGrid1.ActiveRow Is Nothing OrElse UltraGrid1.ActiveRow.IsFilterRow Then
             MsgBox("Kein Datensatz ausgewählt", MsgBoxStyle.Critical, "Fehler in ToolBar")
             Exit Sub
         End If
