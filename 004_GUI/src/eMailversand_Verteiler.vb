@@ -227,9 +227,8 @@ Public Class eMailversand_Verteiler
             If VELLENIA.syKonstanten.gDBsql = "S" Then
                 ' SQL Server: the end day is extended to 23:59:59 so records from that whole day
                 ' match, e.g. 31.12.2050 00:00 becomes 31.12.2050 23:59:59. The result is written
-                ' back into txtXXXerdaBIS, so the field keeps the shifted value for the next
-                ' click.
-                Me.txtXXXerdaBIS.Value = Me.txtXXXerdaBIS.DateTime.AddHours(23).AddMinutes(59).AddSeconds(59)
+                ' back into txtXXXerdaBIS; the next click starts again from its date.
+                Me.txtXXXerdaBIS.Value = Me.txtXXXerdaBIS.DateTime.Date.AddHours(23).AddMinutes(59).AddSeconds(59)
                 wErstkontaktVON = "'" & Me.txtXXXerdaVON.DateTime.ToShortDateString & "'"
                 wErstkontaktBIS = "'" & Me.txtXXXerdaBIS.DateTime.ToString & "'"     ' Datum ÄNDERN anstatt "Juni" taucht "Jun" auf
             Else
