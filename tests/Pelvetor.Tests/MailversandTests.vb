@@ -116,6 +116,24 @@ Public Class MailversandTests
     End Sub
 
     <Fact>
+    Public Sub Anlagen_DasselbeDokumentZweimalGewählt_EinmalAngehängt()
+        Maske.Anmelden()
+        File.WriteAllText(gFilePath & "\plan.pdf", "Plan")
+        Dim st = Function() New GBO.MIVILOR With {.STstoreid = PJ, .STtitel = "Plan", .STfilename = "\plan.pdf", .STstoremode = ""}
+        Dim frmM As New GUI.eMailversand
+        Dim dt As DataTable = Nothing
+        Dim m = Maske.Meldungen(Sub()
+                                    frmM.eMailversand_show(Nothing, Nothing, 0, New ArrayList, Nothing, New ArrayList, "", "MG:0", "", Nothing, 0, "", Nothing)
+                                    ' zwei Klicks auf dasselbe Dokument im Dialog "Dokumente auswählen"
+                                    frmM.eMailversand_Anhänge_Dokument_Click(Nothing, New GUI.MIVILOR_Args(st()))
+                                    frmM.eMailversand_Anhänge_Dokument_Click(Nothing, New GUI.MIVILOR_Args(st()))
+                                    dt = CObj(Maske.Feld(frmM, "Ultragrid4")).DataSource
+                                End Sub)
+        Maske.Keine(m)
+        Assert.Equal(1, dt.Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub Serienmail_EmpfängerOhneAdresse_DieAnderenBekommenIhreMail()
         ' die Vorlage der Serienmail, wie sie in Outlook gespeichert wurde
         Dim ol As Object = CreateObject("Outlook.Application")
