@@ -92,6 +92,8 @@ Public Class Form
 
         If gCnn.State <> ConnectionState.Open Then
             MessageBox.Show("Datenbank »Pelvetor« konnte nicht geöffnet werden" & vbCrLf & vbCrLf & "ConnectionString:" & gCnn.ConnectionString, "Datenbankfehler", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            ListView.Items.Clear()
+            mBENUTZERListe = New BENUTZERListe
             Exit Sub
         End If
 
