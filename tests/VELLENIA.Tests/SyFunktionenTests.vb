@@ -20,6 +20,8 @@ Public Class SyFunktionenTests
     <InlineData(0, "DE", "Null")>
     <InlineData(1000, "IT", "mille")>
     <InlineData(2021.07, "IT", "duemilaventuno 07/100")>
+    <InlineData(1617, "IT", "milleseicentodiciassette")>
+    <InlineData(16, "IT", "sedici")>
     Public Sub Betrag2Wort_SchreibtBetragInWorten(nBetrag As Double, nSprache As String, nErwartet As String)
         Assert.Equal(nErwartet, syFunktionen.Betrag2Wort(nBetrag, nSprache))
     End Sub
