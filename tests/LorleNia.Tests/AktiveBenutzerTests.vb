@@ -114,4 +114,18 @@ Public Class AktiveBenutzerTests
             Assert.Empty(Liste(frm))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub FirmaOhneDatenbank_ZeigtKeineBenutzerDerVorigenFirma()
+        Benutzer("test_anna", "WS | PC1 | anna  |  14.12.2026 | 09:00")
+        Sql(mMain, "INSERT INTO FIRMA (FIRRid, FIRname1, FIRsql, FIRsqlsvr, FIRdir_db, FIRloek) VALUES (99, 'Ohne Daten', 'S', 'server.example', 'PelvetorFehlt', '')")
+
+        Using frm = Öffnen()
+            Assert.Equal({"test_anna"}, Liste(frm))
+            Element(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(frm, "txtXXXfirma").Value = 99L
+            Application.DoEvents()
+
+            Assert.Empty(Liste(frm))
+        End Using
+    End Sub
 End Class
