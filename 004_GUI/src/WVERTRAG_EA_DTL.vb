@@ -207,7 +207,7 @@ Err_:
 
         ' The percentage mask allows a sign, but a negative value is accepted only for the types A
         ' and R.
-        If TxtWVEprozent.Value < 0 And TxtWVEabzugsart.SelectedItem.DataValue <> "A" And TxtWVEabzugsart.SelectedItem.DataValue <> "R" Then
+        If TxtWVEprozent.Value < 0 AndAlso Not TxtWVEabzugsart.SelectedItem Is Nothing AndAlso TxtWVEabzugsart.SelectedItem.DataValue <> "A" AndAlso TxtWVEabzugsart.SelectedItem.DataValue <> "R" Then
             If Len(sREPLY) = 0 Then
                 TxtWVEprozent.Focus()
             End If
