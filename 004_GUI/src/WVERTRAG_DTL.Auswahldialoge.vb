@@ -13,7 +13,7 @@ Partial Public Class WVERTRAG_DTL
 
         Dim strData As String
         If Len(txtWVprojektnr.Text) = 0 Then
-            If Len(strData) = 0 Then txtWVwvnr.Focus()
+            If Len(strData) = 0 Then txtWVprojektnr.Focus()
             strData = strData & "- Projektnummer fehlt" & vbCrLf
         End If
         If txtWVgewgruppe.SelectedItem Is Nothing Then
@@ -320,7 +320,7 @@ Partial Public Class WVERTRAG_DTL
 
         Dim strData As String
         If Len(txtWVprojektnr.Text) = 0 Then
-            If Len(strData) = 0 Then txtWVwvnr.Focus()
+            If Len(strData) = 0 Then txtWVprojektnr.Focus()
             strData = strData & "- Projektnummer fehlt" & vbCrLf
         End If
         If txtWVgewgruppe.SelectedItem Is Nothing Then
