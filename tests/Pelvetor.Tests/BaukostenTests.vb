@@ -5,7 +5,8 @@ Imports VELLENIA.syKonstanten
 ''' Baukosten auf der ausgelieferten Datenbank, wie ein Benutzer sie eingibt: eine Eingangsrechnung zu
 ''' einem Gewerk der Kostenübersicht (Einbehaltevorlage, Rechnungsart, Fälligkeit aus den Optionen)
 ''' und ein Werkvertrag (Rechnungsermittlung, Arbeiten "0", Einbehaltevorlage) mit einem Nachtrag
-''' (Nachtragsart); das Neuberechnen des Gewerks zählt eine Rechnung ohne Werkvertrag mit.
+''' (Nachtragsart); das Neuberechnen des Gewerks zählt eine Rechnung ohne Werkvertrag mit; Einbehalte und
+''' Nachträge eines abgerechneten Werkvertrags bleiben, wie ihre Listen sie zeigen.
 ''' </summary>
 <Collection("Datenbank")>
 Public Class BaukostenTests
@@ -13,6 +14,7 @@ Public Class BaukostenTests
 
     Private Const PJ As Long = 996001
     Private Const LIEFERANT As Long = 996011
+    Private Const WV As Long = 996021
 
     Public Sub New()
         Maske.Anmelden()
@@ -102,5 +104,49 @@ Public Class BaukostenTests
                                 End Sub)
         Assert.Equal({"Gewerk neu berechnen"}, m.Select(Function(t) t.Split(":"c)(0)))
         Assert.Equal(1000D, netto)
+    End Sub
+
+    ' ein abgerechneter Werkvertrag mit einem Skonto und einem Nachtrag
+    Private Sub AbgerechneterWerkvertrag()
+        Maske.Ausführen("INSERT INTO WVERTRAG (WVwvnr, WVprojektnr, WVbaulos, WVgewgruppe, WVgewerknr, WVadnr, WVstatus) VALUES (?, ?, '', '2', '01', ?, 1)", WV, PJ, LIEFERANT)
+        Maske.Ausführen("INSERT INTO WVERTRAG_EA (WVEwvnr, WVEeanr, WVEbezeichnung, WVEabzugsart, WVEprozent) VALUES (?, 1, 'Skonto', 'S', 3)", WV)
+        Maske.Ausführen("INSERT INTO WVERTRAG_NACHTRAG (WVNwvnr, WVNposnr, WVNnachtragsart, WVNtext, WVNnetto) VALUES (?, 1, '1', 'Mehrleistung Keller', 5000)", WV)
+    End Sub
+
+    <Fact>
+    Public Sub Einbehalte_AbgerechneterWerkvertrag_AktualisierenÄndertNichts()
+        AbgerechneterWerkvertrag()
+        Dim lst As New GUI.Wvertrag_ea_LST_WVEwvnr
+        Dim m = Maske.Meldungen(Sub()
+                                    Using frm = Maske.Fenster(lst)
+                                        lst.Wvertrag_ea_LST_WVEwvnr_show(WV, True)
+                                        ' "Aus Vorlage aktualisieren" im Kontextmenü der Liste
+                                        Dim grid = CType(Maske.Feld(lst, "UltraGrid1"), Infragistics.Win.UltraWinGrid.UltraGrid)
+                                        grid.ContextMenuStrip.Show(grid, New Drawing.Point(10, 30))
+                                        Dim aktualisieren = grid.ContextMenuStrip.Items.Cast(Of ToolStripItem).First(Function(i) i.AccessibleName = "Aktualisieren")
+                                        grid.ContextMenuStrip.Close()
+                                        aktualisieren.PerformClick()
+                                        Application.DoEvents()
+                                    End Using
+                                End Sub)
+        Assert.Equal({"Berechtigung WVERTRAG_NACHTRAG"}, m.Select(Function(t) t.Split(":"c)(0)))
+        Assert.Equal(1L, CLng(Maske.Wert("SELECT COUNT(*) FROM WVERTRAG_EA WHERE WVEwvnr = ?", WV)))
+    End Sub
+
+    <Fact>
+    Public Sub Nachtrag_AbgerechneterWerkvertrag_EntfLöschtNicht()
+        AbgerechneterWerkvertrag()
+        Dim lst As New GUI.Wvertrag_nachtrag_LST_WVNwvnr
+        Dim m = Maske.Meldungen(Sub()
+                                    Using frm = Maske.Fenster(lst)
+                                        lst.Wvertrag_nachtrag_LST_WVNwvnr_show(WV, 20, "EUR", True)
+                                        Dim grid = CType(Maske.Feld(lst, "UltraGrid1"), Infragistics.Win.UltraWinGrid.UltraGrid)
+                                        grid.ActiveRow = grid.Rows(0)
+                                        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New KeyEventArgs(Keys.Delete)})
+                                        Application.DoEvents()
+                                    End Using
+                                End Sub)
+        Assert.Equal({"Berechtigung WVERTRAG_NACHTRAG"}, m.Select(Function(t) t.Split(":"c)(0)))
+        Assert.Equal(1L, CLng(Maske.Wert("SELECT COUNT(*) FROM WVERTRAG_NACHTRAG WHERE WVNwvnr = ?", WV)))
     End Sub
 End Class
