@@ -151,6 +151,7 @@ Partial Public Class WVERTRAG_BG_DTL
         objER = objerl.Get_ER(1)
         If objER Is Nothing Then objER = New GBO.ER
         rPJ = rPJ.Read_PROJEKT(rWV.WVprojektnr)
+        If rPJ Is Nothing Then rPJ = New GBO.PROJEKT
         Dim rADR As New GBO.ADRESSE
 
         rADR = rADR.Read_ADRESSE(rWV.WVadnr, False)
