@@ -5,9 +5,10 @@ Imports VELLENIA.syKonstanten
 Imports Infragistics.Win.UltraWinEditors
 
 ''' <summary>
-''' Drei Detailmasken: eine neu erfasste Eingangsrechnung behält nach dem Speichern ihre Einbehalte,
+''' Vier Detailmasken: eine neu erfasste Eingangsrechnung behält nach dem Speichern ihre Einbehalte,
 ''' wenn ihr Fenster schließt (Er_DTL); ein bestehender Werkvertrag lädt sein Gewerk (WVERTRAG_DTL);
-''' die Indexierung ohne Monat meldet ihre eigenen Fehler (Mvertrag_IDX_GEN).
+''' die Indexierung ohne Monat meldet ihre eigenen Fehler (Mvertrag_IDX_GEN); eine neue Bankgarantie
+''' zum Werkvertrag zeigt seinen Unternehmer, ein unbekannter Vertrag öffnet nichts (WVERTRAG_BG_DTL).
 ''' </summary>
 <Collection("Datenbank")>
 Public Class DetailmaskenTests
@@ -24,7 +25,8 @@ Public Class DetailmaskenTests
         For Each s As String In {"INSERT INTO PROJEKT (PJprojektnr, PJname, PJkurzzeichen, PJland, PJland3) VALUES (995941, 'Maskentest', 'MT', 'A', 'A')",
                                  "INSERT INTO GEWERKE (GEWprojektnr, GEWbaulos, GEWgewgruppe, GEWgewerknr, GEWbezeichnung) VALUES (995941, '', '2', '201', 'Baumeister')",
                                  "INSERT INTO WVERTRAG (WVwvnr, WVprojektnr, WVbaulos, WVgewgruppe, WVgewerknr, WVadnr) VALUES (995942, 995941, '', '2', '201', 0)",
-                                 "INSERT INTO MVERTRAG (MVKvertragsnr, MVKprojektnr, MVKvpi, MVKvpiwert, MVKvpitoleranz) VALUES (995943, 995941, 'VPI2020', 100, 3)"}
+                                 "INSERT INTO MVERTRAG (MVKvertragsnr, MVKprojektnr, MVKvpi, MVKvpiwert, MVKvpitoleranz) VALUES (995943, 995941, 'VPI2020', 100, 3)",
+                                 "INSERT INTO ADRESSE (ADadnr, ADsube) VALUES (995944, 'MASKENTEST BAU')"}
             Call New OleDbCommand(s, gCnn).ExecuteNonQuery()
         Next
     End Sub
@@ -35,7 +37,8 @@ Public Class DetailmaskenTests
 
     Private Shared Sub Aufräumen()
         For Each s As String In {"PROJEKT WHERE PJprojektnr = 995941", "GEWERKE WHERE GEWprojektnr = 995941", "WVERTRAG WHERE WVwvnr = 995942",
-                                 "ER WHERE ERwvnr = 995942", "ER_EINBEHALTE WHERE EREwvnr = 995942", "MVERTRAG WHERE MVKvertragsnr = 995943"}
+                                 "ER WHERE ERwvnr = 995942", "ER_EINBEHALTE WHERE EREwvnr = 995942", "MVERTRAG WHERE MVKvertragsnr = 995943",
+                                 "ADRESSE WHERE ADadnr = 995944"}
             syFunktionen.OleCommand(New OleDbCommand("DELETE FROM " & s, gCnn), "TEST")
         Next
     End Sub
@@ -122,5 +125,28 @@ Public Class DetailmaskenTests
         Assert.Contains("- Datum für Indexierung fehlt", mMeldungen(0))
         Assert.StartsWith("Indexierung: Folgende Fehler sind aufgetreten:", mMeldungen(1))
         Assert.Contains("- Indexwert für dieses Datum fehlt", mMeldungen(1))
+    End Sub
+
+    <Fact>
+    Public Sub Bankgarantie_NeuZumWerkvertrag_ZeigtSeinenUnternehmer()
+        Call New OleDbCommand("UPDATE WVERTRAG SET WVadnr = 995944 WHERE WVwvnr = 995942", gCnn).ExecuteNonQuery()
+        Using dtl As New GUI.WVERTRAG_BG_DTL, frm As New Form
+            dtl.WVERTRAG_BG_DTL_show(Nothing, New GUI.WVERTRAG_BG_Args(Nothing, WV), PJ)
+            frm.Controls.Add(dtl)
+            frm.Show()
+            Assert.Equal("MASKENTEST BAU", Feld(Of Control)(dtl, "txtLIEF").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Bankgarantie_UnbekannterWerkvertrag_ÖffnetNichts()
+        Using dtl As New GUI.WVERTRAG_BG_DTL, frm As New Form
+            dtl.WVERTRAG_BG_DTL_show(Nothing, New GUI.WVERTRAG_BG_Args(Nothing), PJ)
+            frm.Controls.Add(dtl)
+            frm.Show()
+            Feld(Of UltraNumericEditor)(dtl, "TxtWVBwvnr").Value = 995949
+            ' kein Vertrag: kein Fenster und kein Fehler
+            CType(Feld(Of Control)(dtl, "cmdWVshow"), Infragistics.Win.Misc.UltraButton).PerformClick()
+        End Using
     End Sub
 End Class
