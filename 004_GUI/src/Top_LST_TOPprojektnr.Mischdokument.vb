@@ -41,6 +41,7 @@ Partial Public Class Top_LST_TOPprojektnr
 
         Try
 
+            Dim mEXPdirLeer As Boolean = (nEXPdir = "")
             ' From here on nEXPdir always holds a path, and the folder is created if missing.
             If nEXPdir = "" Then nEXPdir = gUserApplPath & "\temp\Expose"
             CreateDirectory(nEXPdir)
@@ -214,6 +215,9 @@ Partial Public Class Top_LST_TOPprojektnr
                 Catch ex As Exception
                     Me.Cursor = Cursors.Default
                     MsgBox("Fehler beim Laden von Datei " & mDokument & "!" & vbNewLine & ex.ToString, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Dokument erstellen")
+                    ExcelSheet = Nothing
+                    ExcelBook = Nothing
+                    Excel_Cleanup()
                     Return False
                 End Try
 
@@ -472,7 +476,7 @@ Partial Public Class Top_LST_TOPprojektnr
                 Catch ex As Exception
                     Me.Cursor = Cursors.Default
                     MsgBox("Word kann nicht gestartet werden", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Dokument erstellen")
-                    Exit Try
+                    Return False
                 End Try
 
                 Try
@@ -487,7 +491,9 @@ Partial Public Class Top_LST_TOPprojektnr
                 Catch ex As Exception
                     Me.Cursor = Cursors.Default
                     MsgBox("Fehler beim Laden von Datei " & mDokument & "!" & vbNewLine & ex.ToString, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Dokument erstellen")
-                    Exit Try
+                    WordDoc = Nothing
+                    Word_Cleanup()
+                    Return False
                 End Try
 
                 Word_Textmarke("Projektnummer", vProjekt.PJprojektnr)
@@ -644,9 +650,9 @@ Partial Public Class Top_LST_TOPprojektnr
                 Catch ex As Exception
                 End Try
                 WordDoc.Save()
-                ' The Word branch exports to PDF only for "Verzeichnis". The Excel branch also
-                ' exports whenever nEXPdir is not empty.
-                If nPelvetor = "Verzeichnis" Then
+                ' The Word branch exports to PDF for "Verzeichnis" or when exposé parts are to be
+                ' merged. The Excel branch exports whenever nEXPdir is not empty.
+                If nPelvetor = "Verzeichnis" Or nEXPdoc.Rows.Count > 0 Then
                     Try
                         ' 17 selects PDF output. The 1 optimizes for on-screen viewing, and the
                         ' final True, in the 14th position, requests ISO 19005-1 (PDF/A) output.
@@ -671,7 +677,7 @@ Partial Public Class Top_LST_TOPprojektnr
                 GC.Collect()
             End If
 
-            If nEinzel And nEXPdir = "" Then
+            If nEinzel And mEXPdirLeer Then
                 P_OpenFile(mDokument, "VIEW")
             End If
 
@@ -707,6 +713,7 @@ Partial Public Class Top_LST_TOPprojektnr
                         Catch ex As Exception
                             MsgBox(String.Format("Fehler beim Verarbeiten der Datei {0}{1}{2}{3}", mFile, vbNewLine, vbNewLine, ex.ToString), MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Expose erstellen")
                             mFehler = True
+                            vPDF.Dispose()
                             ' An unreadable part ends the call at once with False, and no archive
                             ' entry is created for the exposé.
                             Return False
