@@ -188,6 +188,9 @@ Mischdokument_1:
                 Catch e As Exception
                     Me.Cursor = Cursors.Default
                     MsgBox("Fehler beim Laden von Datei " & mDestinationFile & "!" & vbNewLine & e.ToString, MsgBoxStyle.Critical, "Dokument erstellen")
+                    ExcelSheet = Nothing
+                    ExcelBook = Nothing
+                    Excel_Cleanup()
                     Return False
                 End Try
 
@@ -470,6 +473,8 @@ Mischdokument_1:
                 Catch e As Exception
                     Me.Cursor = Cursors.Default
                     MsgBox("Fehler beim Laden von Datei " & mDestinationFile & "!" & vbNewLine & e.ToString, MsgBoxStyle.Critical, "Dokument erstellen")
+                    WordDoc = Nothing
+                    Word_Cleanup()
                     Exit Function
                 End Try
 
