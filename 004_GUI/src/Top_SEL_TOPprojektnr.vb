@@ -213,6 +213,11 @@ Public Class Top_SEL_TOPprojektnr
         ' layout and the column rules after rebinding.
         UltraGrid1_InitializeLayout(Nothing, Nothing)
 
+        ' The rental filter can hide the first row; then the first row shown becomes active.
+        If UltraGrid1.ActiveRow IsNot Nothing AndAlso UltraGrid1.ActiveRow.IsFilteredOut Then
+            UltraGrid1.ActiveRow = UltraGrid1.GetRow(Infragistics.Win.UltraWinGrid.ChildRow.First)
+        End If
+
         Exit Sub
 
 L0:
