@@ -7,6 +7,7 @@ Imports VELLENIA.syKonstanten
 ''' Die Einheitenliste eines Projekts (Top_LST_TOPprojektnr) zeigt nach einer Änderung am Verkaufsstatus
 ''' (Top_status_Update_TOPvkstatus, UpdateStatusInView) den neuen Status der Einheit. Die Einheiten der
 ''' Mietverwaltung (Mietverwaltung_Einheiten) lassen die Dokumente einer Vorlage stehen, wenn die Vorlage fehlt.
+''' Ein Exposé ersetzt nur seine früheren Fassungen; ein Mieter mit Vertrag wird nicht ersetzt.
 ''' </summary>
 <Collection("Datenbank")>
 Public Class EinheitenTests
@@ -28,7 +29,8 @@ Public Class EinheitenTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         syFunktionen.OleCommand(New OleDbCommand("DELETE FROM CODE_POS WHERE CTPcodename = 'TOPDOKUMENTE' AND CTPindex = '" & PJ & "'", gCnn), "TEST")
-        syFunktionen.OleCommand(New OleDbCommand("DELETE FROM MIVILOR WHERE STstoreid = " & PJ, gCnn), "TEST")
+        syFunktionen.OleCommand(New OleDbCommand("DELETE FROM MIVILOR WHERE STstoreid = " & PJ & " OR STstoreid IN (SELECT DTOstoreid FROM DOK_TOP WHERE DTOprojektnr = " & PJ & ")", gCnn), "TEST")
+        syFunktionen.OleCommand(New OleDbCommand("DELETE FROM TOP_STATUS WHERE TSTprojektnr = " & PJ, gCnn), "TEST")
         syFunktionen.OleCommand(New OleDbCommand("DELETE FROM DOK_TOP WHERE DTOprojektnr = " & PJ, gCnn), "TEST")
         syFunktionen.OleCommand(New OleDbCommand("DELETE FROM TOPS WHERE TOPprojektnr = " & PJ, gCnn), "TEST")
         syFunktionen.OleCommand(New OleDbCommand("DELETE FROM PROJEKT WHERE PJprojektnr = " & PJ, gCnn), "TEST")
@@ -68,5 +70,56 @@ Public Class EinheitenTests
         End Using
         Assert.Equal(1L, CLng(Maske.Wert("SELECT COUNT(*) FROM DOK_TOP WHERE DTOprojektnr = ?", PJ)))
         Assert.Equal(1L, CLng(Maske.Wert("SELECT COUNT(*) FROM MIVILOR WHERE STstoreid = ?", PJ)))
+    End Sub
+
+    <Fact>
+    Public Sub Exposé_ErsetzenLöschtNurDieFrüherenExposésDesNamens()
+        ' eine Dokumentvorlage (ohne sie generiert die Liste nichts), ein Grundriss der Einheit im Archiv
+        ' und ein Teil der Exposés als PDF
+        Maske.Anmelden()
+        Maske.Ausführen("INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPsort, CTPtxt1, CTPtxt2) VALUES ('TOPDOKUMENTE', ?, 'A', 9999, 'Mietanbot', 'Fehlt.docx')", CStr(PJ))
+        Maske.Ausführen("INSERT INTO MIVILOR (STstoreid, STtitel, STfilename) VALUES (?, 'Grundriss', ?)", PJ, "\Projekt " & PJ & "\TO.00000001.E1_Grundriss.pdf")
+        Maske.Ausführen("INSERT INTO DOK_TOP (DTOprojektnr, DTOeinheitennr, DTOstoreid) VALUES (?, 'E1', ?)", PJ, PJ)
+        Dim teil As String = IO.Path.Combine(Maske.Ordner, "Teil.pdf")
+        Using d As New Vintasoft.Imaging.Pdf.PdfDocument(teil, IO.FileMode.Create, New Vintasoft.Imaging.Pdf.PdfFormat("1.6"))
+            d.SaveChanges()
+        End Using
+        Using l As New GUI.Top_LST_TOPprojektnr, frm = Maske.Fenster(l)
+            l.Top_LST_TOPprojektnr_show(PJ, "VK")
+            ' pro Einheit, als Ersetzen: erst ein Name nur aus Platzhaltern, dann zweimal "&P Expose &T"
+            For Each name As String In {"&P &T", "&P Expose &T", "&P Expose &T"}
+                Dim m = Maske.Meldungen(Sub() Maske.Werkzeug(l, "DokumentePJ"),
+                                        Function(f As Form)
+                                            Dim sel = f.Controls.OfType(Of GUI.DOKVL_select).FirstOrDefault
+                                            If sel Is Nothing Then Return False
+                                            Maske.Tippen(sel, "txtListe", "*E*")
+                                            Maske.Tippen(sel, "txtEXPname", name)
+                                            Maske.Tippen(sel, "txtPelvetor", "Ersetzen")
+                                            Maske.Tippen(sel, "txtTOPeinheitennr", "E1")
+                                            sel.xEXPdoc.Rows.Add(False, "Teil.pdf", Maske.Ordner, teil)
+                                            f.BeginInvoke(New MethodInvoker(AddressOf CType(Maske.Feld(sel, "cmdOK"), Button).PerformClick))
+                                            Return True
+                                        End Function)
+                Assert.EndsWith("wurde für 1 Einheiten erstellt", m.Single)
+            Next
+        End Using
+        ' der Grundriss bleibt, dazu das Exposé "&P &T" und von "&P Expose &T" nur das zweite
+        Assert.Equal(1L, CLng(Maske.Wert("SELECT COUNT(*) FROM DOK_TOP WHERE DTOprojektnr = ? AND DTOstoreid = ?", PJ, PJ)))
+        Assert.Equal(3L, CLng(Maske.Wert("SELECT COUNT(*) FROM DOK_TOP WHERE DTOprojektnr = ?", PJ)))
+    End Sub
+
+    <Fact>
+    Public Sub Verkaufsstatus_MieterMitVertragWirdNichtErsetzt()
+        Maske.Anmelden()
+        Maske.Ausführen("INSERT INTO TOP_STATUS (TSTprojektnr, TSTeinheitennr, TSTadnr, TSTvkstatus, TSTvertragsnr) VALUES (?, 'E1', ?, '6', 7)", PJ, PJ)
+        Using l As New GUI.Top_status_LST_TSTprojektnr, frm = Maske.Fenster(l)
+            Dim m = Maske.Meldungen(Sub()
+                                        l.Top_status_LST_TSTprojektnr_show(PJ, "E1", "VK")
+                                        CType(Maske.Feld(l, "UltraGrid1"), Infragistics.Win.UltraWinGrid.UltraGrid).Rows(0).Activate()
+                                        Maske.Werkzeug(l, "Ersetzen")
+                                    End Sub)
+            Assert.Equal("Löschen Datensatz: Eintrag mit Status 'Mieter' kann nicht gelöscht werden.", m.Last)
+        End Using
+        Assert.Equal(1L, CLng(Maske.Wert("SELECT COUNT(*) FROM TOP_STATUS WHERE TSTprojektnr = ? AND TSTvkstatus = '6'", PJ)))
     End Sub
 End Class
