@@ -680,7 +680,6 @@ Fehler:
                 With r
                     .TSTvkstatus = "1"
                     .Update_TOP_STATUS(r, .TSTprojektnr, .TSTeinheitennr, .TSTadnr)
-                    GBO.A_BO.TOPS_UpdateVKstatus(.TSTprojektnr, .TSTeinheitennr)
                     If .TSTeinheitennr <> "" Then
                         GBO.A_BO.TOPS_UpdateVKstatus(.TSTprojektnr, .TSTeinheitennr)
                     End If
