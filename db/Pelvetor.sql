@@ -945,6 +945,12 @@ CREATE TABLE TOPSNU (
   PRIMARY KEY (TSNprojektnr, TSNeinheitennr)
 );
 
+-- Renaming a unit rewrites this key too.
+CREATE TABLE TOPZST (
+  TZSprojektnr BIGINT NOT NULL DEFAULT 0,
+  TZSeinheitennr VARCHAR(50) NOT NULL DEFAULT ''
+);
+
 CREATE TABLE TOP_STATUS (
   TSTprojektnr BIGINT NOT NULL DEFAULT 0,
   TSTeinheitennr VARCHAR(50) NOT NULL DEFAULT '',
