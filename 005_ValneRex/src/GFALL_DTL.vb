@@ -175,6 +175,8 @@ If Len(nMsg) > 0 Then
     nMsg = "Folgende Fehler sind aufgetreten:" & vbCrLf & vbCrLf & _
             nMsg
     MsgBox(nMsg, MsgBoxStyle.OkOnly, ParentForm.Text)
+    GFforward = False
+    GFreply = False
     Exit Sub
 End If
 
@@ -214,6 +216,8 @@ ParentForm.Dispose() 'parent = FormWindow
 Exit Sub
 
 Err_:
+GFforward = False
+GFreply = False
 MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler in GFALL_cmdOK_Click")
 
 End Sub
