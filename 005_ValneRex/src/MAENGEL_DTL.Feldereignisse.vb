@@ -602,7 +602,7 @@ Partial Public Class MAENGEL_DTL
             MNAdel.MNAid = Me.TxtMNGid.Value
             ' The database link is deleted first. A failure to remove the row from dT is ignored,
             ' and the grid is rebuilt by Unternehmer_einlesen in either case.
-            MNAdel.MNAadnr = CLng(Unternehmer.ActiveRow.Cells("ADNR").Value)
+            MNAdel.MNAadnr = CheckDBNull(Unternehmer.ActiveRow.Cells("ADNR").Value, enumObjectType.LongType)
             MNAdel.Delete_MAENGEL_AD(MNAdel)
 
             Try
@@ -630,6 +630,12 @@ Partial Public Class MAENGEL_DTL
     End Sub
 
     Private Sub txtMNGadnrWV_EditorButtonClick(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles TxtMNGadnrWV.EditorButtonClick
+
+        ' The picker sets the cells in code, so BeforeEnterEditMode's id check does not run.
+        If Check_MangelId() = True Then
+            Me.TxtMNGid.Focus()
+            Exit Sub
+        End If
 
         gMousePosX = MousePosition.X
         gMousePosY = MousePosition.Y
