@@ -79,7 +79,7 @@ Public Class WIEDERVORLAGE_DTL
             Select Case nTMNart
                 Case "G"
                     lWhere = lWhere & " AND TMNGfnummer = " & nTMNgfnummer & " AND TMNerledigt = 0"
-                Case "M"
+                Case "M", "S"
                     lWhere = lWhere & " AND TMNGfnummer = " & nTMNgfnummer & " AND TMNmngid = " & nTMNmngid & " AND TMNerledigt = 0"
                 Case "V"
                     lWhere = lWhere & " AND TMNprojektnr = " & nTMNprojektnr & " AND TMNeinheitennr = '" & Replace(nTMNeinheitennr, "'", "''") & "' AND TMNadnr = " & nTMNadnr & " AND TMNerledigt = 0"
