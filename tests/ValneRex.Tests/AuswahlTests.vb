@@ -163,4 +163,24 @@ Public Class AuswahlTests
             Assert.Equal("NEU", wv.Tag)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Geschäftsfall_WeiterleitenAbgewiesenDannOK_OhneWeiterleiten()
+        Sql("INSERT INTO GFALL_VTL (GFVgfnummer, GFVadnr, GFVprojektnr, GFVsort) VALUES (?, ?, ?, ?)", Fall, Kunde, Projekt, "VALNEREXTEST KUNDE")
+
+        Using fenster As New Form With {.Text = "ValneRexTest"}
+            Dim gf As New ValneRex.GFALL_DTL
+            fenster.Controls.Add(gf)
+            fenster.Show()
+            gf.GFALL_DTL_show(43, Fall, "", "", Today, Projekt, "0", "", False, "")
+            ' Weiterleiten ohne Bezeichnung wird abgewiesen, mit Bezeichnung dann nur OK
+            CType(gf.Controls.Find("cmdForward", True)(0), Button).PerformClick()
+            gf.Controls.Find("TxtGFbezeichnung", True)(0).Text = "ValneRexTest Anfrage"
+            CType(gf.Controls.Find("cmdOK", True)(0), Button).PerformClick()
+
+            Assert.Equal({"ValneRexTest"}, mMeldungen)
+            Assert.Equal("ok", VELLENIA.syKonstanten.gCmdRC)
+            Assert.False(gf.GFforward)
+        End Using
+    End Sub
 End Class
