@@ -217,6 +217,7 @@ Partial Public Class MAENGEL_DTL
             Catch ex As System.Exception
                 Me.Cursor = Cursors.Default
                 MsgBox("Fehler beim Laden von Datei " & Docablage & " !" & vbCrLf & ex.ToString, MsgBoxStyle.Critical, "Dokument erstellen")
+                Word_Cleanup()
                 Exit Sub
             End Try
 

@@ -208,6 +208,7 @@ Partial Public Class MAENGEL_DTLa
             Catch ex As Exception
                 Me.Cursor = Cursors.Default
                 MsgBox("Fehler beim Laden von Datei " & Docablage & " !" & vbCrLf & ex.ToString, MsgBoxStyle.Critical, "Dokument erstellen")
+                Word_Cleanup()
                 Exit Sub
             End Try
 
