@@ -7,7 +7,8 @@ Imports VELLENIA.syKonstanten
 ''' Die Einheitenliste eines Projekts (Top_LST_TOPprojektnr) zeigt nach einer Änderung am Verkaufsstatus
 ''' (Top_status_Update_TOPvkstatus, UpdateStatusInView) den neuen Status der Einheit. Die Einheiten der
 ''' Mietverwaltung (Mietverwaltung_Einheiten) lassen die Dokumente einer Vorlage stehen, wenn die Vorlage fehlt.
-''' Ein Exposé ersetzt nur seine früheren Fassungen; ein Mieter mit Vertrag wird nicht ersetzt.
+''' Ein Exposé ersetzt nur seine früheren Fassungen; ein Mieter mit Vertrag wird nicht ersetzt. Eine in der
+''' Tabelle (Top_UPL_TOPprojektnr) umbenannte Einheit nimmt ihren Status und die leere Parifizierung mit.
 ''' </summary>
 <Collection("Datenbank")>
 Public Class EinheitenTests
@@ -121,5 +122,34 @@ Public Class EinheitenTests
             Assert.Equal("Löschen Datensatz: Eintrag mit Status 'Mieter' kann nicht gelöscht werden.", m.Last)
         End Using
         Assert.Equal(1L, CLng(Maske.Wert("SELECT COUNT(*) FROM TOP_STATUS WHERE TSTprojektnr = ? AND TSTvkstatus = '6'", PJ)))
+    End Sub
+
+    <Fact>
+    Public Sub Tabelle_UmbenannteEinheitNimmtStatusUndParifizierungMit()
+        ' die Einheit E1 (ohne Parifizierung) mit einem Interessenten; in der Tabelle wird sie zu E2
+        Maske.Anmelden()
+        Maske.Ausführen("INSERT INTO TOP_STATUS (TSTprojektnr, TSTeinheitennr, TSTadnr, TSTvkstatus) VALUES (?, 'E1', ?, '1')", PJ, PJ)
+        Using l As New GUI.Top_LST_TOPprojektnr, frm = Maske.Fenster(l)
+            l.Top_LST_TOPprojektnr_show(PJ, "VK")
+            Dim m = Maske.Meldungen(Sub() Maske.Werkzeug(l, "Tabelle"),
+                                    Function(f As Form)
+                                        Dim upl = f.Controls.OfType(Of GUI.Top_UPL_TOPprojektnr).FirstOrDefault
+                                        If upl Is Nothing Then Return False
+                                        f.BeginInvoke(New MethodInvoker(Sub()
+                                                                            Dim grid = CType(Maske.Feld(upl, "UltraGrid1"), Infragistics.Win.UltraWinGrid.UltraGrid)
+                                                                            Dim view = CType(grid.Controls(0), DataGridView)
+                                                                            view.CurrentCell = view(view.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.HeaderText = "Einheit").Index, 0)
+                                                                            view.BeginEdit(True)
+                                                                            view.EditingControl.Text = "E2"
+                                                                            grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.NextCell)
+                                                                            grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.CommitRow)
+                                                                            Maske.Klicken(upl, "cmdExit")
+                                                                        End Sub))
+                                        Return True
+                                    End Function)
+            Assert.Equal("Einheitennummer ändern: Soll Einheit »E1« in »E2« geändert werden?", String.Join(vbLf, m))
+        End Using
+        Assert.Equal("E2", CStr(Maske.Wert("SELECT TOPparifizierung FROM TOPS WHERE TOPprojektnr = ? AND TOPeinheitennr = 'E2'", PJ)))
+        Assert.Equal(1L, CLng(Maske.Wert("SELECT COUNT(*) FROM TOP_STATUS WHERE TSTprojektnr = ? AND TSTeinheitennr = 'E2'", PJ)))
     End Sub
 End Class
