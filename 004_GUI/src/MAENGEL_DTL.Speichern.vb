@@ -150,7 +150,8 @@ Partial Public Class MAENGEL_DTL
         Dim x As Long
         ' Rows 2..n are the other contractors, joined with line breaks. For 3 rows this gives the
         ' SUBE of rows index 1 and 2. With one row or none, the loop does not run and MNGweitere
-        ' keeps its value.
+        ' stays empty.
+        rMNG.MNGweitere = ""
         For x = 2 To dT.Rows.Count
             If x = 2 Then
                 rMNG.MNGweitere = dT.Rows(x - 1)("SUBE")

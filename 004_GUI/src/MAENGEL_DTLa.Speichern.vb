@@ -141,7 +141,8 @@ Partial Public Class MAENGEL_DTLa
         Dim r As Long
         ' Row 1 of dT feeds MNGadnrWV. Rows 2 onward are joined into MNGweitere with line breaks.
         ' With three rows it becomes SUBE of row 2, a break, then SUBE of row 3. With zero or one
-        ' row MNGweitere keeps its previous value.
+        ' row MNGweitere stays empty.
+        MNG.MNGweitere = ""
         For r = 2 To dT.Rows.Count
             If r = 2 Then MNG.MNGweitere = dT.Rows(r - 1)("SUBE") Else MNG.MNGweitere = MNG.MNGweitere & vbCrLf & dT.Rows(r - 1)("SUBE")
         Next
