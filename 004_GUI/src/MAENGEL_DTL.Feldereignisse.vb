@@ -450,7 +450,7 @@ Partial Public Class MAENGEL_DTL
 
         Dim xMngAD As New GBO.MAENGEL_AD
         xMngAD.MNAid = TxtMNGid.Value
-        xMngAD.MNAadnr = CLng(Me.Unternehmer.ActiveRow.Cells("ADNR").Value)
+        xMngAD.MNAadnr = CLng(VELLENIA.syFunktionen.CheckDBNull(Me.Unternehmer.ActiveRow.Cells("ADNR").Value, VELLENIA.syKonstanten.enumObjectType.LongType))
         xMngAD.Delete_MAENGEL_AD(xMngAD)
 
         'Datatable anpassen - Grid neu bestücken

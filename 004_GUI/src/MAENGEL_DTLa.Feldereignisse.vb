@@ -434,7 +434,7 @@ Partial Public Class MAENGEL_DTLa
         Dim mnga As New GBO.MAENGEL_AD
         With mnga
             .MNAid = TxtMNGid.Value
-            .MNAadnr = Unternehmer.ActiveRow.Cells("ADNR").Value
+            .MNAadnr = syFunktionen.CheckDBNull(Unternehmer.ActiveRow.Cells("ADNR").Value, enumObjectType.clsLong)
             ' The database link is deleted first. A failure removing the local row is ignored,
             ' because the list is reloaded afterwards anyway.
             .Delete_MAENGEL_AD(mnga)
