@@ -9,6 +9,12 @@ Partial Public Class MAENGEL_DTL
 
     Private Sub txtMNGadnrWV_EditorButtonClick(sender As Object, e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles TxtMNGadnrWV.EditorButtonClick
 
+        ' The picker sets the cells in code, so BeforeEnterEditMode's id check does not run.
+        If Check_MangelId() Then
+            TxtMNGid.Focus()
+            Exit Sub
+        End If
+
         gMousePosX = MousePosition.X
         gMousePosY = MousePosition.Y
         Dim adSel As New GUI.Adresse_SEL_ADsube_show

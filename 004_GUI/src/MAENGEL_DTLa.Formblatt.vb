@@ -7,6 +7,11 @@ Partial Public Class MAENGEL_DTLa
         If (e.KeyValue <> "48") And (e.KeyValue <> "96") And GBO.Programmoptionen.PARSY9.z1 = 0 Then e.SuppressKeyPress = True
     End Sub
     Private Sub txtMNGadnrWV_EditorButtonClick(sender As Object, e As Infragistics.Win.UltraWinEditors.EditorButtonEventArgs) Handles TxtMNGadnrWV.EditorButtonClick
+        ' The picker sets the cells in code, so BeforeEnterEditMode's id check does not run.
+        If Check_MangelId() = True Then
+            Me.TxtMNGid.Focus()
+            Exit Sub
+        End If
         VELLENIA.syKonstanten.gMousePosX = MousePosition.X
         VELLENIA.syKonstanten.gMousePosY = MousePosition.Y
         Dim F = New Adresse_SEL_ADsube_show
