@@ -136,6 +136,38 @@ Public Class ProjektverkaufTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Von zwei Unternehmern eines Mangels wird der zweite gelöscht und gespeichert: die weiteren
+    ''' Unternehmer sind danach leer und nennen den gelöschten nicht mehr.
+    ''' </summary>
+    <Fact>
+    Public Sub Mangel_OhneZweitenUnternehmerHatKeineWeiteren()
+        Projekt_anlegen(PJ)
+        Maske.Ausführen("INSERT INTO ADRESSE (ADadnr, ADznf1, ADsube) VALUES (?, 'Haupt Bau', 'Haupt Bau'), (?, 'Neben Bau', 'Neben Bau')", PJ, PJ + 1)
+        Maske.Ausführen("INSERT INTO MAENGEL (MNGid, MNGprojektnr, MNGeinheitennr, MNGadnrWV, MNGweitere, MNGmangelart, MNGzustbereich, MNGarchiviert, MNGgeschoss, MNGraum, MNGbeschreibung)" &
+                        " VALUES (?, ?, '', ?, 'Neben Bau', '01', '001', '0', '0', '0', 'Fenster undicht')", PJ, PJ, PJ)
+        Maske.Ausführen("INSERT INTO MAENGEL_AD (MNAid, MNAadnr) VALUES (?, ?), (?, ?)", PJ, PJ, PJ, PJ + 1)
+        Dim dtl As New GUI.MAENGEL_DTL
+        Try
+            Dim m = Maske.Meldungen(Sub()
+                                        dtl.MAENGEL_DTL_show("", New GUI.MAENGEL_Args(New GBO.MAENGEL().Read_MAENGEL(PJ)), PJ, "")
+                                        Using frm = Maske.Fenster(dtl)
+                                            Dim grid = CType(Maske.Feld(dtl, "Unternehmer"), Infragistics.Win.UltraWinGrid.UltraGrid)
+                                            grid.ActiveRow = grid.Rows(1)
+                                            grid.ContextMenu.MenuItems(0).PerformClick()
+                                            Application.DoEvents()
+                                            Maske.Klicken(dtl, "cmdOK")
+                                        End Using
+                                    End Sub)
+            Maske.Keine(m)
+            Assert.Equal(1L, CLng(Maske.Wert("SELECT COUNT(*) FROM MAENGEL_AD WHERE MNAid = ?", PJ)))
+            Assert.Equal("", Maske.Wert("SELECT MNGweitere FROM MAENGEL WHERE MNGid = ?", PJ))
+        Finally
+            Maske.Ausführen("DELETE FROM MAENGEL_AD WHERE MNAid = ?", PJ)
+            Maske.Ausführen("DELETE FROM ADRESSE WHERE ADadnr IN (?, ?)", PJ, PJ + 1)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub Bankgarantie_ZumKaufvertrag()
         Projekt_anlegen(PJ)
