@@ -1,4 +1,4 @@
-// The shortest host of the Outlook add-in (001_SyreRix): it does what Outlook does for an add-in and no more. It
+// The shortest host of the Outlook add-in (SyreRix): it does what Outlook does for an add-in and no more. It
 // creates the Outlook stand-in (stubs/Office) with its explorer window, loads the add-in that the argument names, the
 // COM add-in Connect (OnConnection at start-up, OnStartupComplete once the window is up) or the VSTO add-in
 // PelvetorAddIn (through the VSTO stand-in's loader), lets the user work in the window and unloads the add-in when the

@@ -1,4 +1,4 @@
-// Stands in for Magick.NET's read settings, density, colours and enums: only the values that 004_GUI names.
+// Stands in for Magick.NET's read settings, density, colours and enums: only the values that GUI names.
 using System.Drawing;
 
 namespace ImageMagick

@@ -1,6 +1,6 @@
 // Stands in for the property portal's REST client (IS24Connection, ImportExportClient, RealEstateItem, IS24Exception).
 // The portal server is not rebuilt: the client does the server's work in the folder PELVETOR_IS24_DIR (default:
-// temp/pelvetor-is24). There each real estate is realestates/<id>.xml (016's model) with its attachments in
+// temp/pelvetor-is24). There each real estate is realestates/<id>.xml (TelsaLio's model) with its attachments in
 // realestates/<id>/ (<attachment id>.xml and the file), contacts are contacts/<id>.xml, a publication is
 // publish/<channel id>/<real estate id>.xml (unpublish removes it), the entries of a portal project are
 // realestateprojects/<id>.xml. Ids are handed out in order; an unknown id answers ERROR_RESOURCE_NOT_FOUND.
@@ -106,7 +106,7 @@ namespace TelsaLio
         readonly IS24Connection connection;
         internal RealEstateResource(IS24Connection connection) { this.connection = connection; }
 
-        // The serializer of each real estate type of 016, to read a stored real estate whatever its type.
+        // The serializer of each real estate type of TelsaLio, to read a stored real estate whatever its type.
         static readonly XmlSerializer[] arten = typeof(RealEstate).Assembly.GetTypes()
             .Where(t => t.IsSubclassOf(typeof(RealEstate)) && !t.IsAbstract).Select(t => new XmlSerializer(t)).ToArray();
 

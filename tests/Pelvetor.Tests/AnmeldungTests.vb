@@ -75,7 +75,7 @@ Public Class AnmeldungTests
 
     <Fact>
     Public Sub Anmeldung_BenutzerGespeichert_SofortFürDenTelefonmonitor()
-        ' Main2010 startet gleich nach der Anmeldung den Telefonmonitor (008), einen anderen Prozess, der
+        ' Main2010 startet gleich nach der Anmeldung den Telefonmonitor (TorroTor), einen anderen Prozess, der
         ' LastUser/LastFirma liest: aus der Datei, in der Mono HKCU hält, die es sonst erst Sekunden später schreibt
         Dim sDatei As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), ".mono/registry/CurrentUser/software/pelvetor/values.xml")
         Dim oKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Pelvetor")
