@@ -280,9 +280,9 @@ Public Class ADRESSEListe
         Dim sql As String = "SELECT " & nLimit & " " & ADRESSE.Felder
         Dim datum As Date = Date.MinValue
         If TypeOf nDatum Is Date Then datum = CDate(nDatum)
-        If datum > #1/1/1900# Then sql &= ", (SELECT MAX(V.GFVaeda) FROM GFALL_VTL V WHERE V.GFVadnr = ADRESSE.ADadnr) AS _GFVaeda"
+        If datum > NULL_DATE Then sql &= ", (SELECT MAX(V.GFVaeda) FROM GFALL_VTL V WHERE V.GFVadnr = ADRESSE.ADadnr) AS _GFVaeda"
         mListe = Lesen(Of ADRESSE)(cnn, sql & " FROM " & AdVon(nWhere) & " " & nWhere, "ADRESSE")
-        If datum > #1/1/1900# Then mListe = mListe.Where(Function(a) a._GFVaeda < datum.Date).ToList
+        If datum > NULL_DATE Then mListe = mListe.Where(Function(a) a._GFVaeda < datum.Date).ToList
         Gruppen_lesen(cnn, nWhere)
     End Sub
 
@@ -295,8 +295,8 @@ Public Class ADRESSEListe
             ", (SELECT MAX(V.GFVaeda) FROM GFALL_VTL V WHERE V.GFVadnr = ADRESSE.ADadnr) AS _GFVaeda FROM ADRESSE " &
             AdBedingung(nWhere, "(ADRESSE.ADloek IS NULL OR ADRESSE.ADloek <> '*') AND NOT EXISTS (SELECT * FROM TOP_STATUS T WHERE T.TSTadnr = ADRESSE.ADadnr)")
         mListe = Lesen(Of ADRESSE)(gCnn, sql, "ADRESSE")
-        If nDatVon > #1/1/1900# Then
-            mListe = mListe.Where(Function(a) If(a._GFVaeda > #1/1/1900#, a._GFVaeda, a.ADaeda) <= nDatVon).ToList
+        If nDatVon > NULL_DATE Then
+            mListe = mListe.Where(Function(a) If(a._GFVaeda > NULL_DATE, a._GFVaeda, a.ADaeda) <= nDatVon).ToList
         End If
     End Sub
 

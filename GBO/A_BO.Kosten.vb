@@ -517,7 +517,7 @@ Partial Public Class A_BO
         tl.Load_MVERTRAG_TOP_Liste("", "WHERE MVTvertragsnr = " & nMVERTRAG.MVKvertragsnr)
         For i As Long = 1 To tl.Count_MVERTRAG_TOP
             Dim t As MVERTRAG_TOP = tl.Get_MVERTRAG_TOP(i)
-            If t.MVTnettoA = 0 OrElse t.MVTdatum <= #1/1/1900# OrElse t.MVTdatum > Today Then Continue For
+            If t.MVTnettoA = 0 OrElse t.MVTdatum <= NULL_DATE OrElse t.MVTdatum > Today Then Continue For
             t.MVTnetto = t.MVTnettoA : t.MVTmwst = t.MVTmwstA : t.MVTbrutto = t.MVTbruttoA
             If t.MVTnetto2A <> 0 Then t.MVTnetto2 = t.MVTnetto2A : t.MVTmwst2 = t.MVTmwst2A : t.MVTbrutto2 = t.MVTbrutto2A
             t.MVTnettoA = 0 : t.MVTmwstA = 0 : t.MVTbruttoA = 0

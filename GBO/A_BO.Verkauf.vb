@@ -186,8 +186,8 @@ Partial Public Class A_BO
         Dim texte As New List(Of String)
         For Each s As TOP_STATUS In Lesen(Of TOP_STATUS)(gCnn, TOP_STATUS.SqlListe & "WHERE TSTprojektnr = ? AND TSTeinheitennr = ? AND TSTvkstatus = '3' " &
                                                           "AND COALESCE(TSTloek, '') <> '*' ORDER BY TSTresdat", "TOP_STATUS", nProjektnr, If(nEinheitennr, ""))
-            Dim seit As Date = If(s.TSTresdat > #1/1/1900#, s.TSTresdat, s.TSTerstdat)
-            texte.Add("Top " & s.TSTeinheitennr & " reserviert für " & s._ADsube & If(seit > #1/1/1900#, " seit " & seit.ToString(gDatfmt), ""))
+            Dim seit As Date = If(s.TSTresdat > NULL_DATE, s.TSTresdat, s.TSTerstdat)
+            texte.Add("Top " & s.TSTeinheitennr & " reserviert für " & s._ADsube & If(seit > NULL_DATE, " seit " & seit.ToString(gDatfmt), ""))
         Next
         Return String.Join(vbCrLf, texte)
     End Function

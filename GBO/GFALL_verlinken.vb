@@ -227,7 +227,7 @@ Public Class GFALL_verlinken_MG
                 Function(g)
                     g.GFeinheitennr = If(nEinheitennr, "")
                     g.GFbemerkung = If(nBeschreibung, "")
-                    If nDatum > #1/1/1900# Then g.GFdatum = nDatum
+                    If nDatum > NULL_DATE Then g.GFdatum = nDatum
                     g.GFAart = ""
                     Return Bezug(g, "MG", nMangelid, 0)
                 End Function, nGfnummer)
@@ -253,7 +253,7 @@ Public Class GFALL_verlinken_MV
         If datei = "" Then Exit Sub
         Anlegen(nArt, nProjektnr, nAdnr, nAdnr2, titel, datei, 0,
                 Function(g)
-                    If nDatum > #1/1/1900# Then g.GFdatum = nDatum
+                    If nDatum > NULL_DATE Then g.GFdatum = nDatum
                     Return Bezug(g, "MV", nVertragsnr, 0)
                 End Function)
     End Sub

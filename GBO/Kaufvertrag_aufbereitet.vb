@@ -303,7 +303,7 @@ Public Class Kaufvertrag_aufbereitet
         Dim d As ADRESSE = a._AD
         anrede = a.ADanredeText : titel = a.ADtitelText : titelVor = a.ADtitelText : titelNach = d.ADtitelB
         vname = d.ADvnf2 : fname = d.ADznf1 : mname = d.ADledname
-        gebdat = If(d.ADgebdatum > #1/1/1900#, d.ADgebdatum.ToString(gDatfmt), "")
+        gebdat = If(d.ADgebdatum > NULL_DATE, d.ADgebdatum.ToString(gDatfmt), "")
         gebort = d.ADgebort : beruf = d.ADberuf : famstand = A_BO.LadeCodebezeichnung("FAMILIENSTAND", d.ADfamstand, "A")
         If famstand = "" Then famstand = d.ADfamstand
         staatsb = a.aaStaatsb : svnr = a.aaSVNR
@@ -373,7 +373,7 @@ Public Class Kaufvertrag_aufbereitet
         baBankBetrag = bg.KVBbetrag : baBankEinmal = bg.KVBeinmalerlag : baBankGarantieart = bg.KVBgarantieart
         baBankgarantieStart = bg.KVBdatausgestellt : baBankgarantieEnde = bg.KVBdatablauf : baBankgarantieNr = bg.KVBnummer
         baBankgarantie = Trim("Bankgarantie " & bg.KVBnummer) & " der " & baBank & " über EUR " & bg.KVBbetrag.ToString("#,##0.00") &
-                         If(bg.KVBdatablauf > #1/1/1900#, ", gültig bis " & bg.KVBdatablauf.ToString(gDatfmt), "")
+                         If(bg.KVBdatablauf > NULL_DATE, ", gültig bis " & bg.KVBdatablauf.ToString(gDatfmt), "")
     End Sub
 
     Private Sub Projekt(ByVal nKonto As String)

@@ -129,7 +129,7 @@ Public Class MVERTRAG
     ''' </summary>
     Public Function Update_MVERTRAG_Werte(ByVal nMVERTRAG As MVERTRAG) As Boolean
         With nMVERTRAG
-            If .MVKindexanp0 <= #1/1/1900# Then .MVKindexanp0 = .MVKindexanp2
+            If .MVKindexanp0 <= NULL_DATE Then .MVKindexanp0 = .MVKindexanp2
             .MVKindexanp1 = .MVKindexanp2
             .MVKaeuser = gWinUser
             .MVKaeda = Now

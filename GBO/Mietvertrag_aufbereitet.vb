@@ -258,7 +258,7 @@ Public Class Mietvertrag_aufbereitet
         nNameKomplett = a.aaNameKomplett : nMieter = a.aaNameoA : nMieterEinz = a.aaAnschriftWV
         nAnschrift = a.aaAnschrift : nAnschriftEinz = a.aaStrasseOrt1z
         nBeruf = ad.ADberuf : nFamstand = ad.ADfamstand : nGebort = ad.ADgebort : nStaatsb = a.aaStaatsb : nLand = a.aaLand : nSvnr = a.aaSVNR
-        nGebdat = If(a.aaGeburtsdatum > #1/1/1900#, Format(a.aaGeburtsdatum, gDatfmt), "")
+        nGebdat = If(a.aaGeburtsdatum > NULL_DATE, Format(a.aaGeburtsdatum, gDatfmt), "")
         nTel = a.aaTelp : nTelefon = a.aaTelefon1 : nTelFirma = a.aaTelf : nTelefonFirma = a.aaTelefonFirma
         nMobil = a.aaMobil1 : nMobilFirma = a.aaMobil2 : nFax = a.aaFax : nEmail = a.aaEmail
         nName = a.aaNameKomplett : nNameoA = a.aaNameoA : nUid = a.aaUID
