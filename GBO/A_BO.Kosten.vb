@@ -526,8 +526,7 @@ Partial Public Class A_BO
             t.MVTdatum = Nothing
             t.Update_MVERTRAG_TOP(t)
         Next
-        Dim neu As MVERTRAG = nMVERTRAG.Read_MVERTRAG(nMVERTRAG.MVKvertragsnr)
-        Return If(neu, nMVERTRAG)
+        Return If(nMVERTRAG.Read_MVERTRAG(nMVERTRAG.MVKvertragsnr), nMVERTRAG)
     End Function
 
     ''' <summary>

@@ -577,8 +577,7 @@ Partial Public Class A_BO
     ''' sonst in der Firmendatenbank oder in nCnn).
     ''' </summary>
     Public Shared Function Delete_ALL(ByVal nTabelle As String, ByVal nWhere As String, Optional ByVal nCnn As Object = Nothing) As Boolean
-        Dim cnn As OleDbConnection = Verbindung(nCnn, If(IstArbeitstabelle(nTabelle), gCnnT, gCnn))
-        Return Ausführen(cnn, "DELETE FROM " & nTabelle & " WHERE " & nWhere, nTabelle)
+        Return Ausführen(Verbindung(nCnn, If(IstArbeitstabelle(nTabelle), gCnnT, gCnn)), "DELETE FROM " & nTabelle & " WHERE " & nWhere, nTabelle)
     End Function
 
     ''' <summary>

@@ -65,8 +65,7 @@ Public Class WVERTRAG_NACHTRAGListe
     ''' nMitVertrag: der Where-Text nennt Spalten des Werkvertrags (WVERTRAG.WVprojektnr ...).
     ''' </summary>
     Public Function Load_WVERTRAG_NACHTRAG_Liste(ByVal nLimit As String, ByVal nWhere As String, ByVal nMitVertrag As Boolean) As Boolean
-        Dim sql As String = KDB.Abfrage(WVERTRAG_NACHTRAG.cSelect, nLimit, If(nMitVertrag, "INNER JOIN WVERTRAG ON WVwvnr = WVNwvnr ", "") & nWhere)
-        mListe = Lesen(Of WVERTRAG_NACHTRAG)(gCnn, sql, "WVERTRAG_NACHTRAG")
+        mListe = Lesen(Of WVERTRAG_NACHTRAG)(gCnn, KDB.Abfrage(WVERTRAG_NACHTRAG.cSelect, nLimit, If(nMitVertrag, "INNER JOIN WVERTRAG ON WVwvnr = WVNwvnr ", "") & nWhere), "WVERTRAG_NACHTRAG")
         Return True
     End Function
 
