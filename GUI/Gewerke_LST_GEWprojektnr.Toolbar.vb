@@ -140,7 +140,7 @@ Partial Public Class Gewerke_LST_GEWprojektnr
 
             Case "Einstellungen speichern"
                 Dim rGsp As New GBO.BENUTZER_GEW
-                If MsgBox("Indiv. Einstellungen für Projekt speichern?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Eistellungen speichern") = 7 Then
+                If MsgBox("Indiv. Einstellungen für Projekt speichern?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Eistellungen speichern") = MsgBoxResult.No Then
                     Exit Sub
                 End If
                 rGsp = rGsp.Read_BENUTZER_GEW(lGEWprojektnr, gWinUser, False)

@@ -212,7 +212,7 @@ L0:
 
             Case "Kopieren"
                 If gSec <> "2" Then
-                    MsgBox("Keine Berechtigung für diese Funktion", 0, "Berechtigung GFALL")
+                    MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung GFALL")
                     Exit Sub
                 Else
                     Call Copy_Record()
