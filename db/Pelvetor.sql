@@ -338,10 +338,7 @@ INSERT INTO CODE (CTKcodename, CTKcodeart, CTKtxt1, CTKtxt2, CTKnum1, CTKnum2) V
 INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPtxt1, CTPtxt2, CTPnum1, CTPnum2)
 VALUES ('*STD', '1', 'S', '20', '14', 1, 4);
 
--- ==== Tables of the other groups (G2 addresses/business cases, G3 projects/units/sales, G4 costs/
--- ==== rent/accounting) follow here.
-
--- G2: addresses, business cases, documents, follow-ups, groups, campaigns, web data.
+-- Addresses, business cases, documents, follow-ups, groups, campaigns, web data.
 -- Database Pelvetor (the firm's data) unless marked otherwise. Yes/No columns are TINYINT(1)
 -- (True stored as -1); flags the code fills from a CheckState (0/1/2) are INT.
 
@@ -585,7 +582,7 @@ CREATE TABLE WWW_LOG (
   PRIMARY KEY (WLprojektnr, WLeinheitennr, WLportal)
 );
 
--- G3: Projekte, Einheiten, Verkauf (Kaufverträge, Zahlungspläne, Ausgangsrechnungen, Zahlungen).
+-- Projekte, Einheiten, Verkauf (Kaufverträge, Zahlungspläne, Ausgangsrechnungen, Zahlungen).
 -- Firmendatenbank (Pelvetor). Texte '' und Zahlen 0 als Vorgabe, Ja/Nein als TINYINT(1) (wahr = -1).
 
 CREATE TABLE PROJEKT (
@@ -1379,7 +1376,7 @@ CREATE TABLE ZAHLUNG (
 -- Die Listen lesen dazu die Sicht `Abfrage CODE_POS EINHEITENART` (db/Pelvetor.sql, CTPtxt3 '1' = Haupteinheit,
 -- CTPtxt5 Art W/G/P/S) und ADRESSE, WWW, GRUPPE_MBR, DOK_KV, DOK_AR, WIEDERVORLAGE, GEWERKE, WVERTRAG, MVERTRAG(_TOP).
 
--- G4: Gewerke, Werkverträge, Eingangsrechnungen, Einbehalte, Mietverträge, Buchhaltung, Mängel,
+-- Gewerke, Werkverträge, Eingangsrechnungen, Einbehalte, Mietverträge, Buchhaltung, Mängel,
 -- Liquidität. Firmendatenbank (Pelvetor). Texte '' und Zahlen 0 als Vorgabe, Ja/Nein als TINYINT(1)
 -- (wahr = -1). Schlüssel wie die Read_X der Business-Objekte.
 
@@ -2198,7 +2195,7 @@ CREATE TABLE EMLLOG (
   EMLeruser VARCHAR(50) DEFAULT '', EMLerda DATETIME
 );
 
--- ==== Seed of what the screens read (parts 002, 003, 004, 005) ====
+-- ==== Seed of what the screens read (Pelvetor, ZalraLia, GUI, ValneRex) ====
 -- The code tables that the screens load (A_BO.LadeCodetabelle*, LadeCodebezeichnung*, LadeCodeNum1,
 -- LadeCodeMemo, Read_/Lade_CODE_POS, CODE_POS lists with CTPcodename = '...') and the value each
 -- new-record path presets (in brackets). * = rows added by this section, the others stand above.

@@ -557,7 +557,7 @@ CREATE TABLE ZREPORT19 (
   TMPfile VARCHAR(255)
 );
 
--- Mail-merge data of a user (Word binds "SELECT * FROM MISCHEN WHERE miUSER = ..."; from group G2).
+-- Mail-merge data of a user (Word binds "SELECT * FROM MISCHEN WHERE miUSER = ...").
 CREATE TABLE MISCHEN (
   miUSER VARCHAR(50) DEFAULT '', ADadnr BIGINT DEFAULT 0, ADadtype VARCHAR(10) DEFAULT '', ADzuskennz VARCHAR(10) DEFAULT '',
   ADsube VARCHAR(100) DEFAULT '', ADanrede VARCHAR(10) DEFAULT '', ADanredeText VARCHAR(100) DEFAULT '',
@@ -572,5 +572,3 @@ CREATE TABLE MISCHEN (
   _GFprojektcode VARCHAR(50) DEFAULT '', _GFprojekt VARCHAR(255) DEFAULT '',
   KEY miUSER (miUSER)
 );
-
--- ==== Further work tables of the other groups follow here.
