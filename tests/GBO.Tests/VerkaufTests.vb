@@ -144,7 +144,7 @@ Public Class VerkaufTests
         Assert.True(GBO.TOPS.Check_TOPS(PJ, "AP1"))
         Assert.False(GBO.TOPS.Check_TOPS(PJ, "AP9"))
 
-        ' wie Listendruck.9 und Top_LST: Haupteinheiten über die Abfrage, Sortierung nach CTPtxt3
+        ' wie Listendruck.Projektuebersicht und Top_LST: Haupteinheiten über die Abfrage, Sortierung nach CTPtxt3
         Dim l As New GBO.TOPSListe
         l.Load_TOPS_Liste("", "WHERE TOPprojektnr = " & PJ & " AND [Abfrage CODE_POS EINHEITENART].CTPtxt3 = '1' ORDER BY TOPeinheitennr", False)
         Assert.Equal({"T1", "T2"}, {l.Get_TOPS(1).TOPeinheitennr, l.Get_TOPS(2).TOPeinheitennr})

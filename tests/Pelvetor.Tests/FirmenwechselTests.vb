@@ -4,7 +4,7 @@ Imports VELLENIA
 Imports VELLENIA.syKonstanten
 
 ''' <summary>
-''' Firma wechseln (Werkzeug FIRMA, Main2010.5): die Verbindung wird geschlossen, die Abmeldung
+''' Firma wechseln (Werkzeug FIRMA, Main2010.ToolbarKlick): die Verbindung wird geschlossen, die Abmeldung
 ''' protokolliert, dann meldet sich der Benutzer im Anmeldefenster bei der gewählten Firma an.
 ''' </summary>
 <Collection("Datenbank")>

@@ -60,7 +60,7 @@ Public Class MailversandTests
         vorlage.SaveAs(Path.Combine(mOrdner, "maengel.msg"))
         File.WriteAllText(Path.Combine(mOrdner, "protokoll.txt"), "Protokoll der Begehung")
 
-        ' wie eMailversand.5.vb (Reiter Vorlagen, ein Empfänger, eine Kopie)
+        ' wie eMailversand.Senden.vb (Reiter Vorlagen, ein Empfänger, eine Kopie)
         Dim mMeldungen As New List(Of String)
         Dim gesendet As Boolean
         Using t As New Meldungen(mMeldungen)
@@ -99,7 +99,7 @@ Public Class MailversandTests
         Maske.Ausführen("INSERT INTO PROJEKT (PJprojektnr, PJname, PJkurzzeichen) VALUES (?, 'Wohnpark Am See', 'WPS')", PJ)
         Maske.Ausführen("INSERT INTO GFALL_VORLAGE (GVLgfvorlagenr, GVLbezeichnung, GVLbereich, GVLprojektnr, GVLloek) VALUES (?, ?, ?, ?, '')", PJ, "Mängelanzeige", "0", PJ)
         Maske.Ausführen("INSERT INTO GFALL_VORLAGE_AKT (GVAgfvorlagenr, GVApos, GVAart) VALUES (?, 1, ?)", PJ, "M")
-        ' wie NEWMAIL (Main2010.5.vb), dann der Reiter Vorlagen
+        ' wie NEWMAIL (Main2010.ToolbarKlick.vb), dann der Reiter Vorlagen
         Dim frmM As New GUI.eMailversand
         Dim dt As DataTable = Nothing
         Dim m = Maske.Meldungen(Sub()
