@@ -12,8 +12,7 @@ Public Class DatenbankTests
     Implements IDisposable
 
     Public Sub New()
-        Dim dbc As New dbConnection
-        dbc.Connect("D:\Daten\Firma1\Pelvetor.mdb", "A")
+        Call New dbConnection().Connect("D:\Daten\Firma1\Pelvetor.mdb", "A")
         Aufräumen()
     End Sub
 

@@ -20,8 +20,7 @@ Public Class VerkaufTests
     Private ReadOnly mBenutzer As String = gWinUser
 
     Public Sub New()
-        Dim dbc As New dbConnection
-        dbc.Connect("D:\Daten\Firma1\Pelvetor.mdb", "A")
+        Call New dbConnection().Connect("D:\Daten\Firma1\Pelvetor.mdb", "A")
         gProjektSicherheit = "0"
         Aufräumen()
     End Sub

@@ -62,7 +62,6 @@ Public Class BarcodeTests
         End Try
 
         Assert.Equal({"objBarcodeText: 970-0001", "objBarcodeText: 970-0002"}, mGedruckt)
-        Dim lAnzahl As New OleDbCommand("SELECT COUNT(*) FROM ER_BUCH WHERE ERBbarcode IN (9700001, 9700002) AND ERBstandort = '97'", gCnn)
-        Assert.Equal(2L, CLng(lAnzahl.ExecuteScalar()))
+        Assert.Equal(2L, CLng(New OleDbCommand("SELECT COUNT(*) FROM ER_BUCH WHERE ERBbarcode IN (9700001, 9700002) AND ERBstandort = '97'", gCnn).ExecuteScalar()))
     End Sub
 End Class

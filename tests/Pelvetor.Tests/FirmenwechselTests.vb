@@ -62,7 +62,6 @@ Public Class FirmenwechselTests
         Assert.Equal({"Pelvetor-Anmeldung"}, mFenster)
         Assert.Equal("ok", gCmdRC)
         Assert.Equal(ConnectionState.Open, gCnn.State)
-        Dim cmd As New OleDbCommand("SELECT COUNT(*) FROM PGMLOG WHERE LOGentry = 'Log-Out |  I15' AND LOGfunction = 'LOG'", gCnn)
-        Assert.Equal(1L, CLng(cmd.ExecuteScalar()))
+        Assert.Equal(1L, CLng(New OleDbCommand("SELECT COUNT(*) FROM PGMLOG WHERE LOGentry = 'Log-Out |  I15' AND LOGfunction = 'LOG'", gCnn).ExecuteScalar()))
     End Sub
 End Class

@@ -14,8 +14,7 @@ Public Class LiquiditätTests
     Private Const PJ As Long = 995001
 
     Public Sub New()
-        Dim dbc As New dbConnection
-        dbc.Connect("D:\Daten\Firma1\Pelvetor.mdb", "A")
+        Call New dbConnection().Connect("D:\Daten\Firma1\Pelvetor.mdb", "A")
         gWinUser = "pelvetor"
         Aufräumen()
     End Sub

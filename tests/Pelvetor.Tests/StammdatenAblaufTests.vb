@@ -54,8 +54,7 @@ Public Class StammdatenAblaufTests
             grid.Rows.Cast(Of UltraGridRow).First(Function(r) CStr(r.Cells("Index").Value) = "I15").Cells("Wert").Value = 104.5D
             Feld(Of Button)(lst, "cmdOK").PerformClick()
         End Using
-        Dim cmd As New OleDbCommand("SELECT VPVwert FROM VPV WHERE VPVvpi = 'I15'", gCnn)
-        Assert.Equal(104.5D, CDec(cmd.ExecuteScalar()))
+        Assert.Equal(104.5D, CDec(New OleDbCommand("SELECT VPVwert FROM VPV WHERE VPVvpi = 'I15'", gCnn).ExecuteScalar()))
     End Sub
 
     <Fact>

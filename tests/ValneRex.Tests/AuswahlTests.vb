@@ -24,8 +24,7 @@ Public Class AuswahlTests
     Private ReadOnly mMeldungen As New List(Of String)
 
     Public Sub New()
-        Dim dbc As New VELLENIA.dbConnection
-        dbc.Connect("Test\Pelvetor.mdb", "A")
+        Call New VELLENIA.dbConnection().Connect("Test\Pelvetor.mdb", "A")
         VELLENIA.syKonstanten.gWinUser = "pelvetor"
         mFirma.Open()
         Aufräumen()
