@@ -54,7 +54,7 @@ Public Class MailversandTests
     Public Sub SendEmail_VorlageEmpfängerKopieAnlage_GesendetUndAlsGeschäftsfallAbgelegt()
         ' die Vorlage, wie sie in Outlook gespeichert wurde
         Dim ol As Object = CreateObject("Outlook.Application")
-        Dim vorlage As Object = ol.CreateItem(0)
+        Dim vorlage As Object = ol.CreateItem(Microsoft.Office.Interop.Outlook.OlItemType.olMailItem)
         vorlage.Subject = "Mängelbehebung Top 3"
         vorlage.HTMLBody = "<html><body><p>Bitte beheben Sie den Mangel bis Monatsende.</p></body></html>"
         vorlage.SaveAs(Path.Combine(mOrdner, "maengel.msg"))
@@ -137,7 +137,7 @@ Public Class MailversandTests
     Public Sub Serienmail_EmpfängerOhneAdresse_DieAnderenBekommenIhreMail()
         ' die Vorlage der Serienmail, wie sie in Outlook gespeichert wurde
         Dim ol As Object = CreateObject("Outlook.Application")
-        Dim vorlage As Object = ol.CreateItem(0)
+        Dim vorlage As Object = ol.CreateItem(Microsoft.Office.Interop.Outlook.OlItemType.olMailItem)
         vorlage.Subject = "Einladung"
         vorlage.HTMLBody = "<html><body><p>#Anrede#</p><p>Wir laden Sie ein.</p></body></html>"
         vorlage.SaveAs(Path.Combine(mOrdner, "einladung.msg"))

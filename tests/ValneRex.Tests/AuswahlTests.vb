@@ -171,7 +171,7 @@ Public Class AuswahlTests
             Dim gf As New ValneRex.GFALL_DTL
             fenster.Controls.Add(gf)
             fenster.Show()
-            gf.GFALL_DTL_show(43, Fall, "", "", Today, Projekt, "0", "", False, "")
+            gf.GFALL_DTL_show(Microsoft.Office.Interop.Outlook.OlObjectClass.olMail, Fall, "", "", Today, Projekt, "0", "", False, "")
             ' Weiterleiten ohne Bezeichnung wird abgewiesen, mit Bezeichnung dann nur OK
             CType(gf.Controls.Find("cmdForward", True)(0), Button).PerformClick()
             gf.Controls.Find("TxtGFbezeichnung", True)(0).Text = "ValneRexTest Anfrage"
