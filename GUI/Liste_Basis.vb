@@ -1,8 +1,8 @@
 Imports VELLENIA.syKonstanten
 
 ''' <summary>
-''' Gemeinsamer Rahmen der Listen, die hier neu stehen (Adressen, Projekte, Geschäftsfälle,
-''' Projektdokumente): Kopf mit Suchfeld, Tabelle, Symbolleiste. Neu, Ändern, Löschen, Suchen,
+''' Gemeinsamer Rahmen einfacher Listen (Adressen, Projekte, Geschäftsfälle, Projektdokumente
+''' u. a.): Kopf mit Suchfeld, Tabelle, Symbolleiste. Neu, Ändern, Löschen, Suchen,
 ''' Export, Spalten, Filter löschen und Aktualisieren wertet der Rahmen aus; die Liste liefert
 ''' ihre Zeilen in Laden und handelt in Neu, Ändern, Löschen und Zeile_aktiviert.
 ''' </summary>
