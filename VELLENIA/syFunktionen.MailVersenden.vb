@@ -55,7 +55,7 @@ Partial Public Class syFunktionen
                 oMail = objOutlook.CreateItemFromTemplate(nMSGvorlage)
                 nBody = HtmlMerge(nBody, oMail.HTMLBody)
             Else
-                oMail = objOutlook.CreateItem(0)
+                oMail = objOutlook.CreateItem(Microsoft.Office.Interop.Outlook.OlItemType.olMailItem)
             End If
             oMail.To = Empfänger(nTO)
             oMail.CC = Empfänger(nCC)
