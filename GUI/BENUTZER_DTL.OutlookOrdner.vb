@@ -38,9 +38,7 @@ Partial Public Class BENUTZER_DTL
         OpenFileDialog.InitialDirectory = activeSignaturesPath
         OpenFileDialog.DefaultExt = "htm"
 
-        Dim ergebnis As DialogResult = OpenFileDialog.ShowDialog()
-
-        If ergebnis = DialogResult.OK AndAlso OpenFileDialog.FileName <> "" Then
+        If OpenFileDialog.ShowDialog() = DialogResult.OK AndAlso OpenFileDialog.FileName <> "" Then
             Dim file As IO.FileInfo = New IO.FileInfo(OpenFileDialog.FileName)
             TxtUSRmailsig.Text = file.FullName
         End If
@@ -51,8 +49,7 @@ Partial Public Class BENUTZER_DTL
         ' including the signature pick.
         OpenFileDialog.Filter = "Bilddateien (*.jpg,*.png,*.bmp)|*.jpg;*.png;*.bmp|Alle Dateien (*.*)|*.*"
 
-        Dim ergebnis As DialogResult = OpenFileDialog.ShowDialog()
-        If ergebnis = DialogResult.OK AndAlso OpenFileDialog.FileName <> "" Then
+        If OpenFileDialog.ShowDialog() = DialogResult.OK AndAlso OpenFileDialog.FileName <> "" Then
             Dim file As IO.FileInfo = New IO.FileInfo(OpenFileDialog.FileName)
             txtUSRunterschrift.Text = file.FullName
         End If
