@@ -155,7 +155,7 @@ Partial Public Class ADRESSE_DTL
         System.Windows.Forms.SendKeys.Flush()
         Dim img As Bitmap = Clipboard.GetImage()
         If img Is Nothing Then
-            MsgBox("Keine Bildschirmkopie in der Zwischenablage", 48, "Bildschirmkopie")
+            MsgBox("Keine Bildschirmkopie in der Zwischenablage", MsgBoxStyle.Exclamation, "Bildschirmkopie")
             Exit Sub
         End If
         ' Takes 685x440 pixels from (30,130), covering x 30..714 and y 130..569. The window must
@@ -238,7 +238,7 @@ Partial Public Class ADRESSE_DTL
             If WordDoc IsNot Nothing Then WordDoc.Close(False)
             WordDoc = Nothing
             Call Word_Cleanup()
-            MsgBox(exWord.ToString, 16, "Microsoft Word")
+            MsgBox(exWord.ToString, MsgBoxStyle.Critical, "Microsoft Word")
             Exit Sub
         End Try
         Call P_OpenFile(WordDokTemp, "VIEW")
