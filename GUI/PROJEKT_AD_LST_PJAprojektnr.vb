@@ -133,7 +133,7 @@ Err_Projekt_AD:
                 Me.Toolbar.Toolbars("Toolbar").Visible = True
             Case "Import"
                 If gSec <> "2" Then
-                    MsgBox("Keine Berechtigung für diese Funktion", 0, "Berechtigung PROJEKT_AD")
+                    MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung PROJEKT_AD")
                 Exit Sub
                 End If
                 Dim lPJAwvnr As Long

@@ -273,7 +273,7 @@ Partial Public Class Top_status_LST_TSTprojektnr
                 ' number.
                 If e.Tool.Key.StartsWith("T:") Then
                     If UltraGrid1.ActiveRow Is Nothing Then
-                        MsgBox("Kein Datensatz ausgewählt", 16, "Fehler in ToolBar")
+                        MsgBox("Kein Datensatz ausgewählt", MsgBoxStyle.Critical, "Fehler in ToolBar")
                         Exit Sub
                     End If
                     Dim mTOP_STATUS As New TOP_STATUS
