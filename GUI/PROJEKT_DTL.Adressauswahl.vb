@@ -334,12 +334,12 @@ Partial Class PROJEKT_DTL
     End Sub
     '---- KEYDOWN / LEAVE
     ''' <summary>
-    ''' Solange PARSY9.z1 = 0 ist, lässt ein Adressfeld nur die Taste 0 zu (48 Hauptblock, 96 Ziffernblock):
+    ''' Solange PARSY9.z1 = 0 ist, lässt ein Adressfeld nur die Taste 0 zu (Hauptblock oder Ziffernblock):
     ''' die Adresse kommt dann aus der Auswahl (Knopf oder F4).
     ''' </summary>
     Private Sub txtPJad_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPJadbauherr.KeyDown, txtPJadbauleiter.KeyDown,
             txtPJadenergie.KeyDown, txtPJadfinbank.KeyDown, txtPJadgas.KeyDown, txtPJadhausverwaltung.KeyDown, txtPJadtreuhaender.KeyDown, txtPJadversicherung.KeyDown
-        If e.KeyValue <> "48" And e.KeyValue <> "96" And GBO.Programmoptionen.PARSY9.z1 = 0 Then e.SuppressKeyPress = True
+        If e.KeyValue <> Keys.D0 And e.KeyValue <> Keys.NumPad0 And GBO.Programmoptionen.PARSY9.z1 = 0 Then e.SuppressKeyPress = True
     End Sub
     Private Sub txtPJadbauherr_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPJadbauherr.Leave
         Adresse_anzeigen(txtPJadbauherr, txtSUBEbauherr)
