@@ -176,7 +176,7 @@ lERR:
                 Dim xA As New GBO.WVERTRAG_NACHTRAG
                 ' ListIndex is the row's zero-based position in dT, and dT was filled in list
                 ' order, so adding 1 gives the one-based list position of the same supplement.
-                xA = mWVERTRAG_NACHTRAGListe.Get_WVERTRAG_NACHTRAG(CInt(e.Cell.Row.ListIndex) + 1)
+                xA = mWVERTRAG_NACHTRAGListe.Get_WVERTRAG_NACHTRAG(e.Cell.Row.ListIndex + 1)
                 GBO.A_BO.ShowGfallDocument(xA.WVNgfnummer, xA.WVNgfnrpos)
             End If
         End If
