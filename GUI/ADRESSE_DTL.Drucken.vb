@@ -64,11 +64,11 @@ Partial Public Class ADRESSE_DTL
             DgInput(0).dgnrAuftragnehmer = Trim(txtADdgnr.Text)
             Dim ReturnText As String
             If gFirmaUid = "" Then
-                MsgBox("UID-Nr. im Firmenstamm fehlt", 64, "Prüfen DGNR in HFU-Liste")
+                MsgBox("UID-Nr. im Firmenstamm fehlt", MsgBoxStyle.Information, "Prüfen DGNR in HFU-Liste")
                 Exit Sub
             End If
             If Len(txtADdgnr.Text) = 0 Then
-                MsgBox("Keine DGNR eingegeben", 64, "Prüfen DGNR in HFU-Liste")
+                MsgBox("Keine DGNR eingegeben", MsgBoxStyle.Information, "Prüfen DGNR in HFU-Liste")
                 Exit Sub
             End If
             ResultAGH2.uidAuftraggeber = gFirmaUid
@@ -80,13 +80,13 @@ Partial Public Class ADRESSE_DTL
                 ReturnText = "JA"
                 ' A one-person company (EPU) overrides the plain "JA".
                 If DgResult(0).hfuListeEpuJN = "J" Then ReturnText = "JA (EPU)"
-                MsgBox("Unternehmen in HFU-Liste: " & vbTab & ReturnText & vbCrLf & vbCrLf & "DGNR: " & DgResult(0).dgnrAuftragnehmer & vbCrLf & DgResult(0).auftragnehmerName & vbCrLf & DgResult(0).auftragnehmerHauptanschrift & vbCrLf & "FN: " & DgResult(0).firmenbuchnummer, 64, "Prüfen DGNR in HFU-Liste")
+                MsgBox("Unternehmen in HFU-Liste: " & vbTab & ReturnText & vbCrLf & vbCrLf & "DGNR: " & DgResult(0).dgnrAuftragnehmer & vbCrLf & DgResult(0).auftragnehmerName & vbCrLf & DgResult(0).auftragnehmerHauptanschrift & vbCrLf & "FN: " & DgResult(0).firmenbuchnummer, MsgBoxStyle.Information, "Prüfen DGNR in HFU-Liste")
             End If
             ' If the flags are neither "J" nor both "N", no box is shown and the log gets an empty
             ' result.
             If DgResult(0).hfuListeDgJN = "N" And DgResult(0).hfuListeEpuJN = "N" Then
                 ReturnText = "NEIN"
-                MsgBox("Unternehmen in HFU-Liste: " & vbTab & ReturnText & vbCrLf & vbCrLf & "DGNR: " & DgResult(0).dgnrAuftragnehmer & vbCrLf & DgResult(0).auftragnehmerName & vbCrLf & DgResult(0).auftragnehmerHauptanschrift & vbCrLf & "FN: " & DgResult(0).firmenbuchnummer, 64, "Prüfen DGNR in HFU-Liste")
+                MsgBox("Unternehmen in HFU-Liste: " & vbTab & ReturnText & vbCrLf & vbCrLf & "DGNR: " & DgResult(0).dgnrAuftragnehmer & vbCrLf & DgResult(0).auftragnehmerName & vbCrLf & DgResult(0).auftragnehmerHauptanschrift & vbCrLf & "FN: " & DgResult(0).firmenbuchnummer, MsgBoxStyle.Information, "Prüfen DGNR in HFU-Liste")
             End If
             ' Logged only after the service has answered. A validation exit or an exception writes
             ' no log entry.
@@ -99,7 +99,7 @@ Partial Public Class ADRESSE_DTL
             DGnrLog.Insert_DGNRLOG(DGnrLog)
             Exit Sub
         Catch ex As Exception
-            MsgBox("Bei der Kommunikation mit dem SVA-Server ist ein Fehler aufgetreten." & vbCrLf & vbCrLf & ex.ToString, 16, "Prüfen DGNR in HFU-Liste")
+            MsgBox("Bei der Kommunikation mit dem SVA-Server ist ein Fehler aufgetreten." & vbCrLf & vbCrLf & ex.ToString, MsgBoxStyle.Critical, "Prüfen DGNR in HFU-Liste")
             Exit Sub
         End Try
     End Sub
@@ -146,7 +146,7 @@ Partial Public Class ADRESSE_DTL
             ' changed. An older copy is overwritten.
             FileIO.FileSystem.CopyFile(gDokPath & "\" & codePos.CTPtxt1, WordDokTemp, True)
         Catch exCopy As Exception
-            MsgBox(exCopy.ToString, 48, "Vorlagedokument kopieren")
+            MsgBox(exCopy.ToString, MsgBoxStyle.Exclamation, "Vorlagedokument kopieren")
             Exit Sub
         End Try
 
@@ -175,7 +175,7 @@ Partial Public Class ADRESSE_DTL
             End If
         Catch x As Exception
             Me.Cursor = System.Windows.Forms.Cursors.Default
-            MsgBox("Word kann nicht gestartet werden", 16, "Zahlungsfreigabe drucken")
+            MsgBox("Word kann nicht gestartet werden", MsgBoxStyle.Critical, "Zahlungsfreigabe drucken")
             Exit Sub
         End Try
 
@@ -288,7 +288,7 @@ Partial Public Class ADRESSE_DTL
         Catch ex As Exception
             ' A failing bookmark is reported and skipped, and the rest of the document is still
             ' filled.
-            MsgBox("Fehler bei Verarbeitung der Textmarke »" & nBookmark & "«" & vbCrLf & vbCrLf & ex.ToString, 64, "Microsoft Word")
+            MsgBox("Fehler bei Verarbeitung der Textmarke »" & nBookmark & "«" & vbCrLf & vbCrLf & ex.ToString, MsgBoxStyle.Information, "Microsoft Word")
             Exit Sub
         End Try
 

@@ -117,7 +117,7 @@ Fehler:
             AD_SUC_Daten = mADRESSEListe.Get_AD_SUC(Ultragrid1.ActiveRow.ListIndex + 1)
             rC = MsgBox("Adresse » " & AD_SUC_Daten.ADsube & " « aus Trefferliste entfernen?", MsgBoxStyle.YesNo, "Entfernen bestätigen")
             ' 6 is the value MsgBox returns for Yes.
-            If rC = 6 Then
+            If rC = vbYes Then
                AD_SUC_Daten.Delete_AD_SUC_Single(AD_SUC_Daten)
                Show_Adressen()
             End If

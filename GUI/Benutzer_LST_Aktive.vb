@@ -55,7 +55,7 @@ Public Class Benutzer_LST_Aktive
         Exit Sub
 
 L0:
-        MsgBox(Err.Number & " " & Err.Description, 0 + 16, "Fehler in BENUTZER_LST_show")
+        MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler in BENUTZER_LST_show")
     End Sub
 
     Dim dT As New DataTable
@@ -73,11 +73,11 @@ L0:
             Case "Löschen"
                 ' Only security level "2" may log users out.
                 If gSec <> "2" Then
-                    MsgBox("Keine Berechtigung für diese Funktion", 0, "Berechtigung BENUTZER")
+                    MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung BENUTZER")
                     Exit Sub
                 End If
                 If UltraGrid1.ActiveRow Is Nothing Then
-                    MsgBox("Kein Datensatz ausgewählt", 0 + 16, "Fehler in ToolBar")
+                    MsgBox("Kein Datensatz ausgewählt", MsgBoxStyle.Critical, "Fehler in ToolBar")
                     Exit Sub
                 End If
 
@@ -86,10 +86,10 @@ L0:
                 ' the matching one-based list entry, even after sorting or filtering.
                 aBTREE = mBENUTZERListe.Get_BENUTZER(UltraGrid1.ActiveRow.ListIndex + 1)
 
-                rC = MsgBox("Benutzer » " & aBTREE.USRbenutzer & " « abmelden?", 4, "Abmelden bestätigen")
+                rC = MsgBox("Benutzer » " & aBTREE.USRbenutzer & " « abmelden?", MsgBoxStyle.YesNo, "Abmelden bestätigen")
 
                 ' With the Yes/No buttons (4), 6 is the Yes answer.
-                If rC = 6 Then
+                If rC = vbYes Then
                     aBTREE.USRlogindata = ""
                     aBTREE.Update_BENUTZER_login(aBTREE)
                     Benutzer_LST_Aktive_show(lUSRbenutzer)
@@ -99,7 +99,7 @@ L0:
 
         Exit Sub
 L0:
-        MsgBox(Err.Number & " " & Err.Description, 0 + 16, "Fehler in ToolBar")
+        MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler in ToolBar")
     End Sub
 
     Private Sub UltraGrid1_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles UltraGrid1.InitializeLayout

@@ -344,7 +344,7 @@ Public Class Dokumente_Immoportale
         Else
             ' 6 is the value MsgBox returns for Yes.
             rC = MsgBox("Markierte Dokumente löschen?", MsgBoxStyle.YesNo, "Löschen bestätigen")
-            If rC = 6 Then
+            If rC = vbYes Then
                 For Each lListViewItem As UltraListViewItem In Me.ListView1.SelectedItems.Cast(Of UltraListViewItem)().ToList()
                     Dim buf As New WWW_ANHANG
                     buf = lListViewItem.Tag

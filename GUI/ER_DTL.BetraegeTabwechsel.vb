@@ -216,11 +216,11 @@ Partial Public Class Er_DTL
                 If uV.Count_ER_VERR > 0 Then
                     rC = MsgBox("Sollen vorhandene Gegenbelastungen als Abzug übernommen werden?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, "Freigabe Schlussrechnung")
                     ' 2 = Cancel, 6 = Yes, 7 = No.
-                    If rC = 2 Then
+                    If rC = vbCancel Then
                         e.Cancel = True
                         'ZF abbrechen, um Gegenbelastungen in Tabelle "ER_EINBEHALTE" eintragen zu können
                         Exit Sub
-                    ElseIf rC = 6 Then
+                    ElseIf rC = vbYes Then
                         ' Each taken-over deduction gets the next number, starting from the value
                         ' returned here.
                         Dim xABZnr As Long = A_BO.ERE_GetPosnr(txtERwvnr.Value, txtERposnr.Value)
@@ -248,7 +248,7 @@ Partial Public Class Er_DTL
                         Next
                         'Aktualisieren
                         Call Er_einbehalte_LST_EREwvnr2.Er_einbehalte_LST_EREwvnr_show(txtERwvnr.Value, txtERposnr.Value, gSec)
-                    ElseIf rC = 7 Then
+                    ElseIf rC = vbNo Then
                         'KZ abgerechnet bleibt auf 0
                     End If
 

@@ -606,7 +606,7 @@ Public Class ER_VERR_LST
                     ' Editing requires security level "2"; the row handler does not use its
                     ' arguments, so passing Nothing is enough.
                     If gSec <> "2" Then
-                        MsgBox("Keine Berechtigung für diese Funktion", 0, "Berechtigung ER")
+                        MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung ER")
                         Exit Sub
                     End If
 

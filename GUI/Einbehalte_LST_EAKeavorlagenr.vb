@@ -247,7 +247,7 @@ ErrHandler:
         VELLENIA.syKonstanten.rC = MsgBox("Vorlage » " & mEINBEHALTE.EAKeavorlagenr & " « löschen?",
                           MsgBoxStyle.YesNo, "Löschen bestätigen")
         ' 6 is the Yes result of MsgBox.
-        If VELLENIA.syKonstanten.rC = 6 Then
+        If VELLENIA.syKonstanten.rC = vbYes Then
             GBO.A_BO.SetLoeschKz("EINBEHALTE", "EAK", "EAKeavorlagenr ='" & Replace(mEINBEHALTE.EAKeavorlagenr, "'", "''") & "'")
 
             ' The list reloads before the event, but the event carries the object read before the

@@ -200,7 +200,7 @@ L0:
 
         syKonstanten.rC = MsgBox("Position » " & pEINBEHALTE_POS.EAPbezeichnung & " « löschen?", MsgBoxStyle.YesNo, "Löschen bestätigen")
         ' 6 is the Yes result of MsgBox.
-        If syKonstanten.rC = 6 Then
+        If syKonstanten.rC = vbYes Then
             pEINBEHALTE_POS.Delete_EINBEHALTE_POS(pEINBEHALTE_POS)
             Einbehalte_pos_LST_EAPeavorlagenr_show(lEAPeavorlagenr)
         End If

@@ -166,7 +166,7 @@ Partial Public Class Er_LST_ERdatum
         VELLENIA.syKonstanten.rC = MsgBox("Rechnung » " & mER.ERwvnr & "/" & mER.ERposnr & " « löschen?", MsgBoxStyle.YesNo, "Löschen bestätigen")
 
         ' 6 is the value of MsgBoxResult.Yes.
-        If VELLENIA.syKonstanten.rC = 6 Then
+        If VELLENIA.syKonstanten.rC = vbYes Then
             mER.Delete_ER(mER)
             Er_LST_ERdatum_show(lERprojektnr, lERdatum, lERadnr)
         End If

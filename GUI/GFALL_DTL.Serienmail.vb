@@ -140,7 +140,7 @@ Partial Public Class GFALL_DTL : Inherits System.Windows.Forms.UserControl
             rC = MsgBox("E-Mail wird an " & ok & " Empfänger versendet" & vbCrLf & vbCrLf & "Folgende Adressen werden wegen eines Fehlers in der Mailadresse ignoriert:" & vbCrLf & FehlerListe, vbQuestion + vbOKCancel, "Bestätigung")
         End If
         ' 2 is the Cancel button.
-        If rC = 2 Then Exit Sub
+        If rC = vbCancel Then Exit Sub
 
         MailOk = 0
         bad = 0
@@ -153,7 +153,7 @@ Retry_Outlook:
             Catch ex As Exception
                 rC = MsgBox("Outlook kann nicht verbunden werden - Bitte Outlook starten", vbRetryCancel, "Serienmail")
                 ' 4 is the Retry button.
-                If rC = 4 Then GoTo Retry_Outlook
+                If rC = vbRetry Then GoTo Retry_Outlook
                 Exit Sub
             End Try
 

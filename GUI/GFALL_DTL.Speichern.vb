@@ -214,7 +214,7 @@ Partial Public Class GFALL_DTL
             ' again before saving. Cancel leaves the case unsaved.
             If Me.Tag = "UPD" And BenutzerFürOriginal <> xxxFUERbenutzer.Text And aGFALL.GFfiletype.StartsWith("doc") Then
                 rC = MsgBox("Das Datenfeld » Im Namen von « wurde geändert." & vbNewLine & "Das Dokument muss aktualisiert werden", MsgBoxStyle.OkCancel, "Hinweis")
-                If rC = 2 Then       ' Cancel
+                If rC = vbCancel Then       ' Cancel
                     Exit Sub
                 End If
                 BenutzerFürOriginal = xxxFUERbenutzer.Text

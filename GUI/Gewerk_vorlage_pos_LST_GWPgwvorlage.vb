@@ -412,7 +412,7 @@ L_Error:
         rGWK_POS = mGEWERK_VORLAGE_POSListe.Get_GEWERK_VORLAGE_POS(UltraGrid1.ActiveRow.ListIndex + 1)
         VELLENIA.syKonstanten.rC = MsgBox("Position » " & rGWK_POS.GWPgewgruppe & " | " & rGWK_POS.GWPgewgruppeU & " | " & rGWK_POS.GWPgewerknr & " « löschen?", MsgBoxStyle.YesNo, "Löschen bestätigen")
         ' 6 is MsgBoxResult.Yes.
-        If VELLENIA.syKonstanten.rC = 6 Then
+        If VELLENIA.syKonstanten.rC = vbYes Then
             rGWK_POS.Delete_GEWERK_VORLAGE_POS(rGWK_POS)
             Me.Gewerk_vorlage_pos_LST_GWPgwvorlage_show(Me.lGWPgwvorlage)
         End If

@@ -183,7 +183,7 @@ PrevOK:
 
         rC = MsgBox("Gewerk » " & mGEWERKE.GEWbaulos & "/" & mGEWERKE.GEWgewgruppe & "/" & mGEWERKE.GEWgewerknr & " « löschen?", MsgBoxStyle.YesNo, "Löschen bestätigen")
         ' 6 is the Yes answer.
-        If rC = 6 Then 'yes 
+        If rC = vbYes Then 'yes 
             mGEWERKE.Delete_GEWERKE(mGEWERKE)
             Gewerke_LST_GEWprojektnr_show(lGEWprojektnr)
         End If

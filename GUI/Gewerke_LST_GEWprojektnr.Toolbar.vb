@@ -15,7 +15,7 @@ Partial Public Class Gewerke_LST_GEWprojektnr
 
             Case "Neu"
                 If gSec <> "2" Then
-                    MsgBox("Keine Berechtigung für diese Funktion", 0, "Berechtigung GEWERKE")
+                    MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung GEWERKE")
                     Exit Sub
                 End If
                 If GBO.Programmoptionen.PARKM6.x2 = "J" Then
@@ -26,7 +26,7 @@ Partial Public Class Gewerke_LST_GEWprojektnr
 
             Case "Einfügen"
                 If gSec <> "2" Then
-                    MsgBox("Keine Berechtigung für diese Funktion", 0, "Berechtigung GEWERKE")
+                    MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung GEWERKE")
                     Exit Sub
                 End If
                 If GBO.Programmoptionen.PARKM6.x2 = "J" Then
@@ -112,7 +112,7 @@ Partial Public Class Gewerke_LST_GEWprojektnr
 
             Case "Ändern"
                 If gSec <> "2" Then
-                    MsgBox("Keine Berechtigung für diese Funktion", 0, "Berechtigung GEWERKE")
+                    MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung GEWERKE")
                     Exit Sub
                 End If
                 Update_Record("UPD")
@@ -133,7 +133,7 @@ Partial Public Class Gewerke_LST_GEWprojektnr
 
             Case "als Vorlage sichern"
                 If gSec <> "2" Then
-                    MsgBox("Keine Berechtigung für diese Funktion", 0, "Berechtigung GEWERKE")
+                    MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung GEWERKE")
                     Exit Sub
                 End If
                 Call Save_as_GEWEWRK_VORLAGE()

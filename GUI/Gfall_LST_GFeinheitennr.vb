@@ -136,7 +136,7 @@ L0:
         Select Case e.Tool.Key
             Case "Neu"
                 If gSec <> "2" Then
-                    MsgBox("Keine Berechtigung für diese Funktion", 0, "Berechtigung GFALL")
+                    MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung GFALL")
                     Exit Sub
                 Else
                     Call Update_Record("NEW")
@@ -144,7 +144,7 @@ L0:
 
             Case "Ändern"
                 If gSec <> "2" Then
-                    MsgBox("Keine Berechtigung für diese Funktion", 0, "Berechtigung GFALL")
+                    MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung GFALL")
                     Exit Sub
                 Else
                     Call Update_Record("UPD")
@@ -165,7 +165,7 @@ L0:
                     UltraGrid1.Selected.Rows.Add(UltraGrid1.ActiveRow)
                 End If
                 If UltraGrid1.Selected.Rows.Count = 0 Then
-                    MsgBox("Kein Dokument für Versand ausgewählt", 16, "Fehler in ToolBar")
+                    MsgBox("Kein Dokument für Versand ausgewählt", MsgBoxStyle.Critical, "Fehler in ToolBar")
                     Exit Sub
                 Else
                     Call Send_Document("PDF")
@@ -176,7 +176,7 @@ L0:
                     UltraGrid1.Selected.Rows.Add(UltraGrid1.ActiveRow)
                 End If
                 If UltraGrid1.Selected.Rows.Count = 0 Then
-                    MsgBox("Kein Dokument für Versand ausgewählt", 16, "Fehler in ToolBar")
+                    MsgBox("Kein Dokument für Versand ausgewählt", MsgBoxStyle.Critical, "Fehler in ToolBar")
                     Exit Sub
                 Else
                     Call Send_Document("ORIG")
@@ -484,7 +484,7 @@ L0:
             Dim rowindex As Long 'Index Object in GFALLListe
             If nModus = "UPD" Then
                 If UltraGrid1.ActiveRow Is Nothing Then 'Kein Datensatz ausgewaehlt
-                    MsgBox("Kein Datensatz ausgewählt", 16, "Update_Record")
+                    MsgBox("Kein Datensatz ausgewählt", MsgBoxStyle.Critical, "Update_Record")
                     Exit Sub
                 End If
                 rowindex = UltraGrid1.ActiveRow.ListIndex + 1
@@ -541,14 +541,14 @@ L0:
         Dim i As Long
         Dim fDelete As Boolean
         If gSec <> "2" Then
-            MsgBox("Keine Berechtigung für diese Funktion", 0, "Berechtigung GFALL")
+            MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung GFALL")
             Exit Sub
         End If
         If UltraGrid1.Selected.Rows.Count = 0 And Not UltraGrid1.ActiveRow Is Nothing Then
             UltraGrid1.Selected.Rows.Add(UltraGrid1.ActiveRow)
         End If
         If UltraGrid1.Selected.Rows.Count = 0 Then
-            MsgBox("Kein Dokument zum Löschen ausgewählt", 16, "Fehler in ToolBar")
+            MsgBox("Kein Dokument zum Löschen ausgewählt", MsgBoxStyle.Critical, "Fehler in ToolBar")
             Exit Sub
         End If
         Dim xGF As New GBO.GFALL
@@ -559,7 +559,7 @@ L0:
         End If
 
         ' 7 is the No answer of MsgBox.
-        If rC = 7 Then
+        If rC = vbNo Then
             Exit Sub
         End If
         'Delete GFALL, TMN,TMNlink und STORE sowie AASTORE
@@ -625,7 +625,7 @@ L0:
         Dim rowindex As Long
         Dim xF7Ptr As Long
         If UltraGrid1.ActiveRow Is Nothing Then 'Kein Datensatz ausgewaehlt
-            MsgBox("Kein Datensatz ausgewählt", 16, "Update_Record")
+            MsgBox("Kein Datensatz ausgewählt", MsgBoxStyle.Critical, "Update_Record")
             Exit Sub
         End If
 

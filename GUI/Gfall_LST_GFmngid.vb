@@ -477,7 +477,7 @@ err_Toolbar_ToolClick:
             VELLENIA.rC = MsgBox(UltraGrid1.Selected.Rows.Count & " Geschäftsfälle löschen?", MsgBoxStyle.YesNo, "Löschen bestätigen")
         End If
         ' 7 is MsgBoxResult.No.
-        If VELLENIA.rC = 7 Then Exit Sub
+        If VELLENIA.rC = vbNo Then Exit Sub
 
         For Each row As Infragistics.Win.UltraWinGrid.UltraGridRow In UltraGrid1.Selected.Rows
             ' docl is declared without an initializer inside the loop, so VB keeps its value

@@ -932,7 +932,7 @@ errlabel:
 
         VELLENIA.syKonstanten.rC = MsgBox("Geschäftsfall » " & oGFALL_VTL.GFVgfnummer & " « löschen?", MsgBoxStyle.YesNo, "Löschen bestätigen")
         ' 6 is the value MsgBox returns for Yes.
-        If VELLENIA.syKonstanten.rC = 6 Then
+        If VELLENIA.syKonstanten.rC = vbYes Then
             ' Only this address's link is removed first. The case itself is deleted only if no
             ' non-copy link (GFVkopie = 0) to it remains. Copy links to the firm address do not
             ' keep it alive.

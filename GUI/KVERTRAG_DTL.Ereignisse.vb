@@ -79,7 +79,7 @@ Partial Public Class KVERTRAG_DTL
                                      MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
                 ' 6 is the Yes result of a Yes/No box. Answering No leaves the existing document
                 ' and its business case untouched.
-                If rC = 6 Then
+                If rC = vbYes Then
                     ' Geschäftsfall löschen
                     A_BO.Geschäftsfall_löschen(TxtKVKkvgfnummer.Value, 0)
                     ' Verweise auf den alten Geschäftsfall zurücksetzen
@@ -159,7 +159,7 @@ Partial Public Class KVERTRAG_DTL
         Try
             rC = MessageBox.Show("Bestehendes Dokument ersetzen?", "Kaufvertrag bearbeiten", MessageBoxButtons.YesNo,
                                  MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
-            If rC = 6 Then
+            If rC = vbYes Then
                 Dim rec As New GFALL
                 ' The business case comes from the text box, which the create button rewrites with
                 ' the new business case number.

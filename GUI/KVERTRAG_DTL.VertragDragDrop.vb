@@ -175,7 +175,7 @@ Partial Public Class KVERTRAG_DTL
         ' 6 is DialogResult.Yes. On No, the function ends with the default False, which also stops
         ' the file loop.
         rC = MessageBox.Show("Bestehendes Dokument ersetzen?", "Kaufvertrag bearbeiten", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
-        If rC = 6 Then
+        If rC = vbYes Then
             Dim GFAL As GFALL = New GFALL
             ' The existing document entry is replaced under its current store id, and no new entry
             ' is created.

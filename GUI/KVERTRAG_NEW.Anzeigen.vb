@@ -248,7 +248,7 @@ Err_Renamed:
                 ' Saving needs exactly "2"; the show routine only turns away "0" and "1", so any
                 ' other level can open the form but not save.
                 If gSec <> "2" Then
-                    MsgBox("Keine Berechtigung für diese Funktion", 0, "Berechtigung TOP")
+                    MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung TOP")
                     Exit Sub
                 End If
                 Update_Record("UPD")

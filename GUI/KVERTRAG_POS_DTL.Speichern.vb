@@ -312,7 +312,7 @@ L0:
                     If Len(rCTP.CTPtxt1) > 0 Then
                         rC = MessageBox.Show("Neues Dokument aus Vorlage »" & rCTP.CTPtxt1 & "« erstellen ?", "Mehr-/Minderleistungen bearbeiten", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
                         ' 6 is the value of DialogResult.Yes.
-                        If rC = 6 Then
+                        If rC = vbYes Then
                             ' The new ID is set before loading, so it stays set even if the load
                             ' fails. The read below then finds no entry and the loop runs again.
                             Me.txtKVPmmxls.Value = GBO.A_BO.GetNewRecordID("ST")
@@ -363,7 +363,7 @@ L0:
         Try
             If Me.txtKVPmmxls.Value <> 0 Then
                 rC = MessageBox.Show("Bestehendes Dokument löschen ?", "Mehr-/Minderleistungen bearbeiten", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
-                If rC = 6 Then
+                If rC = vbYes Then
                     ' Only the store entry is deleted and the field cleared. The saved position
                     ' keeps the old number until OK is pressed.
                     MySt = MySt.Read_MIVILOR(Me.txtKVPmmxls.Value)
@@ -390,7 +390,7 @@ L0:
         Try
             If Me.txtKVPmmxls.Value <> 0 Then
                 rC = MessageBox.Show("Bestehendes Dokument löschen und neue Vorlage zuordnen ?" & vbCrLf & vbCrLf & "ACHTUNG: Bestehende Excel-Tabelle wird dabei gelöscht !", "Mehr-/Minderleistungen bearbeiten", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
-                If rC = 6 Then
+                If rC = vbYes Then
                     MySt = MySt.Read_MIVILOR(Me.txtKVPmmxls.Value)
                     If Not MySt Is Nothing Then
                         MySt.Delete_MIVILOR(MySt)

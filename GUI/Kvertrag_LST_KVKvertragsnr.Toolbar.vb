@@ -319,7 +319,7 @@ Partial Public Class Kvertrag_LST_KVKvertragsnr
         Exit Sub
 
 ERR_RTN:
-        MsgBox(Err.Number & " " & Err.Description, 16, "Fehler in ToolBar")
+        MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler in ToolBar")
         Exit Sub
     End Sub
 

@@ -443,7 +443,7 @@ Partial Public Class Listendruck
                                 If myTime = 100 Then
                                     VELLENIA.syKonstanten.rC = CStr(MessageBox.Show("PDF-Konvertierung nach " & CType(((mySecs + 1) * myTime), Double) / 10 & " Sekunden noch nicht abgeschlossen ...",
                                             "Warten auf PDFCreator (isCreated)", MessageBoxButtons.RetryCancel, MessageBoxIcon.Question))
-                                    If VELLENIA.syKonstanten.rC = 2 Then
+                                    If VELLENIA.syKonstanten.rC = DialogResult.Cancel Then
                                         PDFdone = True
                                         PDFcancel = True
                                     Else
@@ -489,7 +489,7 @@ Partial Public Class Listendruck
                                     If myTime = 100 Then
                                         VELLENIA.syKonstanten.rC = CStr(MessageBox.Show("PDF-Konvertierung nach " & CType(((mySecs + 1) * myTime), Double) / 10 & " Sekunden noch nicht abgeschlossen ...",
                                                 "Warten auf PDFCreator (eReady)", MessageBoxButtons.RetryCancel, MessageBoxIcon.Question))
-                                        If VELLENIA.syKonstanten.rC = 2 Then
+                                        If VELLENIA.syKonstanten.rC = DialogResult.Cancel Then
                                             PDFdone = True
                                             PDFcancel = True
                                         Else
@@ -591,7 +591,7 @@ Partial Public Class Listendruck
                                 If myTime = 100 Then
                                     VELLENIA.syKonstanten.rC = CStr(MessageBox.Show("PDF-Konvertierung nach " & CType(((mySecs + 1) * myTime), Double) / 10 & " Sekunden noch nicht abgeschlossen ...",
                                             "Warten auf bioPDF", MessageBoxButtons.RetryCancel, MessageBoxIcon.Question))
-                                    If VELLENIA.syKonstanten.rC = 2 Then
+                                    If VELLENIA.syKonstanten.rC = DialogResult.Cancel Then
                                         PDFdone = True
                                         PDFcancel = True
                                         Exit Do

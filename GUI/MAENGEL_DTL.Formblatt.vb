@@ -92,7 +92,7 @@ Partial Public Class MAENGEL_DTL
                     If Len(oPos.CTPtxt1) > 0 Then
                         rC = MessageBox.Show("Neues Formblatt aus Vorlage erstellen ?", "Reklamations-Formblatt bearbeiten", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
                         ' 6 is the Yes result of the dialog.
-                        If rC = 6 Then
+                        If rC = vbYes Then
                             aSt = GBO.A_BO.GetNewRecordID("ST")
                             If GBO.A_BO.Datei_laden(mRec.MNGprojektnr, "MG", aSt, "", DocName, gDokPath & "\" & oPos.CTPtxt1) = True Then
                                 mRec.MNGformblatt = aSt
@@ -148,7 +148,7 @@ Partial Public Class MAENGEL_DTL
             ' Without a form there is nothing to delete, and nothing happens.
             If mRec.MNGformblatt <> 0 Then
                 rC = MessageBox.Show("Bestehendes Dokument löschen ?", "Formblatt bearbeiten", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
-                If rC = 6 Then
+                If rC = vbYes Then
                     oStor = oStor.Read_MIVILOR(mRec.MNGformblatt)
                     If Not oStor Is Nothing Then oStor.Delete_MIVILOR(oStor)
                     ' The reference is cleared and saved even when the stored record was already
@@ -174,7 +174,7 @@ Partial Public Class MAENGEL_DTL
             ' Without a form, this goes straight to creation below, just like the main button.
             If mRec.MNGformblatt <> 0 Then
                 rC = MessageBox.Show("Bestehendes Dokument löschen und neue Vorlage zuordnen ?", "Formblatt bearbeiten", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
-                If rC = 6 Then
+                If rC = vbYes Then
                     oStor = oStor.Read_MIVILOR(mRec.MNGformblatt)
                     If Not oStor Is Nothing Then oStor.Delete_MIVILOR(oStor)
                     mRec.MNGformblatt = 0

@@ -49,7 +49,7 @@ Partial Public Class MAENGEL_DTLa
         End If
         If Len(msg) > 0 Then
             msg = "Folgende Fehler sind aufgetreten:" & vbCrLf & vbCrLf & msg
-            MsgBox(msg, 0, Me.ParentForm.Text)
+            MsgBox(msg, MsgBoxStyle.OkOnly, Me.ParentForm.Text)
             Exit Sub
         End If
 
@@ -60,7 +60,7 @@ Partial Public Class MAENGEL_DTLa
         '----------------------------- Plausi Freimeldung ------------------------------
         If txtMNGfd6.Value > #1/1/1900# And (xREoffen <> 0 Or txtMNGkurztext.Text = "") Then
             txtMNGfd6.Focus()
-            MsgBox("Freimeldung ist nicht möglich ohne Beschreibung oder wenn offene Rechnungen vorhanden sind.", 0, Me.ParentForm.Text)
+            MsgBox("Freimeldung ist nicht möglich ohne Beschreibung oder wenn offene Rechnungen vorhanden sind.", MsgBoxStyle.OkOnly, Me.ParentForm.Text)
             Exit Sub
         End If
 
@@ -346,7 +346,7 @@ eror1:
                 Dim mk As New GBO.Mangel_Kontakt(MNG)
                 Dim ADR As New GBO.Adresse_aufbereitet(MNG.MNGadnrERL, "P", False, True)
                 If ADR.aaEmail = "" And mk.EmailTo = "" Then
-                    MsgBox("Keine Mailadresse für Benachrichtigung vorhanden", 0, "Email Kunde")
+                    MsgBox("Keine Mailadresse für Benachrichtigung vorhanden", MsgBoxStyle.OkOnly, "Email Kunde")
                     GoTo eror2
                 End If
 
@@ -365,7 +365,7 @@ eror1:
                 ' The template is a message file under gDokPath and must have an HTML body.
                 Using mg As New Storage.Message(VELLENIA.syKonstanten.gDokPath & "\" & fp.CTPtxt2, FileAccess.Read)
                     If mg.BodyHtml Is Nothing Then
-                        MsgBox("Vorlage für Email ist nicht im HTML-Format", 0, "Email Kunde")
+                        MsgBox("Vorlage für Email ist nicht im HTML-Format", MsgBoxStyle.OkOnly, "Email Kunde")
                         GoTo eror2
                     End If
 
@@ -415,7 +415,7 @@ eror1:
                     Try
                         MSGclient.Send(msg1)
                     Catch crn As Exception
-                        MsgBox("Fehler beim Senden Abschluss-Email " & vbCrLf & crn.ToString, 0, "Mängel bearbeiten")
+                        MsgBox("Fehler beim Senden Abschluss-Email " & vbCrLf & crn.ToString, MsgBoxStyle.OkOnly, "Mängel bearbeiten")
                     End Try
                     Call MNG.Update_MAENGEL_mailto(MNG)
                 End Using

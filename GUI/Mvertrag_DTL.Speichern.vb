@@ -87,7 +87,7 @@ Partial Public Class Mvertrag_DTL
         ' Any error aborts before the record or any status is touched.
         If Len(strErr) > 0 Then
             strErr = "Folgende Fehler sind aufgetreten:" & vbCrLf & vbCrLf & strErr
-            MsgBox(strErr, 0, ParentForm.Text)
+            MsgBox(strErr, MsgBoxStyle.OkOnly, ParentForm.Text)
             Exit Sub
         End If
 

@@ -167,7 +167,7 @@ L0:
             VELLENIA.syKonstanten.rC = MsgBox("Eintrag wird gelöscht; Dokument und Werte müssen manuell bearbeitet werden", MsgBoxStyle.OkCancel Or MsgBoxStyle.Information, "Indexierung zurücksetzen")
         End If
         ' A result of 1 is the OK button of the OK/Cancel box; Cancel changes nothing.
-        If VELLENIA.syKonstanten.rC = 1 Then
+        If VELLENIA.syKonstanten.rC = vbOK Then
             Dim mTL As New GBO.MVERTRAG_TOPListe
             mTL.Load_MVERTRAG_TOP_Liste("", "WHERE MVTvertragsnr = " & mV.MVKvertragsnr)
             For i As Long = 1 To mTL.Count_MVERTRAG_TOP

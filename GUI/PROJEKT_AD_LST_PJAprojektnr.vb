@@ -114,13 +114,13 @@ Err_Projekt_AD:
         Select Case mKey
             Case "Neu"
                 If gSec <> "2" Then
-                    MsgBox("Keine Berechtigung für diese Funktion", 0, "Berechtigung PROJEKT_AD")
+                    MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung PROJEKT_AD")
                 Exit Sub
                 End If
                 Call Update_Record("NEW")
             Case "Ändern"
                 If gSec <> "2" Then
-                    MsgBox("Keine Berechtigung für diese Funktion", 0, "Berechtigung PROJEKT_AD")
+                    MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung PROJEKT_AD")
                 Exit Sub
                 End If
                 Call Update_Record("UPD")
@@ -297,7 +297,7 @@ Err_Toolbar:
     Private Sub Delete_Record()
         Dim rPJA As New GBO.PROJEKT_AD
         If gSec <> "2" Then
-            MsgBox("Keine Berechtigung für diese Funktion", 0, "Berechtigung PROJEKT_AD")
+            MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung PROJEKT_AD")
             Exit Sub
         End If
 

@@ -38,13 +38,13 @@ Partial Public Class Top_status_LST_TSTprojektnr
                 If gSec = "2" Then
                     Update_Record("NEW")
                 Else
-                    MsgBox("Keine Berechtigung für diese Funktion", 0, "Berechtigung TOP_STATUS")
+                    MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung TOP_STATUS")
                 End If
             Case "Ändern"
                 If gSec = "2" Then
                     Update_Record("UPD")
                 Else
-                    MsgBox("Keine Berechtigung für diese Funktion", 0, "Berechtigung TOP_STATUS")
+                    MsgBox("Keine Berechtigung für diese Funktion", MsgBoxStyle.OkOnly, "Berechtigung TOP_STATUS")
                 End If
             Case "Ersetzen"
                 Replace_Record()
@@ -93,7 +93,7 @@ Partial Public Class Top_status_LST_TSTprojektnr
                 Update_Record_Adresse("UPD")
             Case "eMail"
                 If Me.UltraGrid1.ActiveRow Is Nothing Then
-                    MsgBox("Kein Datensatz ausgewählt", 16, "Fehler in ToolBar")
+                    MsgBox("Kein Datensatz ausgewählt", MsgBoxStyle.Critical, "Fehler in ToolBar")
                     Exit Sub
                 End If
                 Dim mTOP_STATUS As New TOP_STATUS
@@ -122,7 +122,7 @@ Partial Public Class Top_status_LST_TSTprojektnr
                 w.Dispose()
             Case "Termin"
                 If Me.UltraGrid1.ActiveRow Is Nothing Then
-                    MsgBox("Kein Datensatz ausgewählt", 16, "Fehler in ToolBar")
+                    MsgBox("Kein Datensatz ausgewählt", MsgBoxStyle.Critical, "Fehler in ToolBar")
                     Exit Sub
                 End If
                 If syFunktionen.CHeckOutlook(False) = False Then Exit Sub
@@ -147,7 +147,7 @@ Partial Public Class Top_status_LST_TSTprojektnr
 
             Case "Wiedervorlage"
                 If Me.UltraGrid1.ActiveRow Is Nothing Then
-                    MsgBox("Kein Datensatz ausgewählt", 16, "Fehler in ToolBar")
+                    MsgBox("Kein Datensatz ausgewählt", MsgBoxStyle.Critical, "Fehler in ToolBar")
                     Exit Sub
                 End If
                 Dim mTOP_STATUS As New TOP_STATUS
@@ -183,7 +183,7 @@ Partial Public Class Top_status_LST_TSTprojektnr
 
             Case "Filtern (Kontakt)"
                 If Me.UltraGrid1.ActiveRow Is Nothing Then
-                    MsgBox("Kein Datensatz ausgewählt", 16, "Fehler in ToolBar")
+                    MsgBox("Kein Datensatz ausgewählt", MsgBoxStyle.Critical, "Fehler in ToolBar")
                     Exit Sub
                 End If
                 ' Only the Einheit and Name filters are replaced. Other column filters stay, and
@@ -203,7 +203,7 @@ Partial Public Class Top_status_LST_TSTprojektnr
                 UltraGrid1.EndUpdate()
             Case "Bemerkungen"
                 If UltraGrid1.ActiveRow Is Nothing Then
-                    MsgBox("Kein Datensatz ausgewählt", 16, "Update_Record")
+                    MsgBox("Kein Datensatz ausgewählt", MsgBoxStyle.Critical, "Update_Record")
                     Exit Sub
                 End If
                 Dim mTOP_STATUS As New TOP_STATUS
@@ -227,7 +227,7 @@ Partial Public Class Top_status_LST_TSTprojektnr
             Case "Reservierung"
                 ' A project number of 0 means no project is loaded.
                 If lTSTprojektnr = 0 Then
-                    MsgBox("Kein Projekt ausgewählt", 16, "Reservierung")
+                    MsgBox("Kein Projekt ausgewählt", MsgBoxStyle.Critical, "Reservierung")
                     Return
                 End If
                 Dim _DOKVL As New DOKVL
@@ -235,7 +235,7 @@ Partial Public Class Top_status_LST_TSTprojektnr
                 ' window is not opened.
                 _DOKVL = _DOKVL.Read_DOKVL_Bereich(lTSTprojektnr, "RES")
                 If _DOKVL Is Nothing Then
-                    MsgBox("Keine Dokumentvorlage definiert", 16, "Reservierung")
+                    MsgBox("Keine Dokumentvorlage definiert", MsgBoxStyle.Critical, "Reservierung")
                     Return
                 End If
                 ' neues Window 
@@ -284,7 +284,7 @@ Partial Public Class Top_status_LST_TSTprojektnr
         ' This keeps the normal path from running into the error handler.
         Exit Sub
 Fehler:
-        MsgBox(Err.Number & " " & Err.Description, 16, "Fehler in ToolBar")
+        MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler in ToolBar")
     End Sub
 
     ''' <summary>
@@ -353,7 +353,7 @@ Fehler:
             End If
         Catch ex As Exception
             ' An error here leaves the menu with the buttons added so far.
-            MsgBox("Fehler beim Erstellen der Telefonliste" & vbNewLine & vbNewLine & ex.ToString, 16, "Hinweis")
+            MsgBox("Fehler beim Erstellen der Telefonliste" & vbNewLine & vbNewLine & ex.ToString, MsgBoxStyle.Critical, "Hinweis")
         End Try
 
     End Sub

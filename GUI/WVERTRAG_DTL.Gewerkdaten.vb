@@ -154,7 +154,7 @@ Partial Public Class WVERTRAG_DTL
             cmdVertragEdit_Click(sender, e)
         Catch ex As Exception
             ' 16 shows the message box with the critical icon.
-            MsgBox(ex.ToString, 16, "cmdVertragNeu_Click")
+            MsgBox(ex.ToString, MsgBoxStyle.Critical, "cmdVertragNeu_Click")
         End Try
     End Sub
 

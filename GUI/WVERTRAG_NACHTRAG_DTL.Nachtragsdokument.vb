@@ -60,7 +60,7 @@ Partial Public Class WVERTRAG_NACHTRAG_DTL
                                          & "Soll ein vorhandenes Dokument geladen werden?", "Nachträge bearbeiten", MessageBoxButtons.YesNo,
                                          MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
                     ' 6 is DialogResult.Yes.
-                    If rC = 6 Then cmdNachtragLoad_Click(sender, e, "")
+                    If rC = vbYes Then cmdNachtragLoad_Click(sender, e, "")
 
                     Exit Sub
                 End If
@@ -108,7 +108,7 @@ Partial Public Class WVERTRAG_NACHTRAG_DTL
                         IstGeladen = True
                     End If
                 Catch ex As Exception
-                    MsgBox("Word kann nicht gestartet werden", 16, "Nachtragsdokument erstellen")
+                    MsgBox("Word kann nicht gestartet werden", MsgBoxStyle.Critical, "Nachtragsdokument erstellen")
                     Exit Sub
                 End Try
 
@@ -738,7 +738,7 @@ Exit4:
             P_OpenFile(Daten, "VIEW")
 
         Catch ex As Exception
-            MsgBox(ex.ToString, 16, "cmdNachtragEdit_Click")
+            MsgBox(ex.ToString, MsgBoxStyle.Critical, "cmdNachtragEdit_Click")
             If WordDoc IsNot Nothing Then
                 Try
                     WordDoc.Close(False) 'wdDONOTSAVECHANGES

@@ -71,7 +71,7 @@ Public Class Wcode_LST_WCDwcode
         UltraGrid1.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.True
         Exit Sub
 Error_Handler:
-        MsgBox(Err.Number & " " & Err.Description, 16, "Fehler in Wcode_LST_show")
+        MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler in Wcode_LST_show")
     End Sub
 
     Private Sub Toolbar_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles Toolbar.ToolClick
@@ -107,7 +107,7 @@ Error_Handler:
         End Select
         Exit Sub
 Error_Handler:
-        MsgBox(Err.Number & " " & Err.Description, 16, "Fehler in ToolBar")
+        MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Fehler in ToolBar")
     End Sub
     Private Sub UltraGrid1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraGrid1.Click
         Dim lID As String

@@ -379,7 +379,7 @@ ZeileAnlegen:
       End If
     Catch ex As Exception
       ' Style 16 shows the critical icon. The error is not rethrown to the caller.
-      MsgBox(ex.ToString, 16, "Fehler in eMailversand_neu")
+      MsgBox(ex.ToString, MsgBoxStyle.Critical, "Fehler in eMailversand_neu")
     End Try
 
   End Sub

@@ -100,7 +100,7 @@ Partial Public Class Main2010
                                            "Hinweis", MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
         ' MessageBox.Show returns a DialogResult, and OK has the value 1. Cancel leaves everything
         ' unchanged.
-        If syKonstanten.rC = 1 Then
+        If syKonstanten.rC = DialogResult.OK Then
             ' Only Pelvetor.explorer is deleted. FlagNoSave stops exit from saving the layout, and
             ' the program restarts.
             Dim Datei As String() = System.IO.Directory.GetFiles(syKonstanten.gUserApplPath, "Pelvetor.explorer")

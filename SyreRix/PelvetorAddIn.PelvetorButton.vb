@@ -198,7 +198,7 @@ Ende:
         Dim xx As Object
 
         If AddInActive = "0" Then
-            MsgBox("Keine Verbindung zum Server oder AddIn manuell deaktiviert.", 16, "Pelvetor")
+            MsgBox("Keine Verbindung zum Server oder AddIn manuell deaktiviert.", MsgBoxStyle.Critical, "Pelvetor")
             Exit Sub
         End If
 
@@ -220,7 +220,7 @@ Ende:
         ' This is checked before .MailIn is written, so a running save of outgoing mail blocks
         ' this run.
         If IO.File.Exists(gUserApplPath & "\OutlookAddIn_" & Environment.MachineName & ".MailOut") Then
-            MsgBox("Speicherung von ausgehenden Mails ist aktiv." & vbCrLf & vbCrLf & "Bitte später noch einmal versuchen,", 16, "Hinweis")
+            MsgBox("Speicherung von ausgehenden Mails ist aktiv." & vbCrLf & vbCrLf & "Bitte später noch einmal versuchen,", MsgBoxStyle.Critical, "Hinweis")
             Exit Sub
         End If
         Try

@@ -169,7 +169,7 @@ L0:
                 oTOPS = mTOPListe.Get_TOPS(CDbl(Ultragrid1.ActiveRow.ListIndex.ToString) + 1)
                 rC = MsgBox("Einheit » " & oTOPS.TOPeinheitennr & " « löschen?", MsgBoxStyle.YesNo, "Löschen bestätigen")
 
-                If rC = 6 Then '= Ja
+                If rC = vbYes Then '= Ja
                     A_BO.Einheit_löschen(oTOPS.TOPprojektnr, oTOPS.TOPeinheitennr)
                     Top_SEL_TOPprojektnr_show(lTOPprojektnr, lSelect)
 
