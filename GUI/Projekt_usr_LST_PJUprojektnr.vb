@@ -208,11 +208,11 @@ L4:
     Private Sub UltraGrid1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles UltraGrid1.KeyDown
         If UltraGrid1.ActiveRow Is Nothing Then Exit Sub
         ' Delete key
-        If e.KeyCode = 46 Then
+        If e.KeyCode = Keys.Delete Then
             Delete_Record()
         End If
         ' Enter key
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             Update_Record("UPD")
             Exit Sub
         End If

@@ -184,7 +184,7 @@ L0:
             xxxWVprojektnr.Text = "0"
             xxxWVprojektnr.Value = 0
         End If
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             xxxWVprojektnr.SelectAll()
             txtPJNAME.Text = GetF_PJname(xxxWVprojektnr.Value)
             If txtPJNAME.Text = "" Then

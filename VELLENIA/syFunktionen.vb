@@ -1004,7 +1004,7 @@ err_handler:
             objNamespace1.Logon()
 
             ' TypeID 3 = TaskItem
-            objTaskItem = objOutlook1.CreateItem(3)
+            objTaskItem = objOutlook1.CreateItem(Microsoft.Office.Interop.Outlook.OlItemType.olTaskItem)
             With objTaskItem
                 ' The "gFirma|id" tag in BillingInformation is set only when gWVdoppelt is on.
                 If gWVdoppelt Then
@@ -1151,7 +1151,7 @@ err_handler:
             objNamespace1 = objOutlook1.GetNamespace("MAPI")
             objNamespace1.Logon()
 
-            objAppointmentItem = objOutlook1.CreateItem(1)
+            objAppointmentItem = objOutlook1.CreateItem(Microsoft.Office.Interop.Outlook.OlItemType.olAppointmentItem)
             With objAppointmentItem
                 .BillingInformation = gFirma & "|" & nADNR & "|0"
                 .Subject = nSubject
@@ -1206,7 +1206,7 @@ err_handler:
             objNamespace1 = objOutlook1.GetNamespace("MAPI")
             objNamespace1.Logon()
 
-            objCalendarFolder = objNamespace1.GetDefaultFolder(9)
+            objCalendarFolder = objNamespace1.GetDefaultFolder(Microsoft.Office.Interop.Outlook.OlDefaultFolders.olFolderCalendar)
             xId = gFirma & "|" & nGFnummer
 
             ' Find returns only the first match, so other items with the same tag stay.
