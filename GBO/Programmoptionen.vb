@@ -82,7 +82,7 @@ End Class
 ''' <summary>
 ''' Die Programmoptionen: je Option ein Parameter aus CODE_POS "*PAR" (Index = Name ohne "PAR"),
 ''' PARSTD aus "*STD" Index "1". Die Objekte bleiben dieselben, sie werden nur neu befüllt.
-''' TORBEFEN1/3/4 sind andere Namen für PARSY1/3/4. Als Modul sind die Optionen auch als GBO.PARxx
+''' Als Modul sind die Optionen auch als GBO.PARxx
 ''' erreichbar.
 ''' </summary>
 Public Module Programmoptionen
@@ -131,9 +131,6 @@ Public Module Programmoptionen
     Public ReadOnly PARELB As New Parameter
     Public ReadOnly PARIN1 As New Parameter
     Public ReadOnly PARSTD As New Parameter
-    Public ReadOnly TORBEFEN1 As Parameter = PARSY1
-    Public ReadOnly TORBEFEN3 As Parameter = PARSY3
-    Public ReadOnly TORBEFEN4 As Parameter = PARSY4
 
     ''' <summary>
     ''' Befüllt jedes PARxx aus der Codetabelle und übernimmt die Optionen in die globalen Werte.

@@ -583,7 +583,7 @@ errlabel:
         UltraGrid1.DisplayLayout.Override.HeaderAppearance = VELLENIA.syKonstanten.gappGridHdr
         UltraGrid1.DisplayLayout.Override.HotTrackRowAppearance = VELLENIA.syKonstanten.gappGridRow
 
-        ' Remarks are single-line by default, and multi-line only when option TORBEFEN4.x5 is "J".
+        ' Remarks are single-line by default, and multi-line only when option PARSY4.x5 is "J".
         UltraGrid1.DisplayLayout.Bands(0).Columns("Bemerkungen").CellMultiLine = DefaultableBoolean.False
 
         Dim filterProvider As New Infragistics.Win.SupportDialogs.FilterUIProvider.UltraGridFilterUIProvider
@@ -591,14 +591,14 @@ errlabel:
         e.Layout.Override.FilterUIType = FilterUIType.HeaderIcons
 
         With UltraGrid1.DisplayLayout.Bands(0)
-            ' With option TORBEFEN3.x6 set to "N", Klasse is hidden and cannot be brought back
+            ' With option PARSY3.x6 set to "N", Klasse is hidden and cannot be brought back
             ' through the column chooser.
-            If GBO.Programmoptionen.TORBEFEN3.x6 = "N" Then
+            If GBO.Programmoptionen.PARSY3.x6 = "N" Then
                 .Columns("Klasse").Hidden = True
                 .Columns("Klasse").ExcludeFromColumnChooser = Infragistics.Win.UltraWinGrid.ExcludeFromColumnChooser.True
             End If
 
-            If GBO.Programmoptionen.TORBEFEN4.x5 = "J" Then
+            If GBO.Programmoptionen.PARSY4.x5 = "J" Then
                 .Columns("Bemerkungen").CellMultiLine = DefaultableBoolean.True
             End If
 
@@ -925,7 +925,7 @@ errlabel:
         End If
 
         ' With this option set to "J", only the user who created the link may delete it.
-        If GBO.Programmoptionen.TORBEFEN1.x1 = "J" And oGFALL_VTL.GFVeruser <> VELLENIA.syKonstanten.gWinUser Then
+        If GBO.Programmoptionen.PARSY1.x1 = "J" And oGFALL_VTL.GFVeruser <> VELLENIA.syKonstanten.gWinUser Then
             MsgBox("Eintrag kann nur vom Ersteller gelöscht werden", MsgBoxStyle.Information, "Geschäftsfall löschen")
             Exit Sub
         End If

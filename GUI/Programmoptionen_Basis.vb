@@ -43,8 +43,5 @@ Public Class Programmoptionen_Basis
     Public Shared ReadOnly PARELB As GBO.Parameter = GBO.Programmoptionen.PARELB
     Public Shared ReadOnly PARIN1 As GBO.Parameter = GBO.Programmoptionen.PARIN1
     Public Shared ReadOnly PARSTD As GBO.Parameter = GBO.Programmoptionen.PARSTD
-    Public Shared ReadOnly TORBEFEN1 As GBO.Parameter = GBO.Programmoptionen.TORBEFEN1
-    Public Shared ReadOnly TORBEFEN3 As GBO.Parameter = GBO.Programmoptionen.TORBEFEN3
-    Public Shared ReadOnly TORBEFEN4 As GBO.Parameter = GBO.Programmoptionen.TORBEFEN4
 
 End Class
