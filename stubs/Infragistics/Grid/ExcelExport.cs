@@ -141,7 +141,7 @@ namespace Infragistics.Win.UltraWinGrid.ExcelExport
                 {
                     int c = startColumn + i;
                     var cell = row.Cells[cols[i]];
-                    object value = cell.EffectiveValueList != null ? (object)cell.Text : cell.Value;
+                    object value = cell.EffectiveValueList != null ? cell.Text : cell.Value;
                     if (value is DBNull) value = null;
                     if (value is System.Drawing.Image) value = null;
                     var ce = new CellExportingEventArgs(wb, ws, r, c, row, cols[i], value);

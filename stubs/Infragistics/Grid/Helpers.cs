@@ -9,8 +9,8 @@ namespace Infragistics.Win.UltraWinGrid
 {
     internal static class Apps
     {
-        public static Color? Back(Appearance a) => a == null ? (Color?)null : a.BackColor;
-        public static Color? Fore(Appearance a) => a == null ? (Color?)null : a.ForeColor;
+        public static Color? Back(Appearance a) => a == null ? null : a.BackColor;
+        public static Color? Fore(Appearance a) => a == null ? null : a.ForeColor;
 
         /// <summary>Puts the colours, font and alignment that the appearance sets onto the cell style.</summary>
         public static void Apply(Appearance a, DataGridViewCellStyle st, bool withFont)

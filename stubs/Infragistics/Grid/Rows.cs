@@ -103,7 +103,7 @@ namespace Infragistics.Win.UltraWinGrid
         {
             var target = Nullable.GetUnderlyingType(type) ?? type;
             bool empty = value == null || value is DBNull || (value is string s && s.Length == 0 && target != typeof(string));
-            if (empty) return dbNullForEmpty ? (object)DBNull.Value : (target.IsValueType && Nullable.GetUnderlyingType(type) == null ? Activator.CreateInstance(target) : null);
+            if (empty) return dbNullForEmpty ? DBNull.Value : (target.IsValueType && Nullable.GetUnderlyingType(type) == null ? Activator.CreateInstance(target) : null);
             if (target.IsInstanceOfType(value) || target == typeof(object)) return value;
             if (target.IsEnum) return Enum.ToObject(target, Convert.ChangeType(value, Enum.GetUnderlyingType(target), CultureInfo.CurrentCulture));
             if (target == typeof(string)) return Convert.ToString(value, CultureInfo.CurrentCulture);

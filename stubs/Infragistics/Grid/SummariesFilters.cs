@@ -81,7 +81,7 @@ namespace Infragistics.Win.UltraWinGrid
             switch (SummaryType)
             {
                 case SummaryType.Sum: return sum;
-                case SummaryType.Average: return count == 0 ? (object)null : sum / count;
+                case SummaryType.Average: return count == 0 ? null : sum / count;
                 case SummaryType.Count: return count;
                 case SummaryType.Maximum:
                 case SummaryType.Minimum: return best;

@@ -115,7 +115,7 @@ namespace Infragistics.Win.UltraWinGrid
             {
                 // DataGridView is still moving its current cell: the view is rebuilt once the move has ended
                 layoutDirty = true;
-                if (!refreshPending) { refreshPending = true; BeginInvoke((Action)(() => { refreshPending = false; RefreshView(); })); }
+                if (!refreshPending) { refreshPending = true; BeginInvoke(() => { refreshPending = false; RefreshView(); }); }
                 return;
             }
             layoutDirty = false;
@@ -274,7 +274,7 @@ namespace Infragistics.Win.UltraWinGrid
             if (cell == null) return;
             var kind = view.Columns[e.ColumnIndex];
             var v = cell.Value;
-            if (cell.Hidden) { e.Value = kind is DataGridViewCheckBoxColumn ? (object)false : null; return; }
+            if (cell.Hidden) { e.Value = kind is DataGridViewCheckBoxColumn ? false : null; return; }
             if (kind is DataGridViewCheckBoxColumn) { e.Value = v is bool b ? b : (v == null || v is DBNull ? false : (object)Convert.ToBoolean(v, CultureInfo.CurrentCulture)); return; }
             if (kind is DataGridViewImageColumn)
             {
@@ -650,7 +650,7 @@ namespace Infragistics.Win.UltraWinGrid
                 if (seen.Count >= 300) break;
             }
             var current = col.Band.ColumnFilters[col].FilterConditions;
-            foreach (var kv in seen.OrderBy(k => k.Value is string ? (object)k.Key : k.Value, Comparer<object>.Create(FilterCondition.Compare)))
+            foreach (var kv in seen.OrderBy(k => k.Value is string ? k.Key : k.Value, Comparer<object>.Create(FilterCondition.Compare)))
             {
                 var value = kv.Value;
                 var item = new ToolStripMenuItem(kv.Key);
@@ -776,7 +776,7 @@ namespace Infragistics.Win.UltraWinGrid
             Visible = shown.Count > 0;
         }
 
-        private object Slot(SummarySettings s) => s.SummaryPosition == SummaryPosition.UseSummaryPositionColumn ? (object)s.SummaryPositionColumn : s.SummaryPosition;
+        private object Slot(SummarySettings s) => s.SummaryPosition == SummaryPosition.UseSummaryPositionColumn ? s.SummaryPositionColumn : s.SummaryPosition;
 
         protected override void OnPaint(PaintEventArgs e)
         {
