@@ -343,7 +343,7 @@ namespace Infragistics.Win.UltraWinEditors
             if (c.Cancel || ReadOnly || IsCheckedList)
             {
                 BeginInvoke((Action)(() => combo.DroppedDown = false));
-                if (IsCheckedList && !c.Cancel && !ReadOnly) BeginInvoke((Action)ShowCheckList);
+                if (IsCheckedList && !c.Cancel && !ReadOnly) BeginInvoke(ShowCheckList);
                 return;
             }
         }

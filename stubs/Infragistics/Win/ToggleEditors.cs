@@ -41,7 +41,7 @@ namespace Infragistics.Win.UltraWinEditors
         /// <summary>The checked state as a Boolean (Nothing when indeterminate).</summary>
         public object CheckedValue
         {
-            get => CheckState == CheckState.Indeterminate ? null : (object)Checked;
+            get => CheckState == CheckState.Indeterminate ? null : Checked;
             set
             {
                 if (value == null || value is DBNull) CheckState = ThreeState ? CheckState.Indeterminate : CheckState.Unchecked;

@@ -513,7 +513,7 @@ namespace Infragistics.Win.UltraWinToolbars
             {
                 case PopupMenuTool popup:
                     {
-                        ToolStripDropDownItem dd = place == Place.Menu ? (ToolStripDropDownItem)new ToolStripMenuItem() : new ToolStripDropDownButton();
+                        ToolStripDropDownItem dd = place == Place.Menu ? new ToolStripMenuItem() : new ToolStripDropDownButton();
                         dd.DropDownItems.Add(Placeholder());
                         dd.DropDownOpening += (o, e) =>
                         {
