@@ -47,7 +47,7 @@ namespace OfficeHosts
                 var wert = p.GetValue(element, null);
                 Control c = wert is DateTime d ? new DateTimePicker { Format = DateTimePickerFormat.Custom, CustomFormat = "dd.MM.yyyy HH:mm", Value = d, Enabled = ändern }
                           : wert is bool b ? new CheckBox { Checked = b, Enabled = ändern }
-                          : (Control)new TextBox { Text = Convert.ToString(wert), ReadOnly = !ändern, Multiline = feld[0] == "Body", ScrollBars = ScrollBars.Vertical, Height = feld[0] == "Body" ? 220 : 22 };
+                          : new TextBox { Text = Convert.ToString(wert), ReadOnly = !ändern, Multiline = feld[0] == "Body", ScrollBars = ScrollBars.Vertical, Height = feld[0] == "Body" ? 220 : 22 };
                 c.Name = feld[0];
                 c.Dock = DockStyle.Fill;
                 tabelle.Controls.Add(new Label { Text = feld[1], AutoSize = true, Anchor = AnchorStyles.Left });
@@ -82,7 +82,7 @@ namespace OfficeHosts
         {
             foreach (var f in felder)
             {
-                object wert = f.Value is DateTimePicker d ? d.Value : f.Value is CheckBox c ? c.Checked : (object)f.Value.Text;
+                object wert = f.Value is DateTimePicker d ? d.Value : f.Value is CheckBox c ? c.Checked : f.Value.Text;
                 if (Equals(wert, f.Key.GetValue(element, null))) continue;
                 f.Key.SetValue(element, wert, null);
                 if (f.Key.Name == "Body" && element is OutlookMailItem m) m.BodyFormat = Ol.OlBodyFormat.olFormatPlain;

@@ -337,7 +337,7 @@ namespace OfficeHosts
             int dir = Convert.ToInt32(Direction);
             Func<IXLCell, IXLCell> step = dir == -4162 ? (x => x.Address.RowNumber > 1 ? x.CellAbove() : null)
                 : dir == -4121 ? (x => x.Address.RowNumber < XLHelper.MaxRowNumber ? x.CellBelow() : null)
-                : dir == -4159 ? (Func<IXLCell, IXLCell>)(x => x.Address.ColumnNumber > 1 ? x.CellLeft() : null)
+                : dir == -4159 ? (x => x.Address.ColumnNumber > 1 ? x.CellLeft() : null)
                 : (x => x.Address.ColumnNumber < XLHelper.MaxColumnNumber ? x.CellRight() : null);
             if (dir == -4162 && c.IsEmpty())
             {
