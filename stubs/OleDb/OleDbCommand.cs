@@ -166,8 +166,7 @@ namespace OleDb
 
         public object Clone()
         {
-            var p = new OleDbParameter(_name, Value) { _type = _type, Size = Size, SourceColumn = SourceColumn, Direction = Direction };
-            return p;
+            return new OleDbParameter(_name, Value) { _type = _type, Size = Size, SourceColumn = SourceColumn, Direction = Direction };
         }
 
         public override string ToString() { return _name; }

@@ -509,8 +509,7 @@ namespace Infragistics.Win.UltraWinDock
 
         static Label CaptionButton(string text, string tip)
         {
-            var b = new Label { Text = text, Dock = DockStyle.Right, Width = 18, TextAlign = ContentAlignment.MiddleCenter, Cursor = Cursors.Hand, AccessibleRole = AccessibleRole.PushButton, AccessibleName = tip };
-            return b;
+            return new Label { Text = text, Dock = DockStyle.Right, Width = 18, TextAlign = ContentAlignment.MiddleCenter, Cursor = Cursors.Hand, AccessibleRole = AccessibleRole.PushButton, AccessibleName = tip };
         }
 
         DockableControlPane ShownTab(DockableGroupPane g)

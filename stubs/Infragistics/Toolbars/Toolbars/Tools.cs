@@ -143,8 +143,7 @@ namespace Infragistics.Win.UltraWinToolbars
         /// <summary>A new instance of this tool for another place (same type and key).</summary>
         internal ToolBase CreateInstance()
         {
-            var t = (ToolBase)Activator.CreateInstance(GetType(), Key);
-            return t;
+            return (ToolBase)Activator.CreateInstance(GetType(), Key);
         }
 
         internal virtual string ValueText => "";
