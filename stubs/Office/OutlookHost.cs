@@ -299,9 +299,9 @@ namespace OfficeHosts
         {
             switch (olFolder)
             {
-                case 9: return Ol.OlItemType.olAppointmentItem;
-                case 10: return Ol.OlItemType.olContactItem;
-                case 13: return Ol.OlItemType.olTaskItem;
+                case (int)Ol.OlDefaultFolders.olFolderCalendar: return Ol.OlItemType.olAppointmentItem;
+                case (int)Ol.OlDefaultFolders.olFolderContacts: return Ol.OlItemType.olContactItem;
+                case (int)Ol.OlDefaultFolders.olFolderTasks: return Ol.OlItemType.olTaskItem;
                 default: return Ol.OlItemType.olMailItem;
             }
         }
