@@ -78,7 +78,7 @@ Partial Public Class Immo_Portale_Export
             Dim Hwbklasse As String = rPj.PJhwbklasse
             ' When the project type is "M", the address, state, coordinates and free texts are
             ' left out. The geo and freitexte elements are still written, but empty.
-            Dim BloedeTalmenoIsRalvitia As Boolean = IIf(rPj.PJprojektart = "M", True, False)
+            Dim Projektart_Miete As Boolean = IIf(rPj.PJprojektart = "M", True, False)
 
 
             '           Projektinfos lesen
@@ -223,7 +223,7 @@ Partial Public Class Immo_Portale_Export
             '           Geo
             writer.WriteStartElement("geo")
 
-            If Not BloedeTalmenoIsRalvitia Then
+            If Not Projektart_Miete Then
 
                 writer.WriteElementString("plz", rPj.PJplz)
                 writer.WriteElementString("ort", rPj.PJort)
@@ -268,7 +268,7 @@ Partial Public Class Immo_Portale_Export
                 End If
 
 
-            End If 'If Not BloedeTalmenoIsRalvitia Then
+            End If 'If Not Projektart_Miete Then
 
             writer.WriteEndElement()  ' geo
 
@@ -372,7 +372,7 @@ Partial Public Class Immo_Portale_Export
             '           Freitext
             writer.WriteStartElement("freitexte")
 
-            If Not BloedeTalmenoIsRalvitia Then
+            If Not Projektart_Miete Then
                 writer.WriteElementString("objekttitel", rPj.PJkurzzeichen)
                 writer.WriteElementString("objektbeschreibung", rWWp.WWtext1)
                 writer.WriteElementString("lage", rWWp.WWtext2)
