@@ -78,16 +78,16 @@ Public Class DOKVL_select
 
         ' These two values start with "*". Elsewhere that prefix means merge mode: printing is off
         ' and components are required. "*E*" merges per unit and "*S*" builds one collection.
-        Dim xeille As DataRow
-            xeille = lDl.NewRow
-            xeille("CodeText") = "* Dateien zusammenführen - pro Einheit"
-            xeille("CodeText2") = "*E*"
-            lDl.Rows.Add(xeille)
+        Dim xZeile As DataRow
+            xZeile = lDl.NewRow
+            xZeile("CodeText") = "* Dateien zusammenführen - pro Einheit"
+            xZeile("CodeText2") = "*E*"
+            lDl.Rows.Add(xZeile)
 
-            xeille = lDl.NewRow
-            xeille("CodeText") = "* Dateien zusammenführen - Sammelmappe"
-            xeille("CodeText2") = "*S*"
-            lDl.Rows.Add(xeille)
+            xZeile = lDl.NewRow
+            xZeile("CodeText") = "* Dateien zusammenführen - Sammelmappe"
+            xZeile("CodeText2") = "*S*"
+            lDl.Rows.Add(xZeile)
 
         txtListe.DataSource = lDl
         ' Changing the selection raises txtListe_ValueChanged, which fills in the default name.

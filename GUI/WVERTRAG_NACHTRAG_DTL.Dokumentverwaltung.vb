@@ -30,9 +30,9 @@ Partial Public Class WVERTRAG_NACHTRAG_DTL
                     TxtWVNgfnrpos.Value = 0
                     ' This button exists only so that cmdOK_Click receives "Nachtrag" as the
                     ' sender text.
-                    Dim anixe As New Infragistics.Win.Misc.UltraButton()
-                    anixe.Text = "Nachtrag"
-                    cmdOK_Click(anixe, e)
+                    Dim cmdNachtrag As New Infragistics.Win.Misc.UltraButton()
+                    cmdNachtrag.Text = "Nachtrag"
+                    cmdOK_Click(cmdNachtrag, e)
                 End If
             Else
                 MessageBox.Show("Es wurde noch kein Nachtragsdokument erstellt", "Nachtrag bearbeiten", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -195,9 +195,9 @@ Partial Public Class Main2010
                     gfdat = gfdat.Read_GFALL(GFgfnummer)
                     Dim tfe As New GFALL_Args(gfdat)
                     Dim neGfall As New FormWindow
-                    Dim disach As New GFALL_DTL
-                    disach.GFALL_DTL_show("", tfe, True)
-                    neGfall.Controls.Add(disach)
+                    Dim neGfallDtl As New GFALL_DTL
+                    neGfallDtl.GFALL_DTL_show("", tfe, True)
+                    neGfall.Controls.Add(neGfallDtl)
                     neGfall.PerformAutoScale()
                     neGfall.Text = "   Neuanlage"
                     neGfall.ShowDialog()
@@ -208,11 +208,11 @@ Partial Public Class Main2010
                     If syKonstanten.gCmdRC = "exit" Then   'Neuanlage abbrechen
                         A_BO.Geschäftsfall_löschen(GFgfnummer, 0)
                     End If
-                    If disach.GFdokument <> "" Then        'Geschäftsfall-Dokument anzeigen
+                    If neGfallDtl.GFdokument <> "" Then        'Geschäftsfall-Dokument anzeigen
                         Me.Cursor = Cursors.WaitCursor
-                        Trace.WriteLine(Now.TimeOfDay.ToString & " GFALL: " & disach.GFdokument & " wird geladen ...")
-                        syFunktionen.P_OpenFile(disach.GFdokument, "VIEW")
-                        Trace.WriteLine(Now.TimeOfDay.ToString & " GFALL: " & disach.GFdokument & " wurde geladen")
+                        Trace.WriteLine(Now.TimeOfDay.ToString & " GFALL: " & neGfallDtl.GFdokument & " wird geladen ...")
+                        syFunktionen.P_OpenFile(neGfallDtl.GFdokument, "VIEW")
+                        Trace.WriteLine(Now.TimeOfDay.ToString & " GFALL: " & neGfallDtl.GFdokument & " wurde geladen")
                         Me.Cursor = Cursors.Default
                     End If
             End Select
@@ -837,7 +837,6 @@ Partial Public Class Main2010
                     syKonstanten.gMousePosX = MousePosition.X
                     syKonstanten.gMousePosY = MousePosition.Y
 
-                    Dim Huhu As New Benutzer_LST_Aktive
                     Dim BenFrm As New FormWindow
                     Dim ben_akt As New Benutzer_LST_Aktive
                     ben_akt.Benutzer_LST_Aktive_show("")
