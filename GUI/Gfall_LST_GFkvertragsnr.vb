@@ -693,7 +693,7 @@ Err_Def:
         Dim xDOC As New ArrayList
         Dim zDOC As New ArrayList
         Dim lCount As Long
-        Dim lIand As Long
+        Dim lAnlage As Long
         Dim sDatei As String
 
         Try
@@ -725,13 +725,13 @@ Err_Def:
                 'Anlagen
                 Dim rSTL As New GBO.MIVILORListe
                 rSTL.Load_MIVILOR_Liste("GF", "", "WHERE DGFgfnummer = " & rGFALL.GFgfnummer & " ORDER BY DGFstoreid")
-                For lIand = 1 To rSTL.Count_MIVILOR
+                For lAnlage = 1 To rSTL.Count_MIVILOR
                     Dim rSTx As New GBO.MIVILOR
-                    rSTx = rSTL.Get_MIVILOR(lIand)
+                    rSTx = rSTL.Get_MIVILOR(lAnlage)
                     ' Attachments reuse the case title with a 1-based "[n]" suffix, so several
                     ' attachments of one case get distinct names.
-                    zDOC.Add(VELLENIA.syKonstanten.gTHdir & rGFALL.GFkvertragsnr & "_" & sDatei & "[" & lIand & "]_" & rGFALL.GFdatum.ToString("yyMMdd") & System.IO.Path.GetExtension(rSTx.STfilename))
-                    FileCopy(VELLENIA.syKonstanten.gFilePath & rSTx.STfilename, VELLENIA.syKonstanten.gTHdir & rGFALL.GFkvertragsnr & "_" & sDatei & "[" & lIand & "]_" & rGFALL.GFdatum.ToString("yyMMdd") & System.IO.Path.GetExtension(rSTx.STfilename))
+                    zDOC.Add(VELLENIA.syKonstanten.gTHdir & rGFALL.GFkvertragsnr & "_" & sDatei & "[" & lAnlage & "]_" & rGFALL.GFdatum.ToString("yyMMdd") & System.IO.Path.GetExtension(rSTx.STfilename))
+                    FileCopy(VELLENIA.syKonstanten.gFilePath & rSTx.STfilename, VELLENIA.syKonstanten.gTHdir & rGFALL.GFkvertragsnr & "_" & sDatei & "[" & lAnlage & "]_" & rGFALL.GFdatum.ToString("yyMMdd") & System.IO.Path.GetExtension(rSTx.STfilename))
                     lCount = lCount + 1
                 Next
             Next
@@ -777,36 +777,36 @@ Err_Def:
                 If Len(sBetreff) > 20 Then sBetreff = sBetreff.Substring(0, 20)
 
 
-                Dim fullname_toSend As New System.Net.Mail.MailMessage
+                Dim myMail As New System.Net.Mail.MailMessage
 
                 ' PARPC4.x3 is split at "|": element 0 is the sender address, and elements 1 and 2
                 ' are the login. A value with fewer parts throws, and the outer Try reports the
                 ' error.
-                fullname_toSend.From = New MailAddress(GBO.Programmoptionen.PARPC4.x3.Split("|")(0), "Pelvetor")
-                fullname_toSend.To.Add(GBO.A_BO.gUSR.USRemail)
-                fullname_toSend.Subject = "Dokumente für: " & sBetreff
-                fullname_toSend.Body = "Dokumente für: " & sBetreff
-                fullname_toSend.BodyEncoding = Encoding.UTF8
+                myMail.From = New MailAddress(GBO.Programmoptionen.PARPC4.x3.Split("|")(0), "Pelvetor")
+                myMail.To.Add(GBO.A_BO.gUSR.USRemail)
+                myMail.Subject = "Dokumente für: " & sBetreff
+                myMail.Body = "Dokumente für: " & sBetreff
+                myMail.BodyEncoding = Encoding.UTF8
                 For Each attachment As String In zDOC
-                    fullname_toSend.Attachments.Add(New System.Net.Mail.Attachment(attachment))
+                    myMail.Attachments.Add(New System.Net.Mail.Attachment(attachment))
                 Next
 
-                Dim noob1 As New System.Net.Mail.SmtpClient
+                Dim smtp As New System.Net.Mail.SmtpClient
                 ' The timeout is 50000 ms, which is 50 seconds.
-                noob1.Timeout = 50000
+                smtp.Timeout = 50000
                 ' PARPC4.x1 holds host|port|SSL flag, with "J" meaning SSL on.
-                noob1.Host = GBO.Programmoptionen.PARPC4.x1.Split("|")(0)
-                noob1.Port = GBO.Programmoptionen.PARPC4.x1.Split("|")(1)
-                noob1.EnableSsl = IIf(GBO.Programmoptionen.PARPC4.x1.Split("|")(2) = "J", True, False)
+                smtp.Host = GBO.Programmoptionen.PARPC4.x1.Split("|")(0)
+                smtp.Port = GBO.Programmoptionen.PARPC4.x1.Split("|")(1)
+                smtp.EnableSsl = IIf(GBO.Programmoptionen.PARPC4.x1.Split("|")(2) = "J", True, False)
 
-                noob1.Credentials = New System.Net.NetworkCredential(GBO.Programmoptionen.PARPC4.x3.Split("|")(1), GBO.Programmoptionen.PARPC4.x3.Split("|")(2))
+                smtp.Credentials = New System.Net.NetworkCredential(GBO.Programmoptionen.PARPC4.x3.Split("|")(1), GBO.Programmoptionen.PARPC4.x3.Split("|")(2))
                 Try
-                    noob1.Send(fullname_toSend)
+                    smtp.Send(myMail)
                 Catch ex As Exception
                     MsgBox(ex.ToString, MsgBoxStyle.Critical, "Fehler Email senden")
                 End Try
-                fullname_toSend.Dispose()
-                noob1.Dispose()
+                myMail.Dispose()
+                smtp.Dispose()
             End If
 
             If VELLENIA.syKonstanten.gTHmail = "J" Then
