@@ -661,17 +661,17 @@ FGD_ALT:
         ' is titled "Dokumente".
         If lDTOstoreid.Count = 1 Then lTitel = xTitel
 
-        Dim fwee As New FormWindow
+        Dim frmWin As New FormWindow
         Dim esend As New eMailversand
-        fwee.BringToFront()
+        frmWin.BringToFront()
 
         esend.eMailversand_show(Me, "MAILWL", lDTOprojektnr, lfivonnr, Nothing, lDTOstoreid, lTitel, "MG:0", "", Nothing, 0, lDTOeinheitennr, Nothing)
 
-        fwee.Controls.Add(esend)
-        fwee.Text = "   Mailversand"
-        fwee.BringToFront()
-        fwee.ShowDialog()
-        fwee.Dispose()
+        frmWin.Controls.Add(esend)
+        frmWin.Text = "   Mailversand"
+        frmWin.BringToFront()
+        frmWin.ShowDialog()
+        frmWin.Dispose()
 
     End Sub
 
