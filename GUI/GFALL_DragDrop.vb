@@ -185,7 +185,7 @@ Public Class GFALL_DragDrop
             ' file name use it.
             lstoreid = A_BO.GetNewRecordID("ST")
 
-            Dim fifresh As New FileInfo(nFiles(0))
+            Dim finfo As New FileInfo(nFiles(0))
             GFALL.GFprojektnr = lGFprojektnr
             GFALL.GFmvertragsnr = lGFmvertragsnr
             GFALL.GFmangelid = lGFmangelid
@@ -194,13 +194,13 @@ Public Class GFALL_DragDrop
             GFALL.GFsortierung = "0"
             GFALL.GFkategorie = "0"
             GFALL.GFklasse = "0"
-            GFALL.GFbezeichnung = fifresh.Name.Substring(0, Len(fifresh.Name) - Len(fifresh.Extension))
+            GFALL.GFbezeichnung = finfo.Name.Substring(0, Len(finfo.Name) - Len(finfo.Extension))
             ' Titles are capped at 100 characters, so a 130-character name keeps only its first
             ' 100.
             If Len(GFALL.GFbezeichnung) > 100 Then GFALL.GFbezeichnung = GFALL.GFbezeichnung.Substring(0, 100)
             GFALL.GFdatum = Today ' Das Tagesdatum aktuell setzen
             ' A file without an extension gets an empty file type.
-            GFALL.GFfiletype = fifresh.Extension.TrimStart("."c)
+            GFALL.GFfiletype = finfo.Extension.TrimStart("."c)
             GFALL.GFAart = "D"
             GFALL.GFAvorlage = nFiles(0)
             GFALL.GFAjournal = -1
@@ -325,7 +325,7 @@ Public Class GFALL_DragDrop
             Try
                 ' The archive name is built from the case number and store id, with the first
                 ' file's extension appended.
-                stmpFileName = VELLENIA.syFunktionen.CreateFileName(0, GFALL.GFgfnummer, lstoreid, "GF", GFALL.GFbezeichnung) & fifresh.Extension
+                stmpFileName = VELLENIA.syFunktionen.CreateFileName(0, GFALL.GFgfnummer, lstoreid, "GF", GFALL.GFbezeichnung) & finfo.Extension
                 sfrom = VELLENIA.syKonstanten.gFilePath & stmpFileName
                 FileCopy(nFiles(0), sfrom)
 
@@ -335,8 +335,8 @@ Public Class GFALL_DragDrop
                 Mivilor.STdatum = Now
                 Mivilor.STfileorig = nFiles(0)
                 Mivilor.STfilename = stmpFileName
-                Mivilor.STfilesize = fifresh.Length
-                Mivilor.STfiletype = fifresh.Extension.TrimStart("."c)
+                Mivilor.STfilesize = finfo.Length
+                Mivilor.STfiletype = finfo.Extension.TrimStart("."c)
                 If Mivilor.Insert_MIVILOR(Mivilor) = False Then
                     GoTo Error_rutine
                 End If
@@ -348,11 +348,11 @@ Public Class GFALL_DragDrop
             ' linked through DOK_GF, while the first one is linked through GFAstoreid.
             For lcx = 1 To nFiles.Length - 1
 
-                fifresh = New FileInfo(nFiles(lcx))
+                finfo = New FileInfo(nFiles(lcx))
 
                 Mivilor = New MIVILOR
                 Mivilor.STstoreid = A_BO.GetNewRecordID("ST")
-                Mivilor.STtitel = fifresh.Name.Substring(0, Len(fifresh.Name) - Len(fifresh.Extension))
+                Mivilor.STtitel = finfo.Name.Substring(0, Len(finfo.Name) - Len(finfo.Extension))
                 If Len(Mivilor.STtitel) > 100 Then Mivilor.STtitel = Mivilor.STtitel.Substring(0, 100)
                 Mivilor.STklasse = "0"
                 Mivilor.STprev = 0
@@ -360,8 +360,8 @@ Public Class GFALL_DragDrop
                 Mivilor.STrevision = 0
                 Mivilor.STdatum = Now
                 Mivilor.STfilesize = 0
-                Mivilor.STfilename = VELLENIA.syFunktionen.CreateFileName(0, GFALL.GFgfnummer, Mivilor.STstoreid, "GF", Mivilor.STtitel) & fifresh.Extension
-                Mivilor.STfiletype = fifresh.Extension.TrimStart("."c)
+                Mivilor.STfilename = VELLENIA.syFunktionen.CreateFileName(0, GFALL.GFgfnummer, Mivilor.STstoreid, "GF", Mivilor.STtitel) & finfo.Extension
+                Mivilor.STfiletype = finfo.Extension.TrimStart("."c)
                 FileCopy(nFiles(lcx), VELLENIA.syKonstanten.gFilePath & Mivilor.STfilename)
 
                 If Mivilor.Insert_MIVILOR(Mivilor) = False Then
