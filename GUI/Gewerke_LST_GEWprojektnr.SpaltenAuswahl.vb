@@ -397,14 +397,14 @@ Partial Public Class Gewerke_LST_GEWprojektnr
         ' The mouse position is stored in the shared fields before the selection is created.
         syKonstanten.gMousePosX = Windows.Forms.Control.MousePosition.X
         syKonstanten.gMousePosY = Windows.Forms.Control.MousePosition.Y
-        Dim Pins As Projekt_SEL_PJname_show
-        Pins = New Projekt_SEL_PJname_show
+        Dim PJsel As Projekt_SEL_PJname_show
+        PJsel = New Projekt_SEL_PJname_show
         ' An empty or Nothing name counts as no selection (Len gives 0 for both), so the field and
         ' the list stay unchanged.
-        If (Len(Pins.ErgPJname) <> 0) Then
+        If (Len(PJsel.ErgPJname) <> 0) Then
             txtPROJEKTNR.SelectAll()
-            txtPROJEKTNR.Text = Pins.ErgPJprojektnr
-            txtPJNAME.Text = Pins.ErgPJname & " (" & Pins.ErgPJprojektcode & ")"
+            txtPROJEKTNR.Text = PJsel.ErgPJprojektnr
+            txtPJNAME.Text = PJsel.ErgPJname & " (" & PJsel.ErgPJprojektcode & ")"
             ''init
             Gewerke_LST_GEWprojektnr_init(txtPROJEKTNR.Value)
             Gewerke_LST_GEWprojektnr_show(txtPROJEKTNR.Value)
