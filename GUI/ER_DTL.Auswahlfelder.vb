@@ -113,11 +113,11 @@ Partial Public Class Er_DTL
         gMousePosX = MousePosition.X
         gMousePosY = MousePosition.Y
 
-        Dim AdSech As New Adresse_SEL_ADsube_show
+        Dim AD_SEL As New Adresse_SEL_ADsube_show
         ' An empty name means nothing was picked.
-        If Len(AdSech.ErgADsube) <> 0 Then
-            xxxERadnr.Text = AdSech.ErgADadnr
-            xxxSUBE1.Text = AdSech.ErgADsube
+        If Len(AD_SEL.ErgADsube) <> 0 Then
+            xxxERadnr.Text = AD_SEL.ErgADadnr
+            xxxSUBE1.Text = AD_SEL.ErgADsube
 
             Dim liefliste As New GBO.ER_LIEFListe
             ' The number is set in Text just above, so Value here is the supplier that was just
