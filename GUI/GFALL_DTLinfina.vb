@@ -398,7 +398,7 @@ L2:
     Private Sub cmdWVcreate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdWVcreate.Click
 
         Dim gADNR As Integer
-        Dim gTMNB4, gTEXT As String
+        Dim gSUBJECT, gTEXT As String
         Dim gGFALL_VTLliste As New GBO.GFALL_VTLListe
 
 
@@ -408,10 +408,10 @@ L2:
         gGFALL_VTLliste.Load_GFALL_VTL_Liste_kurz(" TOP 2 ", "WHERE GFVgfnummer = " & TxtGFgfnummer.Value & " ORDER BY GFVkopie DESC", False)
         If gGFALL_VTLliste.Count_GFALL_VTL = 1 Then
             gADNR = gGFALL_VTLliste.Get_GFALL_VTL(1).GFVadnr
-            gTMNB4 = GBO.ADRESSE.GetF_ADsube(gADNR, False) & " | " & TxtGFbezeichnung.Text
+            gSUBJECT = GBO.ADRESSE.GetF_ADsube(gADNR, False) & " | " & TxtGFbezeichnung.Text
         Else
             gADNR = Nothing
-            gTMNB4 = TxtGFbezeichnung.Text
+            gSUBJECT = TxtGFbezeichnung.Text
         End If
         gTEXT = TxtGFbemerkung.Text
 
@@ -419,7 +419,7 @@ L2:
 
         Dim window As New FormWindow
         Dim wvDTL As New WIEDERVORLAGE_DTL
-        wvDTL.WIEDERVORLAGE_DTL_show("", Args, "G", VELLENIA.syKonstanten.gWinUser, TxtGFwvdatum.Value, gTMNB4, gTEXT, TxtGFgfnummer.Value, Nothing, TxtGFprojektnr.Value, "", gADNR, 0, Nothing)
+        wvDTL.WIEDERVORLAGE_DTL_show("", Args, "G", VELLENIA.syKonstanten.gWinUser, TxtGFwvdatum.Value, gSUBJECT, gTEXT, TxtGFgfnummer.Value, Nothing, TxtGFprojektnr.Value, "", gADNR, 0, Nothing)
         window.Controls.Add(wvDTL)
         window.Text = "   Wiedervorlage"
         window.ShowDialog()
