@@ -623,7 +623,7 @@ L0:
     Private Sub Copy_Record()
 
         Dim rowindex As Long
-        Dim xF7Ptr As Long
+        Dim lGFgfnummer As Long
         If UltraGrid1.ActiveRow Is Nothing Then 'Kein Datensatz ausgewaehlt
             MsgBox("Kein Datensatz ausgewählt", MsgBoxStyle.Critical, "Update_Record")
             Exit Sub
@@ -639,15 +639,15 @@ L0:
         End If
 
         ' Returns the new case number; only a value above 0 opens the dialog.
-        xF7Ptr = GBO.A_BO.Geschäftsfall_kopieren(nGF)
+        lGFgfnummer = GBO.A_BO.Geschäftsfall_kopieren(nGF)
 
-        If xF7Ptr > 0 Then
+        If lGFgfnummer > 0 Then
             Dim myDTL As GFALL_DTL
             myDTL = New GFALL_DTL
             Me.Cursor = Cursors.Default
 
             'Object lesen
-            nGF = nGF.Read_GFALL(xF7Ptr)
+            nGF = nGF.Read_GFALL(lGFgfnummer)
             Dim myGFALL As New GUI.GFALL_Args(nGF)
             Dim xForm As New FormWindow
             Call myDTL.GFALL_DTL_show("", myGFALL, False)
@@ -658,7 +658,7 @@ L0:
 
             ' Leaving the copy dialog with "exit" deletes the copy again.
             If gCmdRC = "exit" Then
-                Call GBO.A_BO.Geschäftsfall_löschen(xF7Ptr, 0)
+                Call GBO.A_BO.Geschäftsfall_löschen(lGFgfnummer, 0)
             End If
             If myDTL.GFdokument <> "" Then
                 Me.Cursor = Cursors.WaitCursor
