@@ -296,9 +296,9 @@ Partial Public Class Er_DTL
     Private Sub UltraGrid1_InitializeLayout(ByVal sender As Object, ByVal e As InitializeLayoutEventArgs) Handles UltraGrid1.InitializeLayout
         ' The layout is kept per control name in the user's application folder; it is written
         ' whenever a column is moved.
-        Dim xDesnFile As String = syKonstanten.gUserApplPath & "\" & Name & ".layout"
-        If syFunktionen.FileExists(xDesnFile) = True Then
-            UltraGrid1.DisplayLayout.LoadFromXml(xDesnFile)
+        Dim xLayoutFile As String = syKonstanten.gUserApplPath & "\" & Name & ".layout"
+        If syFunktionen.FileExists(xLayoutFile) = True Then
+            UltraGrid1.DisplayLayout.LoadFromXml(xLayoutFile)
         End If
     End Sub
 
@@ -354,8 +354,8 @@ Partial Public Class Er_DTL
     End Sub
 
     Private Sub UltraGrid1_AfterColPosChanged(ByVal sender As Object, ByVal e As AfterColPosChangedEventArgs) Handles UltraGrid1.AfterColPosChanged
-        Dim xDesnFile As String = syKonstanten.gUserApplPath & "\" & Name & ".layout"
-        UltraGrid1.DisplayLayout.SaveAsXml(xDesnFile, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
+        Dim xLayoutFile As String = syKonstanten.gUserApplPath & "\" & Name & ".layout"
+        UltraGrid1.DisplayLayout.SaveAsXml(xLayoutFile, Infragistics.Win.UltraWinGrid.PropertyCategories.All)
     End Sub
 
     Private Sub xxxERadnr_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles xxxERadnr.KeyDown
