@@ -205,8 +205,8 @@ Err_Toolbar:
         UltraGrid1.DisplayLayout.Override.HeaderAppearance = gappGridHdr
         UltraGrid1.DisplayLayout.Override.HotTrackRowAppearance = gappGridRow
 
-        Dim yyFtheader As New Infragistics.Win.SupportDialogs.FilterUIProvider.UltraGridFilterUIProvider()
-        e.Layout.Override.FilterUIProvider = yyFtheader
+        Dim filterProvider As New Infragistics.Win.SupportDialogs.FilterUIProvider.UltraGridFilterUIProvider()
+        e.Layout.Override.FilterUIProvider = filterProvider
         e.Layout.Override.FilterUIType = FilterUIType.HeaderIcons
     End Sub
 
