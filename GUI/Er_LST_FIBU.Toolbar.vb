@@ -259,7 +259,7 @@ Err_Renamed:
             'Kontextmenü - Geschäftsfälle
             Dim PopupMenuTool As PopupMenuTool = CType(Me.Toolbar.Tools("GFALL"), PopupMenuTool)
             Dim t As ButtonTool
-            Dim teilMap3 As DataTable = New DataTable
+            Dim dtVorlagen As DataTable = New DataTable
             Dim i As Integer
             ' Runs backwards so that RemoveAt does not shift tools that have not been checked yet.
             ' Old "G:" tools must be gone before the loop below adds keys "G:1", "G:2" … again.
@@ -269,18 +269,18 @@ Err_Renamed:
             PopupMenuTool.Tools.Clear()
             ' Templates depend on the current project and the selected area, so this must run
             ' again after either changes.
-            teilMap3 = GBO.A_BO.LadeGeschäftsfälle_Kontextmenü("EE", lERprojektnr, CStr(txtBereich.Value))
-            If teilMap3.Rows.Count > 0 Then
-                Dim tot As Integer = teilMap3.Rows.Count
+            dtVorlagen = GBO.A_BO.LadeGeschäftsfälle_Kontextmenü("EE", lERprojektnr, CStr(txtBereich.Value))
+            If dtVorlagen.Rows.Count > 0 Then
+                Dim tot As Integer = dtVorlagen.Rows.Count
                 For i = 1 To tot
                     ' Keys are "G:" plus a running number, which ToolClick picks up by prefix. The
                     ' template number goes in AccessibleName and the category in Tag; both are
                     ' read back when a case is created, and the template must convert with CLng.
                     t = New ButtonTool("G:" & i.ToString)
-                    t.SharedProps.Caption = teilMap3.Rows(i - 1)("Bezeichnung")
-                    t.SharedProps.AccessibleName = teilMap3.Rows(i - 1)("Vorlage")
-                    t.SharedProps.Tag = teilMap3.Rows(i - 1)("Kategorie")
-                    Dim fName As String = teilMap3.Rows(i - 1)("Vorlagedokument").ToString
+                    t.SharedProps.Caption = dtVorlagen.Rows(i - 1)("Bezeichnung")
+                    t.SharedProps.AccessibleName = dtVorlagen.Rows(i - 1)("Vorlage")
+                    t.SharedProps.Tag = dtVorlagen.Rows(i - 1)("Kategorie")
+                    Dim fName As String = dtVorlagen.Rows(i - 1)("Vorlagedokument").ToString
                     ' Takes the text after the last dot as the extension. With no dot, LastIndexOf
                     ' gives -1 and the whole name is passed.
                     t.SharedProps.AppearancesSmall.Appearance.Image = VELLENIA.syFunktionen.GetFileIcon(fName.Substring(fName.LastIndexOf(".") + 1))
