@@ -34,7 +34,7 @@ Partial Public Class AR_NEW
         Dim eigenmittel_rest As Double
         Dim zinseinbehalt As Double
         Dim einbehaltsproz As Double
-        Dim xBC203 As Long
+        Dim xRechnungsnr As Long
         Dim gemerkt_mmxls As Long
 
         ' -2 means no contract item has been counted yet. The checks on ">= -1" skip the first
@@ -321,7 +321,7 @@ Partial Public Class AR_NEW
                 arKopf.ARKbelegnummer = ""
             Else
                 If FlagProforma = False Then
-                    arKopf.ARKbelegnummer = A_BO.GetARBelegnummer(Programmoptionen.PARVK1.x1, Programmoptionen.PARVK1.x4, rKV.KVKprojektnr, Abruftyp, xBC203, rPJ.PJrekreis, txtARKdatum.DateTime.Year.ToString)
+                    arKopf.ARKbelegnummer = A_BO.GetARBelegnummer(Programmoptionen.PARVK1.x1, Programmoptionen.PARVK1.x4, rKV.KVKprojektnr, Abruftyp, xRechnungsnr, rPJ.PJrekreis, txtARKdatum.DateTime.Year.ToString)
                 End If
             End If
         Else
