@@ -900,7 +900,7 @@ Partial Public Class AR_NEW_IT
 
 
                         Word_Textmarke("Kopie", "KOPIE")
-                        For iith As Integer = 1 To CInt(nCopies)
+                        For nKopie As Integer = 1 To CInt(nCopies)
                             WordApp.PrintOut(, , 0)
                         Next
 
@@ -1024,7 +1024,7 @@ Partial Public Class AR_NEW_IT
 
 
                     Word_Textmarke("Kopie", "KOPIE")
-                    For iith As Integer = 1 To CInt(nCopies)
+                    For nKopie As Integer = 1 To CInt(nCopies)
                         WordApp.PrintOut(, , 0)
                     Next
 
