@@ -31,7 +31,6 @@ Partial Public Class AR_DTL_direkt
         Dim dsSto As New MIVILOR
         Dim dsAR As New AR
 
-        Dim wdaKzz As String
         Dim Dokumenta As String
         Dim angerecht As Boolean
         Dim a2AdrNr As String
