@@ -97,7 +97,6 @@ Partial Public Class Er_LST_FIBU
         Dim mi, mi2, mi3 As Long, mERstoreid As Long
         Dim mMenge, mPreis, mMw_betrag As Double, sBuchKz As String
         Dim mErg As Boolean
-        Dim mBixUnr As String
         Dim sERdatum As String
         Dim mBLOSL As Boolean
         Dim arrStoreid As New SortedList
@@ -350,7 +349,6 @@ Partial Public Class Er_LST_FIBU
         Dim mi, mi2, mi3 As Long, mERstoreid As Long
         Dim mMenge, mPreis, mMw_betrag As Double, sBuchKz, mBenutzer As String
         Dim mErg As Boolean
-        Dim mBixUnr As String
         Dim sERdatum As String
         Dim mBLOSL As Boolean
         Dim arrStoreid As New SortedList
@@ -418,7 +416,6 @@ Partial Public Class Er_LST_FIBU
         Dim mi, mi2, mi3 As Long, mERstoreid As Long
         Dim mMenge, mPreis, mMw_betrag As Double, sBuchKz As String
         Dim mErg As Boolean
-        Dim mBixUnr As String
         Dim sERdatum As String
         Dim mBLOSL As Boolean
         Dim arrStoreid As New SortedList
