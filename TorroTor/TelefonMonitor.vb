@@ -159,16 +159,16 @@ Public Class TelefonMonitor
             ' Must run before A_BO.gUSR is read for the TAPI line.
             A_BO.InitAppUser("")
 
-            Dim s4script As String = ""
+            Dim tapiline As String = ""
             Try
-                s4script = A_BO.gUSR.USRtapiline
+                tapiline = A_BO.gUSR.USRtapiline
 
             Catch ex As Exception
             End Try
 
             Try
-                If s4script <> "" Then
-                    cTAPI = New VBTAPI(s4script)
+                If tapiline <> "" Then
+                    cTAPI = New VBTAPI(tapiline)
                 Else
                     MessageBox.Show("Für " & gWinUser & " ist keine TAPI-Leitung definiert", "Programmstart", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End
