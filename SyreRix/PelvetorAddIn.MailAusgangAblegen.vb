@@ -54,7 +54,7 @@ Partial Public Class PelvetorAddIn
 
 
         '2018-10-09
-        Dim VF_JepId() As String
+        Dim VF_ProjektEinheit() As String
 
         Dim io As New GFALL        '2016-04-20
         Dim stc As New MIVILOR     '2016-04-20
@@ -175,13 +175,13 @@ Partial Public Class PelvetorAddIn
         lMandant = VF_OlBill(0)
 
 
-        VF_JepId = VF_OlBill(1).Split(":")
-        lProjekt = VF_JepId(0)
+        VF_ProjektEinheit = VF_OlBill(1).Split(":")
+        lProjekt = VF_ProjektEinheit(0)
 
         Try
             ' Without ":" there is no second part and the unit stays empty. For example, "120"
             ' gives project 120 and unit "".
-            sEinheit = VF_JepId(1)
+            sEinheit = VF_ProjektEinheit(1)
         Catch ex As Exception
             sEinheit = ""
         End Try
