@@ -22,7 +22,7 @@ Public Class OrdnerTree
     Public Sub ListTree(ByVal xLevel As Long, ByVal xProjektnr As Long, ByVal xParent As Long, ByVal xParentNode As Infragistics.Win.UltraWinTree.UltraTreeNode)
 
         Dim thetable As DataTable
-        Dim akternode As Infragistics.Win.UltraWinTree.UltraTreeNode 'define dynamic node
+        Dim newnode As Infragistics.Win.UltraWinTree.UltraTreeNode 'define dynamic node
         Dim nodeID, nodeText As String
         Dim nodeData As Integer
 
@@ -51,16 +51,16 @@ Public Class OrdnerTree
                 nodeID = CStr(thisrow("FLRid"))
                 nodeData = thisrow("FLRid")
                 If xParentNode Is Nothing Then
-                    akternode = Me.UltraTree1.Nodes.Add(nodeID, nodeText)
+                    newnode = Me.UltraTree1.Nodes.Add(nodeID, nodeText)
                 Else
-                    akternode = xParentNode.Nodes.Add(nodeID, nodeText)
+                    newnode = xParentNode.Nodes.Add(nodeID, nodeText)
                 End If
-                akternode.DataKey = nodeData
-                akternode.Tag = thisrow("FLR")
+                newnode.DataKey = nodeData
+                newnode.Tag = thisrow("FLR")
                 ' nodeID is a string, so it is converted for this comparison. A row with FLRid 0
                 ' is still shown, but its children are never loaded.
                 If nodeID <> 0 Then
-                    ListTree((xLevel + 1), xProjektnr, nodeData, akternode)
+                    ListTree((xLevel + 1), xProjektnr, nodeData, newnode)
                 End If
             Next thisrow
         Catch ex As Exception
@@ -131,20 +131,20 @@ ErrorHandler:
             Dim newnodeText = "Neuer Ordner"
             Dim newnodeID = CStr(FLR.FLRid)
             Dim newnodeData = CInt(FLR.FLRid)
-            Dim akternode As Infragistics.Win.UltraWinTree.UltraTreeNode
+            Dim newnode As Infragistics.Win.UltraWinTree.UltraTreeNode
             ' A parent with ID 0 puts the new folder at the tree root instead of under the active
             ' node.
             If ParentFLR.FLRid = 0 Then
-                akternode = Me.UltraTree1.Nodes.Add(newnodeID, newnodeText)
+                newnode = Me.UltraTree1.Nodes.Add(newnodeID, newnodeText)
                 System.Diagnostics.Trace.WriteLine("Root = " & newnodeText)
             Else
-                akternode = Me.UltraTree1.ActiveNode.Nodes.Add(newnodeID, newnodeText)
+                newnode = Me.UltraTree1.ActiveNode.Nodes.Add(newnodeID, newnodeText)
                 System.Diagnostics.Trace.WriteLine(UltraTree1.ActiveNode.Text & " = " & newnodeText)
             End If
-            akternode.DataKey = newnodeData
-            akternode.Tag = FLR
+            newnode.DataKey = newnodeData
+            newnode.Tag = FLR
             ' Selects the new node and notifies listeners before the label edit starts.
-            UltraTree1.ActiveNode = akternode
+            UltraTree1.ActiveNode = newnode
             UltraTree1_Click(Me, Nothing)
         End If
         ' New and rename both end in a label edit. The name is saved in AfterLabelEdit.
