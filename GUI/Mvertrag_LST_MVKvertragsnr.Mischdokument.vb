@@ -42,13 +42,13 @@ Partial Public Class Mvertrag_LST_MVKvertragsnr
             End Select
 
             ' Ablageort festlegen
-            Dim vartap As GBO.GFALL_verlinken_MV
+            Dim rGFv As GBO.GFALL_verlinken_MV
             ' The filing location is determined from the record as passed in, before it is
             ' reloaded below. nAdnr3 and nAdnr4 are only set for index "2" and are 0 otherwise.
-            vartap = New GBO.GFALL_verlinken_MV("MV" & nIndex, rMVK.MVKprojektnr, nAdnr3, nAdnr4, rMVK.MVKvertragsnr, newDokFile, DateTime.MinValue)
+            rGFv = New GBO.GFALL_verlinken_MV("MV" & nIndex, rMVK.MVKprojektnr, nAdnr3, nAdnr4, rMVK.MVKvertragsnr, newDokFile, DateTime.MinValue)
             ' Without a filing number, nothing is loaded and Word is never started. The jump to
             ' raus still resets the cursor.
-            If vartap.aaGfnummer = 0 Then
+            If rGFv.aaGfnummer = 0 Then
                 GoTo raus
             End If
 
@@ -118,7 +118,7 @@ Partial Public Class Mvertrag_LST_MVKvertragsnr
                     ' Lade Vorlage
                     .Visible = False
                     Thread.Sleep(300)
-                    WordDoc = .Documents.Open(vartap.aaDocument)
+                    WordDoc = .Documents.Open(rGFv.aaDocument)
 
                     Try
                         ' View type 3 is wdPrintView. Failures are ignored because a missing
@@ -134,7 +134,7 @@ Partial Public Class Mvertrag_LST_MVKvertragsnr
                     Word_Cleanup()
                 Catch
                 End Try
-                MsgBox("Fehler beim Laden von Datei " & vartap.aaDocument & "!" & vbCrLf & ex.ToString, MsgBoxStyle.Critical, "Dokument erstellen")
+                MsgBox("Fehler beim Laden von Datei " & rGFv.aaDocument & "!" & vbCrLf & ex.ToString, MsgBoxStyle.Critical, "Dokument erstellen")
                 Exit Sub
             End Try
 
@@ -230,7 +230,7 @@ Partial Public Class Mvertrag_LST_MVKvertragsnr
             Word_Textmarke("BenutzerKurz2", GBO.A_BO.gUSR.USRkurzz)
             Word_Textmarke("Datum2", Now().Date.ToShortDateString)
 
-            Word_Textmarke("GFnummer", vartap.aaGfnummer)
+            Word_Textmarke("GFnummer", rGFv.aaGfnummer)
             Word_Textmarke("Mietvertrag", rMVA.kaVertragsnr)
             Word_Textmarke("Mietvertragsdatum", rMVA.kaDatum.ToShortDateString)
 
@@ -881,7 +881,7 @@ Partial Public Class Mvertrag_LST_MVKvertragsnr
             GC.Collect()
 
             ' The saved file is opened for viewing only after Word has let go of it.
-            VELLENIA.syFunktionen.P_OpenFile(vartap.aaDocument, "VIEW")
+            VELLENIA.syFunktionen.P_OpenFile(rGFv.aaDocument, "VIEW")
 raus:
             ' Both the normal path and the early jump end here to restore the cursor.
             Me.Cursor = Cursors.Default
