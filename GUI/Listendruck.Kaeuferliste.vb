@@ -489,10 +489,10 @@ Partial Public Class Listendruck
                             ' that reaches this point. If that lot is not found, the project
                             ' address is used.
                             If xzr4.KVKobjadresse = "" Then
-                                Dim for4y As New BAULOS
-                                for4y = for4y.Read_BAULOS(xYY.TOPprojektnr, xYY.TOPbaulos)
-                                If Not IsNothing(for4y) Then
-                                    xzr4.KVKobjadresse = for4y.BLanschrift
+                                Dim xBaulos As New BAULOS
+                                xBaulos = xBaulos.Read_BAULOS(xYY.TOPprojektnr, xYY.TOPbaulos)
+                                If Not IsNothing(xBaulos) Then
+                                    xzr4.KVKobjadresse = xBaulos.BLanschrift
                                 Else
                                     xzr4.KVKobjadresse = rPJ.PJstrasse & vbNewLine & Trim(Trim(rPJ.PJplz) & " " & rPJ.PJort)
                                 End If
