@@ -164,12 +164,12 @@ Partial Public Class Listendruck
                 If nSumme = True Then
                     If xProjektNrs <> rPJ.PJbereich Then
                         '-----------------bei Gesamtübersicht wird pro Bereich je Projektstatus eine Kopfzeile ausgegeben
-                        Dim Codehafen As Long
+                        Dim nCodeAnzahl As Long
                         Dim dtCodes As New System.Data.DataTable
                         dtCodes = A_BO.LadeCodetabelle("PROJEKTSTATUS", "A")
-                        Codehafen = dtCodes.Rows.Count
+                        nCodeAnzahl = dtCodes.Rows.Count
                         ' DataTable rows are zero-based, hence k - 1.
-                        For k = 1 To Codehafen
+                        For k = 1 To nCodeAnzahl
                             rAR = New ZREPORT18
 
                             rAR.PJbereich = A_BO.LadeCodebezeichnung("BEREICH", rPJ.PJbereich, "A")
