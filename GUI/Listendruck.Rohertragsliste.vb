@@ -68,7 +68,7 @@ Partial Public Class Listendruck
         If nDB = "2" Then A_BO.Delete_ALL_user("ZREPORT18a", "1=1")
         A_BO.Delete_ALL_user("ZREPORT18b", "1=1")
         Dim k, PJ As Long
-        Dim xbyok As Boolean
+        Dim xGU As Boolean
 
 
         '===================== Lesen allen angeforderten Projekte ============================
@@ -135,11 +135,11 @@ Partial Public Class Listendruck
 
 
                 '-----------------GU und Fremdleistung im Ausland haben keinen Anteil an der Anlage --> Anteil 100%
-                xbyok = False
+                xGU = False
                 ' GU projects and projects in IT take no investor share. Net prices replace gross
                 ' prices, the investor VAT share is not deducted from costs, and VKstandAnl is set
                 ' to 100.
-                If A_BO.LadeCodebezeichnung_3("PROJEKTART", rPJ.PJprojektart, "A") = "GU" Or rPJ.PJland = "IT" Then xbyok = True
+                If A_BO.LadeCodebezeichnung_3("PROJEKTART", rPJ.PJprojektart, "A") = "GU" Or rPJ.PJland = "IT" Then xGU = True
 
                 '===================== Einheiten kalkulieren ======================================
                 Dim eiSu As New Einheiten_Summen(rPJ.PJprojektnr, rPJ.PJland3, rPJ.PJprojektart, nDB, "", "Brutto", True)
@@ -270,7 +270,7 @@ Partial Public Class Listendruck
                     rAR.KosP = eiSu.xxVorkalkulation * -1
                 End If
 
-                If xbyok Then
+                If xGU Then
                     rAR.KosI = eiSu.xxPrognose * -1
                     rAR.VKstandAnl = 100
                 Else
@@ -400,7 +400,7 @@ Partial Public Class Listendruck
                                     .TOPvkISTbrutto = kaTo._TOPvkISTbrutto
                                     .TOPvkISTnetto = kaTo._TOPvkISTnetto
 
-                                    If xbyok Then  ' kein Anteil an der Anlage
+                                    If xGU Then  ' kein Anteil an der Anlage
                                         .TOPvkpreisbrutto = .TOPvkpreisnetto
                                         .TOPvkISTbrutto = .TOPvkISTnetto
                                     End If
@@ -420,7 +420,7 @@ Partial Public Class Listendruck
                                 End With
 
                                 Dim prognosex As Double
-                                If xbyok Then
+                                If xGU Then
                                     prognosex = eiSu.xxPrognose * -1
                                 Else
                                     prognosex = eiSu.xxPrognose * -1 + eiSu.xxPRust * eiSu.xxAnteilAnleger / 100
@@ -501,7 +501,7 @@ Partial Public Class Listendruck
                                 End If
                                 ' Investor 2 overrides the 0 or 1 set above for GU and IT
                                 ' projects.
-                                If xbyok Then
+                                If xGU Then
                                     rZREPORT11.Investor = 2
                                 End If
                                 ' RohanteilUebg is filled only for a handover in nJahr.
@@ -589,7 +589,7 @@ Partial Public Class Listendruck
                                 ' on 15 March 2024 gives DatumSort "24-03" and Datum "03/24". Only
                                 ' W and G units are written. The same object is reused, so WEkum
                                 ' accumulates; with 40 WE and 10 GS, each sale adds 0.02.
-                                If kaTo._TOPvkPreisbrutto > 0 Or (kaTo._TOPvkPreisnetto > 0 And xbyok) Then
+                                If kaTo._TOPvkPreisbrutto > 0 Or (kaTo._TOPvkPreisnetto > 0 And xGU) Then
                                     rAR18b.DatumSort = kv.KVKunterschrift.Year.ToString.Substring(2, 2) & "-" & Format(kv.KVKunterschrift.Month, "00")
                                     rAR18b.Datum = Format(kv.KVKunterschrift.Month, "00") & "/" & kv.KVKunterschrift.Year.ToString.Substring(2, 2)
                                     rAR18b.WEanz = 0
@@ -628,7 +628,7 @@ Partial Public Class Listendruck
                     If zVA.TOPvkpreisbrutto = 0 And zVA.TOPvkpreisnetto = 0 And zVA.TOPnutzwert = 0 And zVA.TOPgrundbuchsanteil = 0 Then Continue For
                     If bCollInvCC.Contains(zVA.TOPeinheitennr) Then Continue For
 
-                    If xbyok Then
+                    If xGU Then
                         zVA.TOPvkpreisbrutto = zVA.TOPvkpreisnetto
                         zVA.TOPvkISTbrutto = zVA.TOPvkISTnetto
                     End If
@@ -673,7 +673,7 @@ Partial Public Class Listendruck
                         .TOPvkpreisnetto = zVA.TOPvkpreisnetto
 
                         .Investor = 0
-                        If xbyok Then .Investor = 2
+                        If xGU Then .Investor = 2
 
                         ' For investor units, the gross price is derived from the net price at the
                         ' project rate. "J" example: 100,000 at 20 % gives 120,000. "N" example:
@@ -702,7 +702,7 @@ Partial Public Class Listendruck
                         .VST = 0
                         .MWST = 0
                         .Verkauft = 0
-                        If xbyok Then ' kein Anteil an der Anlage
+                        If xGU Then ' kein Anteil an der Anlage
                             rPrognose = eiSu.xxPrognose * -1
                         Else
                             rPrognose = eiSu.xxPrognose * -1 + eiSu.xxPRust * eiSu.xxAnteilAnleger / 100
@@ -799,7 +799,7 @@ Partial Public Class Listendruck
                     If zVA.TOPvkISTbrutto = 0 Then zVA.TOPvkISTbrutto = zVA.TOPvkpreisbrutto
                     If zVA.TOPvkISTnetto = 0 Then zVA.TOPvkISTnetto = zVA.TOPvkpreisnetto
 
-                    If xbyok Then
+                    If xGU Then
                         zVA.TOPvkpreisbrutto = zVA.TOPvkpreisnetto
                         zVA.TOPvkISTbrutto = zVA.TOPvkISTnetto
                     End If
