@@ -107,7 +107,7 @@ Partial Public Class Listendruck
         End If
 
 
-        Dim bAuftauern As Boolean
+        Dim bGU As Boolean
 
         Try
             Dim hPJ As Long = dListe.Count_PROJEKT
@@ -132,11 +132,11 @@ Partial Public Class Listendruck
                 ' Neubewertung der Rohertragsliste für das Auswertungsjahr - ZREPORT11 - Wohnungsebene
                 '---------------------------------------------------------------------------------------
 
-                bAuftauern = False
+                bGU = False
 
                 ' For GU projects and Italian projects, net values replace gross ones, both in
                 ' unit prices and in cost groups.
-                If A_BO.LadeCodebezeichnung_3("PROJEKTART", rPJ.PJprojektart, "A") = "GU" Or rPJ.PJland = "IT" Then bAuftauern = True
+                If A_BO.LadeCodebezeichnung_3("PROJEKTART", rPJ.PJprojektart, "A") = "GU" Or rPJ.PJland = "IT" Then bGU = True
 
                 Dim hEZ As New GBO.Einheiten_Summen(rPJ.PJprojektnr, rPJ.PJland3, rPJ.PJprojektart, "1", "V", "Brutto", True)
 
@@ -342,7 +342,7 @@ Partial Public Class Listendruck
                                     ' share is used as the utility value.
                                     If rPJ.PJland <> "A" And rPJ.PJland <> "AT" And rPJ.PJland <> "bt" Then .TOPnutzwert = xtop._TOPgrundbuchsanteil
 
-                                    If bAuftauern = True Then .TOPvkpreisbrutto = .TOPvkpreisnetto
+                                    If bGU = True Then .TOPvkpreisbrutto = .TOPvkpreisnetto
 
                                     Select Case rPJ.PJbasvst
                                         Case "1" 'kundennorm
@@ -421,22 +421,22 @@ Partial Public Class Listendruck
                     ' and KosA, those above add to RohLJ and KosP. A group numbered exactly
                     ' "52010" adds to neither.
                     If xGW.GEWgewerknr < "52010" Then
-                        If bAuftauern = False Then
+                        If bGU = False Then
                             hrep.RohVJ = hrep.RohVJ + xGW.GEWks_brutto
                             hrep.KosA = hrep.KosA + xGW.GEWfb_brutto
                         End If
-                        If bAuftauern = True Then
+                        If bGU = True Then
                             hrep.RohVJ = hrep.RohVJ + xGW.GEWks_netto
                             hrep.KosA = hrep.KosA + xGW.GEWfb_netto
                         End If
 
                     End If
                     If xGW.GEWgewerknr > "52010" Then
-                        If bAuftauern = False Then
+                        If bGU = False Then
                             hrep.RohLJ = hrep.RohLJ + xGW.GEWks_brutto
                             hrep.KosP = hrep.KosP + xGW.GEWfb_brutto
                         End If
-                        If bAuftauern = True Then
+                        If bGU = True Then
                             hrep.RohLJ = hrep.RohLJ + xGW.GEWks_netto
                             hrep.KosP = hrep.KosP + xGW.GEWfb_netto
                         End If
