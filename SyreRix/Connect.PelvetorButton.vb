@@ -94,7 +94,7 @@ Partial Public Class Connect
         End If
 
         ' This marker file exists only while items are being filed; every exit path after this
-        ' line goes through wegend, which deletes it.
+        ' line goes through Exit_Button, which deletes it.
         file = New StreamWriter(gUserApplPath & "\OutlookAddIn_" & MachineName & ".MailIn")
         file.WriteLine("[" & Now.ToLongTimeString & ":" & Now.Millisecond & "]")
         file.Close()
@@ -104,7 +104,7 @@ Partial Public Class Connect
         Try
             If Not ConnectPelvetorDB() Then
                 PrintLog("MailIn", "---Exit: DB-Verbindung nicht aufgebaut")
-                GoTo wegend
+                GoTo Exit_Button
             Else
                 If gMainDbType <> "XML" Then
                     ' Unless the main database type is XML, both connections must be open.
@@ -112,14 +112,14 @@ Partial Public Class Connect
                         PrintLog("MailIn", "---Exit: DB-Verbindung verloren")
                         MsgBox("Keine Verbindung zu Datenbank !" & vbNewLine & vbNewLine & "Bitte Outlook beenden und neu starten.", MsgBoxStyle.Critical,
                            "Datenbankfehler")
-                        GoTo wegend
+                        GoTo Exit_Button
                     End If
                 End If
             End If
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Exclamation, "Error: DB connect ...")
             PrintLog("MailIn", "-Except: DB-Connect - " & ex.ToString)
-            GoTo wegend
+            GoTo Exit_Button
         End Try
 
         Dim i As Long
@@ -167,7 +167,7 @@ Partial Public Class Connect
         End If
 
 ' All cleanup errors are swallowed so the cursor is always reset.
-wegend:
+Exit_Button:
         Try
             ItemDelete.Clear()
             ItemMove.Clear()

@@ -233,7 +233,7 @@ Err_:
     End Sub
     Private Sub Update_Record(ByVal nModus As String)
         'Modus: NEW - Neuanlage eines Satzes
-        Dim RGII As GBO.GRUPPE_MBR = New GBO.GRUPPE_MBR
+        Dim ZUpdate As GBO.GRUPPE_MBR = New GBO.GRUPPE_MBR
         Dim rKey As String
         Dim rProjektnr As Long
         Dim rGruppe As String
@@ -250,15 +250,15 @@ Err_:
             ' rGruppe first holds the 1-based list position, computed as at the delete. It is
             ' overwritten with the real group key a few lines below.
             rGruppe = UltraGrid1.ActiveRow.ListIndex.ToString + 1
-            RGII = mGRUPPE_MBRListe.Get_GRUPPE_MBR(rGruppe)
-            rKey = RGII.GRMhgruppe
-            rProjektnr = RGII.GRMprojektnr
-            rGruppe = RGII.GRMgruppe
-            rADnr = RGII.GRMadnr
+            ZUpdate = mGRUPPE_MBRListe.Get_GRUPPE_MBR(rGruppe)
+            rKey = ZUpdate.GRMhgruppe
+            rProjektnr = ZUpdate.GRMprojektnr
+            rGruppe = ZUpdate.GRMgruppe
+            rADnr = ZUpdate.GRMadnr
             ' Re-reads the membership by its four-part key before the dialog gets it.
-            RGII = RGII.Read_GRUPPE_MBR(rKey, rProjektnr, rGruppe, rADnr)
+            ZUpdate = ZUpdate.Read_GRUPPE_MBR(rKey, rProjektnr, rGruppe, rADnr)
 
-            Dim objArgs As GRUPPE_MBR_Args = New GRUPPE_MBR_Args(RGII)
+            Dim objArgs As GRUPPE_MBR_Args = New GRUPPE_MBR_Args(ZUpdate)
             Dim objFrm As New FormWindow
             Dim F_det As GRUPPE_MBR_DTL = New GRUPPE_MBR_DTL
             objFrm.Controls.Add(F_det)
