@@ -215,7 +215,6 @@ Partial Public Class Er_DTL
                 Call uV.Load_ER_VERR_Liste("", "WHERE ERWwvnr2 = " & txtERwvnr.Value & " AND ERWabgerechnet = '0'")
                 If uV.Count_ER_VERR > 0 Then
                     rC = MsgBox("Sollen vorhandene Gegenbelastungen als Abzug übernommen werden?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, "Freigabe Schlussrechnung")
-                    ' 2 = Cancel, 6 = Yes, 7 = No.
                     If rC = vbCancel Then
                         e.Cancel = True
                         'ZF abbrechen, um Gegenbelastungen in Tabelle "ER_EINBEHALTE" eintragen zu können

@@ -98,8 +98,7 @@ Partial Public Class Main2010
                                            & vbCrLf _
                                            & "Das Programm wird beendet und muss neu gestartet werden.", _
                                            "Hinweis", MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
-        ' MessageBox.Show returns a DialogResult, and OK has the value 1. Cancel leaves everything
-        ' unchanged.
+        ' Cancel leaves everything unchanged.
         If syKonstanten.rC = DialogResult.OK Then
             ' Only Pelvetor.explorer is deleted. FlagNoSave stops exit from saving the layout, and
             ' the program restarts.
