@@ -66,9 +66,9 @@ Partial Public Class FIBU_Detail
                         MsgBox("Kontoangaben Zahlungsempfänger unvollständig.", MsgBoxStyle.Information, "SEPA-XML erstellen")
                         Return False
                     End If
-                    ' The amount is only checked for KZEA "E". Other kinds are rejected just below
-                    ' through FIBkzEA.
-                    If nRow.Cells("KZEA").Value = "E" And nRow.Cells("Zahlbetrag").Value <= 0 Then
+                    ' The amount is only checked for KZEA "ER" (an incoming invoice). Other kinds
+                    ' are rejected just below through FIBkzEA.
+                    If nRow.Cells("KZEA").Value = "ER" And nRow.Cells("Zahlbetrag").Value <= 0 Then
                         MsgBox("Zahlungsbetrag fehlt oder negativ.", MsgBoxStyle.Information, "SEPA-XML erstellen")
                         Return False
                     End If

@@ -7,7 +7,7 @@ Imports Infragistics.Win.UltraWinGrid
 ''' <summary>
 ''' Übergabestand der FIBU-Einträge: die Stapelübergabe (FIBU_Stapel) eines Mandanten, dessen
 ''' Codetabelle MANDANT keinen Weg "PDF" nennt, ein Beleg des ER-Buchs ohne Dokument auf dem Weg "PDF"
-''' und die FIBU-Liste (FIBU_Detail) mit ihrem Feld STATUS.
+''' und die FIBU-Liste (FIBU_Detail) mit ihrem Feld STATUS und ihrer SEPA-Ausgabe.
 ''' </summary>
 <Collection("Datenbank")>
 Public Class FibuStatusTests
@@ -30,6 +30,8 @@ Public Class FibuStatusTests
         Maske.Ausführen("DELETE FROM FIBU WHERE FIBprojektnr = ?", NR)
         Maske.Ausführen("DELETE FROM ER_BUCH WHERE ERBid = ?", NR)
         Maske.Ausführen("DELETE FROM AR WHERE ARKprojektnr = ?", NR)
+        Maske.Ausführen("DELETE FROM ER WHERE ERprojektnr = ?", NR)
+        Maske.Ausführen("DELETE FROM ADRESSE WHERE ADadnr = ?", NR)
         Maske.Ausführen("DELETE FROM PROJEKT WHERE PJprojektnr = ?", NR)
     End Sub
 
@@ -80,6 +82,30 @@ Public Class FibuStatusTests
             Assert.Equal({"AR-F31-2"}, belege())
         End Using
         Assert.Empty(mMeldungen)
+    End Sub
+
+    <Fact>
+    Public Sub SepaAusgabe_RechnungOhneZahlbetrag_WirdNichtÜberwiesen()
+        ' eine freigegebene Eingangsrechnung mit beiden Belegen und Bankverbindungen, aber ohne Zahlbetrag
+        Maske.Ausführen("UPDATE PROJEKT SET PJbankbic = 'BKAUATWW', PJbankiban = 'AT611904300234573201' WHERE PJprojektnr = ?", NR)
+        Maske.Ausführen("INSERT INTO ADRESSE (ADadnr, ADsube, ADbankbic, ADbankiban) VALUES (?, 'Installateur Lechner', 'RZOOAT2L', 'AT483200000012345864')", NR)
+        Maske.Ausführen("INSERT INTO ER (ERwvnr, ERposnr, ERprojektnr, ERadnr, ERrechnungsart, ERerechnungsnr, ERdatum, ERdatbezahlt, ERstoreid, ERstoreid2, ERzahlbetrag, ERfbStatus) VALUES (0, ?, ?, ?, 'ER', 'R-F31', ?, ?, 1, 1, 0, '2')", NR, NR, NR, Today, Today)
+        Maske.Ausführen("INSERT INTO FIBU (FIBkzEA, FIBgebucht, FIBprojektnr, FIBrechnungsnr, FIBposnr, FIBadnr) VALUES ('E', '1', ?, 0, ?, ?)", NR, NR, NR)
+        Dim x1 As String = GBO.Programmoptionen.PARELB.x1
+        GBO.Programmoptionen.PARELB.x1 = Maske.Ordner
+        Dim mMeldungen As List(Of String)
+        Try
+            Using lst As New GUI.FIBU_Detail, frm = Maske.Fenster(lst)
+                lst.FIBU_Detail_show(NR, "1")
+                CType(Maske.Feld(lst, "UltraGrid1"), UltraGrid).Rows(0).Cells("Auswahl").Value = True
+                Dim m = CType(lst.GetType().GetProperty("Toolbar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(lst), UltraWinToolbars.UltraToolbarsManager)
+                mMeldungen = Maske.Meldungen(Sub() m.GetType().GetMethod("RaiseToolClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(m, {m.Tools("Ausgabe")}))
+            End Using
+        Finally
+            GBO.Programmoptionen.PARELB.x1 = x1
+        End Try
+        Assert.Equal({"SEPA-XML erstellen: Zahlungsbetrag fehlt oder negativ."}, mMeldungen)
+        Assert.NotEqual("1", CStr(Maske.Wert("SELECT COALESCE(ERebStatus, '') FROM ER WHERE ERwvnr = 0 AND ERposnr = ?", NR)))
     End Sub
 
     <Fact>
