@@ -333,6 +333,7 @@ Partial Public Class GFALL_DTL
 
                             If Not PDFready Then
                                 Application.DoEvents() : Threading.Thread.Sleep(100) 'do nothing
+                                If PDFC.cOutputFilename <> "" And PDFC.cIsConverted = True Then PDFready = True
                                 x = x + 1
                                 If x = 100 Then
                                     rC = MessageBox.Show(
