@@ -219,13 +219,11 @@ Public Class CTL_Projekte_KM
             Wvertrag_LST_WVgewerknr1.InitLayout()
             Er_LST_ERwvnr1.Er_LST_ERwvnr_show(syKonstanten.mProjektnr, "", "", "", 0)
             Er_LST_ERwvnr1.InitLayout()
+
+            ' These values are recorded only when the trade pane has loaded the lists.
+            LastProjektnr = syKonstanten.mProjektnr
+            Tabdata = True
         End If
-
-
-        ' These values are recorded after every display that passes the user check, whichever pane
-        ' raised it.
-        LastProjektnr = syKonstanten.mProjektnr
-        Tabdata = True
 
 
     End Sub

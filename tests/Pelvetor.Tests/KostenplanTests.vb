@@ -135,6 +135,29 @@ Public Class KostenplanTests
         Assert.Equal(1, CInt(New OleDbCommand("SELECT COUNT(*) FROM BENUTZER_GEW WHERE USGbenutzer = 'pelvetor' AND USGprojektnr = 995931", gCnn).ExecuteScalar()))
     End Sub
 
+    ' Im Bereich Kosten war der Bereich Gewerke geschlossen; die anderen Bereiche sind zuerst zu sehen
+    <Fact>
+    Public Sub BereichKosten_GewerkeErstSpäterGezeigt_LädtDieGewerkeDesProjekts()
+        Dim nProjektnr As Long = mProjektnr
+        mProjektnr = PJ
+        Try
+            Using frm As New Form With {.Size = New Drawing.Size(1000, 700)}, ctl As New Pelvetor.CTL_Projekte_KM With {.Dock = DockStyle.Fill}
+                Dim dock = CType(GetType(Pelvetor.CTL_Projekte_KM).GetProperty("DockMgr", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ctl), Infragistics.Win.UltraWinDock.UltraDockManager)
+                Dim lst = CType(ctl.Controls.Find("Gewerke_LST_GEWprojektnr1", True)(0), GUI.Gewerke_LST_GEWprojektnr)
+                dock.ControlPanes(lst).Close()
+                frm.Controls.Add(ctl)
+                frm.Show()
+                Application.DoEvents()
+                dock.ControlPanes(lst).Show()
+                Application.DoEvents()
+                Dim grid = CType(lst.Controls.Find("UltraGrid1", True)(0), Infragistics.Win.UltraWinGrid.UltraGrid)
+                Assert.Contains("201", grid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CStr(r.Cells("Gew.Nr.").Value)))
+            End Using
+        Finally
+            mProjektnr = nProjektnr
+        End Try
+    End Sub
+
     <Fact>
     Public Sub KalkExportieren_SchreibtDieVorkalkulationInDieGewählteDatei()
         Dim mMeldungen As New List(Of String)
