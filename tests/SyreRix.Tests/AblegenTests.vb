@@ -118,6 +118,27 @@ Public Class AblegenTests
     End Sub
 
     <Fact>
+    Public Sub Gesendet_MailOhneKennungNachFrage_WirdMitDenEmpfängernAbgelegt()
+        ' Option "ausgehende Mails ablegen" an, "nur Pelvetor-Kontakte" aus
+        Using u As New AddInUmgebung("<OutgoingMail>True</OutgoingMail><PelvetorContactsOnly>False</PelvetorContactsOnly>")
+            Dim m As Ol.MailItem = CType(u.Outlook.CreateItem(Ol.OlItemType.olMailItem), Ol.MailItem)
+            m.Subject = "SyreRixTest Ohne Kennung"
+            m.Body = "Anbei die Unterlagen."
+            m.Recipients.Add("kunde@syrerix.test")
+            u.Ja.Add("Email in Pelvetor ablegen?")
+            u.Antworten("AdresseSEL") = Sub(f) AddInUmgebung.Klicken(f, "cmdSelect")
+            u.Antworten("cmdOK") = Sub(f) AddInUmgebung.Klicken(f, "cmdOK")
+
+            m.Send()
+
+            Assert.True(u.Warten(Function() m.BillingInformation.Contains("|done")), m.BillingInformation)
+            Assert.Equal("Email in Pelvetor ablegen?", String.Join(vbLf, u.Meldungen).Split(":"c)(0))
+            Dim gf As Long = CLng(u.Wert("SELECT GFgfnummer FROM GFALL WHERE GFbezeichnung = ?", "SyreRixTest Ohne Kennung"))
+            Assert.Equal(AddInUmgebung.Kunde, CLng(u.Wert("SELECT MIN(GFVadnr) FROM GFALL_VTL WHERE GFVgfnummer = ?", gf)))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Senden_ErledigteKennung_WirdVorDemVersandGelöscht()
         Using u As New AddInUmgebung
             Dim m As Ol.MailItem = CType(u.Outlook.CreateItem(Ol.OlItemType.olMailItem), Ol.MailItem)

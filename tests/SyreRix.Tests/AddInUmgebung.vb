@@ -32,6 +32,8 @@ Public Class AddInUmgebung
     Public ReadOnly Meldungen As New List(Of String)
     ' Antwort auf einen Dialog: bekommt das Fenster und klickt, was der Test will
     Public Antworten As New Dictionary(Of String, Action(Of Form))
+    ' Meldungen mit diesem Titel werden mit Ja (OK) beantwortet statt geschlossen
+    Public Ja As New List(Of String)
     Private ReadOnly mFirma As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=Test\Pelvetor.mdb")
     Private ReadOnly mMain As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=Test\PelvetorMain.mdb")
     Private mAblage As Object
@@ -44,8 +46,17 @@ Public Class AddInUmgebung
         Me.New(False)
     End Sub
 
-    Protected Sub New(ByVal vsto As Boolean)
+    ''' <summary>
+    ''' Mit den Optionen des Benutzers (Elemente der Datei Pelvetor OutlookAddin.config), die das
+    ''' Add-in beim Start liest.
+    ''' </summary>
+    Public Sub New(ByVal optionen As String)
+        Me.New(False, optionen)
+    End Sub
+
+    Protected Sub New(ByVal vsto As Boolean, Optional ByVal optionen As String = "")
         Directory.CreateDirectory(Ordner)
+        If optionen <> "" Then File.WriteAllText(Ordner & "\Pelvetor OutlookAddin.config", "<Config>" & optionen & "</Config>")
         ' Die Ablage der Firma (FIRdir_dokabl) zeigt für den Test auf Daten\Ablage im Ordner, Dispose setzt
         ' sie zurück; mit MONO_IOMAP kopiert Mono in den Jahresordner, legt ihn aber nicht an, darum steht er schon da.
         Environment.CurrentDirectory = Ordner
@@ -106,7 +117,7 @@ Public Class AddInUmgebung
                 ' Monos Meldungsfenster hält seinen Text in msgbox_text
                 Dim text As Reflection.FieldInfo = f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 Meldungen.Add(f.Text & If(text Is Nothing, "", ": " & CStr(text.GetValue(f))))
-                f.Close()
+                If Ja.Contains(f.Text) Then f.AcceptButton.PerformClick() Else f.Close()
                 Exit Sub
             End If
         Next
