@@ -37,9 +37,9 @@ Public Class KVERTRAG_POS_DTL_GU
 
         gSec = A_BO.GetSecurity(gWinUser, "KVERTRAG_POS")
         If Not mRec Is Nothing Then
-            ' A position that already carries an invoice number is forced into read-only mode "1",
-            ' whatever rights the user has.
-            If mRec.KVParechnungsnr <> 0 Then
+            ' A position that already carries an invoice number is forced into read-only mode "1"
+            ' for any user who may see positions at all; "0" stays "0".
+            If mRec.KVParechnungsnr <> 0 And gSec <> "0" Then
                 gSec = 1
             End If
         End If

@@ -6,7 +6,7 @@ Imports VELLENIA.syKonstanten
 ''' Maske speichert den neuen Satz mit den Vorgaben, die sie aus den Codetabellen und Optionen setzt
 ''' (Projektart und Bereich "0", Rechnungskreis, Finanzierung, Ausführung "0", Raum "0",
 ''' Garantieart "E", Vertragsart "1" ...). Ein Dokument einer Einheit aus einer Datei ohne Endung wird
-''' mit leerem Dateityp abgelegt.
+''' mit leerem Dateityp abgelegt. Eine schon verrechnete GU-Position zeigt einem Benutzer ohne Recht nichts.
 ''' </summary>
 <Collection("Datenbank")>
 Public Class ProjektverkaufTests
@@ -370,6 +370,23 @@ Public Class ProjektverkaufTests
             Maske.Ausführen("DELETE FROM KVERTRAG_POS WHERE KVPvertragsnr = ?", PJ)
             Maske.Ausführen("DELETE FROM ZAHLPLAN_POS WHERE ZPPzpname = 'VT1'")
             Maske.Ausführen("DELETE FROM ZAHLPLAN WHERE ZPKzpname = 'VT1'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub GuPosition_MitRechnungOhneRechtBleibtLeer()
+        ' ohne Recht auf Kaufverträge ("0") zeigt die Maske auch eine schon verrechnete Position nicht
+        Projekt_anlegen(PJ)
+        Dim pos As New GBO.KVERTRAG_POS With {.KVPvertragsnr = PJ, .KVPposnr = 1, .KVPtext = "Übergabe", .KVParechnungsnr = 1}
+        Dim dtl As New GUI.KVERTRAG_POS_DTL_GU
+        Dim recht As Object = Maske.Wert("SELECT USRberkvertrag FROM BENUTZER WHERE USRbenutzer = 'pelvetor'")
+        Maske.Ausführen("UPDATE BENUTZER SET USRberkvertrag = '0' WHERE USRbenutzer = 'pelvetor'")
+        Try
+            Dim m = Maske.Meldungen(Sub() dtl.KVERTRAG_POS_DTL_GU_show("", New GUI.KVERTRAG_POS_Args(pos), PJ, PJ, 20))
+            Maske.Keine(m)
+            Assert.Equal("", Maske.Feld(dtl, "txtKVPtext").Text)
+        Finally
+            Maske.Ausführen("UPDATE BENUTZER SET USRberkvertrag = ? WHERE USRbenutzer = 'pelvetor'", recht)
         End Try
     End Sub
 End Class
