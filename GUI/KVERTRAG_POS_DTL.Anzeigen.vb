@@ -26,8 +26,8 @@ Partial Public Class KVERTRAG_POS_DTL
             ' wenn bereits einer Rechnung zugeordnet, dann nur anzeigen
             If Not IsNothing(mRec) Then
                 ' Any invoice number other than 0 and 999999 forces view-only, overriding even
-                ' full rights from GetSecurity. A line with 999999 keeps the user's rights.
-                If (mRec.KVParechnungsnr <> 0 And mRec.KVParechnungsnr <> 999999) Then
+                ' full rights from GetSecurity; "0" stays "0". A line with 999999 keeps the user's rights.
+                If (mRec.KVParechnungsnr <> 0 And mRec.KVParechnungsnr <> 999999) And gSec <> "0" Then
                     gSec = "1"
                 End If
             End If
