@@ -166,6 +166,8 @@ Partial Public Class TOP_DTL
                 txtTOPbaulos.Appearance = VELLENIA.syKonstanten.gAppDisabled
                 txtTOPuegabe.Enabled = False
                 txtTOPuegabe.Appearance = VELLENIA.syKonstanten.gAppDisabled
+                txtTOPtgsuv.Enabled = False
+                boxKonfigurator.Enabled = False
                 cmdOK.Visible = False
                 '------------------
         End Select

@@ -123,6 +123,9 @@ Partial Public Class TOP_DTL_MK
                 ChkTOPmiete.Enabled = False
                 txtTOPloek.Enabled = False
                 txtTOPloek.Appearance = VELLENIA.syKonstanten.gAppDisabled
+                txtTOPausrichtung.Enabled = False
+                txtTOPausrichtung.Appearance = VELLENIA.syKonstanten.gAppDisabled
+                chkArchiviert.Enabled = False
                 cmdOK.Visible = False
         End Select
 

@@ -101,6 +101,8 @@ Partial Public Class TOP_DTL_MV
 
                 txtTOPloek.Enabled = False : txtTOPloek.Appearance = gAppDisabled
 
+                txtTOPtgsuv.Enabled = False
+
                 cmdOK.Visible = False
         End Select
 

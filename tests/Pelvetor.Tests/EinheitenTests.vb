@@ -8,7 +8,9 @@ Imports VELLENIA.syKonstanten
 ''' (Top_status_Update_TOPvkstatus, UpdateStatusInView) den neuen Status der Einheit. Die Einheiten der
 ''' Mietverwaltung (Mietverwaltung_Einheiten) lassen die Dokumente einer Vorlage stehen, wenn die Vorlage fehlt.
 ''' Ein Exposé ersetzt nur seine früheren Fassungen; ein Mieter mit Vertrag wird nicht ersetzt. Eine in der
-''' Tabelle (Top_UPL_TOPprojektnr) umbenannte Einheit nimmt ihren Status und die leere Parifizierung mit.
+''' Tabelle (Top_UPL_TOPprojektnr) umbenannte Einheit nimmt ihren Status und die leere Parifizierung mit. Mit
+''' Leserecht und dem Portalrecht bieten die Einheitenmasken (TOP_DTL, TOP_DTL_MK, TOP_DTL_MV) OK für das Portal
+''' an, aber kein Feld der Einheit selbst.
 ''' </summary>
 <Collection("Datenbank")>
 Public Class EinheitenTests
@@ -151,5 +153,36 @@ Public Class EinheitenTests
         End Using
         Assert.Equal("E2", CStr(Maske.Wert("SELECT TOPparifizierung FROM TOPS WHERE TOPprojektnr = ? AND TOPeinheitennr = 'E2'", PJ)))
         Assert.Equal(1L, CLng(Maske.Wert("SELECT COUNT(*) FROM TOP_STATUS WHERE TSTprojektnr = ? AND TSTeinheitennr = 'E2'", PJ)))
+    End Sub
+
+    <Fact>
+    Public Sub Einheit_LeserechtMitPortalrecht_LässtKeinFeldDerEinheitOffen()
+        ' Leserecht auf Einheiten ("1") und das Portalrecht ("2"): OK für das Portal, die Felder der Einheit gesperrt
+        Maske.Anmelden()
+        Dim recht As Object = Maske.Wert("SELECT USRberprojekt FROM BENUTZER WHERE USRbenutzer = 'pelvetor'")
+        Dim portal As Object = Maske.Wert("SELECT USRberportal FROM BENUTZER WHERE USRbenutzer = 'pelvetor'")
+        Maske.Ausführen("UPDATE BENUTZER SET USRberprojekt = '1', USRberportal = '2' WHERE USRbenutzer = 'pelvetor'")
+        Try
+            Dim top As GBO.TOPS = New GBO.TOPS().Read_TOPS(PJ, "E1", "1")
+            For Each dtl As Control In {New GUI.TOP_DTL, New GUI.TOP_DTL_MK, New GUI.TOP_DTL_MV}
+                Dim offen As New List(Of String)
+                Dim m = Maske.Meldungen(Sub()
+                                            If TypeOf dtl Is GUI.TOP_DTL Then CType(dtl, GUI.TOP_DTL).TOP_DTL_show("", New GUI.TOP_Args(top), PJ, False)
+                                            If TypeOf dtl Is GUI.TOP_DTL_MK Then CType(dtl, GUI.TOP_DTL_MK).TOP_DTL_MK_show("", New GUI.TOP_Args(top), PJ, False)
+                                            If TypeOf dtl Is GUI.TOP_DTL_MV Then CType(dtl, GUI.TOP_DTL_MV).TOP_DTL_MV_show("", New GUI.TOP_Args(top), PJ, False)
+                                            Using frm = Maske.Fenster(dtl)
+                                                Assert.True(Maske.Feld(dtl, "cmdOK").Visible, dtl.Name)
+                                                ' ein Feld ist offen, wenn es und alle Behälter darüber bedienbar sind
+                                                offen.AddRange(From c In Maske.Alle(dtl)
+                                                               Where c.GetType.Name.EndsWith("Editor") AndAlso c.Enabled
+                                                               Select c.Name)
+                                            End Using
+                                        End Sub)
+                Maske.Keine(m)
+                Assert.Empty(offen)
+            Next
+        Finally
+            Maske.Ausführen("UPDATE BENUTZER SET USRberprojekt = ?, USRberportal = ? WHERE USRbenutzer = 'pelvetor'", recht, portal)
+        End Try
     End Sub
 End Class

@@ -114,7 +114,7 @@ Friend Module Maske
         Return String.Join(" ", Alle(f).Where(Function(c) TypeOf c Is Label).Select(Function(c) c.Text))
     End Function
 
-    Private Function Alle(ByVal c As Control) As IEnumerable(Of Control)
+    Friend Function Alle(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(k) {k}.Concat(Alle(k)))
     End Function
 
