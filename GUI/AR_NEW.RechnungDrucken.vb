@@ -83,10 +83,10 @@ Restart:
                         Word_Cleanup()
                         Return False
                     End If
-                    ' The store id is written back before Word is filled, so any later call for
-                    ' this invoice takes the reprint branch instead of linking a new business
-                    ' case. If the update fails, nothing is printed.
-                    xAR.ARKstoreid = xGF.aaStoreid
+                    ' The business case is written back before Word is filled; if the update
+                    ' fails, nothing is printed. The store id follows once the document is filled
+                    ' and saved, and from then on every call for this invoice takes the reprint
+                    ' branch.
                     xAR.ARKgfnummer = xGF.aaGfnummer
                     xAR.ARKgfnrpos = xGF.aaGfnrpos
                     If Not xAR.Update_AR(xAR) Then
@@ -673,6 +673,16 @@ Restart:
                 ' The document is saved before the KOPIE mark is set, and Close(False) discards
                 ' that mark. The stored file therefore holds the wording without KOPIE.
                 WordDoc.Save()
+                ' Update_AR_GF writes only the filing fields, so the gross amount raised for the
+                ' print above stays out of the record.
+                If aArt = "RE" Then
+                    xAR.ARKstoreid = xGF.aaStoreid
+                    If Not xAR.Update_AR_GF(xAR) Then
+                        Me.Cursor = Cursors.Default
+                        Word_Cleanup()
+                        Return False
+                    End If
+                End If
                 ' Copies are printed only on the RE pass; the additional document is printed once.
                 If aArt = "RE" And nCopies >= 0 Then
                     Word_Textmarke("Kopie", "KOPIE")

@@ -75,10 +75,9 @@ Partial Public Class AR_NEW_GU
                     Exit Function
                 End If
 
-                ' Once Update_AR stores these ids, ARKstoreid is no longer 0, so every later call
-                ' for this invoice takes the reprint branch and reprints the stored file instead
-                ' of rebuilding it, even if filling the document below fails.
-                aRR.ARKstoreid = aaBB.aaStoreid
+                ' The store id is written only once the document below is filled and saved;
+                ' from then on ARKstoreid is no longer 0, so every later call for this invoice
+                ' takes the reprint branch and reprints the stored file instead of rebuilding it.
                 aRR.ARKgfnummer = aaBB.aaGfnummer
                 aRR.ARKgfnrpos = aaBB.aaGfnrpos
                 ' If the record cannot be updated, nothing is opened or printed.
@@ -963,6 +962,11 @@ Partial Public Class AR_NEW_GU
                     ' The document is saved before the "Kopie" bookmark is filled, so the filed
                     ' invoice never carries the KOPIE mark; only the extra prints below do.
                     WordDoc.Save()
+                    aRR.ARKstoreid = aaBB.aaStoreid
+                    If Not aRR.Update_AR(aRR) Then
+                        Call Word_Cleanup()
+                        Exit Function
+                    End If
 
                     If nCopies >= 1 Then
                         Word_Textmarke("Kopie", "KOPIE")

@@ -10,8 +10,8 @@ Partial Public Class AR_NEW_IT
     ''' <summary>
     ''' Fills the Word template of an invoice, links it to the case file, prints it and handles any
     ''' attached document, report or extra pass. On the first print of an invoice, ARKstoreid is
-    ''' still 0 and the document is built from scratch. Once it is linked, later calls only reprint
-    ''' the archived file. With nCopies below 0, nothing is printed on the first print, but the
+    ''' still 0 and the document is built from scratch. Once it is filled, saved and linked, later
+    ''' calls only reprint the archived file. With nCopies below 0, nothing is printed on the first print, but the
     ''' document is still filled, saved and linked. With nCopies of 1 or more, that many extra
     ''' copies marked KOPIE follow the original. Returns False when Word cannot start, when linking
     ''' fails or when any step throws.
@@ -113,16 +113,12 @@ Partial Public Class AR_NEW_IT
                                 Return False
                             Else
                                 ' The store id and case file numbers are written back to the
-                                ' invoice. From now on every call takes the archive branch and
-                                ' reprints this stored file instead of rebuilding it.
+                                ' invoice once its document is filled and saved below. From then
+                                ' on every call takes the archive branch and reprints this stored
+                                ' file instead of rebuilding it.
                                 rAR.ARKstoreid = gz.aaStoreid
                                 rAR.ARKgfnummer = gz.aaGfnummer
                                 rAR.ARKgfnrpos = gz.aaGfnrpos
-                                If Not rAR.Update_AR(rAR) Then
-                                    Me.Cursor = Cursors.Default
-                                    Word_Cleanup()
-                                    Return False
-                                End If
                             End If
                             ' ha and hb carry the attached document or report name and its title
                             ' from the invoice's case file entry into the later passes.
@@ -893,6 +889,11 @@ Partial Public Class AR_NEW_IT
                     ' The document is saved before KOPIE is set, so the archived file never
                     ' carries the copy mark.
                     WordDoc.Save()
+                    If nAbrTyp = "RE" AndAlso Not rAR.Update_AR(rAR) Then
+                        Me.Cursor = Cursors.Default
+                        Word_Cleanup()
+                        Return False
+                    End If
 
                     ' Extra copies are printed only in the invoice pass, never for attached
                     ' documents.
