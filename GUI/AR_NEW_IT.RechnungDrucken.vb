@@ -11,10 +11,10 @@ Partial Public Class AR_NEW_IT
     ''' Fills the Word template of an invoice, links it to the case file, prints it and handles any
     ''' attached document, report or extra pass. On the first print of an invoice, ARKstoreid is
     ''' still 0 and the document is built from scratch. Once it is filled, saved and linked, later
-    ''' calls only reprint the archived file. With nCopies below 0, nothing is printed on the first print, but the
-    ''' document is still filled, saved and linked. With nCopies of 1 or more, that many extra
-    ''' copies marked KOPIE follow the original. Returns False when Word cannot start, when linking
-    ''' fails or when any step throws.
+    ''' calls only reprint the archived file. With nCopies below 0, nothing is printed on the first
+    ''' print, but the document is still filled, saved and linked. With nCopies of 1 or more, that
+    ''' many extra copies marked KOPIE follow the original. Returns False when Word cannot start,
+    ''' when linking fails or when any step throws.
     ''' </summary>
     Private Function Rechnung_drucken_2(nRechnungsnr As Long, nDrucker As String, nCopies As Long) As Boolean
         Dim dt As String
