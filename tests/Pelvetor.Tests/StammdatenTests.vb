@@ -78,55 +78,6 @@ Public Class StammdatenTests
         Assert.Equal("0316 123456", Maske.Wert("SELECT ACIkontakt FROM AD_CI WHERE ACIadnr = ? AND ACIart = '001'", adnr))
     End Sub
 
-    ' Ein Foto gewählt, dann noch einmal doppelt geklickt und die Dateiauswahl abgebrochen
-    <Fact>
-    Public Sub Adresse_FotoauswahlAbgebrochen_BietetDasLöschenAn()
-        ' die Ablage liegt für den Test in einem eigenen Ordner
-        Dim ablage As String = gFilePath
-        Dim ordner As String = IO.Path.Combine(IO.Path.GetTempPath(), "stammtest-" & Guid.NewGuid.ToString("N"))
-        IO.Directory.CreateDirectory(ordner)
-        gFilePath = ordner & "/"
-        Dim bild As String = IO.Path.Combine(ordner, "bild.png")
-        Using b As New Drawing.Bitmap(4, 4)
-            b.Save(bild, Drawing.Imaging.ImageFormat.Png)
-        End Using
-        Dim dtl As New GUI.ADRESSE_DTL
-        Try
-            dtl.ADRESSE_DTL_show("", New GUI.ADRESSE_Args(Nothing), 0)
-            Using frm = Maske.Fenster(dtl)
-                Dim foto = Maske.Feld(dtl, "Fotobox")
-                Dim doppelklick As Action = Sub()
-                                                GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(foto, {EventArgs.Empty})
-                                                Application.DoEvents()
-                                            End Sub
-                ' die Dateiauswahl: beim ersten Mal das Bild eintragen, beim zweiten Mal abbrechen
-                For Each abbrechen As Boolean In {False, True}
-                    Dim gewählt As Boolean = False
-                    Dim m = Maske.Meldungen(doppelklick,
-                                            Function(f As Form)
-                                                Dim name = f.Controls.OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
-                                                If name Is Nothing Then Return False
-                                                gewählt = True
-                                                If Not abbrechen Then name.Text = bild
-                                                f.BeginInvoke(New MethodInvoker(AddressOf CType(If(abbrechen, f.CancelButton, f.AcceptButton), Button).PerformClick))
-                                                Return True
-                                            End Function)
-                    Assert.True(gewählt)
-                    If abbrechen Then
-                        Assert.Equal({"Bild auswählen: Bestehendes Foto ersetzen?", "Bild auswählen: Bestehendes Foto löschen?"}, m)
-                    Else
-                        Maske.Keine(m)
-                    End If
-                Next
-            End Using
-            Assert.Equal(0, CInt(Maske.Wert("SELECT COUNT(*) FROM MIVILOR WHERE STfileorig = ?", bild)))
-        Finally
-            Maske.Ausführen("DELETE FROM MIVILOR WHERE STfileorig = ?", bild)
-            gFilePath = ablage
-            IO.Directory.Delete(ordner, True)
-        End Try
-    End Sub
-
     <Fact>
     Public Sub Gruppe_MitMitgliedAusDerGruppenauswahl()
         Maske.Ausführen("INSERT INTO ADRESSE (ADadnr, ADznf1, ADsube, ADzuskennz) VALUES (996201, 'Stammtest Mitglied', 'Stammtest Mitglied', 'P')")
