@@ -107,8 +107,8 @@ Partial Public Class PROJEKT_DTL
             Excel_Textmarke("WBFfix", CStr(mRec.PJwbffix))
             Excel_Textmarke("Grundkosten", CStr(mRec.PJgrundkosten))
 
-            Excel_Textmarke("GesamtkostenBrutto", CStr(mRec.PJgrundkosten))
-            Excel_Textmarke("GesamterlösBrutto", CStr(mRec.PJgrundkosten))
+            Excel_Textmarke("GesamtkostenBrutto", CStr(mRec.PJkostenRE))
+            Excel_Textmarke("GesamterlösBrutto", CStr(mRec.PJerloesRE))
             Excel_Textmarke("MandantFIBU", mRec.PJmandant)
             Excel_Textmarke("Verantwortlicher", mRec.PJuserfibu)
 
