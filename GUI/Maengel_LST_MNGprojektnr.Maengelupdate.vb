@@ -246,15 +246,15 @@ Partial Public Class Maengel_LST_MNGprojektnr
                                     If GBO.Programmoptionen.PARPC4.x3 <> "" Then
                                         mailcKunde.Credentials = New System.Net.NetworkCredential(GBO.Programmoptionen.PARPC4.x3.Split("|")(1), GBO.Programmoptionen.PARPC4.x3.Split("|")(2))
                                     End If
+                                    ' Only a sent mail marks the defect as mailed and is counted
+                                    ' in row5; a failed send is reported and leaves it for a later notice.
                                     Try
                                         mailcKunde.Send(msgMail)
+                                        rMNG.Update_MAENGEL_mailto(rMNG)
+                                        row5 += 1
                                     Catch ex As Exception
                                         MsgBox("Fehler beim Senden Abschluss-Email " & Chr(13) & Chr(10) & ex.ToString, , "Mängel bearbeiten")
                                     End Try
-                                    ' This line is also reached after a failed send, which is only
-                                    ' reported in a message box, and row5 counts that defect too.
-                                    rMNG.Update_MAENGEL_mailto(rMNG)
-                                    row5 += 1
                                 End If
                             End Using
                         End If

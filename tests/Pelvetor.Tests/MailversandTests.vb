@@ -10,6 +10,7 @@ Imports VELLENIA.syKonstanten
 ''' sie als .msg unter "Gesendete Elemente" ab): aus der Vorlage, an "'Name' (Adresse)", mit Anlage,
 ''' beim Senden abgelegt als Geschäftsfall mit Empfänger und Kopieempfänger.
 ''' Serienmail eines Geschäftsfalls (GFALL_DTL): ein Empfänger ohne E-Mail-Adresse hält die anderen nicht auf.
+''' Abschluss-Email eines Mangels über SMTP (Mängelliste): erreicht sie den Server nicht, bleibt der Mangel ohne Vermerk.
 ''' </summary>
 <Collection("Datenbank")>
 Public Class MailversandTests
@@ -156,5 +157,59 @@ Public Class MailversandTests
             Assert.Contains("lechner@example.com", msg.GetEmailRecipients(MsgReader.Outlook.RecipientType.To, False, False))
             Assert.Contains("Sehr geehrter Herr Lechner,", msg.BodyHtml)
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' Abschluss-Email über SMTP (gCustOpt37 "J") mit der Vorlage VORLAGEN MNG an den Kunden eines Mangels; der
+    ''' SMTP-Server der Optionen nimmt keine Verbindung an. Gibt zurück, was die Optionen wiederherstellt.
+    ''' </summary>
+    Private Function Abschlussmail_ohneServer() As Action
+        Maske.Anmelden()
+        Dim ol As Object = CreateObject("Outlook.Application")
+        Dim vorlage As Object = ol.CreateItem(Microsoft.Office.Interop.Outlook.OlItemType.olMailItem)
+        vorlage.Subject = "Mangel &ID behoben"
+        vorlage.HTMLBody = "<html><body><p>Der Mangel ist behoben.</p></body></html>"
+        vorlage.SaveAs(Path.Combine(gDokPath, "abschluss.msg"))
+        Maske.Ausführen("INSERT INTO PROJEKT (PJprojektnr, PJname, PJkurzzeichen, PJpwaemail) VALUES (?, 'Wohnpark Am See', 'WPS', 'bau@example.com')", PJ)
+        Maske.Ausführen("INSERT INTO CODE_POS (CTPcodename, CTPindex, CTPcodeart, CTPsort, CTPtxt1, CTPtxt2) VALUES ('VORLAGEN', 'MNG', 'S', 99, 'Mängel', 'abschluss.msg')")
+        Maske.Ausführen("INSERT INTO MAENGEL (MNGid, MNGprojektnr, MNGeinheitennr, MNGadnrERL, MNGmangelart, MNGzustbereich, MNGarchiviert, MNGgeschoss, MNGraum, MNGkurztext, MNGbeschreibung, MNGmailto)" &
+                        " VALUES (?, ?, '', ?, '01', '001', '0', '0', '0', 'Fenster', 'Fenster undicht', '')", PJ, PJ, PJ)
+        Dim opt37 As String = gCustOpt37, smtp As String = GBO.Programmoptionen.PARPC4.x1, konto As String = GBO.Programmoptionen.PARPC4.x3
+        gCustOpt37 = "JN"
+        GBO.Programmoptionen.PARPC4.x1 = "127.0.0.1|1|N"
+        GBO.Programmoptionen.PARPC4.x3 = ""
+        Return Sub()
+                   gCustOpt37 = opt37
+                   GBO.Programmoptionen.PARPC4.x1 = smtp
+                   GBO.Programmoptionen.PARPC4.x3 = konto
+                   Maske.Ausführen("DELETE FROM MAENGEL WHERE MNGid = ?", PJ)
+                   Maske.Ausführen("DELETE FROM CODE_POS WHERE CTPcodename = 'VORLAGEN' AND CTPindex = 'MNG'")
+                   File.Delete(Path.Combine(gDokPath, "abschluss.msg"))
+               End Sub
+    End Function
+
+    ''' <summary>
+    ''' Freimeldung AG in der Mängelliste, Abschluss-Email ohne erreichbaren Server: der Mangel bleibt ohne
+    ''' Benachrichtigungsvermerk und wird nicht als benachrichtigt gezählt.
+    ''' </summary>
+    <Fact>
+    Public Sub Mängelliste_AbschlussmailNichtGesendet_MangelOhneVermerk()
+        Dim zurück As Action = Abschlussmail_ohneServer()
+        Dim lst As New GUI.Maengel_LST_MNGprojektnr
+        Try
+            Dim m = Maske.Meldungen(Sub()
+                                        Using frm = Maske.Fenster(lst)
+                                            lst.Maengel_LST_MNGprojektnr_show(PJ, "")
+                                            CType(Maske.Feld(lst, "UltraGrid1"), Infragistics.Win.UltraWinGrid.UltraGrid).Rows(0).Selected = True
+                                            ' wie "Dokumente für Mängel generieren" mit der Aktion Freimeldung AG
+                                            GetType(GUI.Maengel_LST_MNGprojektnr).GetMethod("Maengelupdate", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lst, {0L, 0L, "*F3", Today, "", 0L})
+                                        End Using
+                                    End Sub)
+            Assert.Contains(m, Function(x) x.StartsWith("Mängel bearbeiten: Fehler beim Senden Abschluss-Email"))
+            Assert.Contains("Dokumente bearbeiten: 1 Mängel wurden aktualisiert", m)
+            Assert.Equal("", Maske.Wert("SELECT IFNULL(MNGmailto, '') FROM MAENGEL WHERE MNGid = ?", PJ))
+        Finally
+            zurück()
+        End Try
     End Sub
 End Class
