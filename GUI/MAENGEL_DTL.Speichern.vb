@@ -433,16 +433,16 @@ Partial Public Class MAENGEL_DTL
                                 If GBO.Programmoptionen.PARPC4.x3 <> "" Then
                                     smtp.Credentials = New System.Net.NetworkCredential(GBO.Programmoptionen.PARPC4.x3.Split("|")(1), GBO.Programmoptionen.PARPC4.x3.Split("|")(2))
                                 End If
-                                ' A send error is only shown. Update_MAENGEL_mailto below runs whether
-                                ' or not Send succeeded.
+                                ' A send error is only shown. Update_MAENGEL_mailto runs only when
+                                ' Send succeeded, so a later save can notify again.
                                 Try
                                     smtp.Send(mail)
+
+                                    ' Email-Benachrichtigung eintragen
+                                    rMNG.Update_MAENGEL_mailto(rMNG)
                                 Catch ex As Exception
                                     MsgBox("Fehler beim Senden Abschluss-Email " & vbCrLf & ex.ToString, , "Mängel bearbeiten")
                                 End Try
-
-                                ' Email-Benachrichtigung eintragen
-                                rMNG.Update_MAENGEL_mailto(rMNG)
                             End If
                         End Using
                     End If

@@ -411,13 +411,14 @@ eror1:
                         MSGclient.Credentials = New System.Net.NetworkCredential(GBO.Programmoptionen.PARPC4.x3.Split("|")(1), GBO.Programmoptionen.PARPC4.x3.Split("|")(2))
                     End If
 
-                    ' A send failure is only shown. Update_MAENGEL_mailto still runs afterwards.
+                    ' A send failure is only shown. Update_MAENGEL_mailto runs only after a
+                    ' successful send, so a later save can notify again.
                     Try
                         MSGclient.Send(msg1)
+                        Call MNG.Update_MAENGEL_mailto(MNG)
                     Catch crn As Exception
                         MsgBox("Fehler beim Senden Abschluss-Email " & vbCrLf & crn.ToString, MsgBoxStyle.OkOnly, "Mängel bearbeiten")
                     End Try
-                    Call MNG.Update_MAENGEL_mailto(MNG)
                 End Using
             End If
         End If

@@ -10,7 +10,7 @@ Imports VELLENIA.syKonstanten
 ''' sie als .msg unter "Gesendete Elemente" ab): aus der Vorlage, an "'Name' (Adresse)", mit Anlage,
 ''' beim Senden abgelegt als Geschäftsfall mit Empfänger und Kopieempfänger.
 ''' Serienmail eines Geschäftsfalls (GFALL_DTL): ein Empfänger ohne E-Mail-Adresse hält die anderen nicht auf.
-''' Abschluss-Email eines Mangels über SMTP (Mängelliste): erreicht sie den Server nicht, bleibt der Mangel ohne Vermerk.
+''' Abschluss-Email eines Mangels über SMTP (Mängelliste, Mängelmaske): erreicht sie den Server nicht, bleibt der Mangel ohne Vermerk.
 ''' </summary>
 <Collection("Datenbank")>
 Public Class MailversandTests
@@ -208,6 +208,32 @@ Public Class MailversandTests
             Assert.Contains(m, Function(x) x.StartsWith("Mängel bearbeiten: Fehler beim Senden Abschluss-Email"))
             Assert.Contains("Dokumente bearbeiten: 1 Mängel wurden aktualisiert", m)
             Assert.Equal("", Maske.Wert("SELECT IFNULL(MNGmailto, '') FROM MAENGEL WHERE MNGid = ?", PJ))
+        Finally
+            zurück()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Ein Mangel wird in der Mängelmaske (MAENGEL_DTL, und MAENGEL_DTLa, die die Liste mit PARMNG.x6 öffnet)
+    ''' erledigt; die Abschluss-Email erreicht keinen Server: der Mangel bleibt ohne Benachrichtigungsvermerk.
+    ''' </summary>
+    <Fact>
+    Public Sub Mängelmaske_AbschlussmailNichtGesendet_MangelOhneVermerk()
+        Dim zurück As Action = Abschlussmail_ohneServer()
+        Try
+            For Each dtl As UserControl In {New GUI.MAENGEL_DTL, CType(New GUI.MAENGEL_DTLa, UserControl)}
+                Maske.Ausführen("UPDATE MAENGEL SET MNGerledigt = 0, MNGmailto = '' WHERE MNGid = ?", PJ)
+                Dim args As New GUI.MAENGEL_Args(New GBO.MAENGEL().Read_MAENGEL(PJ))
+                Dim m = Maske.Meldungen(Sub()
+                                            CallByName(dtl, dtl.GetType.Name & "_show", CallType.Method, "", args, PJ, "")
+                                            Using frm = Maske.Fenster(dtl)
+                                                CType(Maske.Feld(dtl, "ChkMNGerledigt"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = True
+                                                Maske.Klicken(dtl, "cmdOK")
+                                            End Using
+                                        End Sub)
+                Assert.Contains(m, Function(x) x.StartsWith("Mängel bearbeiten: Fehler beim Senden Abschluss-Email"))
+                Assert.Equal("", Maske.Wert("SELECT IFNULL(MNGmailto, '') FROM MAENGEL WHERE MNGid = ?", PJ))
+            Next
         Finally
             zurück()
         End Try
