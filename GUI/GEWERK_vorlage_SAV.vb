@@ -16,12 +16,12 @@ Public Class GEWERK_vorlage_SAV
         GEWERK_vorlage_SAV_colors()
 
         gSec = GBO.A_BO.GetSecurity(VELLENIA.syKonstanten.gWinUser, "GEWERKE")
-        ' Only security level "1" may use this screen; any other level returns early and leaves
+        ' Security levels "1" and "2" may use this screen; any other level returns early and leaves
         ' the fields unfilled.
         Select Case gSec
             Case "0" 'Verboten
                 Exit Sub
-            Case "1" 'Open All
+            Case "1", "2" 'Open All
             Case Else 'Verboten
                 Exit Sub
         End Select

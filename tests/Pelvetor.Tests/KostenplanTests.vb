@@ -9,6 +9,7 @@ Imports VELLENIA.syKonstanten
 ''' der Projektwährung im Werkzeug "Umrechnen", und "KALK exportieren" im Menü des Knopfs KALK schreibt
 ''' die Vorkalkulationstabelle des Projekts in die gewählte Datei. "Umrechnen" in eine andere Währung
 ''' rechnet alle Beträge mit deren Kurs um; "Einstellungen speichern" mit Nein lässt die gespeicherten stehen.
+''' "als Vorlage sichern" (Recht "2") sichert den Gewerkeplan als neue Vorlage mit Land und Position.
 ''' </summary>
 <Collection("Datenbank")>
 Public Class KostenplanTests
@@ -41,7 +42,8 @@ Public Class KostenplanTests
 
     Private Shared Sub Aufräumen()
         For Each s As String In {"PROJEKT WHERE PJprojektnr = 995931", "GEWERKE WHERE GEWprojektnr = 995931", "MIVILOR WHERE STstoreid = 995932",
-                                 "BENUTZER_GEW WHERE USGprojektnr = 995931", "WCODE WHERE WCDwcode IN ('USD', 'CHF') AND WCDdatum = '2000-01-01'"}
+                                 "BENUTZER_GEW WHERE USGprojektnr = 995931", "GEWERK_VORLAGE WHERE GWKgwvorlage = 'KT995931'", "GEWERK_VORLAGE_POS WHERE GWPgwvorlage = 'KT995931'",
+                                 "WCODE WHERE WCDwcode IN ('USD', 'CHF') AND WCDdatum = '2000-01-01'"}
             syFunktionen.OleCommand(New OleDbCommand("DELETE FROM " & s, gCnn), "TEST")
         Next
         GBO.A_BO.InitWährungsKurse()
@@ -155,6 +157,32 @@ Public Class KostenplanTests
             End Using
         Finally
             mProjektnr = nProjektnr
+        End Try
+    End Sub
+
+    ' Recht "2" auf GEWERKE (USRberwvertrag) zeigt das Werkzeug; die Maske wird gefüllt und OK sichert Kopf und Position
+    <Fact>
+    Public Sub AlsVorlageSichern_MitRecht2_SichertVorlageUndPosition()
+        Maske.Anmelden()
+        Dim recht As Object = Maske.Wert("SELECT USRberwvertrag FROM BENUTZER WHERE USRbenutzer = 'pelvetor'")
+        Maske.Ausführen("UPDATE BENUTZER SET USRberwvertrag = '2' WHERE USRbenutzer = 'pelvetor'")
+        Try
+            Dim mMeldungen As New List(Of String)
+            Using frm As New Form, lst As GUI.Gewerke_LST_GEWprojektnr = Laden(frm, mMeldungen)
+                Dim gesichert As Boolean
+                Maske.Keine(Maske.Meldungen(Sub() Maske.Werkzeug(lst, "als Vorlage sichern"),
+                                            Function(f As Form)
+                                                If gesichert OrElse Not f.Controls.Find("txtNEUgwvorlage", True).Any() Then Return False
+                                                gesichert = True
+                                                Maske.Tippen(f, "txtNEUgwvorlage", "KT995931")
+                                                f.BeginInvoke(New MethodInvoker(AddressOf CType(Maske.Feld(f, "cmdOK"), Button).PerformClick))
+                                                Return True
+                                            End Function))
+            End Using
+            Assert.Equal("A", CStr(Maske.Wert("SELECT GWKland FROM GEWERK_VORLAGE WHERE GWKgwvorlage = 'KT995931'")))
+            Assert.Equal("Baumeister", CStr(Maske.Wert("SELECT GWPbezeichnung FROM GEWERK_VORLAGE_POS WHERE GWPgwvorlage = 'KT995931' AND GWPgewerknr = '201'")))
+        Finally
+            Maske.Ausführen("UPDATE BENUTZER SET USRberwvertrag = ? WHERE USRbenutzer = 'pelvetor'", recht)
         End Try
     End Sub
 
