@@ -167,8 +167,9 @@ Public Class StammdatenAblaufTests
             ' absteigend sortiert und nur B gezeigt: B steht oben, A darunter ausgefiltert
             grid.DisplayLayout.Bands(0).SortedColumns.Add(grid.DisplayLayout.Bands(0).Columns("Suchbegriff"), True)
             grid.DisplayLayout.Bands(0).ColumnFilters("Suchbegriff").FilterConditions.Add(FilterComparisionOperator.Equals, "I15 Export B")
-            ' der Speichern-Dialog wird geschlossen; exportiert wird die Liste in UltraGrid2
-            Maske.Werkzeug(suchmaske, "Export Details")
+            ' "Export Details" füllt mit LadeDatenExport die Liste UltraGrid2, die es exportiert (ohne den
+            ' Speichern-Dialog, den Mono offen halten kann)
+            GetType(GUI.Adresse_SUCHEN).GetMethod("LadeDatenExport", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(suchmaske, Nothing)
             Dim export = Feld(Of UltraGrid)(suchmaske, "UltraGrid2")
             Assert.Equal({"I15 Export B"}, export.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("Suchbegriff").Value)))
             suche.Close()
