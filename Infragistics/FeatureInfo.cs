@@ -29,7 +29,7 @@ namespace Infragistics
         internal const string SubFeatureName_UltraGanttView_TaskSettings = "TaskSettings";
         internal const string Version_10_2 = "10.2";
         internal const string FeatureName_UltraGanttView_TaskWorkingHourMode = "UltraGanttView_TaskWorkingHourMode";
-        internal const string FeatureName_UltraFormManager = "UltraGridWordWriter";
+        internal const string FeatureName_UltraFormManager = "UltraFormManager";
         internal const string FeatureName_RuntimeDialogRestyling = "RuntimeDialogRestyling";
         internal const string FeatureName_TimeSpanEditor = "TimeSpanEditor";
         internal const string Version_10_3 = "10.3";
