@@ -24,4 +24,11 @@ Public Class EMLlog
         nEMLlog.EMLerda = Now
         Return Einfügen(gCnn, "EMLLOG", nEMLlog)
     End Function
+
+    ''' <summary>
+    ''' Schreibt nur Ordner und Projekt (Mail in einen anderen Projektordner verschoben).
+    ''' </summary>
+    Public Function Update_EMLlog(ByVal nEMLlog As EMLlog) As Boolean
+        Return Ändern(gCnn, "EMLLOG", nEMLlog, {"EMLid"}, {"EMLfolder", "EMLprojektnr"})
+    End Function
 End Class

@@ -105,8 +105,9 @@ Partial Public NotInheritable Class PelvetorAddIn
 
             ' An existing log row for this EntryID means the mail was already recorded as a
             ' case. This add is then a move between linked folders, and only the case's
-            ' project changes. No log row means a new case is built. A mail whose log row was
-            ' never written therefore gets a second case if it is added again.
+            ' project and the log row's folder and project change. No log row means a new
+            ' case is built. A mail whose log row was never written therefore gets a second
+            ' case if it is added again.
             eML = eML.Read_EMLlog(EntryID)
 
             If Not eML Is Nothing Then
@@ -125,6 +126,11 @@ Partial Public NotInheritable Class PelvetorAddIn
                     g.GFprojektnr = SelProjektfolder.USFprojektnr
 
                     g.Update_GFALL_GFprojektnr(g)
+
+                    ' The log row follows the mail, so a later move back is seen as a move.
+                    eML.EMLfolder = SelProjektfolder.USFfolder
+                    eML.EMLprojektnr = SelProjektfolder.USFprojektnr
+                    eML.Update_EMLlog(eML)
                 End If
 
                 ' ---------------------------------------------------

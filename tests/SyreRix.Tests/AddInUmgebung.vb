@@ -19,6 +19,7 @@ Public Class AddInUmgebung
 
     Public Const Kunde As Long = 990001
     Public Const Projekt As Long = 990011
+    Public Const Projekt2 As Long = 990012
     ' Pfade wie gUserApplPath & "\temp" werden unter Mono zu Namen mit "\" neben dem Ordner;
     ' sie liegen in Basis, die danach ganz gelöscht wird.
     Private ReadOnly Basis As String = Path.Combine(Path.GetTempPath(), "SyreRix.Tests." & Guid.NewGuid.ToString("N"))
@@ -29,6 +30,7 @@ Public Class AddInUmgebung
     Public ReadOnly Fabrik As New VstoHosts.AddInFactory
     ' Der Projektordner des Benutzers (nur beim VSTO-Add-in, das ihn beim Start verknüpft)
     Public ReadOnly Projektordner As Ol.MAPIFolder
+    Public ReadOnly Projektordner2 As Ol.MAPIFolder
     Public ReadOnly Meldungen As New List(Of String)
     ' Antwort auf einen Dialog: bekommt das Fenster und klickt, was der Test will
     Public Antworten As New Dictionary(Of String, Action(Of Form))
@@ -91,6 +93,9 @@ Public Class AddInUmgebung
             ' Ein Ordner unter dem Posteingang, den der Benutzer in Pelvetor mit dem Projekt verknüpft hat
             Projektordner = Outlook.GetNamespace("MAPI").GetDefaultFolder(Ol.OlDefaultFolders.olFolderInbox).Folders.Add("SyreRixTest Projekt")
             Sql("INSERT INTO BENUTZER_FLR (USFbenutzer, USFprojektnr, USFfolder) VALUES (?, ?, ?)", "pelvetor", Projekt, Projektordner.EntryID)
+            ' und ein zweiter, mit einem anderen Projekt verknüpft
+            Projektordner2 = Outlook.GetNamespace("MAPI").GetDefaultFolder(Ol.OlDefaultFolders.olFolderInbox).Folders.Add("SyreRixTest Projekt 2")
+            Sql("INSERT INTO BENUTZER_FLR (USFbenutzer, USFprojektnr, USFfolder) VALUES (?, ?, ?)", "pelvetor", Projekt2, Projektordner2.EntryID)
             VstoAddIn = New PelvetorAddIn(Fabrik, Nothing)
             VstoHosts.AddInLoader.Start(VstoAddIn)
         Else
@@ -212,7 +217,7 @@ Public Class AddInUmgebung
         Sql("DELETE FROM ADRESSE WHERE ADadnr = ?", Kunde)
         Sql("DELETE FROM AD_CI WHERE ACIadnr IN (SELECT ADadnr FROM ADRESSE WHERE ADznf1 LIKE 'SyreRixTest%')")
         Sql("DELETE FROM ADRESSE WHERE ADznf1 LIKE 'SyreRixTest%'")
-        Sql("DELETE FROM BENUTZER_FLR WHERE USFprojektnr = ?", Projekt)
+        Sql("DELETE FROM BENUTZER_FLR WHERE USFprojektnr IN (?, ?)", Projekt, Projekt2)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

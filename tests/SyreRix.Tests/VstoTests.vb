@@ -63,6 +63,21 @@ Public Class VstoTests
     End Sub
 
     <Fact>
+    Public Sub Projektordner_MailInZweitenOrdnerUndZurück_GeschäftsfallWiederImErstenProjekt()
+        Dim m As Ol.MailItem = u.Eingang("kunde@syrerix.test", "SyreRixTest Mail hin und zurück")
+        Const zählen As String = "SELECT COUNT(*) FROM GFALL WHERE GFbezeichnung = ? AND GFprojektnr = ?"
+        m.Move(u.Projektordner)
+        Assert.True(u.Warten(Function() CLng(u.Wert(zählen, "SyreRixTest Mail hin und zurück", AddInUmgebung.Projekt)) = 1))
+        m.Move(u.Projektordner2)
+        Assert.True(u.Warten(Function() CLng(u.Wert(zählen, "SyreRixTest Mail hin und zurück", AddInUmgebung.Projekt2)) = 1))
+
+        m.Move(u.Projektordner)
+
+        Assert.True(u.Warten(Function() CLng(u.Wert(zählen, "SyreRixTest Mail hin und zurück", AddInUmgebung.Projekt)) = 1))
+        Assert.Equal("", String.Join(vbLf, u.Meldungen))
+    End Sub
+
+    <Fact>
     Public Sub Projektordner_GesendeteMailAnZweiEmpfänger_ErsterEmpfängerNurEinmalImVerteiler()
         ' Eine gesendete Mail an den Kunden und an eine zweite Adresse, in den Projektordner gelegt
         Dim m As Ol.MailItem = CType(u.Outlook.CreateItem(Ol.OlItemType.olMailItem), Ol.MailItem)
