@@ -341,6 +341,7 @@ Public Class GFALL_DragDrop
                     GoTo Error_rutine
                 End If
             Catch exp As Exception
+                MsgBox("Fehler beim Erstellen des Geschäftsfalls: " & vbNewLine & vbNewLine & exp.ToString, MsgBoxStyle.OkOnly, "DragDrop")
                 GoTo Error_rutine
             End Try
 
@@ -405,6 +406,7 @@ Public Class GFALL_DragDrop
             Exit Sub
 
         Catch ex As Exception
+            MsgBox("Fehler beim Erstellen des Geschäftsfalls: " & vbNewLine & vbNewLine & ex.ToString, MsgBoxStyle.OkOnly, "DragDrop")
             GoTo Error_rutine
         End Try
 

@@ -154,6 +154,18 @@ Public Class StammdatenTests
     End Sub
 
     <Fact>
+    Public Sub Geschäftsfall_OrdnerAufDieListeGezogen_MeldetDenFehler()
+        ' ein Ordner statt einer Datei lässt sich nicht ablegen; der Geschäftsfall wird wieder gelöscht
+        Dim ordner As String = IO.Path.Combine(Maske.Ordner, "Stammtest")
+        IO.Directory.CreateDirectory(ordner)
+        Dim m = Maske.Meldungen(Sub()
+                                    Dim dd As New GUI.GFALL_DragDrop(New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {ordner}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy), 0, 0, 0, 0)
+                                End Sub)
+        Assert.Contains(m, Function(x) x.StartsWith("DragDrop: Fehler beim Erstellen des Geschäftsfalls"))
+        Assert.Equal(0, CInt(Maske.Wert("SELECT COUNT(*) FROM GFALL WHERE GFbezeichnung = 'Stammtest'")))
+    End Sub
+
+    <Fact>
     Public Sub GeschäftsfallVorlage_OhneSortierfeldWirdGespeichert()
         Dim dtl As New GUI.GFALL_VORLAGE_DTL
         Dim m = Maske.Meldungen(Sub()
